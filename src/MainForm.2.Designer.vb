@@ -1,0 +1,67 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents AxWindowsMediaPlayer1 As AxWMPLib.AxWindowsMediaPlayer
+
+    Friend WithEvents tabRip As System.Windows.Forms.TabPage
+    Friend WithEvents toolStripRip As System.Windows.Forms.ToolStrip
+    Friend WithEvents toolStripLabelLbDrive As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents toolStripCmdCdrom As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents toolStripBtnGetFiles As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripBtnSelectAllFiles As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripBtnClearAllSelected As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripBtnInvertSelection As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripBtnRipFiles As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents toolStripBtnStopRipping As System.Windows.Forms.ToolStripButton
+    Friend WithEvents lbStatusRip As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents lbOverallProg As System.Windows.Forms.Label
+    Friend WithEvents txtRipProgress As System.Windows.Forms.Label
+    Friend WithEvents chkVbr As System.Windows.Forms.CheckBox
+    Friend WithEvents tbQuality As System.Windows.Forms.TrackBar
+    Friend WithEvents tbBitrate As System.Windows.Forms.TrackBar
+    Friend WithEvents gpbxEncoder As System.Windows.Forms.GroupBox
+    Friend WithEvents radOptMed As System.Windows.Forms.RadioButton
+    Friend WithEvents radOptWav As System.Windows.Forms.RadioButton
+    Friend WithEvents radOptLame As System.Windows.Forms.RadioButton
+    Friend WithEvents treeDrives As System.Windows.Forms.TreeView
+    Friend WithEvents txtQuality As System.Windows.Forms.Label
+    Friend WithEvents cmdQualityRate As System.Windows.Forms.ComboBox
+    Friend WithEvents label40 As System.Windows.Forms.Label
+    Friend WithEvents cmdBitrate As System.Windows.Forms.ComboBox
+    Friend WithEvents label41 As System.Windows.Forms.Label
+    Friend WithEvents label50 As System.Windows.Forms.Label
+    Friend WithEvents label100 As System.Windows.Forms.Label
+    Friend WithEvents cmdMusFormat As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdCodec As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdEncoder As System.Windows.Forms.ComboBox
+    Friend WithEvents button10 As System.Windows.Forms.Button
+    Friend WithEvents label101 As System.Windows.Forms.Label
+    Friend WithEvents button11 As System.Windows.Forms.Button
+    Friend WithEvents pbTrackRip As System.Windows.Forms.ProgressBar
+    Friend WithEvents lbRip1 As System.Windows.Forms.Label
+    Friend WithEvents lbPro1 As System.Windows.Forms.Label
+    Friend WithEvents lbRip011 As System.Windows.Forms.Label
+    Friend WithEvents progRiping As System.Windows.Forms.ProgressBar
+    Friend WithEvents btnSelFolder As System.Windows.Forms.Button
+    Friend WithEvents txtSaveLocation As System.Windows.Forms.TextBox
+    Friend WithEvents labRipLocation As System.Windows.Forms.Label
+    Friend WithEvents vwRipTracksList As System.Windows.Forms.ListView
+    Public WithEvents colchkrip As System.Windows.Forms.ColumnHeader
+    Public WithEvents coltrackname As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colTpye As System.Windows.Forms.ColumnHeader
+    Public WithEvents colfext As System.Windows.Forms.ColumnHeader
+    Public WithEvents coltag As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colGood As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colStyle As System.Windows.Forms.ColumnHeader
+    Friend WithEvents tabBurn As System.Windows.Forms.TabPage
+    Friend WithEvents lbFileSize As System.Windows.Forms.Label
+    Friend WithEvents label102 As System.Windows.Forms.Label
+    Friend WithEvents label103 As System.Windows.Forms.Label
+    Friend WithEvents label104 As System.Windows.Forms.Label
+    Friend WithEvents progressBarFilesPercentage As System.Windows.Forms.ProgressBar
+    Friend WithEvents lstvwBurn As System.Windows.Forms.ListView
+    Public WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Public WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents columnHeader3 As System.Windows.Forms.ColumnHeader
+End Class

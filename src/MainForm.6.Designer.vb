@@ -1,0 +1,67 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+    Implements WMPLib.IWMPCdrom
+
+    Public WithEvents Label As System.Windows.Forms.Label
+    Public WithEvents WordLabel As System.Windows.Forms.Label
+    Public WithEvents SubBlockLabel As System.Windows.Forms.Label
+    Public WithEvents PsiLabel As System.Windows.Forms.Label
+    Public WithEvents UuoLabel As System.Windows.Forms.Label
+    Public WithEvents lbuus As System.Windows.Forms.Label
+    Public WithEvents LvLabel As System.Windows.Forms.Label
+    Public WithEvents UupLabel As System.Windows.Forms.Label
+    Public WithEvents FlLabel As System.Windows.Forms.Label
+    Public WithEvents UutLabel As System.Windows.Forms.Label
+    Public WithEvents Label111 As System.Windows.Forms.Label
+    Public WithEvents Frame2_truss As System.Windows.Forms.GroupBox
+    Public WithEvents _distr_5 As System.Windows.Forms.CheckBox
+    Public WithEvents txt_x6 As System.Windows.Forms.TextBox
+    Public WithEvents txt_a6 As System.Windows.Forms.TextBox
+    Public WithEvents txt_f6 As System.Windows.Forms.TextBox
+    Public WithEvents YTextBox As System.Windows.Forms.TextBox
+    Public WithEvents YdTextBox As System.Windows.Forms.TextBox
+    Public WithEvents TcalButton As System.Windows.Forms.Button
+    Public WithEvents _distr_4 As System.Windows.Forms.CheckBox
+    Public WithEvents _distr_3 As System.Windows.Forms.CheckBox
+    Public WithEvents txt_x5 As System.Windows.Forms.TextBox
+    Public WithEvents txt_a5 As System.Windows.Forms.TextBox
+    Public WithEvents txt_f5 As System.Windows.Forms.TextBox
+    Public WithEvents txt_x4 As System.Windows.Forms.TextBox
+    Public WithEvents txt_a4 As System.Windows.Forms.TextBox
+    Public WithEvents txt_f4 As System.Windows.Forms.TextBox
+    Public WithEvents txt_x3 As System.Windows.Forms.TextBox
+    Public WithEvents txt_a3 As System.Windows.Forms.TextBox
+    Public WithEvents txt_f3 As System.Windows.Forms.TextBox
+    Public WithEvents txt_x2 As System.Windows.Forms.TextBox
+    Public WithEvents txt_a2 As System.Windows.Forms.TextBox
+    Public WithEvents txt_f2 As System.Windows.Forms.TextBox
+    Public WithEvents txt_x1 As System.Windows.Forms.TextBox
+    Public WithEvents txt_a1 As System.Windows.Forms.TextBox
+    Public WithEvents txt_f1 As System.Windows.Forms.TextBox
+    Public WithEvents _dis_x_5 As System.Windows.Forms.Label
+    Public WithEvents _dis_x_4 As System.Windows.Forms.Label
+    Public WithEvents _dis_x_3 As System.Windows.Forms.Label
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents Label13 As System.Windows.Forms.Label
+    Public WithEvents Label14 As System.Windows.Forms.Label
+    Public WithEvents Label15 As System.Windows.Forms.Label
+    Public WithEvents Label17 As System.Windows.Forms.Label
+    Public WithEvents Label18 As System.Windows.Forms.Label
+    Public WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents MenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem16 As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,1100 @@
+Partial Class frmGraphData
+    Inherits System.Windows.Forms.Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me._components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmGraphData))
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.MainToolStrip = New System.Windows.Forms.ToolStrip()
+        Me.ToolButton1 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolButton2 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolButton3 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolButton4 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolButton5 = New System.Windows.Forms.ToolStripButton()
+        Me.graphdataview = New System.Windows.Forms.DataGridView()
+        Me.DataColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.MainTabControl = New System.Windows.Forms.TabControl()
+        Me.TabPage1 = New System.Windows.Forms.TabPage()
+        Me.ShowXValuesCheckBox = New System.Windows.Forms.CheckBox()
+        Me.TabPage3 = New System.Windows.Forms.TabPage()
+        Me.LinkLabel5 = New System.Windows.Forms.LinkLabel()
+        Me.LinkLabel6 = New System.Windows.Forms.LinkLabel()
+        Me.LinkLabel7 = New System.Windows.Forms.LinkLabel()
+        Me.LinkLabel8 = New System.Windows.Forms.LinkLabel()
+        Me.LinkLabel9 = New System.Windows.Forms.LinkLabel()
+        Me.LinkLabel10 = New System.Windows.Forms.LinkLabel()
+        Me.LinkLabel11 = New System.Windows.Forms.LinkLabel()
+        Me.LinkLabel12 = New System.Windows.Forms.LinkLabel()
+        Me.TextBox3 = New System.Windows.Forms.TextBox()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.TextBox4 = New System.Windows.Forms.TextBox()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.TextBox5 = New System.Windows.Forms.TextBox()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.TextBox2 = New System.Windows.Forms.TextBox()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.TabPage2 = New System.Windows.Forms.TabPage()
+        Me.ShowGridCheckBox = New System.Windows.Forms.CheckBox()
+        Me.ExtraDataCheckBox = New System.Windows.Forms.CheckBox()
+        Me.NumericUpDown4 = New System.Windows.Forms.NumericUpDown()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.LinkLabel4 = New System.Windows.Forms.LinkLabel()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.LinkLabel2 = New System.Windows.Forms.LinkLabel()
+        Me.LinkLabel3 = New System.Windows.Forms.LinkLabel()
+        Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.NumericUpDown1 = New System.Windows.Forms.NumericUpDown()
+        Me.NumericUpDown2 = New System.Windows.Forms.NumericUpDown()
+        Me.NumericUpDown3 = New System.Windows.Forms.NumericUpDown()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.ComboBox2 = New System.Windows.Forms.ComboBox()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.OptionsTab = New System.Windows.Forms.TabPage()
+        Me.AutoScaleCheckBox = New System.Windows.Forms.CheckBox()
+        Me.ApplyButton = New System.Windows.Forms.Button()
+        Me.HeaderLabel = New System.Windows.Forms.Label()
+        Me.ColumnLabel = New System.Windows.Forms.Label()
+        Me.RowLabel = New System.Windows.Forms.Label()
+        Me.CaptionLabel = New System.Windows.Forms.Label()
+        Me.boxGraphOptions = New System.Windows.Forms.ComboBox()
+        Me.TitleLabel = New System.Windows.Forms.Label()
+        Me.SubtitleLabel = New System.Windows.Forms.Label()
+        Me.LineWidthBox = New System.Windows.Forms.NumericUpDown()
+        Me.PointStepBox = New System.Windows.Forms.NumericUpDown()
+        Me.MarkerSizeBox = New System.Windows.Forms.NumericUpDown()
+        Me.ExtraValueBox = New System.Windows.Forms.NumericUpDown()
+        Me.DecimalPlacesBox = New System.Windows.Forms.NumericUpDown()
+        Me.TitleSpacingBox = New System.Windows.Forms.NumericUpDown()
+        Me.AxisOffsetBox = New System.Windows.Forms.NumericUpDown()
+        Me.AxisNameLabel = New System.Windows.Forms.Label()
+        Me.AxisUnitLabel = New System.Windows.Forms.Label()
+        Me.SeriesNameLabel = New System.Windows.Forms.Label()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.StepSizeBox = New System.Windows.Forms.NumericUpDown()
+        Me.NoteLabel = New System.Windows.Forms.Label()
+        Me.ScaleBox = New System.Windows.Forms.NumericUpDown()
+        Me.ContextMenu1 = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me.MenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Separator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ImportMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItem7 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Separator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Separator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItem5 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItem6 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ExportMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MainToolStrip.SuspendLayout()
+        CType(Me.graphdataview, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MainTabControl.SuspendLayout()
+        Me.TabPage1.SuspendLayout()
+        Me.TabPage3.SuspendLayout()
+        Me.TabPage2.SuspendLayout()
+        CType(Me.NumericUpDown4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.NumericUpDown2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.NumericUpDown3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.OptionsTab.SuspendLayout()
+        CType(Me.LineWidthBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PointStepBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.MarkerSizeBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ExtraValueBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DecimalPlacesBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TitleSpacingBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.AxisOffsetBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.StepSizeBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ScaleBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ContextMenu1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'MainToolStrip
+        '
+        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolButton1, Me.ToolButton2, Me.ToolButton3, Me.ToolButton4, Me.ToolButton5})
+        Me.MainToolStrip.Location = New System.Drawing.Point(0, 0)
+        Me.MainToolStrip.Name = ResourceStrings.caq(634693140)
+        Me.MainToolStrip.Size = New System.Drawing.Size(927, 25)
+        Me.MainToolStrip.TabIndex = 0
+        Me.MainToolStrip.Text = ResourceStrings.caq(634693140)
+        '
+        'ToolButton1
+        '
+        Me.ToolButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolButton1.Image = CType(resources.GetObject(ResourceStrings.caq(634693371)), System.Drawing.Image)
+        Me.ToolButton1.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolButton1.Name = ResourceStrings.caq(634693348)
+        Me.ToolButton1.Size = New System.Drawing.Size(23, 22)
+        Me.ToolButton1.Text = ResourceStrings.caq(634693315)
+        '
+        'ToolButton2
+        '
+        Me.ToolButton2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolButton2.Image = CType(resources.GetObject(ResourceStrings.caq(634693288)), System.Drawing.Image)
+        Me.ToolButton2.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolButton2.Name = ResourceStrings.caq(634693257)
+        Me.ToolButton2.Size = New System.Drawing.Size(23, 22)
+        Me.ToolButton2.Text = ResourceStrings.caq(634691952)
+        '
+        'ToolButton3
+        '
+        Me.ToolButton3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolButton3.Image = CType(resources.GetObject(ResourceStrings.caq(634691933)), System.Drawing.Image)
+        Me.ToolButton3.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolButton3.Name = ResourceStrings.caq(634691900)
+        Me.ToolButton3.Size = New System.Drawing.Size(23, 22)
+        Me.ToolButton3.Text = ResourceStrings.caq(634691865)
+        '
+        'ToolButton4
+        '
+        Me.ToolButton4.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolButton4.Image = CType(resources.GetObject(ResourceStrings.caq(634691840)), System.Drawing.Image)
+        Me.ToolButton4.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolButton4.Name = ResourceStrings.caq(634692058)
+        Me.ToolButton4.Size = New System.Drawing.Size(23, 22)
+        Me.ToolButton4.Text = ResourceStrings.caq(634692026)
+        Me.ToolButton4.ToolTipText = ResourceStrings.caq(634692026)
+        '
+        'ToolButton5
+        '
+        Me.ToolButton5.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolButton5.Image = CType(resources.GetObject(ResourceStrings.caq(634692009)), System.Drawing.Image)
+        Me.ToolButton5.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolButton5.Name = ResourceStrings.caq(634691968)
+        Me.ToolButton5.Size = New System.Drawing.Size(23, 22)
+        Me.ToolButton5.Text = ResourceStrings.caq(634691685)
+        Me.ToolButton5.ToolTipText = ResourceStrings.caq(634691685)
+        '
+        'graphdataview
+        '
+        Me.graphdataview.AllowDrop = True
+        Me.graphdataview.AllowUserToOrderColumns = True
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Control
+        DataGridViewCellStyle1.Font = New System.Drawing.Font(ResourceStrings.caq(634690269), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle1.ForeColor = System.Drawing.SystemColors.WindowText
+        DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.graphdataview.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
+        Me.graphdataview.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.graphdataview.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataColumn1})
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Window
+        DataGridViewCellStyle2.Font = New System.Drawing.Font(ResourceStrings.caq(634690269), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle2.ForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.graphdataview.DefaultCellStyle = DataGridViewCellStyle2
+        Me.graphdataview.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.graphdataview.Location = New System.Drawing.Point(4, 45)
+        Me.graphdataview.Margin = New System.Windows.Forms.Padding(4)
+        Me.graphdataview.Name = ResourceStrings.caq(634691657)
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Control
+        DataGridViewCellStyle3.Font = New System.Drawing.Font(ResourceStrings.caq(634690269), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle3.ForeColor = System.Drawing.SystemColors.WindowText
+        DataGridViewCellStyle3.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle3.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.graphdataview.RowHeadersDefaultCellStyle = DataGridViewCellStyle3
+        Me.graphdataview.Size = New System.Drawing.Size(911, 370)
+        Me.graphdataview.TabIndex = 1
+        '
+        'DataColumn1
+        '
+        Me.DataColumn1.HeaderText = ResourceStrings.caq(634691645)
+        Me.DataColumn1.Name = ResourceStrings.caq(634691631)
+        '
+        'CheckBox1
+        '
+        Me.CheckBox1.AutoSize = True
+        Me.CheckBox1.Checked = True
+        Me.CheckBox1.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CheckBox1.Location = New System.Drawing.Point(8, 7)
+        Me.CheckBox1.Margin = New System.Windows.Forms.Padding(4)
+        Me.CheckBox1.Name = ResourceStrings.caq(634691609)
+        Me.CheckBox1.Size = New System.Drawing.Size(229, 21)
+        Me.CheckBox1.TabIndex = 2
+        Me.CheckBox1.Text = ResourceStrings.caq(634691584)
+        Me.CheckBox1.UseVisualStyleBackColor = True
+        '
+        'MainTabControl
+        '
+        Me.MainTabControl.Controls.Add(Me.TabPage1)
+        Me.MainTabControl.Controls.Add(Me.TabPage3)
+        Me.MainTabControl.Controls.Add(Me.TabPage2)
+        Me.MainTabControl.Controls.Add(Me.OptionsTab)
+        Me.MainTabControl.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.MainTabControl.Location = New System.Drawing.Point(0, 25)
+        Me.MainTabControl.Margin = New System.Windows.Forms.Padding(4)
+        Me.MainTabControl.Name = ResourceStrings.caq(634691800)
+        Me.MainTabControl.SelectedIndex = 0
+        Me.MainTabControl.Size = New System.Drawing.Size(927, 448)
+        Me.MainTabControl.TabIndex = 3
+        '
+        'TabPage1
+        '
+        Me.TabPage1.BackColor = System.Drawing.SystemColors.Window
+        Me.TabPage1.Controls.Add(Me.ShowXValuesCheckBox)
+        Me.TabPage1.Controls.Add(Me.graphdataview)
+        Me.TabPage1.Controls.Add(Me.CheckBox1)
+        Me.TabPage1.Location = New System.Drawing.Point(4, 25)
+        Me.TabPage1.Margin = New System.Windows.Forms.Padding(4)
+        Me.TabPage1.Name = ResourceStrings.caq(634691777)
+        Me.TabPage1.Padding = New System.Windows.Forms.Padding(4)
+        Me.TabPage1.Size = New System.Drawing.Size(919, 419)
+        Me.TabPage1.TabIndex = 0
+        Me.TabPage1.Text = ResourceStrings.caq(634691754)
+        '
+        'ShowXValuesCheckBox
+        '
+        Me.ShowXValuesCheckBox.AutoSize = True
+        Me.ShowXValuesCheckBox.Location = New System.Drawing.Point(350, 8)
+        Me.ShowXValuesCheckBox.Margin = New System.Windows.Forms.Padding(4)
+        Me.ShowXValuesCheckBox.Name = ResourceStrings.caq(634691737)
+        Me.ShowXValuesCheckBox.Size = New System.Drawing.Size(230, 21)
+        Me.ShowXValuesCheckBox.TabIndex = 3
+        Me.ShowXValuesCheckBox.Text = ResourceStrings.caq(634691717)
+        Me.ShowXValuesCheckBox.UseVisualStyleBackColor = True
+        '
+        'TabPage3
+        '
+        Me.TabPage3.BackColor = System.Drawing.SystemColors.Window
+        Me.TabPage3.Controls.Add(Me.LinkLabel5)
+        Me.TabPage3.Controls.Add(Me.LinkLabel6)
+        Me.TabPage3.Controls.Add(Me.LinkLabel7)
+        Me.TabPage3.Controls.Add(Me.LinkLabel8)
+        Me.TabPage3.Controls.Add(Me.LinkLabel9)
+        Me.TabPage3.Controls.Add(Me.LinkLabel10)
+        Me.TabPage3.Controls.Add(Me.LinkLabel11)
+        Me.TabPage3.Controls.Add(Me.LinkLabel12)
+        Me.TabPage3.Controls.Add(Me.TextBox3)
+        Me.TabPage3.Controls.Add(Me.Label13)
+        Me.TabPage3.Controls.Add(Me.TextBox4)
+        Me.TabPage3.Controls.Add(Me.Label14)
+        Me.TabPage3.Controls.Add(Me.TextBox5)
+        Me.TabPage3.Controls.Add(Me.Label15)
+        Me.TabPage3.Controls.Add(Me.TextBox2)
+        Me.TabPage3.Controls.Add(Me.Label12)
+        Me.TabPage3.Location = New System.Drawing.Point(4, 25)
+        Me.TabPage3.Margin = New System.Windows.Forms.Padding(4)
+        Me.TabPage3.Name = ResourceStrings.caq(634692447)
+        Me.TabPage3.Padding = New System.Windows.Forms.Padding(4)
+        Me.TabPage3.Size = New System.Drawing.Size(919, 419)
+        Me.TabPage3.TabIndex = 2
+        Me.TabPage3.Text = ResourceStrings.caq(634692418)
+        '
+        'LinkLabel5
+        '
+        Me.LinkLabel5.AutoSize = True
+        Me.LinkLabel5.Location = New System.Drawing.Point(761, 111)
+        Me.LinkLabel5.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LinkLabel5.Name = ResourceStrings.caq(634692407)
+        Me.LinkLabel5.Size = New System.Drawing.Size(36, 17)
+        Me.LinkLabel5.TabIndex = 32
+        Me.LinkLabel5.TabStop = True
+        Me.LinkLabel5.Text = ResourceStrings.caq(634692380)
+        '
+        'LinkLabel6
+        '
+        Me.LinkLabel6.AutoSize = True
+        Me.LinkLabel6.Location = New System.Drawing.Point(761, 79)
+        Me.LinkLabel6.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LinkLabel6.Name = ResourceStrings.caq(634692361)
+        Me.LinkLabel6.Size = New System.Drawing.Size(36, 17)
+        Me.LinkLabel6.TabIndex = 31
+        Me.LinkLabel6.TabStop = True
+        Me.LinkLabel6.Text = ResourceStrings.caq(634692380)
+        '
+        'LinkLabel7
+        '
+        Me.LinkLabel7.AutoSize = True
+        Me.LinkLabel7.Location = New System.Drawing.Point(761, 49)
+        Me.LinkLabel7.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LinkLabel7.Name = ResourceStrings.caq(634692599)
+        Me.LinkLabel7.Size = New System.Drawing.Size(36, 17)
+        Me.LinkLabel7.TabIndex = 30
+        Me.LinkLabel7.TabStop = True
+        Me.LinkLabel7.Text = ResourceStrings.caq(634692380)
+        '
+        'LinkLabel8
+        '
+        Me.LinkLabel8.AutoSize = True
+        Me.LinkLabel8.Location = New System.Drawing.Point(761, 18)
+        Me.LinkLabel8.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LinkLabel8.Name = ResourceStrings.caq(634692574)
+        Me.LinkLabel8.Size = New System.Drawing.Size(36, 17)
+        Me.LinkLabel8.TabIndex = 29
+        Me.LinkLabel8.TabStop = True
+        Me.LinkLabel8.Text = ResourceStrings.caq(634692380)
+        '
+        'LinkLabel9
+        '
+        Me.LinkLabel9.AutoSize = True
+        Me.LinkLabel9.Location = New System.Drawing.Point(604, 111)
+        Me.LinkLabel9.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LinkLabel9.Name = ResourceStrings.caq(634692550)
+        Me.LinkLabel9.Size = New System.Drawing.Size(49, 17)
+        Me.LinkLabel9.TabIndex = 28
+        Me.LinkLabel9.TabStop = True
+        Me.LinkLabel9.Text = ResourceStrings.caq(634692513)
+        '
+        'LinkLabel10
+        '
+        Me.LinkLabel10.AutoSize = True
+        Me.LinkLabel10.Location = New System.Drawing.Point(604, 79)
+        Me.LinkLabel10.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LinkLabel10.Name = ResourceStrings.caq(634692508)
+        Me.LinkLabel10.Size = New System.Drawing.Size(49, 17)
+        Me.LinkLabel10.TabIndex = 27
+        Me.LinkLabel10.TabStop = True
+        Me.LinkLabel10.Text = ResourceStrings.caq(634692513)
+        '
+        'LinkLabel11
+        '
+        Me.LinkLabel11.AutoSize = True
+        Me.LinkLabel11.Location = New System.Drawing.Point(604, 49)
+        Me.LinkLabel11.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LinkLabel11.Name = ResourceStrings.caq(634692216)
+        Me.LinkLabel11.Size = New System.Drawing.Size(49, 17)
+        Me.LinkLabel11.TabIndex = 26
+        Me.LinkLabel11.TabStop = True
+        Me.LinkLabel11.Text = ResourceStrings.caq(634692513)
+        '
+        'LinkLabel12
+        '
+        Me.LinkLabel12.AutoSize = True
+        Me.LinkLabel12.Location = New System.Drawing.Point(604, 18)
+        Me.LinkLabel12.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LinkLabel12.Name = ResourceStrings.caq(634692198)
+        Me.LinkLabel12.Size = New System.Drawing.Size(49, 17)
+        Me.LinkLabel12.TabIndex = 25
+        Me.LinkLabel12.TabStop = True
+        Me.LinkLabel12.Text = ResourceStrings.caq(634692513)
+        '
+        'TextBox3
+        '
+        Me.TextBox3.Location = New System.Drawing.Point(277, 111)
+        Me.TextBox3.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox3.Name = ResourceStrings.caq(634692172)
+        Me.TextBox3.Size = New System.Drawing.Size(317, 22)
+        Me.TextBox3.TabIndex = 11
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Location = New System.Drawing.Point(11, 111)
+        Me.Label13.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label13.Name = ResourceStrings.caq(634692143)
+        Me.Label13.Size = New System.Drawing.Size(144, 17)
+        Me.Label13.TabIndex = 10
+        Me.Label13.Text = ResourceStrings.caq(634692124)
+        '
+        'TextBox4
+        '
+        Me.TextBox4.Location = New System.Drawing.Point(277, 79)
+        Me.TextBox4.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox4.Name = ResourceStrings.caq(634692351)
+        Me.TextBox4.Size = New System.Drawing.Size(317, 22)
+        Me.TextBox4.TabIndex = 9
+        '
+        'Label14
+        '
+        Me.Label14.AutoSize = True
+        Me.Label14.Location = New System.Drawing.Point(11, 79)
+        Me.Label14.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label14.Name = ResourceStrings.caq(634692315)
+        Me.Label14.Size = New System.Drawing.Size(129, 17)
+        Me.Label14.TabIndex = 8
+        Me.Label14.Text = ResourceStrings.caq(634692297)
+        '
+        'TextBox5
+        '
+        Me.TextBox5.Location = New System.Drawing.Point(277, 47)
+        Me.TextBox5.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox5.Name = ResourceStrings.caq(634692277)
+        Me.TextBox5.Size = New System.Drawing.Size(317, 22)
+        Me.TextBox5.TabIndex = 7
+        '
+        'Label15
+        '
+        Me.Label15.AutoSize = True
+        Me.Label15.Location = New System.Drawing.Point(11, 47)
+        Me.Label15.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label15.Name = ResourceStrings.caq(634692242)
+        Me.Label15.Size = New System.Drawing.Size(125, 17)
+        Me.Label15.TabIndex = 6
+        Me.Label15.Text = ResourceStrings.caq(634695035)
+        '
+        'TextBox2
+        '
+        Me.TextBox2.Location = New System.Drawing.Point(277, 15)
+        Me.TextBox2.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox2.Name = ResourceStrings.caq(634695008)
+        Me.TextBox2.Size = New System.Drawing.Size(317, 22)
+        Me.TextBox2.TabIndex = 5
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.Location = New System.Drawing.Point(11, 15)
+        Me.Label12.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label12.Name = ResourceStrings.caq(634694985)
+        Me.Label12.Size = New System.Drawing.Size(121, 17)
+        Me.Label12.TabIndex = 4
+        Me.Label12.Text = ResourceStrings.caq(634694974)
+        '
+        'TabPage2
+        '
+        Me.TabPage2.BackColor = System.Drawing.SystemColors.Window
+        Me.TabPage2.Controls.Add(Me.ShowGridCheckBox)
+        Me.TabPage2.Controls.Add(Me.ExtraDataCheckBox)
+        Me.TabPage2.Controls.Add(Me.NumericUpDown4)
+        Me.TabPage2.Controls.Add(Me.Label11)
+        Me.TabPage2.Controls.Add(Me.LinkLabel4)
+        Me.TabPage2.Controls.Add(Me.Label10)
+        Me.TabPage2.Controls.Add(Me.LinkLabel2)
+        Me.TabPage2.Controls.Add(Me.LinkLabel3)
+        Me.TabPage2.Controls.Add(Me.LinkLabel1)
+        Me.TabPage2.Controls.Add(Me.Label9)
+        Me.TabPage2.Controls.Add(Me.NumericUpDown1)
+        Me.TabPage2.Controls.Add(Me.NumericUpDown2)
+        Me.TabPage2.Controls.Add(Me.NumericUpDown3)
+        Me.TabPage2.Controls.Add(Me.Label3)
+        Me.TabPage2.Controls.Add(Me.Label4)
+        Me.TabPage2.Controls.Add(Me.Label5)
+        Me.TabPage2.Controls.Add(Me.Label6)
+        Me.TabPage2.Controls.Add(Me.Label7)
+        Me.TabPage2.Controls.Add(Me.Label8)
+        Me.TabPage2.Controls.Add(Me.ComboBox2)
+        Me.TabPage2.Controls.Add(Me.TextBox1)
+        Me.TabPage2.Controls.Add(Me.Label2)
+        Me.TabPage2.Controls.Add(Me.Label1)
+        Me.TabPage2.Controls.Add(Me.ComboBox1)
+        Me.TabPage2.Location = New System.Drawing.Point(4, 25)
+        Me.TabPage2.Margin = New System.Windows.Forms.Padding(4)
+        Me.TabPage2.Name = ResourceStrings.caq(634694948)
+        Me.TabPage2.Padding = New System.Windows.Forms.Padding(4)
+        Me.TabPage2.Size = New System.Drawing.Size(919, 419)
+        Me.TabPage2.TabIndex = 1
+        Me.TabPage2.Text = ResourceStrings.caq(634694913)
+        '
+        'ShowGridCheckBox
+        '
+        Me.ShowGridCheckBox.AutoSize = True
+        Me.ShowGridCheckBox.Location = New System.Drawing.Point(538, 184)
+        Me.ShowGridCheckBox.Name = ResourceStrings.caq(634695154)
+        Me.ShowGridCheckBox.Size = New System.Drawing.Size(171, 21)
+        Me.ShowGridCheckBox.TabIndex = 28
+        Me.ShowGridCheckBox.Text = ResourceStrings.caq(634695140)
+        Me.ShowGridCheckBox.UseVisualStyleBackColor = True
+        '
+        'ExtraDataCheckBox
+        '
+        Me.ExtraDataCheckBox.AutoSize = True
+        Me.ExtraDataCheckBox.Location = New System.Drawing.Point(538, 139)
+        Me.ExtraDataCheckBox.Name = ResourceStrings.caq(634695104)
+        Me.ExtraDataCheckBox.Size = New System.Drawing.Size(113, 21)
+        Me.ExtraDataCheckBox.TabIndex = 27
+        Me.ExtraDataCheckBox.Text = ResourceStrings.caq(634695095)
+        Me.ExtraDataCheckBox.UseVisualStyleBackColor = True
+        '
+        'NumericUpDown4
+        '
+        Me.NumericUpDown4.Location = New System.Drawing.Point(664, 312)
+        Me.NumericUpDown4.Margin = New System.Windows.Forms.Padding(4)
+        Me.NumericUpDown4.Name = ResourceStrings.caq(634695067)
+        Me.NumericUpDown4.Size = New System.Drawing.Size(116, 22)
+        Me.NumericUpDown4.TabIndex = 26
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Location = New System.Drawing.Point(408, 315)
+        Me.Label11.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label11.Name = ResourceStrings.caq(634684650)
+        Me.Label11.Size = New System.Drawing.Size(91, 17)
+        Me.Label11.TabIndex = 25
+        Me.Label11.Text = ResourceStrings.caq(634695055)
+        '
+        'LinkLabel4
+        '
+        Me.LinkLabel4.AutoSize = True
+        Me.LinkLabel4.Location = New System.Drawing.Point(279, 285)
+        Me.LinkLabel4.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LinkLabel4.Name = ResourceStrings.caq(634694771)
+        Me.LinkLabel4.Size = New System.Drawing.Size(117, 17)
+        Me.LinkLabel4.TabIndex = 24
+        Me.LinkLabel4.TabStop = True
+        Me.LinkLabel4.Text = ResourceStrings.caq(634694745)
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Location = New System.Drawing.Point(11, 285)
+        Me.Label10.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label10.Name = ResourceStrings.caq(634694722)
+        Me.Label10.Size = New System.Drawing.Size(133, 17)
+        Me.Label10.TabIndex = 23
+        Me.Label10.Text = ResourceStrings.caq(634694696)
+        '
+        'LinkLabel2
+        '
+        Me.LinkLabel2.AutoSize = True
+        Me.LinkLabel2.Location = New System.Drawing.Point(279, 253)
+        Me.LinkLabel2.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LinkLabel2.Name = ResourceStrings.caq(634694677)
+        Me.LinkLabel2.Size = New System.Drawing.Size(128, 17)
+        Me.LinkLabel2.TabIndex = 22
+        Me.LinkLabel2.TabStop = True
+        Me.LinkLabel2.Text = ResourceStrings.caq(634694899)
+        '
+        'LinkLabel3
+        '
+        Me.LinkLabel3.AutoSize = True
+        Me.LinkLabel3.Location = New System.Drawing.Point(279, 174)
+        Me.LinkLabel3.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LinkLabel3.Name = ResourceStrings.caq(634694875)
+        Me.LinkLabel3.Size = New System.Drawing.Size(68, 17)
+        Me.LinkLabel3.TabIndex = 21
+        Me.LinkLabel3.TabStop = True
+        Me.LinkLabel3.Text = ResourceStrings.caq(634694857)
+        '
+        'LinkLabel1
+        '
+        Me.LinkLabel1.AutoSize = True
+        Me.LinkLabel1.Location = New System.Drawing.Point(279, 143)
+        Me.LinkLabel1.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LinkLabel1.Name = ResourceStrings.caq(634694841)
+        Me.LinkLabel1.Size = New System.Drawing.Size(73, 17)
+        Me.LinkLabel1.TabIndex = 20
+        Me.LinkLabel1.TabStop = True
+        Me.LinkLabel1.Text = ResourceStrings.caq(634694830)
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Location = New System.Drawing.Point(12, 222)
+        Me.Label9.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label9.Name = ResourceStrings.caq(634694813)
+        Me.Label9.Size = New System.Drawing.Size(95, 17)
+        Me.Label9.TabIndex = 16
+        Me.Label9.Text = ResourceStrings.caq(634694789)
+        '
+        'NumericUpDown1
+        '
+        Me.NumericUpDown1.Location = New System.Drawing.Point(279, 348)
+        Me.NumericUpDown1.Margin = New System.Windows.Forms.Padding(4)
+        Me.NumericUpDown1.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.NumericUpDown1.Name = ResourceStrings.caq(634695528)
+        Me.NumericUpDown1.Size = New System.Drawing.Size(116, 22)
+        Me.NumericUpDown1.TabIndex = 15
+        Me.NumericUpDown1.Value = New Decimal(New Integer() {1, 0, 0, 0})
+        '
+        'NumericUpDown2
+        '
+        Me.NumericUpDown2.Location = New System.Drawing.Point(279, 317)
+        Me.NumericUpDown2.Margin = New System.Windows.Forms.Padding(4)
+        Me.NumericUpDown2.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.NumericUpDown2.Name = ResourceStrings.caq(634695516)
+        Me.NumericUpDown2.Size = New System.Drawing.Size(116, 22)
+        Me.NumericUpDown2.TabIndex = 14
+        Me.NumericUpDown2.Value = New Decimal(New Integer() {1, 0, 0, 0})
+        '
+        'NumericUpDown3
+        '
+        Me.NumericUpDown3.Location = New System.Drawing.Point(279, 102)
+        Me.NumericUpDown3.Margin = New System.Windows.Forms.Padding(4)
+        Me.NumericUpDown3.Name = ResourceStrings.caq(634695481)
+        Me.NumericUpDown3.Size = New System.Drawing.Size(116, 22)
+        Me.NumericUpDown3.TabIndex = 13
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(12, 356)
+        Me.Label3.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label3.Name = ResourceStrings.caq(634695468)
+        Me.Label3.Size = New System.Drawing.Size(93, 17)
+        Me.Label3.TabIndex = 12
+        Me.Label3.Text = ResourceStrings.caq(634695445)
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(12, 326)
+        Me.Label4.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label4.Name = ResourceStrings.caq(634695673)
+        Me.Label4.Size = New System.Drawing.Size(147, 17)
+        Me.Label4.TabIndex = 11
+        Me.Label4.Text = ResourceStrings.caq(634695643)
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(11, 253)
+        Me.Label5.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label5.Name = ResourceStrings.caq(634695623)
+        Me.Label5.Size = New System.Drawing.Size(144, 17)
+        Me.Label5.TabIndex = 10
+        Me.Label5.Text = ResourceStrings.caq(634695597)
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(12, 174)
+        Me.Label6.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label6.Name = ResourceStrings.caq(634695561)
+        Me.Label6.Size = New System.Drawing.Size(80, 17)
+        Me.Label6.TabIndex = 9
+        Me.Label6.Text = ResourceStrings.caq(634695288)
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(11, 143)
+        Me.Label7.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label7.Name = ResourceStrings.caq(634695277)
+        Me.Label7.Size = New System.Drawing.Size(85, 17)
+        Me.Label7.TabIndex = 8
+        Me.Label7.Text = ResourceStrings.caq(634695251)
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Location = New System.Drawing.Point(12, 102)
+        Me.Label8.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label8.Name = ResourceStrings.caq(634695239)
+        Me.Label8.Size = New System.Drawing.Size(99, 17)
+        Me.Label8.TabIndex = 7
+        Me.Label8.Text = ResourceStrings.caq(634695215)
+        '
+        'ComboBox2
+        '
+        Me.ComboBox2.FormattingEnabled = True
+        Me.ComboBox2.Location = New System.Drawing.Point(279, 212)
+        Me.ComboBox2.Margin = New System.Windows.Forms.Padding(4)
+        Me.ComboBox2.Name = ResourceStrings.caq(634695186)
+        Me.ComboBox2.Size = New System.Drawing.Size(356, 24)
+        Me.ComboBox2.TabIndex = 6
+        '
+        'TextBox1
+        '
+        Me.TextBox1.Location = New System.Drawing.Point(279, 70)
+        Me.TextBox1.Margin = New System.Windows.Forms.Padding(4)
+        Me.TextBox1.Name = ResourceStrings.caq(634695173)
+        Me.TextBox1.Size = New System.Drawing.Size(196, 22)
+        Me.TextBox1.TabIndex = 3
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(12, 70)
+        Me.Label2.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label2.Name = ResourceStrings.caq(634695407)
+        Me.Label2.Size = New System.Drawing.Size(89, 17)
+        Me.Label2.TabIndex = 2
+        Me.Label2.Text = ResourceStrings.caq(634695379)
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 26)
+        Me.Label1.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label1.Name = ResourceStrings.caq(634690234)
+        Me.Label1.Size = New System.Drawing.Size(111, 17)
+        Me.Label1.TabIndex = 1
+        Me.Label1.Text = ResourceStrings.caq(634695367)
+        '
+        'ComboBox1
+        '
+        Me.ComboBox1.FormattingEnabled = True
+        Me.ComboBox1.Location = New System.Drawing.Point(279, 22)
+        Me.ComboBox1.Margin = New System.Windows.Forms.Padding(4)
+        Me.ComboBox1.Name = ResourceStrings.caq(634695343)
+        Me.ComboBox1.Size = New System.Drawing.Size(356, 24)
+        Me.ComboBox1.TabIndex = 0
+        '
+        'OptionsTab
+        '
+        Me.OptionsTab.Controls.Add(Me.AutoScaleCheckBox)
+        Me.OptionsTab.Controls.Add(Me.ApplyButton)
+        Me.OptionsTab.Controls.Add(Me.HeaderLabel)
+        Me.OptionsTab.Controls.Add(Me.ColumnLabel)
+        Me.OptionsTab.Controls.Add(Me.RowLabel)
+        Me.OptionsTab.Controls.Add(Me.CaptionLabel)
+        Me.OptionsTab.Controls.Add(Me.boxGraphOptions)
+        Me.OptionsTab.Controls.Add(Me.TitleLabel)
+        Me.OptionsTab.Controls.Add(Me.SubtitleLabel)
+        Me.OptionsTab.Controls.Add(Me.LineWidthBox)
+        Me.OptionsTab.Controls.Add(Me.PointStepBox)
+        Me.OptionsTab.Controls.Add(Me.MarkerSizeBox)
+        Me.OptionsTab.Controls.Add(Me.ExtraValueBox)
+        Me.OptionsTab.Controls.Add(Me.DecimalPlacesBox)
+        Me.OptionsTab.Controls.Add(Me.TitleSpacingBox)
+        Me.OptionsTab.Controls.Add(Me.AxisOffsetBox)
+        Me.OptionsTab.Controls.Add(Me.AxisNameLabel)
+        Me.OptionsTab.Controls.Add(Me.AxisUnitLabel)
+        Me.OptionsTab.Controls.Add(Me.SeriesNameLabel)
+        Me.OptionsTab.Controls.Add(Me.Label16)
+        Me.OptionsTab.Controls.Add(Me.StepSizeBox)
+        Me.OptionsTab.Controls.Add(Me.NoteLabel)
+        Me.OptionsTab.Controls.Add(Me.ScaleBox)
+        Me.OptionsTab.Location = New System.Drawing.Point(4, 25)
+        Me.OptionsTab.Name = ResourceStrings.caq(634695313)
+        Me.OptionsTab.Size = New System.Drawing.Size(919, 419)
+        Me.OptionsTab.TabIndex = 3
+        Me.OptionsTab.Text = ResourceStrings.caq(634694009)
+        Me.OptionsTab.UseVisualStyleBackColor = True
+        '
+        'AutoScaleCheckBox
+        '
+        Me.AutoScaleCheckBox.AutoSize = True
+        Me.AutoScaleCheckBox.Location = New System.Drawing.Point(575, 153)
+        Me.AutoScaleCheckBox.Name = ResourceStrings.caq(634693985)
+        Me.AutoScaleCheckBox.Size = New System.Drawing.Size(190, 21)
+        Me.AutoScaleCheckBox.TabIndex = 63
+        Me.AutoScaleCheckBox.Text = ResourceStrings.caq(634693961)
+        Me.AutoScaleCheckBox.UseVisualStyleBackColor = True
+        '
+        'ApplyButton
+        '
+        Me.ApplyButton.Location = New System.Drawing.Point(575, 238)
+        Me.ApplyButton.Name = ResourceStrings.caq(634693930)
+        Me.ApplyButton.Size = New System.Drawing.Size(171, 37)
+        Me.ApplyButton.TabIndex = 62
+        Me.ApplyButton.Text = ResourceStrings.caq(634693912)
+        Me.ApplyButton.UseVisualStyleBackColor = True
+        '
+        'HeaderLabel
+        '
+        Me.HeaderLabel.AutoSize = True
+        Me.HeaderLabel.Location = New System.Drawing.Point(51, 226)
+        Me.HeaderLabel.Name = ResourceStrings.caq(634693891)
+        Me.HeaderLabel.Size = New System.Drawing.Size(30, 17)
+        Me.HeaderLabel.TabIndex = 61
+        Me.HeaderLabel.Text = ResourceStrings.caq(634694142)
+        '
+        'ColumnLabel
+        '
+        Me.ColumnLabel.AutoSize = True
+        Me.ColumnLabel.Location = New System.Drawing.Point(51, 201)
+        Me.ColumnLabel.Name = ResourceStrings.caq(634694132)
+        Me.ColumnLabel.Size = New System.Drawing.Size(29, 17)
+        Me.ColumnLabel.TabIndex = 60
+        Me.ColumnLabel.Text = ResourceStrings.caq(634694119)
+        '
+        'RowLabel
+        '
+        Me.RowLabel.AutoSize = True
+        Me.RowLabel.Location = New System.Drawing.Point(51, 173)
+        Me.RowLabel.Name = ResourceStrings.caq(634694109)
+        Me.RowLabel.Size = New System.Drawing.Size(29, 17)
+        Me.RowLabel.TabIndex = 59
+        Me.RowLabel.Text = ResourceStrings.caq(634694088)
+        '
+        'CaptionLabel
+        '
+        Me.CaptionLabel.AutoSize = True
+        Me.CaptionLabel.Location = New System.Drawing.Point(51, 152)
+        Me.CaptionLabel.Name = ResourceStrings.caq(634694086)
+        Me.CaptionLabel.Size = New System.Drawing.Size(29, 17)
+        Me.CaptionLabel.TabIndex = 58
+        Me.CaptionLabel.Text = ResourceStrings.caq(634694065)
+        '
+        'boxGraphOptions
+        '
+        Me.boxGraphOptions.FormattingEnabled = True
+        Me.boxGraphOptions.Location = New System.Drawing.Point(54, 76)
+        Me.boxGraphOptions.Name = ResourceStrings.caq(634694063)
+        Me.boxGraphOptions.Size = New System.Drawing.Size(287, 24)
+        Me.boxGraphOptions.TabIndex = 57
+        '
+        'TitleLabel
+        '
+        Me.TitleLabel.Location = New System.Drawing.Point(52, 116)
+        Me.TitleLabel.Name = ResourceStrings.caq(634694033)
+        Me.TitleLabel.Size = New System.Drawing.Size(333, 17)
+        Me.TitleLabel.TabIndex = 56
+        '
+        'SubtitleLabel
+        '
+        Me.SubtitleLabel.Location = New System.Drawing.Point(8, 10)
+        Me.SubtitleLabel.Name = ResourceStrings.caq(634694017)
+        Me.SubtitleLabel.Size = New System.Drawing.Size(840, 50)
+        Me.SubtitleLabel.TabIndex = 55
+        Me.SubtitleLabel.Text = ResourceStrings.caq(634693750)
+        '
+        'LineWidthBox
+        '
+        Me.LineWidthBox.Location = New System.Drawing.Point(118, 221)
+        Me.LineWidthBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.LineWidthBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.LineWidthBox.Name = ResourceStrings.caq(634693649)
+        Me.LineWidthBox.Size = New System.Drawing.Size(58, 22)
+        Me.LineWidthBox.TabIndex = 52
+        '
+        'PointStepBox
+        '
+        Me.PointStepBox.Location = New System.Drawing.Point(117, 271)
+        Me.PointStepBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.PointStepBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.PointStepBox.Name = ResourceStrings.caq(634693645)
+        Me.PointStepBox.Size = New System.Drawing.Size(59, 22)
+        Me.PointStepBox.TabIndex = 54
+        '
+        'MarkerSizeBox
+        '
+        Me.MarkerSizeBox.Location = New System.Drawing.Point(119, 196)
+        Me.MarkerSizeBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.MarkerSizeBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.MarkerSizeBox.Name = ResourceStrings.caq(634693881)
+        Me.MarkerSizeBox.Size = New System.Drawing.Size(58, 22)
+        Me.MarkerSizeBox.TabIndex = 51
+        '
+        'ExtraValueBox
+        '
+        Me.ExtraValueBox.Location = New System.Drawing.Point(407, 152)
+        Me.ExtraValueBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.ExtraValueBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.ExtraValueBox.Name = ResourceStrings.caq(634693877)
+        Me.ExtraValueBox.Size = New System.Drawing.Size(79, 22)
+        Me.ExtraValueBox.TabIndex = 47
+        '
+        'DecimalPlacesBox
+        '
+        Me.DecimalPlacesBox.Location = New System.Drawing.Point(119, 171)
+        Me.DecimalPlacesBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.DecimalPlacesBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.DecimalPlacesBox.Name = ResourceStrings.caq(634693862)
+        Me.DecimalPlacesBox.Size = New System.Drawing.Size(58, 22)
+        Me.DecimalPlacesBox.TabIndex = 50
+        '
+        'TitleSpacingBox
+        '
+        Me.TitleSpacingBox.Location = New System.Drawing.Point(117, 247)
+        Me.TitleSpacingBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.TitleSpacingBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.TitleSpacingBox.Name = ResourceStrings.caq(634693842)
+        Me.TitleSpacingBox.Size = New System.Drawing.Size(59, 22)
+        Me.TitleSpacingBox.TabIndex = 53
+        '
+        'AxisOffsetBox
+        '
+        Me.AxisOffsetBox.Location = New System.Drawing.Point(119, 147)
+        Me.AxisOffsetBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.AxisOffsetBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.AxisOffsetBox.Name = ResourceStrings.caq(634693838)
+        Me.AxisOffsetBox.Size = New System.Drawing.Size(58, 22)
+        Me.AxisOffsetBox.TabIndex = 49
+        '
+        'AxisNameLabel
+        '
+        Me.AxisNameLabel.AutoSize = True
+        Me.AxisNameLabel.Location = New System.Drawing.Point(286, 152)
+        Me.AxisNameLabel.Name = ResourceStrings.caq(634693818)
+        Me.AxisNameLabel.Size = New System.Drawing.Size(71, 17)
+        Me.AxisNameLabel.TabIndex = 41
+        Me.AxisNameLabel.Text = ResourceStrings.caq(634693812)
+        '
+        'AxisUnitLabel
+        '
+        Me.AxisUnitLabel.AutoSize = True
+        Me.AxisUnitLabel.Location = New System.Drawing.Point(285, 176)
+        Me.AxisUnitLabel.Name = ResourceStrings.caq(634693787)
+        Me.AxisUnitLabel.Size = New System.Drawing.Size(74, 17)
+        Me.AxisUnitLabel.TabIndex = 44
+        Me.AxisUnitLabel.Text = ResourceStrings.caq(634693781)
+        '
+        'SeriesNameLabel
+        '
+        Me.SeriesNameLabel.AutoSize = True
+        Me.SeriesNameLabel.Location = New System.Drawing.Point(284, 204)
+        Me.SeriesNameLabel.Name = ResourceStrings.caq(634693764)
+        Me.SeriesNameLabel.Size = New System.Drawing.Size(50, 17)
+        Me.SeriesNameLabel.TabIndex = 45
+        Me.SeriesNameLabel.Text = ResourceStrings.caq(634694518)
+        '
+        'Label16
+        '
+        Me.Label16.AutoSize = True
+        Me.Label16.Location = New System.Drawing.Point(52, 273)
+        Me.Label16.Name = ResourceStrings.caq(634694497)
+        Me.Label16.Size = New System.Drawing.Size(28, 17)
+        Me.Label16.TabIndex = 43
+        Me.Label16.Text = ResourceStrings.caq(634694492)
+        '
+        'StepSizeBox
+        '
+        Me.StepSizeBox.Location = New System.Drawing.Point(407, 180)
+        Me.StepSizeBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.StepSizeBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.StepSizeBox.Name = ResourceStrings.caq(634694474)
+        Me.StepSizeBox.Size = New System.Drawing.Size(79, 22)
+        Me.StepSizeBox.TabIndex = 46
+        Me.StepSizeBox.Value = New Decimal(New Integer() {10, 0, 0, 0})
+        '
+        'NoteLabel
+        '
+        Me.NoteLabel.AutoSize = True
+        Me.NoteLabel.Location = New System.Drawing.Point(51, 248)
+        Me.NoteLabel.Name = ResourceStrings.caq(634694459)
+        Me.NoteLabel.Size = New System.Drawing.Size(29, 17)
+        Me.NoteLabel.TabIndex = 42
+        Me.NoteLabel.Text = ResourceStrings.caq(634694454)
+        '
+        'ScaleBox
+        '
+        Me.ScaleBox.DecimalPlaces = 1
+        Me.ScaleBox.Increment = New Decimal(New Integer() {1, 0, 0, 65536})
+        Me.ScaleBox.Location = New System.Drawing.Point(407, 206)
+        Me.ScaleBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.ScaleBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.ScaleBox.Name = ResourceStrings.caq(634694444)
+        Me.ScaleBox.Size = New System.Drawing.Size(79, 22)
+        Me.ScaleBox.TabIndex = 48
+        Me.ScaleBox.Value = New Decimal(New Integer() {1, 0, 0, 65536})
+        '
+        'ContextMenu1
+        '
+        Me.ContextMenu1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem1, Me.Separator1, Me.ImportMenuItem, Me.MenuItem7, Me.Separator2, Me.MenuItem4, Me.Separator3, Me.MenuItem2, Me.MenuItem3, Me.MenuItem5, Me.MenuItem6, Me.ExportMenuItem})
+        Me.ContextMenu1.Name = ResourceStrings.caq(634694430)
+        Me.ContextMenu1.Size = New System.Drawing.Size(220, 238)
+        '
+        'MenuItem1
+        '
+        Me.MenuItem1.Name = ResourceStrings.caq(634694648)
+        Me.MenuItem1.Size = New System.Drawing.Size(219, 24)
+        Me.MenuItem1.Text = ResourceStrings.caq(634694622)
+        Me.MenuItem1.ToolTipText = ResourceStrings.caq(634694605)
+        '
+        'Separator1
+        '
+        Me.Separator1.Name = ResourceStrings.caq(634694562)
+        Me.Separator1.Size = New System.Drawing.Size(216, 6)
+        '
+        'ImportMenuItem
+        '
+        Me.ImportMenuItem.Name = ResourceStrings.caq(634694536)
+        Me.ImportMenuItem.Size = New System.Drawing.Size(219, 24)
+        Me.ImportMenuItem.Text = ResourceStrings.caq(634694241)
+        '
+        'MenuItem7
+        '
+        Me.MenuItem7.Name = ResourceStrings.caq(634694217)
+        Me.MenuItem7.Size = New System.Drawing.Size(219, 24)
+        Me.MenuItem7.Text = ResourceStrings.caq(634694183)
+        '
+        'Separator2
+        '
+        Me.Separator2.Name = ResourceStrings.caq(634694156)
+        Me.Separator2.Size = New System.Drawing.Size(216, 6)
+        '
+        'MenuItem4
+        '
+        Me.MenuItem4.Name = ResourceStrings.caq(634694378)
+        Me.MenuItem4.Size = New System.Drawing.Size(219, 24)
+        Me.MenuItem4.Text = ResourceStrings.caq(634694344)
+        Me.MenuItem4.ToolTipText = ResourceStrings.caq(634694334)
+        '
+        'Separator3
+        '
+        Me.Separator3.Name = ResourceStrings.caq(634694299)
+        Me.Separator3.Size = New System.Drawing.Size(216, 6)
+        '
+        'MenuItem2
+        '
+        Me.MenuItem2.Name = ResourceStrings.caq(634694273)
+        Me.MenuItem2.Size = New System.Drawing.Size(219, 24)
+        Me.MenuItem2.Text = ResourceStrings.caq(634697063)
+        Me.MenuItem2.ToolTipText = ResourceStrings.caq(634697046)
+        '
+        'MenuItem3
+        '
+        Me.MenuItem3.Name = ResourceStrings.caq(634697003)
+        Me.MenuItem3.Size = New System.Drawing.Size(219, 24)
+        Me.MenuItem3.Text = ResourceStrings.caq(634696974)
+        Me.MenuItem3.ToolTipText = ResourceStrings.caq(634697202)
+        '
+        'MenuItem5
+        '
+        Me.MenuItem5.Name = ResourceStrings.caq(634697169)
+        Me.MenuItem5.Size = New System.Drawing.Size(219, 24)
+        Me.MenuItem5.Text = ResourceStrings.caq(634697136)
+        '
+        'MenuItem6
+        '
+        Me.MenuItem6.Name = ResourceStrings.caq(634697126)
+        Me.MenuItem6.Size = New System.Drawing.Size(219, 24)
+        Me.MenuItem6.Text = ResourceStrings.caq(634696826)
+        '
+        'ExportMenuItem
+        '
+        Me.ExportMenuItem.Name = ResourceStrings.caq(634696813)
+        Me.ExportMenuItem.Size = New System.Drawing.Size(219, 24)
+        Me.ExportMenuItem.Text = ResourceStrings.caq(634696780)
+        '
+        'frmGraphData
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(927, 473)
+        Me.ContextMenuStrip = Me.ContextMenu1
+        Me.Controls.Add(Me.MainTabControl)
+        Me.Controls.Add(Me.MainToolStrip)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject(ResourceStrings.caq(634683753)), System.Drawing.Icon)
+        Me.Margin = New System.Windows.Forms.Padding(4)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = ResourceStrings.caq(634696752)
+        Me.Text = ResourceStrings.caq(634696741)
+        Me.MainToolStrip.ResumeLayout(False)
+        Me.MainToolStrip.PerformLayout()
+        CType(Me.graphdataview, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MainTabControl.ResumeLayout(False)
+        Me.TabPage1.ResumeLayout(False)
+        Me.TabPage1.PerformLayout()
+        Me.TabPage3.ResumeLayout(False)
+        Me.TabPage3.PerformLayout()
+        Me.TabPage2.ResumeLayout(False)
+        Me.TabPage2.PerformLayout()
+        CType(Me.NumericUpDown4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NumericUpDown2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NumericUpDown3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.OptionsTab.ResumeLayout(False)
+        Me.OptionsTab.PerformLayout()
+        CType(Me.LineWidthBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PointStepBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.MarkerSizeBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ExtraValueBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DecimalPlacesBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TitleSpacingBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AxisOffsetBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.StepSizeBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ScaleBox, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ContextMenu1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+End Class
