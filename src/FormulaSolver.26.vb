@@ -10,54 +10,6 @@ Module FormulaSolver
 
     Public Command As OleDbCommand
     Public DbReader As OleDbDataReader
-    ''' <summary>
-    ''' When True, ResetOtherCheckBoxes leaves the chosen point's start field text as it is instead
-    ''' of writing "X".
-    ''' </summary>
-    Public KeepText As Boolean
-    Public Connection As OleDbConnection
-    Public QueryResult As Integer
-    ''' <summary>
-    ''' Set by HandleDigitInput for point 1 to 10 before each calc_value call, with at most one of
-    ''' these ten True at a time.
-    ''' </summary>
-    Public SolveForFirst As Boolean
-    Public SolveForSecond As Boolean
-    Public SolveForThird As Boolean
-    Public SolveForFourth As Boolean
-    Public SolveForFifth As Boolean
-    Public Op6Flag As Boolean
-    Public Op7Flag As Boolean
-    Public Op8Flag As Boolean
-    Public Op9Flag As Boolean
-    Public Op10Flag As Boolean
-    ''' <summary>
-    ''' Set by ClearAllEntries for slot 1 to 18 before each cal_forces_stuff call, with at most one
-    ''' of the eighteen True at a time.
-    ''' </summary>
-    Public Slot1Flag As Boolean
-    Public Slot2Flag As Boolean
-    Public Slot3Flag As Boolean
-    Public Slot4Flag As Boolean
-    Public Slot5Flag As Boolean
-    Public Slot6Flag As Boolean
-    Public Slot7Flag As Boolean
-    Public Slot8Flag As Boolean
-    Public Slot9Flag As Boolean
-    Public Slot10Flag As Boolean
-    Public Slot11Flag As Boolean
-    Public Slot12Flag As Boolean
-    Public Slot13Flag As Boolean
-    Public Slot14Flag As Boolean
-    Public Slot15Flag As Boolean
-    Public Slot16Flag As Boolean
-    Public Slot17Flag As Boolean
-    Public Slot18Flag As Boolean
-    ''' <summary>
-    ''' HandleDigitInput checks this first: the listed codes skip the per-point loop and recalculate
-    ''' once.
-    ''' </summary>
-    Public OperationCode As Integer
 
     ''' <summary>
     ''' Only acts when c is checked. The other visible point boxes are then cleared, so one point

@@ -2,24 +2,6 @@ Imports System.Text
 Partial Public Class MainForm
 	Inherits System.Windows.Forms.Form
 	Implements WMPLib.IWMPCdrom
-	''' <summary>
-	''' A VB Declare marshals strings as ANSI by default. The StringBuilder needs a capacity of at
-	''' least size characters. The return value is the number of characters copied, not counting the
-	''' terminator.
-	''' </summary>
-	Private Declare Function GetPrivateProfileString Lib "kernel32.dll" _
-	Alias "GetPrivateProfileString" _
-	(ByVal section As String, ByVal key As String, ByVal defaultValue As String, _
-	ByVal returnedString As StringBuilder, ByVal size As Int32, ByVal fileName As String) _
-	As Int32
-	''' <summary>
-	''' This returns True on success. Passing Nothing as value deletes the key, and passing Nothing
-	''' as key deletes the whole section.
-	''' </summary>
-	Private Declare Function WritePrivateProfileString Lib "kernel32.dll" _
-	Alias "WritePrivateProfileString" _
-	 (ByVal section As String, ByVal key As String, _
-	ByVal value As String, ByVal fileName As String) As Boolean
 
 	Private Sub WireMenuHandlers(ByVal targetMenu As Menu, ByVal firstHandler As EventHandler, ByVal secondHandler As EventHandler)
 	End Sub

@@ -448,7 +448,7 @@ erhand:
         ErrorHandler.HandleError(99)
     End Sub
 
-    Private Sub ResetDefaults(sender As System.Object, e As System.EventArgs) Handles Command1.Click
+    Private Sub ResetDefaults(sender As System.Object, e As System.EventArgs)
         On Error GoTo Erhand
         ' Bounds of 1 keep index (1, 1) valid for the zeroing that follows.
         ReDim FormulaSolver.FirstSeriesValues(1, 1)
@@ -511,7 +511,7 @@ Erhand:
         End Select
     End Sub
 
-    Private Sub StartNextPhase(sender As System.Object, e As System.EventArgs) Handles Command2.Click
+    Private Sub StartNextPhase(sender As System.Object, e As System.EventArgs)
         ' After ResetDefaults, SummaryRowBase is 1, so the limit is 9.
         FormulaSolver.ExportRowLimit1 = FormulaSolver.SummaryRowBase + 8
         FormulaSolver.ExportMode = 1

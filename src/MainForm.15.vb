@@ -5,20 +5,7 @@ Partial Public Class MainForm
     Implements WMPLib.IWMPCdrom
 
 #Region "GLOBAL Declaration section"
-    ''' <summary>
-    ''' The return value is the number of characters copied, excluding the terminator. The
-    ''' StringBuilder's capacity must be at least size.
-    ''' </summary>
-    <DllImport("kernel32.dll", EntryPoint:="GetPrivateProfileString", SetLastError:=True)> _
-    Private Shared Function GetPrivateProfileString(ByVal section As String, ByVal key As String, _
-          ByVal defaultValue As String, ByVal returnedString As System.Text.StringBuilder, _
-          ByVal size As Integer, ByVal fileName As String) As Integer
-    End Function
 
-    <DllImport("kernel32.dll", EntryPoint:="WritePrivateProfileString", SetLastError:=True)> _
-    Private Shared Function WritePrivateProfileString(ByVal section As String, ByVal key As String, _
-          ByVal value As String, ByVal fileName As String) As Boolean
-    End Function
 
 
 #End Region
@@ -545,7 +532,7 @@ Partial Public Class MainForm
         InsertAtCursor(ResourceStrings.GetString(634770201))
     End Sub
 
-    Private Sub InsertFunctionTwentySixClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ccpi.Click
+    Private Sub InsertFunctionTwentySixClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CcpiButton.Click
         InsertAtCursor(ResourceStrings.GetString(634770182))
 
     End Sub

@@ -5,19 +5,8 @@ Imports System.Runtime.InteropServices
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' The StringBuilder must have capacity for at least nSize characters, because the call writes
-    ''' up to nSize characters into it. SetLastError lets Marshal.GetLastWin32Error report the
-    ''' failure cause.
-    ''' </summary>
-    <DllImport("kernel32.dll", EntryPoint:="GetPrivateProfileString", SetLastError:=True)>
-    Private Shared Function GetPrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    End Function
 
     '  WritePrivateProfileString API used to write to the Windows INI files
-    <DllImport("kernel32.dll", EntryPoint:="WritePrivateProfileString", SetLastError:=True)>
-    Private Shared Function WritePrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Boolean
-    End Function
 
     ''' <summary>
     ''' Hides the sender only while no import is busy, then sets the busy flag, so a second call

@@ -17,8 +17,8 @@ Partial Public Class MainForm
     Public Sub mycolourprosim_Click(sender As Object, e As EventArgs)
         Try
             'text colour for the graph title
-            My.Settings.colourprosimgr = sender.BackColor
-            My.Settings.Save()
+            GetSettings().colourprosimgr = sender.BackColor
+            GetSettings().Save()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error")
@@ -38,9 +38,9 @@ Partial Public Class MainForm
             If (fontDialog1.ShowDialog() = DialogResult.OK) Then
                 'change font and font colour
 
-                My.Settings.colourprosimtext = fontDialog1.Color
+                GetSettings().colourprosimtext = fontDialog1.Color
                 ' A cancelled dialog leaves both the text colour and the font settings unchanged.
-                My.Settings.fontprosim = fontDialog1.Font
+                GetSettings().fontprosim = fontDialog1.Font
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error")
@@ -60,52 +60,52 @@ Partial Public Class MainForm
 
     'line types for prosim
     Private Sub SetLineTypeZero(ByVal sender As Object, ByVal e As EventArgs)
-        My.Settings.linetyoprosim = DashStyle.Solid 'solid
+        GetSettings().linetyoprosim = DashStyle.Solid 'solid
     End Sub
 
     Private Sub SetLineTypeTwo(ByVal sender As Object, ByVal e As EventArgs)
-        My.Settings.linetyoprosim = DashStyle.Dot  'dot
+        GetSettings().linetyoprosim = DashStyle.Dot  'dot
     End Sub
 
     Private Sub SetLineTypeOne(ByVal sender As Object, ByVal e As EventArgs)
-        My.Settings.linetyoprosim = DashStyle.Dash  'dash
+        GetSettings().linetyoprosim = DashStyle.Dash  'dash
     End Sub
 
     Private Sub SetLineTypeThree(ByVal sender As Object, ByVal e As EventArgs)
-        My.Settings.linetyoprosim = DashStyle.DashDot  'dashdot
+        GetSettings().linetyoprosim = DashStyle.DashDot  'dashdot
     End Sub
 
     Private Sub SetLineTypeFour(ByVal sender As Object, ByVal e As EventArgs)
-        My.Settings.linetyoprosim = DashStyle.DashDotDot  'dashdotdot
+        GetSettings().linetyoprosim = DashStyle.DashDotDot  'dashdotdot
     End Sub
 
     'line start and end prosim
 
     Private Sub SetStartLineTwo(ByVal sender As Object, ByVal e As EventArgs)
         ' These three handlers only ever store 0, 1 or 2.
-        My.Settings.startlineprosm = 2
+        GetSettings().startlineprosm = 2
     End Sub
 
     Private Sub SetStartLineOne(ByVal sender As Object, ByVal e As EventArgs)
-        My.Settings.startlineprosm = 1
+        GetSettings().startlineprosm = 1
     End Sub
 
     Private Sub SetStartLineZero(ByVal sender As Object, ByVal e As EventArgs)
-        My.Settings.startlineprosm = 0
+        GetSettings().startlineprosm = 0
     End Sub
 
     '2 prosim
     Private Sub SetEndLineTwo(ByVal sender As Object, ByVal e As EventArgs)
         ' End codes are 0 none, 1 arrow, 2 diamond.
-        My.Settings.endlineprosim = 2  'diamond
+        GetSettings().endlineprosim = 2  'diamond
     End Sub
 
     Private Sub SetEndLineOne(ByVal sender As Object, ByVal e As EventArgs)
-        My.Settings.endlineprosim = 1   'arrow
+        GetSettings().endlineprosim = 1   'arrow
     End Sub
 
     Private Sub SetEndLineZero(ByVal sender As Object, ByVal e As EventArgs)
-        My.Settings.endlineprosim = 0    'none
+        GetSettings().endlineprosim = 0    'none
     End Sub
 
     'line width prosim
@@ -115,7 +115,7 @@ Partial Public Class MainForm
             If Not ToolStripTextBox5.Text = String.Empty Then
                 ' Empty text keeps the stored width. If the assignment throws, the message is
                 ' shown and the old width stays.
-                My.Settings.linewidthprosim = ToolStripTextBox5.Text
+                GetSettings().linewidthprosim = ToolStripTextBox5.Text
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error")  ' shows eny exception message to the user
@@ -229,7 +229,7 @@ Partial Public Class MainForm
                         ' This flag decides the point lines below: when True each holds "X, Y",
                         ' when False only Y. A reader needs the flag line of the same block before
                         ' parsing its points.
-                        settings.Add("Chart1.Series(i).IsX_value_Shown = " & My.Settings.gphxvalues.ToString)
+                        settings.Add("Chart1.Series(i).IsX_value_Shown = " & GetSettings().gphxvalues.ToString)
 
                         ' chartareas3d
                         If GraphChart.ChartAreas(GraphChart.Series(i).ChartArea).Area3DStyle.Enable3D = True Then
@@ -247,7 +247,7 @@ Partial Public Class MainForm
                         'loop to get points of the series
                         For o = 0 To (GraphChart.Series(GraphChart.Series(i).Name.ToString).Points.Count - 1)
 
-                            If My.Settings.gphxvalues = True Then
+                            If GetSettings().gphxvalues = True Then
                                 ' X and Y are formatted with the current culture's number format.
                                 settings.Add("Chart1.Series(i).Points.AddXY(" & GraphChart.Series(GraphChart.Series(i).Name.ToString).Points(o).XValue.ToString & ", " & GraphChart.Series(GraphChart.Series(i).Name.ToString).Points(o).YValues(0).ToString)
                             Else

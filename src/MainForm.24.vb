@@ -6,22 +6,7 @@ Imports Microsoft.VisualBasic.PowerPacks.Printing
 Partial Public Class MainForm
     Inherits Form
 
-    ''' <summary>
-    ''' Win32 INI read. nSize is the character capacity of the StringBuilder, which must be
-    ''' allocated at least that large; longer values are truncated. The return value is the count of
-    ''' characters copied.
-    ''' </summary>
-    <DllImport("kernel32.dll", EntryPoint:="GetPrivateProfileString", SetLastError:=True)>
-    Private Shared Function GetPrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    End Function
 
-    ''' <summary>
-    ''' Win32 INI write. A Nothing key deletes the whole section, and a Nothing value deletes the
-    ''' key. SetLastError lets Marshal.GetLastWin32Error report why a False result happened.
-    ''' </summary>
-    <DllImport("kernel32.dll", EntryPoint:="WritePrivateProfileString", SetLastError:=True)>
-    Private Shared Function WritePrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Boolean
-    End Function
 
     ''' <summary>
     ''' Removes every control and stored shape that falls inside the single pending selection region

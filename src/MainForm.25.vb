@@ -140,15 +140,15 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634776407), sender)
     End Sub
 
-    Private Sub OpenViewA(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnsinx.Click
+    Private Sub OpenViewA(ByVal sender As Object, ByVal e As System.EventArgs) Handles SinButton.Click
         InsertAtCursor(ResourceStrings.caq(634776397))
     End Sub
 
-    Private Sub OpenViewB(ByVal sender As Object, ByVal e As System.EventArgs) Handles btncosx.Click
+    Private Sub OpenViewB(ByVal sender As Object, ByVal e As System.EventArgs) Handles CosButton.Click
         InsertAtCursor(ResourceStrings.caq(634776378))
     End Sub
 
-    Private Sub OpenViewC(ByVal sender As Object, ByVal e As System.EventArgs) Handles btntanx.Click
+    Private Sub OpenViewC(ByVal sender As Object, ByVal e As System.EventArgs) Handles TanButton.Click
         InsertAtCursor(ResourceStrings.caq(634776375))
     End Sub
 

@@ -9,15 +9,6 @@ Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
     Implements IWMPCdrom
 
-    <System.Runtime.InteropServices.DllImport("kernel32.dll", EntryPoint:="GetPrivateProfileString", SetLastError:=True)> Private Shared Function GetPrivateProfileString(ByVal lpApplicationName As String, _
-   ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As System.Text.StringBuilder, _
-   ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    End Function
-    <System.Runtime.InteropServices.DllImport("kernel32.dll", EntryPoint:="WritePrivateProfileString", SetLastError:=True)> _
-    Private Shared Function WritePrivateProfileString(ByVal lpApplicationName As String, _
-  ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) _
-   As Boolean
-    End Function
     ''' <summary>
     ''' Writes one putitem record per grid row whose item is on the design panel, then one
     ''' puttextbox record per line record, then one labelcontrol record per label.

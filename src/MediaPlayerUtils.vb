@@ -265,6 +265,31 @@ Module MediaPlayerUtils
         MsgBox("The error " + othame + " came up: " + myerror, MsgBoxStyle.Exclamation, "MUS Module")
     End Sub
 
+    ' The other modules report their errors under these names, in the same manner as ShowError.
+    Public Sub aaw(ByVal myerror As String, ByVal othame As String)
+        ShowError(myerror, othame)
+    End Sub
+
+    Public Sub debughandlerr(ByVal myerror As String, ByVal othame As String)
+        ShowError(myerror, othame)
+    End Sub
+
+    Public Sub error_messg(ByVal myerror As String, ByVal othame As String)
+        ShowError(myerror, othame)
+    End Sub
+
+    Public Sub ShowMessage(ByVal myerror As String, ByVal othame As String)
+        ShowError(myerror, othame)
+    End Sub
+
+    Public Sub LogToEventLog(ByVal myerror As String, ByVal othame As String)
+        ShowError(myerror, othame)
+    End Sub
+
+    Public Sub write_error(ByVal myerror As String, ByVal othame As String)
+        ShowError(myerror, othame)
+    End Sub
+
 #End Region
 
 #Region "cdrom drive files tracks master sub-functions "

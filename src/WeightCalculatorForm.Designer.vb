@@ -1,4 +1,4 @@
-Friend NotInheritable Class WeightCalculatorForm
+Partial Friend NotInheritable Class WeightCalculatorForm
 #Region "Windows Form Designer generated code "
 	Public Sub New()
 		MyBase.New()

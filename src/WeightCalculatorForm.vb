@@ -1,4 +1,4 @@
-Friend NotInheritable Class WeightCalculatorForm
+Partial Friend NotInheritable Class WeightCalculatorForm
     Inherits System.Windows.Forms.Form
 
 #Region "Upgrade Support "
