@@ -63,13 +63,13 @@ Partial Friend NotInheritable Class CalculatorForm2
 
         WindowsApplication4.MainForm.DefInstance.TenthMenuItem.Text = Item1
         WindowsApplication4.MainForm.DefInstance.LabelSlot10.Text = Item2
-        WindowsApplication4.MainForm.DefInstance.ResultLabel.Text = Item3
+        WindowsApplication4.MainForm.DefInstance.LabelSlot21.Text = Item3
 ' Normal flow falls through here too; Err.Number is 0 then, so the results written above stay.
 ErrHandler:
         If Err.Number > 0 Then
             WindowsApplication4.MainForm.DefInstance.TenthMenuItem.Text = ResourceStrings.GetString(634722853)
             WindowsApplication4.MainForm.DefInstance.LabelSlot10.Text = ResourceStrings.GetString(634722853)
-            WindowsApplication4.MainForm.DefInstance.ResultLabel.Text = ResourceStrings.GetString(634722853)
+            WindowsApplication4.MainForm.DefInstance.LabelSlot21.Text = ResourceStrings.GetString(634722853)
         End If
     End Sub
 

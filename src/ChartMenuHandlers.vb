@@ -15,6 +15,7 @@ Module ChartMenuHandlers
     Public CurrentLabel As String = String.Empty
     Public ZeroValueText As String = 0
     Public ExtraText As String = String.Empty
+    Public chrtre As String = String.Empty
 
 
     Public Sub BindChartTypeMenuItems()
@@ -727,18 +728,18 @@ Module ChartMenuHandlers
         ' Clearing drops the previous items, so handlers do not accumulate across hovers.
         menuItem.DropDownItems.Clear()
 
-        menuItem.DropDownItems.Add("Berry")
-        menuItem.DropDownItems.Add("Bright")
-        menuItem.DropDownItems.Add("BrightPastel")
+        menuItem.DropDownItems.Add("Bagas")
+        menuItem.DropDownItems.Add("Brilhante")
+        menuItem.DropDownItems.Add("Pastel-Brilhante")
         menuItem.DropDownItems.Add("Chocolate")
-        menuItem.DropDownItems.Add("EarthTones")
+        menuItem.DropDownItems.Add("Tom-da-terra")
         menuItem.DropDownItems.Add("Excel")
-        menuItem.DropDownItems.Add("Fire")
-        menuItem.DropDownItems.Add("Grayscale")
-        menuItem.DropDownItems.Add("Light")
-        menuItem.DropDownItems.Add("None")
+        menuItem.DropDownItems.Add("Fogo")
+        menuItem.DropDownItems.Add("Escalas de cinza")
+        menuItem.DropDownItems.Add("Claro")
+        menuItem.DropDownItems.Add("Nenhum")
         menuItem.DropDownItems.Add("Pastel")
-        menuItem.DropDownItems.Add("SeaGreen")
+        menuItem.DropDownItems.Add("Sea-Green")
         menuItem.DropDownItems.Add("SemiTransparent")
 
 

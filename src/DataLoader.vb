@@ -25,7 +25,7 @@ Module DataLoader
         FormulaSolver.HideResultControls()
 
         'Open the file.
-        FileOpen(1, Application.StartupPath & "\..\Data\Logs" & fileName, OpenMode.Input)
+        FileOpen(1, Application.StartupPath & "\..\Data\Logs\" & fileName, OpenMode.Input)
         ' From here on errors are not trapped in this procedure and pass to the caller. Only the
         ' steps up to opening the file jump to IesireEroare.
         On Error GoTo 0
@@ -301,8 +301,9 @@ Module DataLoader
                     Input(1, LOADNAME)
                     If FieldCounter = 1 Then
                         MainForm.DefInstance.Combox_dataload.Items.Add(LOADNAME)
-                        ' 24 fields per record: the name and 23 values.
-                        FieldCounter = -23
+                        ' 25 fields per record: the name, the field LookupRecord shows in
+                        ' LabelSlot18, and 23 values, as LookupRecord reads them.
+                        FieldCounter = -24
                     End If
                     FieldCounter = FieldCounter + 1
                 End While
@@ -422,7 +423,7 @@ IesireEroare:
                     If recordName <> String.Empty Then
                         ' Each pass of the loop reads one whole 15-field record, so every pass
                         ' starts on a record's name.
-                        FileOpen(1, Application.StartupPath & "\..\Data\Logs" & fileName, OpenMode.Input)
+                        FileOpen(1, Application.StartupPath & "\..\Data\Logs\" & fileName, OpenMode.Input)
                         While Not EOF(1)
                             Input(1, LOADNAME)
                             Input(1, LoopDate)
@@ -510,7 +511,7 @@ IesireEroare:
                     End If
                 Case "DisposalPR.log"
                     If recordName <> String.Empty Then
-                        FileOpen(1, Application.StartupPath & "\..\Data\Logs" & fileName, OpenMode.Input)
+                        FileOpen(1, Application.StartupPath & "\..\Data\Logs\" & fileName, OpenMode.Input)
                         While Not EOF(1)
                             Input(1, LOADNAME)
                             Input(1, LoopDate)
@@ -577,7 +578,7 @@ IesireEroare:
                     End If
                 Case "GooseB.log"
                     If recordName <> String.Empty Then
-                        FileOpen(1, Application.StartupPath & "\..\Data\Logs" & fileName, OpenMode.Input)
+                        FileOpen(1, Application.StartupPath & "\..\Data\Logs\" & fileName, OpenMode.Input)
                         While Not EOF(1)
                             Input(1, LOADNAME)
                             Input(1, LoopDate)
@@ -618,7 +619,7 @@ IesireEroare:
                     End If
                 Case "GooseBig.log"
                     If recordName <> String.Empty Then
-                        FileOpen(1, Application.StartupPath & "\..\Data\Logs" & fileName, OpenMode.Input)
+                        FileOpen(1, Application.StartupPath & "\..\Data\Logs\" & fileName, OpenMode.Input)
                         While Not EOF(1)
                             Input(1, LOADNAME)
                             Input(1, LoopDate)
@@ -659,7 +660,7 @@ IesireEroare:
                     End If
                 Case "GooseA.log"
                     If recordName <> String.Empty Then
-                        FileOpen(1, Application.StartupPath & "\..\Data\Logs" & fileName, OpenMode.Input)
+                        FileOpen(1, Application.StartupPath & "\..\Data\Logs\" & fileName, OpenMode.Input)
                         While Not EOF(1)
                             Input(1, LOADNAME)
                             Input(1, LoopDate)
@@ -705,7 +706,7 @@ IesireEroare:
                     End If
                 Case "GooseSpecial1.log"
                     If recordName <> String.Empty Then
-                        FileOpen(1, Application.StartupPath & "\..\Data\Logs" & fileName, OpenMode.Input)
+                        FileOpen(1, Application.StartupPath & "\..\Data\Logs\" & fileName, OpenMode.Input)
                         While Not EOF(1)
                             Input(1, LOADNAME)
                             Input(1, LoopDate)
@@ -751,7 +752,7 @@ IesireEroare:
                     End If
                 Case "GooseSpecial2.log"
                     If recordName <> String.Empty Then
-                        FileOpen(1, Application.StartupPath & "\..\Data\Logs" & fileName, OpenMode.Input)
+                        FileOpen(1, Application.StartupPath & "\..\Data\Logs\" & fileName, OpenMode.Input)
                         While Not EOF(1)
                             Input(1, LOADNAME)
                             Input(1, LoopDate)
@@ -796,7 +797,7 @@ IesireEroare:
                 ' Unlike the other cases, each single field is compared with recordName, not only
                 ' the first field of a record. There is no check for an empty recordName.
                 Case "Legea_Regionala.log"
-                    FileOpen(1, Application.StartupPath & "\..\Data\Logs" & fileName, OpenMode.Input)
+                    FileOpen(1, Application.StartupPath & "\..\Data\Logs\" & fileName, OpenMode.Input)
                     While Not EOF(1)
                         Input(1, LOADNAME)
                         If UCase(LOADNAME) = UCase(recordName) Then

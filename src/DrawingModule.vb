@@ -53,7 +53,7 @@ Module DrawingModule
         _pageControlNames.Clear()
         _itemCounter = 0
         _pageCounter = 0
-        WindowsApplication4.MainForm.DefInstance.ThirdTabPage.CreateGraphics.Clear(Color.White)
+        WindowsApplication4.MainForm.DefInstance.tabchemdesigner.CreateGraphics.Clear(Color.White)
         GridDrawingModule.DrawStoredShapes("tabspace")
         GridDrawingModule.IsRedrawNeeded = False
     End Sub
@@ -232,7 +232,7 @@ Module DrawingModule
                 ' sized 100 by 50, an item at left 110, top 60 is removed.
                 If itemLeft >= selX And itemLeft <= selX + selWidth And itemTop >= selY And itemTop <= selY + selHeight Then
                     _removedKeys.Add(key)
-                    WindowsApplication4.MainForm.DefInstance.WorkspaceTabControl.TabPages("tabspace").Controls.RemoveByKey(key)
+                    WindowsApplication4.MainForm.DefInstance.tabmain.TabPages("tabspace").Controls.RemoveByKey(key)
                 End If
             Next
             ' Keys are removed here, after the loop above, because changing an ArrayList inside a
@@ -247,7 +247,7 @@ Module DrawingModule
                 itemLeft = foundControls(0).Left
                 If itemLeft >= selX And itemLeft <= selX + selWidth And itemTop >= selY And itemTop <= selY + selHeight Then
                     removedLabels.Add(key)
-                    WindowsApplication4.MainForm.DefInstance.WorkspaceTabControl.TabPages("tabspace").Controls.RemoveByKey(key)
+                    WindowsApplication4.MainForm.DefInstance.tabmain.TabPages("tabspace").Controls.RemoveByKey(key)
                 End If
             Next
             For Each key In removedLabels

@@ -4,8 +4,9 @@ Partial Module FormulaSolver
     ''' <summary>
     ''' c picks the preset. As a Byte it is always 0 to 255. A value with no Case below changes no
     ''' label and no visible count, and leaves only the default caption set at the start. Labels are
-    ''' filled in the order S, R, Q, P, then HoverMenuItemD. The count passed to SetVisibleControls
-    ''' in each branch equals the number of these that the branch writes.
+    ''' filled in the order EquationLabel2, EquationLabel1, LabelEleven, LabelTen, then LabelNine.
+    ''' The count passed to SetVisibleControls in each branch equals the number of these that the
+    ''' branch writes.
     ''' </summary>
     Public Sub ApplyPreset(ByVal c As Byte)
 
@@ -28,94 +29,94 @@ Partial Module FormulaSolver
                     ' passed are not written in this branch, so they keep whatever text an earlier
                     ' preset gave them.
                     SetVisibleControls(2)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634804372)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634805072)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634804372)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634805072)
 
                 Case 78
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634805003)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634805201)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634805191)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634805003)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634805201)
+                    .LabelEleven.Text = ResourceStrings.GetString(634805191)
 
                 Case 77
                     SetVisibleControls(2)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634805151)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634804836)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634805151)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634804836)
 
                 Case 75
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634804764)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634804982)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634804764)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634804982)
                     ' This resource id also serves 72, 69, 66, 63, 62, 59, 58, 54, 53, 1, 3 and 4,
                     ' in slot Q, P or S depending on the preset. Changing that resource changes
                     ' the label in all of them.
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634804917)
+                    .LabelEleven.Text = ResourceStrings.GetString(634804917)
 
                 Case 74
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634804889)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634807674)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634807652)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634804889)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634807674)
+                    .LabelEleven.Text = ResourceStrings.GetString(634807652)
 
                 Case 73
-                    ' P is written only in branches that pass 4 or 5, and HoverMenuItemD only in
+                    ' P is written only in branches that pass 4 or 5, and LabelNine only in
                     ' branches that pass 5. Keep the count and the set of labels written in step
                     ' when adding a slot to a preset.
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634807614)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634807580)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634807794)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634807764)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634807614)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634807580)
+                    .LabelEleven.Text = ResourceStrings.GetString(634807794)
+                    .LabelTen.Text = ResourceStrings.GetString(634807764)
 
                 Case 72
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634807417)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634807674)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634804917)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634807417)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634807674)
+                    .LabelEleven.Text = ResourceStrings.GetString(634804917)
 
                 Case 71
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634807363)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634807317)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634807580)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634807363)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634807317)
+                    .LabelEleven.Text = ResourceStrings.GetString(634807580)
 
                 Case 69
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634807539)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634807519)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634804917)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634807539)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634807519)
+                    .LabelEleven.Text = ResourceStrings.GetString(634804917)
 
                 Case 68
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634807519)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634807494)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634807652)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634807519)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634807494)
+                    .LabelEleven.Text = ResourceStrings.GetString(634807652)
 
                 Case 67
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634807459)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634807444)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634807794)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634807764)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634807459)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634807444)
+                    .LabelEleven.Text = ResourceStrings.GetString(634807794)
+                    .LabelTen.Text = ResourceStrings.GetString(634807764)
 
                 Case 66
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808171)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634807494)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634804917)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808171)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634807494)
+                    .LabelEleven.Text = ResourceStrings.GetString(634804917)
 
                 Case 65
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634807494)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634807317)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634807444)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634807494)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634807317)
+                    .LabelEleven.Text = ResourceStrings.GetString(634807444)
 
                 Case 63
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808123)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808097)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808070)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634804917)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808123)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808097)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808070)
+                    .LabelTen.Text = ResourceStrings.GetString(634804917)
                     ' From 63 down to 53 every branch replaces the default caption. The branches
                     ' 63 to 61 share one caption id and 59 to 53 share another, so editing either
                     ' resource renames the whole group.
@@ -123,78 +124,77 @@ Partial Module FormulaSolver
 
                 Case 62
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808260)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808070)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634804917)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808260)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808070)
+                    .LabelEleven.Text = ResourceStrings.GetString(634804917)
                     _captionText = ResourceStrings.GetString(634808279)
 
                 Case 61
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808229)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808097)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808260)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634808070)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808229)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808097)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808260)
+                    .LabelTen.Text = ResourceStrings.GetString(634808070)
                     _captionText = ResourceStrings.GetString(634808279)
 
                 Case 59
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634804917)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808097)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808193)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634808070)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634804917)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808097)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808193)
+                    .LabelTen.Text = ResourceStrings.GetString(634808070)
                     _captionText = ResourceStrings.GetString(634807905)
 
                 ' 58 and 59 write the same ids into the same slots and set the same caption. They
                 ' are separate branches, so an edit to one does not carry over to the other.
                 Case 58
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634804917)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808097)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808193)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634808070)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634804917)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808097)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808193)
+                    .LabelTen.Text = ResourceStrings.GetString(634808070)
                     _captionText = ResourceStrings.GetString(634807905)
 
                 Case 57
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634807895)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808097)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808193)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634808070)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634807895)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808097)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808193)
+                    .LabelTen.Text = ResourceStrings.GetString(634808070)
                     _captionText = ResourceStrings.GetString(634807905)
 
                 Case 56
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808260)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808097)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808193)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634808070)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808260)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808097)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808193)
+                    .LabelTen.Text = ResourceStrings.GetString(634808070)
                     _captionText = ResourceStrings.GetString(634807905)
 
                 Case 55
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808123)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808097)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808070)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634808260)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808123)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808097)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808070)
+                    .LabelTen.Text = ResourceStrings.GetString(634808260)
                     _captionText = ResourceStrings.GetString(634807905)
 
                 Case 54
-                    ' In a five-input preset the fifth label is HoverMenuItemD, not a
-                    ' ClickMenuItem. The presets that pass 5 are 54, 12, 14, 16, 26, 39 and 40.
+                    ' In a five-input preset the fifth label is LabelNine. The presets that pass 5 are 54, 12, 14, 16, 26, 39 and 40.
                     SetVisibleControls(5)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808260)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808097)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634804917)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634808193)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634808070)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808260)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808097)
+                    .LabelEleven.Text = ResourceStrings.GetString(634804917)
+                    .LabelTen.Text = ResourceStrings.GetString(634808193)
+                    .LabelNine.Text = ResourceStrings.GetString(634808070)
                     _captionText = ResourceStrings.GetString(634807905)
 
                 Case 53
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808229)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808097)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634804917)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634808193)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808229)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808097)
+                    .LabelEleven.Text = ResourceStrings.GetString(634804917)
+                    .LabelTen.Text = ResourceStrings.GetString(634808193)
                     _captionText = ResourceStrings.GetString(634807905)
 
                 ' From 1 to 51 every branch sets its own caption except 17. Several runs share one
@@ -202,199 +202,199 @@ Partial Module FormulaSolver
                 ' 42 to 46 and 48 to 51.
                 Case 1
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634787711)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634807858)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808193)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634804917)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634787711)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634807858)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808193)
+                    .LabelTen.Text = ResourceStrings.GetString(634804917)
                     _captionText = ResourceStrings.GetString(634807824)
 
                 Case 2
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634787711)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634807858)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808193)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634808229)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634787711)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634807858)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808193)
+                    .LabelTen.Text = ResourceStrings.GetString(634808229)
                     _captionText = ResourceStrings.GetString(634807824)
 
                 Case 3
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808229)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634807858)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808193)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634804917)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808229)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634807858)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808193)
+                    .LabelTen.Text = ResourceStrings.GetString(634804917)
                     _captionText = ResourceStrings.GetString(634807824)
 
                 Case 4
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634787711)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808229)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634804917)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634787711)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808229)
+                    .LabelEleven.Text = ResourceStrings.GetString(634804917)
                     _captionText = ResourceStrings.GetString(634807812)
 
                 Case 5
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808042)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808029)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808193)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808042)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808029)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808193)
                     _captionText = ResourceStrings.GetString(634808000)
 
                 Case 6
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808193)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634787711)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634793009)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808193)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634787711)
+                    .LabelEleven.Text = ResourceStrings.GetString(634793009)
                     _captionText = ResourceStrings.GetString(634807988)
 
                 Case 7
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634807960)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808029)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634787711)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634807960)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808029)
+                    .LabelEleven.Text = ResourceStrings.GetString(634787711)
                     _captionText = ResourceStrings.GetString(634806649)
 
                 Case 8
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634806632)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808029)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634788669)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634801212)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634806632)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808029)
+                    .LabelEleven.Text = ResourceStrings.GetString(634788669)
+                    .LabelTen.Text = ResourceStrings.GetString(634801212)
                     _captionText = ResourceStrings.GetString(634806607)
 
                 Case 9
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634806590)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808042)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808229)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634806590)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808042)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808229)
                     _captionText = ResourceStrings.GetString(634806567)
 
                 Case 10
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634806549)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808042)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808229)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634806549)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808042)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808229)
                     _captionText = ResourceStrings.GetString(634806777)
 
                 Case 11
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634806766)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806738)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634806724)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634806766)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806738)
+                    .LabelEleven.Text = ResourceStrings.GetString(634806724)
                     _captionText = ResourceStrings.GetString(634806567)
 
                 Case 12
                     SetVisibleControls(5)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634806687)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806658)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634806370)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634806336)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634808229)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634806687)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806658)
+                    .LabelEleven.Text = ResourceStrings.GetString(634806370)
+                    .LabelTen.Text = ResourceStrings.GetString(634806336)
+                    .LabelNine.Text = ResourceStrings.GetString(634808229)
                     _captionText = ResourceStrings.GetString(634806310)
 
                 Case 13
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634806283)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806525)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634806496)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634806283)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806525)
+                    .LabelEleven.Text = ResourceStrings.GetString(634806496)
                     _captionText = ResourceStrings.GetString(634806464)
 
                 Case 14
                     SetVisibleControls(5)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634806454)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806411)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634807141)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634807101)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634807061)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634806454)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806411)
+                    .LabelEleven.Text = ResourceStrings.GetString(634807141)
+                    .LabelTen.Text = ResourceStrings.GetString(634807101)
+                    .LabelNine.Text = ResourceStrings.GetString(634807061)
                     _captionText = ResourceStrings.GetString(634807277)
 
                 Case 15
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634807248)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806411)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634807216)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634807185)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634807248)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806411)
+                    .LabelEleven.Text = ResourceStrings.GetString(634807216)
+                    .LabelTen.Text = ResourceStrings.GetString(634807185)
                     _captionText = ResourceStrings.GetString(634806877)
 
                 Case 16
                     SetVisibleControls(5)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634806849)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806411)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634806816)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634807032)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634807061)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634806849)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806411)
+                    .LabelEleven.Text = ResourceStrings.GetString(634806816)
+                    .LabelTen.Text = ResourceStrings.GetString(634807032)
+                    .LabelNine.Text = ResourceStrings.GetString(634807061)
                     _captionText = ResourceStrings.GetString(634806992)
 
                 ' This branch writes three labels but no caption, so it shows the default from the
                 ' top of the method. Its neighbours 16 and 18 each set their own.
                 Case 17
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634806980)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806948)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634806918)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634806980)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806948)
+                    .LabelEleven.Text = ResourceStrings.GetString(634806918)
 
                 Case 18
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809697)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806980)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634809657)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809697)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806980)
+                    .LabelEleven.Text = ResourceStrings.GetString(634809657)
                     _captionText = ResourceStrings.GetString(634809625)
 
                 Case 20
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809615)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634809835)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634809794)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809615)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634809835)
+                    .LabelEleven.Text = ResourceStrings.GetString(634809794)
                     _captionText = ResourceStrings.GetString(634809752)
 
                 Case 21
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809615)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634809736)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634809451)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634809423)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809615)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634809736)
+                    .LabelEleven.Text = ResourceStrings.GetString(634809451)
+                    .LabelTen.Text = ResourceStrings.GetString(634809423)
                     _captionText = ResourceStrings.GetString(634809752)
 
                 Case 22
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809379)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634809346)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634809576)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809379)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634809346)
+                    .LabelEleven.Text = ResourceStrings.GetString(634809576)
                     _captionText = ResourceStrings.GetString(634809752)
 
                 Case 23
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809379)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634809835)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634809794)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809379)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634809835)
+                    .LabelEleven.Text = ResourceStrings.GetString(634809794)
                     _captionText = ResourceStrings.GetString(634809752)
 
                 Case 24
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809379)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634809550)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634809615)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809379)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634809550)
+                    .LabelEleven.Text = ResourceStrings.GetString(634809615)
                     _captionText = ResourceStrings.GetString(634809519)
 
                 Case 25
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809379)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634809550)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634809502)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809379)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634809550)
+                    .LabelEleven.Text = ResourceStrings.GetString(634809502)
                     _captionText = ResourceStrings.GetString(634809519)
 
                 Case 26
                     SetVisibleControls(5)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809379)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634810234)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634809550)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634810204)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634810175)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809379)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634810234)
+                    .LabelEleven.Text = ResourceStrings.GetString(634809550)
+                    .LabelTen.Text = ResourceStrings.GetString(634810204)
+                    .LabelNine.Text = ResourceStrings.GetString(634810175)
                     _captionText = ResourceStrings.GetString(634810138)
 
                 Case 27
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809379)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634810120)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634810348)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809379)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634810120)
+                    .LabelEleven.Text = ResourceStrings.GetString(634810348)
                     _captionText = ResourceStrings.GetString(634810138)
 
                 ' This preset changes only the caption. It neither calls SetVisibleControls nor
@@ -405,140 +405,140 @@ Partial Module FormulaSolver
 
                 Case 30
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809615)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634810293)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634810249)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809615)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634810293)
+                    .LabelEleven.Text = ResourceStrings.GetString(634810249)
                     _captionText = ResourceStrings.GetString(634809964)
 
                 Case 31
                     SetVisibleControls(2)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809615)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634809936)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809615)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634809936)
                     _captionText = ResourceStrings.GetString(634809909)
 
                 Case 32
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809881)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634810091)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634810054)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634809997)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809881)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634810091)
+                    .LabelEleven.Text = ResourceStrings.GetString(634810054)
+                    .LabelTen.Text = ResourceStrings.GetString(634809997)
                     _captionText = ResourceStrings.GetString(634808651)
 
                 Case 34
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808632)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808595)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808828)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808632)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808595)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808828)
                     _captionText = ResourceStrings.GetString(634808782)
 
                 Case 35
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808765)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634793009)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808734)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634808828)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808765)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634793009)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808734)
+                    .LabelTen.Text = ResourceStrings.GetString(634808828)
                     _captionText = ResourceStrings.GetString(634808782)
 
                 Case 36
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808765)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634793009)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808595)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808765)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634793009)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808595)
                     _captionText = ResourceStrings.GetString(634808782)
 
                 Case 37
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808632)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808434)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808420)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808632)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808434)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808420)
                     _captionText = ResourceStrings.GetString(634808361)
 
                 Case 38
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808344)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808562)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808070)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634808533)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808344)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808562)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808070)
+                    .LabelTen.Text = ResourceStrings.GetString(634808533)
                     _captionText = ResourceStrings.GetString(634808361)
 
                 Case 39
                     SetVisibleControls(5)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808499)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808070)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808533)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634808562)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634808469)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808499)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808070)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808533)
+                    .LabelTen.Text = ResourceStrings.GetString(634808562)
+                    .LabelNine.Text = ResourceStrings.GetString(634808469)
                     _captionText = ResourceStrings.GetString(634808361)
 
                 Case 40
                     SetVisibleControls(5)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809185)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806525)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808070)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634808562)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634808533)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809185)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806525)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808070)
+                    .LabelTen.Text = ResourceStrings.GetString(634808562)
+                    .LabelNine.Text = ResourceStrings.GetString(634808533)
                     _captionText = ResourceStrings.GetString(634808361)
 
                 Case 42
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809147)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806525)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634809114)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809147)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806525)
+                    .LabelEleven.Text = ResourceStrings.GetString(634809114)
                     _captionText = ResourceStrings.GetString(634809342)
 
                 Case 43
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809114)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806549)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634809315)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809114)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806549)
+                    .LabelEleven.Text = ResourceStrings.GetString(634809315)
                     _captionText = ResourceStrings.GetString(634809342)
 
                 Case 44
                     SetVisibleControls(2)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809286)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634809251)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809286)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634809251)
                     _captionText = ResourceStrings.GetString(634809342)
 
                 Case 45
                     SetVisibleControls(2)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634809218)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634809286)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634809218)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634809286)
                     _captionText = ResourceStrings.GetString(634809342)
 
                 Case 46
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634806549)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634809114)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634806525)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634806549)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634809114)
+                    .LabelEleven.Text = ResourceStrings.GetString(634806525)
                     _captionText = ResourceStrings.GetString(634809342)
 
                 Case 48
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808928)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806525)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808734)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634793009)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808928)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806525)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808734)
+                    .LabelTen.Text = ResourceStrings.GetString(634793009)
                     _captionText = ResourceStrings.GetString(634808902)
 
                 Case 49
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808928)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806525)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634787711)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634793009)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808928)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806525)
+                    .LabelEleven.Text = ResourceStrings.GetString(634787711)
+                    .LabelTen.Text = ResourceStrings.GetString(634793009)
                     _captionText = ResourceStrings.GetString(634808902)
 
                 Case 50
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634787711)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634793009)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634808875)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634787711)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634793009)
+                    .LabelEleven.Text = ResourceStrings.GetString(634808875)
                     _captionText = ResourceStrings.GetString(634808902)
 
                 Case 51
                     SetVisibleControls(2)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634808860)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634808875)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634808860)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634808875)
                     _captionText = ResourceStrings.GetString(634808902)
 
             End Select

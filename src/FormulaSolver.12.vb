@@ -77,8 +77,8 @@ errtrap:
 
     ''' <summary>
     ''' Sets the captions of the input menu items for one formula topic and how many fields are
-    ''' visible (3, 4 or 5). Only the captions a topic names are written, so ClickMenuItemP and
-    ''' HoverMenuItemD keep whatever text an earlier topic left there in topics that do not set
+    ''' visible (3, 4 or 5). Only the captions a topic names are written, so LabelTen and
+    ''' LabelNine keep whatever text an earlier topic left there in topics that do not set
     ''' them.
     ''' </summary>
     Public Sub ShowKeyLayout(ByVal topicNumber As Integer)
@@ -99,320 +99,320 @@ errtrap:
                 ' 8, 9, 20 and 21. Editing one of those strings changes every topic that uses it.
                 Case 47
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634811774)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634811719)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634811664)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634811774)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634811719)
+                    .LabelEleven.Text = ResourceStrings.GetString(634811664)
 
-                ' Four-field topics set ClickMenuItemP as well as S, R and Q.
+                ' Four-field topics set LabelTen as well as S, R and Q.
                 Case 46
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634811873)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634811832)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634811791)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634811486)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634811873)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634811832)
+                    .LabelEleven.Text = ResourceStrings.GetString(634811791)
+                    .LabelTen.Text = ResourceStrings.GetString(634811486)
 
                 Case 45
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634811873)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634811437)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634811634)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634811873)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634811437)
+                    .LabelEleven.Text = ResourceStrings.GetString(634811634)
                     SetVisibleControls(3)
 
                 Case 44
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634811589)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634811664)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634811719)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634811589)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634811664)
+                    .LabelEleven.Text = ResourceStrings.GetString(634811719)
 
                 Case 43
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634811873)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634811486)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634811535)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634811832)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634811873)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634811486)
+                    .LabelEleven.Text = ResourceStrings.GetString(634811535)
+                    .LabelTen.Text = ResourceStrings.GetString(634811832)
                     SetVisibleControls(4)
 
                 Case 42
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634811873)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634812254)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634811634)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634811873)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634812254)
+                    .LabelEleven.Text = ResourceStrings.GetString(634811634)
                     SetVisibleControls(3)
 
                 Case 41
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634811634)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634811832)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634811486)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634811634)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634811832)
+                    .LabelEleven.Text = ResourceStrings.GetString(634811486)
                     SetVisibleControls(3)
 
                 Case 40
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634811437)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634811832)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634811791)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634811437)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634811832)
+                    .LabelEleven.Text = ResourceStrings.GetString(634811791)
                     SetVisibleControls(3)
 
                 Case 39
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634812213)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634811486)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634811535)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634812213)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634811486)
+                    .LabelEleven.Text = ResourceStrings.GetString(634811535)
                     SetVisibleControls(3)
 
                 Case 38
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634812163)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634812370)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634812349)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634812163)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634812370)
+                    .LabelEleven.Text = ResourceStrings.GetString(634812349)
                     SetVisibleControls(3)
 
                 Case 37
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634812293)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634811979)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634811925)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634812151)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634812293)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634811979)
+                    .LabelEleven.Text = ResourceStrings.GetString(634811925)
+                    .LabelTen.Text = ResourceStrings.GetString(634812151)
                     SetVisibleControls(4)
 
                 Case 36
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634812094)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634811979)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634812151)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634812094)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634811979)
+                    .LabelEleven.Text = ResourceStrings.GetString(634812151)
                     SetVisibleControls(3)
 
                 Case 35
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634810744)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806525)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634811832)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634810705)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634810744)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806525)
+                    .LabelEleven.Text = ResourceStrings.GetString(634811832)
+                    .LabelTen.Text = ResourceStrings.GetString(634810705)
                     SetVisibleControls(4)
 
                 Case 34
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634810663)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634810879)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634810800)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634810774)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634810663)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634810879)
+                    .LabelEleven.Text = ResourceStrings.GetString(634810800)
+                    .LabelTen.Text = ResourceStrings.GetString(634810774)
                     SetVisibleControls(4)
 
                 Case 33
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634810465)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634810430)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634810391)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634810618)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634810465)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634810430)
+                    .LabelEleven.Text = ResourceStrings.GetString(634810391)
+                    .LabelTen.Text = ResourceStrings.GetString(634810618)
                     SetVisibleControls(4)
 
                 Case 32
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634810572)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634810521)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634811250)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634810572)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634810521)
+                    .LabelEleven.Text = ResourceStrings.GetString(634811250)
                     SetVisibleControls(3)
 
-                ' Five-field topics also set HoverMenuItemD, the fifth caption.
+                ' Five-field topics also set LabelNine, the fifth caption.
                 Case 31
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634811222)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634811186)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634843226)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634811384)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634811337)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634811222)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634811186)
+                    .LabelEleven.Text = ResourceStrings.GetString(634843226)
+                    .LabelTen.Text = ResourceStrings.GetString(634811384)
+                    .LabelNine.Text = ResourceStrings.GetString(634811337)
                     SetVisibleControls(5)
 
                 Case 30
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634811298)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634811006)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634810954)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634811250)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634811298)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634811006)
+                    .LabelEleven.Text = ResourceStrings.GetString(634810954)
+                    .LabelTen.Text = ResourceStrings.GetString(634811250)
                     SetVisibleControls(4)
 
                 Case 29
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634810925)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634810884)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634811250)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634810925)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634810884)
+                    .LabelEleven.Text = ResourceStrings.GetString(634811250)
                     SetVisibleControls(3)
 
                 Case 28
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634811101)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634811051)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634811012)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634811101)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634811051)
+                    .LabelEleven.Text = ResourceStrings.GetString(634811012)
                     SetVisibleControls(3)
 
                 Case 27
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634810884)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634813791)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634813751)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634813707)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634810884)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634813791)
+                    .LabelEleven.Text = ResourceStrings.GetString(634813751)
+                    .LabelTen.Text = ResourceStrings.GetString(634813707)
                     SetVisibleControls(4)
 
                 Case 26
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634813927)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634813880)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634813855)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634813927)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634813880)
+                    .LabelEleven.Text = ResourceStrings.GetString(634813855)
                     SetVisibleControls(3)
 
                 Case 1
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634813545)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634813513)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634813489)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634813468)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634813680)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634813545)
+                    .LabelEleven.Text = ResourceStrings.GetString(634813513)
+                    .LabelNine.Text = ResourceStrings.GetString(634813489)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634813468)
+                    .LabelTen.Text = ResourceStrings.GetString(634813680)
                     SetVisibleControls(5)
 
                 Case 2
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634813635)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634813595)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634814330)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634813635)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634813595)
+                    .LabelEleven.Text = ResourceStrings.GetString(634814330)
                     SetVisibleControls(3)
 
                 Case 3
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634814302)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634814259)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634814227)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634814302)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634814259)
+                    .LabelEleven.Text = ResourceStrings.GetString(634814227)
                     SetVisibleControls(3)
 
                 Case 4
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634814452)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634814409)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634814386)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634814452)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634814409)
+                    .LabelEleven.Text = ResourceStrings.GetString(634814386)
                     SetVisibleControls(3)
 
                 Case 5
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634814360)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634814337)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634804917)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634814360)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634814337)
+                    .LabelEleven.Text = ResourceStrings.GetString(634804917)
                     SetVisibleControls(3)
 
                 Case 6
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634793335)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806687)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634814058)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634793335)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806687)
+                    .LabelEleven.Text = ResourceStrings.GetString(634814058)
                     SetVisibleControls(3)
 
                 Case 7
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634814044)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634813989)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634814205)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634814044)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634813989)
+                    .LabelEleven.Text = ResourceStrings.GetString(634814205)
                     SetVisibleControls(3)
 
                 Case 8
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634814163)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634813595)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634814127)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634812794)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634812767)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634814163)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634813595)
+                    .LabelEleven.Text = ResourceStrings.GetString(634814127)
+                    .LabelTen.Text = ResourceStrings.GetString(634812794)
+                    .LabelNine.Text = ResourceStrings.GetString(634812767)
                     SetVisibleControls(4)
 
                 Case 9
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634812733)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634813595)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634812698)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634812733)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634813595)
+                    .LabelEleven.Text = ResourceStrings.GetString(634812698)
                     SetVisibleControls(3)
 
                 Case 10
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634812915)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634812865)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634813855)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634812915)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634812865)
+                    .LabelEleven.Text = ResourceStrings.GetString(634813855)
                     SetVisibleControls(3)
 
                 Case 11
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634812829)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634812532)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634812487)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634812432)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634812829)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634812532)
+                    .LabelEleven.Text = ResourceStrings.GetString(634812487)
+                    .LabelTen.Text = ResourceStrings.GetString(634812432)
                     SetVisibleControls(4)
 
                 Case 12
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634812651)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634812630)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634812562)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634812794)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634812767)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634812651)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634812630)
+                    .LabelEleven.Text = ResourceStrings.GetString(634812562)
+                    .LabelTen.Text = ResourceStrings.GetString(634812794)
+                    .LabelNine.Text = ResourceStrings.GetString(634812767)
                     SetVisibleControls(5)
 
                 Case 13
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634813300)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634813264)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634812562)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634812794)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634812767)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634813300)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634813264)
+                    .LabelEleven.Text = ResourceStrings.GetString(634812562)
+                    .LabelTen.Text = ResourceStrings.GetString(634812794)
+                    .LabelNine.Text = ResourceStrings.GetString(634812767)
                     SetVisibleControls(5)
 
                 Case 14
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634813212)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634813416)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634813388)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634813315)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634813212)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634813416)
+                    .LabelEleven.Text = ResourceStrings.GetString(634813388)
+                    .LabelTen.Text = ResourceStrings.GetString(634813315)
                     SetVisibleControls(4)
 
                 Case 15
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634813019)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634812973)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634813162)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634813315)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634813129)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634813019)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634812973)
+                    .LabelEleven.Text = ResourceStrings.GetString(634813162)
+                    .LabelTen.Text = ResourceStrings.GetString(634813315)
+                    .LabelNine.Text = ResourceStrings.GetString(634813129)
                     SetVisibleControls(5)
 
                 Case 16
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634813078)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634881393)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634881361)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634846434)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634783801)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634813078)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634881393)
+                    .LabelEleven.Text = ResourceStrings.GetString(634881361)
+                    .LabelTen.Text = ResourceStrings.GetString(634846434)
+                    .LabelNine.Text = ResourceStrings.GetString(634783801)
                     SetVisibleControls(5)
 
                 Case 17
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634788346)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634881298)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634881361)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634813315)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634788346)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634881298)
+                    .LabelEleven.Text = ResourceStrings.GetString(634881361)
+                    .LabelTen.Text = ResourceStrings.GetString(634813315)
                     SetVisibleControls(4)
 
                 Case 18
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634881496)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634881442)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634881130)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634881086)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634881496)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634881442)
+                    .LabelEleven.Text = ResourceStrings.GetString(634881130)
+                    .LabelTen.Text = ResourceStrings.GetString(634881086)
                     SetVisibleControls(4)
 
                 Case 19
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634881026)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634881442)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634881246)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634881086)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634881026)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634881442)
+                    .LabelEleven.Text = ResourceStrings.GetString(634881246)
+                    .LabelTen.Text = ResourceStrings.GetString(634881086)
                     SetVisibleControls(4)
 
                 Case 20
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634881194)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634813595)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634881162)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634881442)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634881086)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634881194)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634813595)
+                    .LabelEleven.Text = ResourceStrings.GetString(634881162)
+                    .LabelTen.Text = ResourceStrings.GetString(634881442)
+                    .LabelNine.Text = ResourceStrings.GetString(634881086)
                     SetVisibleControls(5)
 
                 Case 21
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634881194)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634813595)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634881865)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634881442)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634881086)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634881194)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634813595)
+                    .LabelEleven.Text = ResourceStrings.GetString(634881865)
+                    .LabelTen.Text = ResourceStrings.GetString(634881442)
+                    .LabelNine.Text = ResourceStrings.GetString(634881086)
                     SetVisibleControls(5)
 
                 Case 22
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634881802)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634881162)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634881865)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634881802)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634881162)
+                    .LabelEleven.Text = ResourceStrings.GetString(634881865)
                     SetVisibleControls(3)
 
                 Case 23
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634881496)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634882033)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634881988)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634881934)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634881496)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634882033)
+                    .LabelEleven.Text = ResourceStrings.GetString(634881988)
+                    .LabelTen.Text = ResourceStrings.GetString(634881934)
                     SetVisibleControls(4)
 
                 Case 24
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634881496)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634882033)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634881629)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634881934)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634881571)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634881496)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634882033)
+                    .LabelEleven.Text = ResourceStrings.GetString(634881629)
+                    .LabelTen.Text = ResourceStrings.GetString(634881934)
+                    .LabelNine.Text = ResourceStrings.GetString(634881571)
                     SetVisibleControls(5)
 
                 Case 25
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634881770)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634881162)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634881865)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634881770)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634881162)
+                    .LabelEleven.Text = ResourceStrings.GetString(634881865)
                     SetVisibleControls(3)
 
             End Select

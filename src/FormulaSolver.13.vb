@@ -257,15 +257,15 @@ Partial Module FormulaSolver
                         ' With String operands, each * and / first converts the text to Double
                         ' using the current culture. Text that is not a number raises an error and
                         ' goes to L0.
-                        Result = CDbl(CStr(.EquationInput4.Text * .EquationInput3.Text * .EquationInput1.Text / .DenominatorInput.Text))
+                        Result = CDbl(CStr(.EquationInput4.Text * .EquationInput3.Text * .EquationInput1.Text / .EquationInput2.Text))
                     ElseIf SolveForThird Then
                         Result = CDbl(CStr(.EquationInput4.Text * .EquationInput3.Text * .EquationInput1.Text / .EquationInput10.Text))
                     ElseIf SolveForFifth Then
-                        Result = CDbl(CStr(.EquationInput10.Text * .DenominatorInput.Text / (.EquationInput3.Text * .EquationInput1.Text)))
+                        Result = CDbl(CStr(.EquationInput10.Text * .EquationInput2.Text / (.EquationInput3.Text * .EquationInput1.Text)))
                     ElseIf SolveForSecond Then
-                        Result = CDbl(CStr(.EquationInput10.Text * .DenominatorInput.Text / (.EquationInput4.Text * .EquationInput3.Text)))
+                        Result = CDbl(CStr(.EquationInput10.Text * .EquationInput2.Text / (.EquationInput4.Text * .EquationInput3.Text)))
                     ElseIf SolveForFourth Then
-                        Result = CDbl(CStr(.EquationInput10.Text * .DenominatorInput.Text / (.EquationInput4.Text * .EquationInput1.Text)))
+                        Result = CDbl(CStr(.EquationInput10.Text * .EquationInput2.Text / (.EquationInput4.Text * .EquationInput1.Text)))
                     End If
                 Case 77
                     If SolveForFirst Then

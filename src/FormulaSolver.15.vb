@@ -72,19 +72,19 @@ Partial Module FormulaSolver
                     ' Control Text values are Strings. Under late binding, * and / convert them to
                     ' Double at each use, so non-numeric text raises a conversion error that lands
                     ' at L0.
-                    Result = CStr(v.EquationInput2.Text * v.EquationInput1.Text * v.EleventhLabel.Text / v.EquationInput4.Text)
+                    Result = CStr(v.EquationInput2.Text * v.EquationInput1.Text * v.EquationInput3.Text / v.EquationInput4.Text)
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text * v.EquationInput4.Text / (v.EquationInput2.Text * v.EleventhLabel.Text))
+                    Result = CStr(v.EquationInput10.Text * v.EquationInput4.Text / (v.EquationInput2.Text * v.EquationInput3.Text))
 
                 ElseIf SolveForThird Then
-                    Result = CStr(v.EquationInput10.Text * v.EquationInput4.Text / (v.EquationInput1.Text * v.EleventhLabel.Text))
+                    Result = CStr(v.EquationInput10.Text * v.EquationInput4.Text / (v.EquationInput1.Text * v.EquationInput3.Text))
 
                 ElseIf SolveForFourth Then
                     Result = CStr(v.EquationInput10.Text * v.EquationInput4.Text / (v.EquationInput2.Text * v.EquationInput1.Text))
 
                 ElseIf SolveForFifth Then
-                    Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text * v.EleventhLabel.Text / v.EquationInput10.Text)
+                    Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text * v.EquationInput3.Text / v.EquationInput10.Text)
 
                 End If
 
@@ -399,13 +399,13 @@ Partial Module FormulaSolver
                 If SolveForFirst Then
                     ' The "- -" sum is used for the same reason as above: it keeps the arithmetic
                     ' numeric when the operands are Text.
-                    Result = CStr(v.EquationInput1.Text * v.EleventhLabel.Text / (v.EleventhLabel.Text - -v.EquationInput2.Text))
+                    Result = CStr(v.EquationInput1.Text * v.EquationInput3.Text / (v.EquationInput3.Text - -v.EquationInput2.Text))
 
                 ElseIf SolveForSecond Then
-                    Result = CStr((v.EquationInput10.Text * (v.EleventhLabel.Text - -v.EquationInput2.Text)) / v.EleventhLabel.Text)
+                    Result = CStr((v.EquationInput10.Text * (v.EquationInput3.Text - -v.EquationInput2.Text)) / v.EquationInput3.Text)
 
                 ElseIf SolveForThird Then
-                    Result = CStr((v.EquationInput1.Text * v.EleventhLabel.Text - v.EquationInput10.Text * v.EleventhLabel.Text) / v.EquationInput10.Text)
+                    Result = CStr((v.EquationInput1.Text * v.EquationInput3.Text - v.EquationInput10.Text * v.EquationInput3.Text) / v.EquationInput10.Text)
 
                 ElseIf SolveForFourth Then
                     Result = CStr(v.EquationInput10.Text * v.EquationInput2.Text / (v.EquationInput1.Text - v.EquationInput10.Text))
@@ -414,13 +414,13 @@ Partial Module FormulaSolver
 
             Case 39
                 If SolveForFirst Then
-                    Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text / (v.EleventhLabel.Text - -v.EquationInput2.Text))
+                    Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text / (v.EquationInput3.Text - -v.EquationInput2.Text))
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text * (v.EleventhLabel.Text - -v.EquationInput2.Text) / v.EquationInput2.Text)
+                    Result = CStr(v.EquationInput10.Text * (v.EquationInput3.Text - -v.EquationInput2.Text) / v.EquationInput2.Text)
 
                 ElseIf SolveForThird Then
-                    Result = CStr(v.EquationInput10.Text * v.EleventhLabel.Text / (v.EquationInput1.Text - v.EquationInput10.Text))
+                    Result = CStr(v.EquationInput10.Text * v.EquationInput3.Text / (v.EquationInput1.Text - v.EquationInput10.Text))
 
                 ElseIf SolveForFourth Then
                     Result = CStr((v.EquationInput1.Text * v.EquationInput2.Text - v.EquationInput10.Text * v.EquationInput2.Text) / v.EquationInput10.Text)
@@ -467,13 +467,13 @@ Partial Module FormulaSolver
             Case 6
 
                 If SolveForFirst Then
-                    Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text * v.EleventhLabel.Text)
+                    Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text * v.EquationInput3.Text)
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text / (v.EquationInput2.Text * v.EleventhLabel.Text))
+                    Result = CStr(v.EquationInput10.Text / (v.EquationInput2.Text * v.EquationInput3.Text))
 
                 ElseIf SolveForThird Then
-                    Result = CStr(v.EquationInput10.Text / (v.EquationInput1.Text * v.EleventhLabel.Text))
+                    Result = CStr(v.EquationInput10.Text / (v.EquationInput1.Text * v.EquationInput3.Text))
 
                 ElseIf SolveForFourth Then
                     Result = CStr(v.EquationInput10.Text / (v.EquationInput1.Text * v.EquationInput2.Text))
@@ -484,13 +484,13 @@ Partial Module FormulaSolver
                 If SolveForFirst Then
                     ' 0.6666666666666666 is 2/3. Pow(x, 1.5) of a negative input returns NaN, so
                     ' both of those inputs must be zero or positive.
-                    Result = CStr(0.6666666666666666 * v.EquationInput1.Text * v.EquationInput2.Text * Sqrt(2.0 * v.EleventhLabel.Text) * ((Pow(v.EquationInput5.Text, 1.5) - Pow(v.EquationInput4.Text, 1.5))))
+                    Result = CStr(0.6666666666666666 * v.EquationInput1.Text * v.EquationInput2.Text * Sqrt(2.0 * v.EquationInput3.Text) * ((Pow(v.EquationInput5.Text, 1.5) - Pow(v.EquationInput4.Text, 1.5))))
 
                 ElseIf SolveForSecond Then
-                    Result = CStr((v.EquationInput10.Text * 3.0 / 2.0) / (v.EquationInput2.Text * Sqrt(2.0 * v.EleventhLabel.Text) * ((Pow(v.EquationInput5.Text, 1.5) - Pow(v.EquationInput4.Text, 1.5)))))
+                    Result = CStr((v.EquationInput10.Text * 3.0 / 2.0) / (v.EquationInput2.Text * Sqrt(2.0 * v.EquationInput3.Text) * ((Pow(v.EquationInput5.Text, 1.5) - Pow(v.EquationInput4.Text, 1.5)))))
 
                 ElseIf SolveForThird Then
-                    Result = CStr((v.EquationInput10.Text * 3.0 / 2.0) / (v.EquationInput1.Text * Sqrt(2.0 * v.EleventhLabel.Text) * ((Pow(v.EquationInput5.Text, 1.5) - Pow(v.EquationInput4.Text, 1.5)))))
+                    Result = CStr((v.EquationInput10.Text * 3.0 / 2.0) / (v.EquationInput1.Text * Sqrt(2.0 * v.EquationInput3.Text) * ((Pow(v.EquationInput5.Text, 1.5) - Pow(v.EquationInput4.Text, 1.5)))))
 
                 Else
                     ' Exit Select leaves without setting Result, so it keeps whatever value it
@@ -502,13 +502,13 @@ Partial Module FormulaSolver
                 If SolveForFirst Then
                     ' Inside the root, "- -" turns the two terms into a numeric sum. A negative
                     ' total gives NaN.
-                    Result = CStr(v.EquationInput1.Text * Sqrt(2.0 * (v.EquationInput2.Text * v.EleventhLabel.Text - -v.EquationInput4.Text / v.EquationInput5.Text)))
+                    Result = CStr(v.EquationInput1.Text * Sqrt(2.0 * (v.EquationInput2.Text * v.EquationInput3.Text - -v.EquationInput4.Text / v.EquationInput5.Text)))
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text / Sqrt(2.0 * (v.EquationInput2.Text * v.EleventhLabel.Text - -v.EquationInput4.Text / v.EquationInput5.Text)))
+                    Result = CStr(v.EquationInput10.Text / Sqrt(2.0 * (v.EquationInput2.Text * v.EquationInput3.Text - -v.EquationInput4.Text / v.EquationInput5.Text)))
 
                 ElseIf SolveForThird Then
-                    Result = CStr((Pow(v.EquationInput10.Text, 2) / Pow(v.EquationInput1.Text, 2) / 2.0 - v.EquationInput4.Text / v.EquationInput5.Text) / v.EleventhLabel.Text)
+                    Result = CStr((Pow(v.EquationInput10.Text, 2) / Pow(v.EquationInput1.Text, 2) / 2.0 - v.EquationInput4.Text / v.EquationInput5.Text) / v.EquationInput3.Text)
 
                 ElseIf SolveForFourth Then
                     Result = CStr((Pow(v.EquationInput10.Text, 2) / Pow(v.EquationInput1.Text, 2) / 2.0 - v.EquationInput4.Text / v.EquationInput5.Text) / v.EquationInput2.Text)
@@ -519,19 +519,19 @@ Partial Module FormulaSolver
             Case 9
 
                 If SolveForFirst Then
-                    Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text * Sqrt(2.0 * (v.EleventhLabel.Text * v.EquationInput4.Text - -v.EquationInput5.Text / v.EquationInput6.Text)))
+                    Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text * Sqrt(2.0 * (v.EquationInput3.Text * v.EquationInput4.Text - -v.EquationInput5.Text / v.EquationInput6.Text)))
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text / (v.EquationInput2.Text * Sqrt(2.0 * (v.EleventhLabel.Text * v.EquationInput4.Text - -v.EquationInput5.Text / v.EquationInput6.Text))))
+                    Result = CStr(v.EquationInput10.Text / (v.EquationInput2.Text * Sqrt(2.0 * (v.EquationInput3.Text * v.EquationInput4.Text - -v.EquationInput5.Text / v.EquationInput6.Text))))
 
                 ElseIf SolveForThird Then
-                    Result = CStr(v.EquationInput10.Text / (v.EquationInput1.Text * Sqrt(2.0 * (v.EleventhLabel.Text * v.EquationInput4.Text - -v.EquationInput5.Text / v.EquationInput6.Text))))
+                    Result = CStr(v.EquationInput10.Text / (v.EquationInput1.Text * Sqrt(2.0 * (v.EquationInput3.Text * v.EquationInput4.Text - -v.EquationInput5.Text / v.EquationInput6.Text))))
 
                 ElseIf SolveForFourth Then
                     Result = CStr((Pow(v.EquationInput10.Text / (v.EquationInput1.Text * v.EquationInput2.Text), 2) / 2.0 - v.EquationInput5.Text / v.EquationInput6.Text) / v.EquationInput4.Text)
 
                 ElseIf SolveForFifth Then
-                    Result = CStr((Pow(v.EquationInput10.Text / (v.EquationInput1.Text * v.EquationInput2.Text), 2) / 2.0 - v.EquationInput5.Text / v.EquationInput6.Text) / v.EleventhLabel.Text)
+                    Result = CStr((Pow(v.EquationInput10.Text / (v.EquationInput1.Text * v.EquationInput2.Text), 2) / 2.0 - v.EquationInput5.Text / v.EquationInput6.Text) / v.EquationInput3.Text)
 
                 Else
                     Exit Select
@@ -539,13 +539,13 @@ Partial Module FormulaSolver
             Case 10
 
                 If SolveForFirst Then
-                    Result = CStr(v.EquationInput1.Text * Sqrt(2.0 * (v.EquationInput2.Text / v.EleventhLabel.Text)))
+                    Result = CStr(v.EquationInput1.Text * Sqrt(2.0 * (v.EquationInput2.Text / v.EquationInput3.Text)))
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text / Sqrt(2.0 * (v.EquationInput2.Text / v.EleventhLabel.Text)))
+                    Result = CStr(v.EquationInput10.Text / Sqrt(2.0 * (v.EquationInput2.Text / v.EquationInput3.Text)))
 
                 ElseIf SolveForThird Then
-                    Result = CStr(Pow(v.EquationInput10.Text / v.EquationInput1.Text, 2) * v.EleventhLabel.Text / 2.0)
+                    Result = CStr(Pow(v.EquationInput10.Text / v.EquationInput1.Text, 2) * v.EquationInput3.Text / 2.0)
 
                 ElseIf SolveForFourth Then
                     Result = CStr(2.0 * v.EquationInput2.Text / Pow(v.EquationInput10.Text / v.EquationInput1.Text, 2))
@@ -555,19 +555,19 @@ Partial Module FormulaSolver
             Case 11
 
                 If SolveForFirst Then
-                    Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text * Sqrt(2.0 * (v.EleventhLabel.Text / v.EquationInput4.Text)))
+                    Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text * Sqrt(2.0 * (v.EquationInput3.Text / v.EquationInput4.Text)))
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text / (v.EquationInput2.Text * Sqrt(2.0 * (v.EleventhLabel.Text / v.EquationInput4.Text))))
+                    Result = CStr(v.EquationInput10.Text / (v.EquationInput2.Text * Sqrt(2.0 * (v.EquationInput3.Text / v.EquationInput4.Text))))
 
                 ElseIf SolveForThird Then
-                    Result = CStr(v.EquationInput10.Text / v.EquationInput1.Text * Sqrt(2.0 * (v.EleventhLabel.Text / v.EquationInput4.Text)))
+                    Result = CStr(v.EquationInput10.Text / v.EquationInput1.Text * Sqrt(2.0 * (v.EquationInput3.Text / v.EquationInput4.Text)))
 
                 ElseIf SolveForFourth Then
                     Result = CStr(Pow(v.EquationInput10.Text / (v.EquationInput1.Text * v.EquationInput2.Text), 2) * v.EquationInput4.Text / 2.0)
 
                 ElseIf SolveForFifth Then
-                    Result = CStr(v.EleventhLabel.Text * 2.0 / Pow(v.EquationInput10.Text / (v.EquationInput1.Text * v.EquationInput2.Text), 2))
+                    Result = CStr(v.EquationInput3.Text * 2.0 / Pow(v.EquationInput10.Text / (v.EquationInput1.Text * v.EquationInput2.Text), 2))
 
                 End If
 
@@ -576,10 +576,10 @@ Partial Module FormulaSolver
                 If SolveForFirst Then
                     ' The fourth power of the ratio must stay below 1. A ratio of exactly 1 makes
                     ' the first root zero, and the quotient becomes Infinity.
-                    Result = CStr(v.EquationInput1.Text / Sqrt(1.0 - Pow(v.EquationInput2.Text / v.EleventhLabel.Text, 4)) * Sqrt(2.0 * (v.EquationInput4.Text - v.EquationInput5.Text) / v.EquationInput6.Text))
+                    Result = CStr(v.EquationInput1.Text / Sqrt(1.0 - Pow(v.EquationInput2.Text / v.EquationInput3.Text, 4)) * Sqrt(2.0 * (v.EquationInput4.Text - v.EquationInput5.Text) / v.EquationInput6.Text))
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text * Sqrt(1.0 - Pow(v.EquationInput2.Text / v.EleventhLabel.Text, 4)) / Sqrt(2.0 * (v.EquationInput4.Text - v.EquationInput5.Text) / v.EquationInput6.Text))
+                    Result = CStr(v.EquationInput10.Text * Sqrt(1.0 - Pow(v.EquationInput2.Text / v.EquationInput3.Text, 4)) / Sqrt(2.0 * (v.EquationInput4.Text - v.EquationInput5.Text) / v.EquationInput6.Text))
 
                 Else
                     ' Only the first two unknowns are solved here. For the rest, only c is set and
@@ -590,10 +590,10 @@ Partial Module FormulaSolver
             Case 13
 
                 If SolveForFirst Then
-                    Result = CStr(v.EquationInput1.Text / Sqrt(1.0 - Pow(v.EquationInput2.Text / v.EleventhLabel.Text, 4)) * Sqrt(2.0 * (v.EquationInput4.Text - v.EquationInput5.Text) / v.EquationInput6.Text))
+                    Result = CStr(v.EquationInput1.Text / Sqrt(1.0 - Pow(v.EquationInput2.Text / v.EquationInput3.Text, 4)) * Sqrt(2.0 * (v.EquationInput4.Text - v.EquationInput5.Text) / v.EquationInput6.Text))
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text * Sqrt(1.0 - Pow(v.EquationInput2.Text / v.EleventhLabel.Text, 4)) / Sqrt(2.0 * (v.EquationInput4.Text - v.EquationInput5.Text) / v.EquationInput6.Text))
+                    Result = CStr(v.EquationInput10.Text * Sqrt(1.0 - Pow(v.EquationInput2.Text / v.EquationInput3.Text, 4)) / Sqrt(2.0 * (v.EquationInput4.Text - v.EquationInput5.Text) / v.EquationInput6.Text))
 
                 Else
                     c = ResourceStrings.caq(634885455)
@@ -643,15 +643,15 @@ Partial Module FormulaSolver
                 If SolveForFirst Then
                     ' Example: Text values "1", "2", "3" sum to 6 here, whereas chaining them with
                     ' + would concatenate them to "123".
-                    Result = CStr(v.EquationInput1.Text - -v.EquationInput2.Text - -v.EleventhLabel.Text)
+                    Result = CStr(v.EquationInput1.Text - -v.EquationInput2.Text - -v.EquationInput3.Text)
 
                 ElseIf SolveForSecond Then
                     ' Subtraction already converts String operands to numbers, so these lines need
                     ' no double negation.
-                    Result = CStr(v.EquationInput10.Text - v.EquationInput2.Text - v.EleventhLabel.Text)
+                    Result = CStr(v.EquationInput10.Text - v.EquationInput2.Text - v.EquationInput3.Text)
 
                 ElseIf SolveForThird Then
-                    Result = CStr(v.EquationInput10.Text - v.EquationInput1.Text - v.EleventhLabel.Text)
+                    Result = CStr(v.EquationInput10.Text - v.EquationInput1.Text - v.EquationInput3.Text)
 
                 ElseIf SolveForFourth Then
                     Result = CStr(v.EquationInput10.Text - v.EquationInput1.Text - v.EquationInput2.Text)
@@ -661,13 +661,13 @@ Partial Module FormulaSolver
             Case 18
 
                 If SolveForFirst Then
-                    Result = CStr(v.EquationInput1.Text - -v.EquationInput2.Text - -v.EleventhLabel.Text)
+                    Result = CStr(v.EquationInput1.Text - -v.EquationInput2.Text - -v.EquationInput3.Text)
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text - v.EquationInput2.Text - v.EleventhLabel.Text)
+                    Result = CStr(v.EquationInput10.Text - v.EquationInput2.Text - v.EquationInput3.Text)
 
                 ElseIf SolveForThird Then
-                    Result = CStr(v.EquationInput10.Text - v.EquationInput1.Text - v.EleventhLabel.Text)
+                    Result = CStr(v.EquationInput10.Text - v.EquationInput1.Text - v.EquationInput3.Text)
 
                 ElseIf SolveForFourth Then
                     Result = CStr(v.EquationInput10.Text - v.EquationInput1.Text - v.EquationInput2.Text)
@@ -705,15 +705,15 @@ Partial Module FormulaSolver
             Case 21
 
                 If SolveForFirst Then
-                    Result = CStr(v.EquationInput1.Text - v.EquationInput2.Text - v.EleventhLabel.Text)
+                    Result = CStr(v.EquationInput1.Text - v.EquationInput2.Text - v.EquationInput3.Text)
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text - -v.EquationInput2.Text - -v.EleventhLabel.Text)
+                    Result = CStr(v.EquationInput10.Text - -v.EquationInput2.Text - -v.EquationInput3.Text)
 
                 ElseIf SolveForThird Then
                     ' The leading unary minus negates EquationInput10 before the rest of the
-                    ' expression. This equals EquationInput1 - EquationInput10 - EleventhLabel.
-                    Result = CStr(-v.EquationInput10.Text - -v.EquationInput1.Text - v.EleventhLabel.Text)
+                    ' expression. This equals EquationInput1 - EquationInput10 - EquationInput3.
+                    Result = CStr(-v.EquationInput10.Text - -v.EquationInput1.Text - v.EquationInput3.Text)
 
                 ElseIf SolveForFourth Then
                     Result = CStr(-v.EquationInput10.Text - -v.EquationInput1.Text - v.EquationInput2.Text)
@@ -723,13 +723,13 @@ Partial Module FormulaSolver
             Case 22
 
                 If SolveForFirst Then
-                    Result = CStr(v.EquationInput1.Text - -v.EquationInput2.Text - v.EleventhLabel.Text - -v.EquationInput4.Text)
+                    Result = CStr(v.EquationInput1.Text - -v.EquationInput2.Text - v.EquationInput3.Text - -v.EquationInput4.Text)
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text - v.EquationInput2.Text - -v.EleventhLabel.Text - v.EquationInput4.Text)
+                    Result = CStr(v.EquationInput10.Text - v.EquationInput2.Text - -v.EquationInput3.Text - v.EquationInput4.Text)
 
                 ElseIf SolveForThird Then
-                    Result = CStr(v.EquationInput10.Text - v.EquationInput1.Text - -v.EleventhLabel.Text - v.EquationInput4.Text)
+                    Result = CStr(v.EquationInput10.Text - v.EquationInput1.Text - -v.EquationInput3.Text - v.EquationInput4.Text)
 
                 ElseIf SolveForFourth Then
                     ' Each "- -" is an addition, so this is -EquationInput10 + EquationInput1 +
@@ -744,51 +744,51 @@ Partial Module FormulaSolver
             Case 23
 
                 If SolveForFirst Then
-                    Result = CStr(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.5) / Pow(v.EleventhLabel.Text * v.EquationInput4.Text, 0.75))
+                    Result = CStr(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.5) / Pow(v.EquationInput3.Text * v.EquationInput4.Text, 0.75))
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text * Pow(v.EleventhLabel.Text * v.EquationInput4.Text, 0.75) / Pow(v.EquationInput2.Text, 0.5))
+                    Result = CStr(v.EquationInput10.Text * Pow(v.EquationInput3.Text * v.EquationInput4.Text, 0.75) / Pow(v.EquationInput2.Text, 0.5))
 
                 ElseIf SolveForThird Then
-                    Result = CStr(Pow(v.EquationInput10.Text * Pow(v.EleventhLabel.Text * v.EquationInput4.Text, 0.75) / v.EquationInput1.Text, 2))
+                    Result = CStr(Pow(v.EquationInput10.Text * Pow(v.EquationInput3.Text * v.EquationInput4.Text, 0.75) / v.EquationInput1.Text, 2))
 
                 ElseIf SolveForFourth Then
                     Result = CStr(Pow(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.5) / Pow(v.EquationInput4.Text, 0.75) * v.EquationInput10.Text, 4.0) / 3.0)
 
                 ElseIf SolveForFifth Then
-                    Result = CStr(Pow(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.5) / Pow(v.EleventhLabel.Text, 0.75) * v.EquationInput10.Text, 4.0) / 3.0)
+                    Result = CStr(Pow(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.5) / Pow(v.EquationInput3.Text, 0.75) * v.EquationInput10.Text, 4.0) / 3.0)
 
                 End If
 
             Case 25
 
                 If SolveForFirst Then
-                    Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text * v.EleventhLabel.Text / v.EquationInput4.Text)
+                    Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text * v.EquationInput3.Text / v.EquationInput4.Text)
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text * v.EquationInput4.Text / (v.EleventhLabel.Text * v.EquationInput2.Text))
+                    Result = CStr(v.EquationInput10.Text * v.EquationInput4.Text / (v.EquationInput3.Text * v.EquationInput2.Text))
 
                 ElseIf SolveForThird Then
-                    Result = CStr(v.EquationInput10.Text * v.EquationInput4.Text / (v.EleventhLabel.Text * v.EquationInput1.Text))
+                    Result = CStr(v.EquationInput10.Text * v.EquationInput4.Text / (v.EquationInput3.Text * v.EquationInput1.Text))
 
                 ElseIf SolveForFourth Then
                     Result = CStr(v.EquationInput10.Text * v.EquationInput4.Text / (v.EquationInput2.Text * v.EquationInput1.Text))
 
                 ElseIf SolveForFifth Then
-                    Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text * v.EleventhLabel.Text / v.EquationInput10.Text)
+                    Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text * v.EquationInput3.Text / v.EquationInput10.Text)
 
                 End If
 
             Case 26
 
                 If SolveForFirst Then
-                    Result = CStr(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.5) / Pow(v.EleventhLabel.Text, 0.75))
+                    Result = CStr(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.5) / Pow(v.EquationInput3.Text, 0.75))
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text * Pow(v.EleventhLabel.Text, 0.75) / Pow(v.EquationInput2.Text, 0.5))
+                    Result = CStr(v.EquationInput10.Text * Pow(v.EquationInput3.Text, 0.75) / Pow(v.EquationInput2.Text, 0.5))
 
                 ElseIf SolveForThird Then
-                    Result = CStr(Pow(v.EquationInput10.Text * Pow(v.EleventhLabel.Text, 0.75) / v.EquationInput1.Text, 2))
+                    Result = CStr(Pow(v.EquationInput10.Text * Pow(v.EquationInput3.Text, 0.75) / v.EquationInput1.Text, 2))
 
                 ElseIf SolveForFourth Then
                     Result = CStr(Pow(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.5) / v.EquationInput10.Text, 1) / 0.75)
@@ -798,13 +798,13 @@ Partial Module FormulaSolver
             Case 27
 
                 If SolveForFirst Then
-                    Result = CStr(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.25) / Pow(v.EleventhLabel.Text, 0.5))
+                    Result = CStr(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.25) / Pow(v.EquationInput3.Text, 0.5))
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text * Pow(v.EleventhLabel.Text, 0.5) / Pow(v.EquationInput2.Text, 0.25))
+                    Result = CStr(v.EquationInput10.Text * Pow(v.EquationInput3.Text, 0.5) / Pow(v.EquationInput2.Text, 0.25))
 
                 ElseIf SolveForThird Then
-                    Result = CStr(Pow(v.EquationInput10.Text * Pow(v.EleventhLabel.Text, 0.5) / v.EquationInput1.Text, 4))
+                    Result = CStr(Pow(v.EquationInput10.Text * Pow(v.EquationInput3.Text, 0.5) / v.EquationInput1.Text, 4))
 
                 ElseIf SolveForFourth Then
                     Result = CStr(Pow(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.25) / v.EquationInput10.Text, 2))
@@ -817,7 +817,7 @@ Partial Module FormulaSolver
                     ' The expression under the root must be positive. If EquationInput1 equals
                     ' EquationInput2, the squared ratio minus 1 is zero and the result becomes
                     ' Infinity.
-                    Result = CStr(1 / v.EquationInput1.Text * Sqrt(2.0 * (v.EleventhLabel.Text - v.EquationInput4.Text) * v.EquationInput5.Text * v.EquationInput6.Text / (v.EquationInput4.Text * (Pow(v.EquationInput1.Text / v.EquationInput2.Text, 2) - 1.0))))
+                    Result = CStr(1 / v.EquationInput1.Text * Sqrt(2.0 * (v.EquationInput3.Text - v.EquationInput4.Text) * v.EquationInput5.Text * v.EquationInput6.Text / (v.EquationInput4.Text * (Pow(v.EquationInput1.Text / v.EquationInput2.Text, 2) - 1.0))))
 
                 Else
                     ' Only the first unknown has a formula. Any other choice sets only the message
@@ -828,7 +828,7 @@ Partial Module FormulaSolver
             Case 31
 
                 If SolveForFirst Then
-                    Result = CStr(v.EquationInput1.Text * v.EleventhLabel.Text / Sqrt(1.0 - Pow(v.EleventhLabel.Text / v.EquationInput2.Text, 2)) * Sqrt(2.0 * (v.EquationInput5.Text - v.EquationInput4.Text) / v.EquationInput6.Text))
+                    Result = CStr(v.EquationInput1.Text * v.EquationInput3.Text / Sqrt(1.0 - Pow(v.EquationInput3.Text / v.EquationInput2.Text, 2)) * Sqrt(2.0 * (v.EquationInput5.Text - v.EquationInput4.Text) / v.EquationInput6.Text))
 
                 Else
                     c = ResourceStrings.caq(634885382)

@@ -11,11 +11,11 @@ Partial Module FormulaSolver
     Private Sub HideControls()
         With MainForm.DefInstance
             .GetRotateMenuItem.Visible = False
-            .FormulaControl01.Visible = False
+            .t2.Visible = False
             .GetTimeLabel.Visible = False
 
             .GetCountLabel.Visible = False
-            .FormulaControl02.Visible = False
+            .t5.Visible = False
             .FifthSeparator.Visible = False
             .FourthSeparator.Visible = False
 
@@ -24,19 +24,19 @@ Partial Module FormulaSolver
             .FirstSeparator.Visible = False
             .GetDeleteMenuItem.Visible = False
 
-            .FormulaControl03.Visible = False
+            .t12.Visible = False
 
-            .FormulaControl04.Visible = False
+            .t13.Visible = False
             .CalculateButton.Visible = False
             .ButtonOne.Visible = False
             .ButtonSlot04.Visible = False
             .ButtonSlot03.Visible = False
             .ButtonSlot02.Visible = False
-            .FormulaControl05.Visible = False
-            .FormulaControl06.Visible = False
+            .t19.Visible = False
+            .t20.Visible = False
             .FourthSplitContainer.Visible = False
             .EquationComboBox.Visible = False
-            .GetMenuSeparatorOne.Visible = False
+            .t23.Visible = False
             .GetFormatComboBox.Visible = False
             .FormulaControl07.Visible = False
             .ThirdMenuItem.Visible = False
@@ -70,7 +70,7 @@ Partial Module FormulaSolver
             .InfoLabel15.Visible = False
             .InfoLabel14.Visible = False
             .InfoLabel13.Visible = False
-            .CopyGraphButton.Visible = False
+            .InfoLabel12.Visible = False
             .InfoLabel11.Visible = False
             .InfoLabel10.Visible = False
             .InfoLabel09.Visible = False
@@ -88,11 +88,11 @@ Partial Module FormulaSolver
             ' is the one that stays.
             .ConvertPanel.Text = ResourceStrings.caq(634748513)
             .GetRotateMenuItem.Visible = True
-            .FormulaControl01.Visible = True
+            .t2.Visible = True
             .GetTimeLabel.Visible = True
 
             .GetCountLabel.Visible = True
-            .FormulaControl02.Visible = True
+            .t5.Visible = True
             .FifthSeparator.Visible = True
             .FourthSeparator.Visible = True
 
@@ -101,19 +101,19 @@ Partial Module FormulaSolver
             .FirstSeparator.Visible = True
             .GetDeleteMenuItem.Visible = True
 
-            .FormulaControl03.Visible = True
+            .t12.Visible = True
 
-            .FormulaControl04.Visible = True
+            .t13.Visible = True
             .CalculateButton.Visible = True
             .ButtonOne.Visible = True
             .ButtonSlot04.Visible = True
             .ButtonSlot03.Visible = True
             .ButtonSlot02.Visible = True
-            .FormulaControl05.Visible = True
-            .FormulaControl06.Visible = True
+            .t19.Visible = True
+            .t20.Visible = True
             .FourthSplitContainer.Visible = True
             .EquationComboBox.Visible = True
-            .GetMenuSeparatorOne.Visible = True
+            .t23.Visible = True
             .GetFormatComboBox.Visible = True
             .FormulaControl07.Visible = True
             .ThirdMenuItem.Visible = True
@@ -147,7 +147,7 @@ Partial Module FormulaSolver
             .InfoLabel15.Visible = True
             .InfoLabel14.Visible = True
             .InfoLabel13.Visible = True
-            .CopyGraphButton.Visible = True
+            .InfoLabel12.Visible = True
             .InfoLabel11.Visible = True
             .InfoLabel10.Visible = True
             .InfoLabel09.Visible = True
@@ -174,13 +174,13 @@ Partial Module FormulaSolver
             ' The Tick event cannot run while this loop holds the UI thread.
             .Timer1.Start()
             ' The value must lie between the bar's Minimum and Maximum, or the assignment throws.
-            .GetProgressBar1.Value = 1
-            .GetProgressBar1.Step = 1
+            .ProgressBar1.Value = 1
+            .ProgressBar1.Step = 1
             ' The loop does not wait for the timer. It only adds the interval, so it makes 600000
             ' / Interval steps at once, e.g. 6000 steps for an interval of 100.
             While elapsed < 600000
                 ' PerformStep stops at the bar's Maximum, so extra steps leave the bar full.
-                .GetProgressBar1.PerformStep()
+                .ProgressBar1.PerformStep()
                 elapsed = elapsed + .Timer1.Interval
             End While
             .Timer1.Stop()

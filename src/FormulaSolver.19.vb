@@ -787,4 +787,23 @@ here:
         If Err.Number > 0 Then ErrorHandler.HandleError(0)
 
     End Sub
+
+    ''' <summary>
+    ''' Solves the truss frame for problem type c and shows each answer after its label in the
+    ''' answer rows of the solutions form, which UpdateSolutionLabels copies to the main window. The
+    ''' labels are cleared first, so a case that finds one answer shows one row.
+    ''' </summary>
+    Public Sub SolveAndShowSection(ByVal c As Integer)
+        PrimaryLabel = String.Empty : SecondaryLabel = String.Empty : TertiaryLabel = String.Empty
+        SolveSection(c)
+        With frmsolutions.DefInstance
+            .lab_ans_1.Text = PrimaryLabel
+            .AnswerPrs7Label.Text = Format(Result, NumberFormat)
+            .Answer2Label.Text = SecondaryLabel
+            .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+            .Answer3Label.Text = TertiaryLabel
+            .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
+        End With
+        UpdateSolutionLabels(String.Empty)
+    End Sub
 End Module

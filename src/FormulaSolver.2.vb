@@ -19,136 +19,136 @@ With WindowsApplication4.MainForm.DefInstance
 ' one leaves the extra controls showing.
 Select Case c
 Case 1
-.ClickMenuItemS.Visible = True
+.EquationLabel2.Visible = True
 .EquationInput10.Visible = True
 
 Case 2
-.ClickMenuItemS.Visible = True
+.EquationLabel2.Visible = True
 .EquationInput10.Visible = True
-.ClickMenuItemR.Visible = True
+.EquationLabel1.Visible = True
 .EquationInput1.Visible = True
 
 Case 3
-.ClickMenuItemS.Visible = True
+.EquationLabel2.Visible = True
 .EquationInput10.Visible = True
-.ClickMenuItemR.Visible = True
+.EquationLabel1.Visible = True
 .EquationInput1.Visible = True
-.ClickMenuItemQ.Visible = True
-.Label3.Visible = True
+.LabelEleven.Visible = True
+.EquationInput2.Visible = True
 
 Case 4
-.ClickMenuItemS.Visible = True
+.EquationLabel2.Visible = True
 .EquationInput10.Visible = True
-.ClickMenuItemR.Visible = True
+.EquationLabel1.Visible = True
 .EquationInput1.Visible = True
-.ClickMenuItemQ.Visible = True
-.Label3.Visible = True
-.ClickMenuItemP.Visible = True
-.EleventhLabel.Visible = True
+.LabelEleven.Visible = True
+.EquationInput2.Visible = True
+.LabelTen.Visible = True
+.EquationInput3.Visible = True
 
         ' A new pair has to be added to its own case and to every later case, since no case falls
         ' through to another.
         Case 5
-            .ClickMenuItemS.Visible = True
+            .EquationLabel2.Visible = True
             .EquationInput10.Visible = True
-            .ClickMenuItemR.Visible = True
+            .EquationLabel1.Visible = True
             .EquationInput1.Visible = True
-            .ClickMenuItemQ.Visible = True
-            .Label3.Visible = True
-            .ClickMenuItemP.Visible = True
-            .EleventhLabel.Visible = True
-            .HoverMenuItemD.Visible = True
+            .LabelEleven.Visible = True
+            .EquationInput2.Visible = True
+            .LabelTen.Visible = True
+            .EquationInput3.Visible = True
+            .LabelNine.Visible = True
             .EquationInput4.Visible = True
 
     Case 6
-      .ClickMenuItemS.Visible = True
+      .EquationLabel2.Visible = True
       .EquationInput10.Visible = True
-      .ClickMenuItemR.Visible = True
+      .EquationLabel1.Visible = True
       .EquationInput1.Visible = True
-      .ClickMenuItemQ.Visible = True
-      .Label3.Visible = True
-      .ClickMenuItemP.Visible = True
-      .EleventhLabel.Visible = True
-      .HoverMenuItemD.Visible = True
+      .LabelEleven.Visible = True
+      .EquationInput2.Visible = True
+      .LabelTen.Visible = True
+      .EquationInput3.Visible = True
+      .LabelNine.Visible = True
       .EquationInput4.Visible = True
-      .ClickMenuItemO.Visible = True
+      .LabelEight.Visible = True
       .EquationInput5.Visible = True
 
 
         Case 7
-            .ClickMenuItemS.Visible = True
+            .EquationLabel2.Visible = True
             .EquationInput10.Visible = True
-            .ClickMenuItemR.Visible = True
+            .EquationLabel1.Visible = True
             .EquationInput1.Visible = True
-            .ClickMenuItemQ.Visible = True
-            .Label3.Visible = True
-            .ClickMenuItemP.Visible = True
-            .EleventhLabel.Visible = True
-            .HoverMenuItemD.Visible = True
+            .LabelEleven.Visible = True
+            .EquationInput2.Visible = True
+            .LabelTen.Visible = True
+            .EquationInput3.Visible = True
+            .LabelNine.Visible = True
             .EquationInput4.Visible = True
-            .ClickMenuItemO.Visible = True
+            .LabelEight.Visible = True
             .EquationInput5.Visible = True
             .LabelSeven.Visible = True
             .EquationInput6.Visible = True
         Case 8
-      .ClickMenuItemS.Visible = True
+      .EquationLabel2.Visible = True
       .EquationInput10.Visible = True
-      .ClickMenuItemR.Visible = True
+      .EquationLabel1.Visible = True
       .EquationInput1.Visible = True
-      .ClickMenuItemQ.Visible = True
-      .Label3.Visible = True
-      .ClickMenuItemP.Visible = True
-      .EleventhLabel.Visible = True
-      .HoverMenuItemD.Visible = True
+      .LabelEleven.Visible = True
+      .EquationInput2.Visible = True
+      .LabelTen.Visible = True
+      .EquationInput3.Visible = True
+      .LabelNine.Visible = True
       .EquationInput4.Visible = True
-            .ClickMenuItemO.Visible = True
+            .LabelEight.Visible = True
             .EquationInput5.Visible = True
             .LabelSeven.Visible = True
             .EquationInput6.Visible = True
-            .ClickMenuItemN.Visible = True
+            .LabelSix.Visible = True
             .EquationInput7.Visible = True
 
       Case 9
-            .ClickMenuItemS.Visible = True
+            .EquationLabel2.Visible = True
             .EquationInput10.Visible = True
-            .ClickMenuItemR.Visible = True
+            .EquationLabel1.Visible = True
             .EquationInput1.Visible = True
-            .ClickMenuItemQ.Visible = True
-            .Label3.Visible = True
-            .ClickMenuItemP.Visible = True
-            .EleventhLabel.Visible = True
-            .HoverMenuItemD.Visible = True
+            .LabelEleven.Visible = True
+            .EquationInput2.Visible = True
+            .LabelTen.Visible = True
+            .EquationInput3.Visible = True
+            .LabelNine.Visible = True
             .EquationInput4.Visible = True
-            .ClickMenuItemO.Visible = True
+            .LabelEight.Visible = True
             .EquationInput5.Visible = True
             .LabelSeven.Visible = True
             .EquationInput6.Visible = True
-            .ClickMenuItemN.Visible = True
+            .LabelSix.Visible = True
             .EquationInput7.Visible = True
-            .ClickMenuItemM.Visible = True
+            .LabelFive.Visible = True
             .EquationInput8.Visible = True
         Case 10
-      .ClickMenuItemS.Visible = True
+      .EquationLabel2.Visible = True
       .EquationInput10.Visible = True
-      .ClickMenuItemR.Visible = True
+      .EquationLabel1.Visible = True
       .EquationInput1.Visible = True
-      .ClickMenuItemQ.Visible = True
-      .Label3.Visible = True
-      .ClickMenuItemP.Visible = True
-      .EleventhLabel.Visible = True
-      .HoverMenuItemD.Visible = True
+      .LabelEleven.Visible = True
+      .EquationInput2.Visible = True
+      .LabelTen.Visible = True
+      .EquationInput3.Visible = True
+      .LabelNine.Visible = True
       .EquationInput4.Visible = True
-            .ClickMenuItemO.Visible = True
+            .LabelEight.Visible = True
             .EquationInput5.Visible = True
             .LabelSeven.Visible = True
             .EquationInput6.Visible = True
-            .ClickMenuItemN.Visible = True
+            .LabelSix.Visible = True
             .EquationInput7.Visible = True
-            .ClickMenuItemM.Visible = True
+            .LabelFive.Visible = True
             .EquationInput8.Visible = True
-            ' TrackBar10 is paired with EquationInput9, bringing case 10 to twenty visible
+            ' ClickMenuItemL is paired with EquationInput9, bringing case 10 to twenty visible
             ' controls.
-            .TrackBar10.Visible = True
+            .ClickMenuItemL.Visible = True
             .EquationInput9.Visible = True
 
 

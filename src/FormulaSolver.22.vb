@@ -5,43 +5,43 @@ Partial Module FormulaSolver
             Dim dfs As Integer
             Dim i As Integer
             Dim Row As Integer
-            Dim F_str_, P_str_ As Integer
+            Dim F_str_, P_str_ As Double
             ' The summary uses fixed rows SummaryRowBase+3 to +8, so the grid must already contain
             ' them.
             Row = SummaryRowBase + 3
-            .datagrid.Item(0, Row).Value = ResourceStrings.GetString(634889983)
+            .StreamGrid.Item(0, Row).Value = ResourceStrings.GetString(634889983)
             F_str_ = 0.0#
             ' The text of fstreams and pstreams is converted to the loop bound. An error here
             ' reaches the caller, since this routine has no error trap. An empty loop leaves the
             ' total at 0.
             For i = 1 To .fstreams.Text
                 F_str_ += FirstSeriesValues(1, i)
-                .datagrid.Item(i, Row).Value = Format(FirstSeriesValues(1, i), NumberFormat)
+                .StreamGrid.Item(i, Row).Value = Format(FirstSeriesValues(1, i), NumberFormat)
             Next i
             Row = SummaryRowBase + 4
-            .datagrid.Item(0, Row).Value = ResourceStrings.GetString(634889965)
-            .datagrid.Item(1, Row).Value = Format(F_str_, NumberFormat)
+            .StreamGrid.Item(0, Row).Value = ResourceStrings.GetString(634889965)
+            .StreamGrid.Item(1, Row).Value = Format(F_str_, NumberFormat)
             Row = SummaryRowBase + 5
-            .datagrid.Item(0, Row).Value = ResourceStrings.GetString(634889948)
+            .StreamGrid.Item(0, Row).Value = ResourceStrings.GetString(634889948)
 
             P_str_ = 0.0#
             For i = 1 To .pstreams.Text
                 P_str_ += SecondSeriesValues(1, i)
                 ' Product values start right after the last feed column, at column fstreams + 1.
                 dfs = CInt(.fstreams.Text) + i
-                .datagrid.Item(dfs, Row).Value = Format(SecondSeriesValues(1, i), NumberFormat)
+                .StreamGrid.Item(dfs, Row).Value = Format(SecondSeriesValues(1, i), NumberFormat)
             Next i
             Row = SummaryRowBase + 6
-            .datagrid.Item(0, Row).Value = ResourceStrings.GetString(634889921)
-            .datagrid.Item(1, Row).Value = Format(P_str_, NumberFormat)
+            .StreamGrid.Item(0, Row).Value = ResourceStrings.GetString(634889921)
+            .StreamGrid.Item(1, Row).Value = Format(P_str_, NumberFormat)
             Row = SummaryRowBase + 7
-            .datagrid.Item(0, Row).Value = ResourceStrings.GetString(634889904)
-            .datagrid.Item(1, Row).Value = Format(CDbl(._Text5_7.Text), NumberFormat)
+            .StreamGrid.Item(0, Row).Value = ResourceStrings.GetString(634889904)
+            .StreamGrid.Item(1, Row).Value = Format(CDbl(._Text5_7.Text), NumberFormat)
             Row = SummaryRowBase + 8
-            .datagrid.Item(0, Row).Value = ResourceStrings.GetString(634889893)
+            .StreamGrid.Item(0, Row).Value = ResourceStrings.GetString(634889893)
             ' The balance row is product total minus feed total minus the loss, e.g. 120 - 100 - 5
             ' = 15.
-            .datagrid.Item(1, Row).Value = Format(P_str_ - F_str_ - ._Text5_7.Text, NumberFormat)
+            .StreamGrid.Item(1, Row).Value = Format(P_str_ - F_str_ - ._Text5_7.Text, NumberFormat)
         End With
         ErrorHandler.HandleError(99)
     End Sub
@@ -64,8 +64,8 @@ Partial Module FormulaSolver
                     ' the row limit.
                     For CurrentRowIndex = 0 To ExportRowLimit1
                         For Column = 0 To ColumnTotal - 1
-                            Len_ = Len(.datagrid.Item(Column, CurrentRowIndex).Value)
-                            z = .datagrid.Item(Column, CurrentRowIndex).Value
+                            Len_ = Len(.StreamGrid.Item(Column, CurrentRowIndex).Value)
+                            z = .StreamGrid.Item(Column, CurrentRowIndex).Value
                             ' Pads each cell to at least 20 characters. A 7-character value gets
                             ' the padding string appended 13 times; values of 20 or more
                             ' characters are written unchanged.
@@ -105,8 +105,8 @@ Partial Module FormulaSolver
                     FileOpen(x, .SaveResultDialog.FileName, OpenMode.Output)
                     For CurrentRowIndex = 0 To ExportRowLimit3
                         For Column = 0 To ExportColumnLimit3 - 1
-                            Len_ = Len(.SpreadSheet1(Column, CurrentRowIndex).Value)
-                            z = .SpreadSheet1(Column, CurrentRowIndex).Value
+                            Len_ = Len(.DataGridHeat(Column, CurrentRowIndex).Value)
+                            z = .DataGridHeat(Column, CurrentRowIndex).Value
                             If Len_ < 20 Then
                                 U_y = 20 - Len_
                                 For u = 1 To U_y

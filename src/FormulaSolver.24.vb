@@ -29,16 +29,16 @@ Partial Module FormulaSolver
             Else
                 MainForm.DefInstance.lbc1.Text = Defsoltions.lab_ans_1.Text & " + " & Defsoltions.AnswerPrs7Label.Text
             End If
-            MainForm.DefInstance.EquationInput10.Visible = True
+            MainForm.DefInstance.lab_ans_prs_71.Visible = True
             If Len(ii) > 0 Then
-                MainForm.DefInstance.EquationInput10.Text = ii
+                MainForm.DefInstance.lab_ans_prs_71.Text = ii
             Else
-                MainForm.DefInstance.EquationInput10.Text = Defsoltions.lab_ans_1.Text & " + " & Defsoltions.AnswerPrs7Label.Text
+                MainForm.DefInstance.lab_ans_prs_71.Text = Defsoltions.lab_ans_1.Text & " + " & Defsoltions.AnswerPrs7Label.Text
             End If
 
         Else
             MainForm.DefInstance.lbc1.Visible = False
-            MainForm.DefInstance.EquationInput10.Visible = False
+            MainForm.DefInstance.lab_ans_prs_71.Visible = False
 
         End If
 
@@ -60,25 +60,25 @@ Partial Module FormulaSolver
             End If
 
 
-            MainForm.DefInstance.EquationInput9.Visible = True
+            MainForm.DefInstance.lab_ans_prs_81.Visible = True
             If Len(ii) > 0 Then
-                MainForm.DefInstance.EquationInput9.Text = ii
+                MainForm.DefInstance.lab_ans_prs_81.Text = ii
             Else
-                MainForm.DefInstance.EquationInput9.Text = Defsoltions.Answer2Label.Text & " + " & Defsoltions.AnswerPrs8Label.Text
+                MainForm.DefInstance.lab_ans_prs_81.Text = Defsoltions.Answer2Label.Text & " + " & Defsoltions.AnswerPrs8Label.Text
             End If
 
 
         Else
             ' This branch also hides GetRotateMenuItem, which the branch above never shows. The
-            ' other rows do the same with FifthLabel, SolutionRow4PartnerLabel, EquationInput1,
-            ' EighthLabel and EquationInput4, so this method can only hide those controls.
+            ' other rows do the same with FifthLabel, SolutionRow4PartnerLabel, lab_ans_prs_111,
+            ' EighthLabel and lab_ans_prs_131, so this method can only hide those controls.
             MainForm.DefInstance.GetOpenButton.Visible = False
 
             MainForm.DefInstance.GetRotateMenuItem.Visible = False
 
             MainForm.DefInstance.LabelSlot06.Visible = False
 
-            MainForm.DefInstance.EquationInput9.Visible = False
+            MainForm.DefInstance.lab_ans_prs_81.Visible = False
 
 
         End If
@@ -101,11 +101,11 @@ Partial Module FormulaSolver
             End If
 
 
-            MainForm.DefInstance.EquationInput8.Visible = True
+            MainForm.DefInstance.lab_ans_prs_91.Visible = True
             If Len(ii) > 0 Then
-                MainForm.DefInstance.EquationInput8.Text = ii
+                MainForm.DefInstance.lab_ans_prs_91.Text = ii
             Else
-                MainForm.DefInstance.EquationInput8.Text = Defsoltions.Answer3Label.Text & " + " & Defsoltions.AnswerPrs9Label.Text
+                MainForm.DefInstance.lab_ans_prs_91.Text = Defsoltions.Answer3Label.Text & " + " & Defsoltions.AnswerPrs9Label.Text
 
             End If
 
@@ -117,7 +117,7 @@ Partial Module FormulaSolver
 
             MainForm.DefInstance.SolutionRow3CopyLabel.Visible = False
 
-            MainForm.DefInstance.EquationInput8.Visible = False
+            MainForm.DefInstance.lab_ans_prs_91.Visible = False
 
         End If
 
@@ -139,11 +139,11 @@ Partial Module FormulaSolver
             End If
 
 
-            MainForm.DefInstance.EquationInput7.Visible = True
+            MainForm.DefInstance.lab_ans_prs_101.Visible = True
             If Len(ii) > 0 Then
-                MainForm.DefInstance.EquationInput7.Text = ii
+                MainForm.DefInstance.lab_ans_prs_101.Text = ii
             Else
-                MainForm.DefInstance.EquationInput7.Text = Defsoltions.Answer4Label.Text & " + " & Defsoltions.AnswerPrs10Label.Text
+                MainForm.DefInstance.lab_ans_prs_101.Text = Defsoltions.Answer4Label.Text & " + " & Defsoltions.AnswerPrs10Label.Text
             End If
 
         Else
@@ -154,17 +154,17 @@ Partial Module FormulaSolver
 
             MainForm.DefInstance.EighteenthMenuItem.Visible = False
 
-            MainForm.DefInstance.EquationInput7.Visible = False
+            MainForm.DefInstance.lab_ans_prs_101.Visible = False
 
         End If
 
 
         If Defsoltions.Answer5Label.Text.Length > 1 Then
-            MainForm.DefInstance.EleventhLabel.Visible = True
+            MainForm.DefInstance.lab_ans_51.Visible = True
             If Len(ii) > 0 Then
-                MainForm.DefInstance.EleventhLabel.Text = ii
+                MainForm.DefInstance.lab_ans_51.Text = ii
             Else
-                MainForm.DefInstance.EleventhLabel.Text = Defsoltions.Answer5Label.Text & " + " & Defsoltions.AnswerPrs11Label.Text
+                MainForm.DefInstance.lab_ans_51.Text = Defsoltions.Answer5Label.Text & " + " & Defsoltions.AnswerPrs11Label.Text
             End If
 
 
@@ -176,9 +176,9 @@ Partial Module FormulaSolver
             End If
 
         Else
-            MainForm.DefInstance.EleventhLabel.Visible = False
+            MainForm.DefInstance.lab_ans_51.Visible = False
 
-            MainForm.DefInstance.EquationInput1.Visible = False
+            MainForm.DefInstance.lab_ans_prs_111.Visible = False
 
             MainForm.DefInstance.SolutionRow5CopyLabel.Visible = False
 
@@ -203,17 +203,17 @@ Partial Module FormulaSolver
 
 
         If Defsoltions.Answer7Label.Text.Length > 1 Then
-            MainForm.DefInstance.EquationInput5.Visible = True
+            MainForm.DefInstance.lab_ans_71.Visible = True
             If Len(ii) > 0 Then
-                MainForm.DefInstance.EquationInput5.Text = ii
+                MainForm.DefInstance.lab_ans_71.Text = ii
             Else
-                MainForm.DefInstance.EquationInput5.Text = Defsoltions.Answer7Label.Text & " + " & Defsoltions.AnswerPrs13Label.Text
+                MainForm.DefInstance.lab_ans_71.Text = Defsoltions.Answer7Label.Text & " + " & Defsoltions.AnswerPrs13Label.Text
             End If
 
         Else
-            MainForm.DefInstance.EquationInput5.Visible = False
+            MainForm.DefInstance.lab_ans_71.Visible = False
 
-            MainForm.DefInstance.EquationInput4.Visible = False
+            MainForm.DefInstance.lab_ans_prs_131.Visible = False
 
         End If
         ' Clearing the local reference leaves the solutions form instance in place.
@@ -249,16 +249,16 @@ Partial Module FormulaSolver
         Dim mainf = MainForm.DefInstance
 
         ' Only the slots UpdateSolutionLabels writes to are cleared here. lab_ans_11,
-        ' GetOpenButton, GetConvertMenuItem, GetExtractMenuItem, EleventhLabel, SolutionRow6Label
-        ' and EquationInput5 keep their text; ClearMainFormLabels empties those.
+        ' GetOpenButton, GetConvertMenuItem, GetExtractMenuItem, lab_ans_51, SolutionRow6Label
+        ' and lab_ans_71 keep their text; ClearMainFormLabels empties those.
         mainf.lbc1.Text = String.Empty
-        mainf.EquationInput10.Text = String.Empty
+        mainf.lab_ans_prs_71.Text = String.Empty
         mainf.LabelSlot06.Text = String.Empty
-        mainf.EquationInput9.Text = String.Empty
+        mainf.lab_ans_prs_81.Text = String.Empty
         mainf.SolutionRow3CopyLabel.Text = String.Empty
-        mainf.EquationInput8.Text = String.Empty
+        mainf.lab_ans_prs_91.Text = String.Empty
         mainf.EighteenthMenuItem.Text = String.Empty
-        mainf.EquationInput7.Text = String.Empty
+        mainf.lab_ans_prs_101.Text = String.Empty
         mainf.SolutionRow5CopyLabel.Text = String.Empty
         mainf = Nothing
 
@@ -280,12 +280,12 @@ Partial Module FormulaSolver
         mainf.FifthLabel.Text = String.Empty
         mainf.GetExtractMenuItem.Text = String.Empty
         mainf.SolutionRow4PartnerLabel.Text = String.Empty
-        mainf.EleventhLabel.Text = String.Empty
-        mainf.EquationInput1.Text = String.Empty
+        mainf.lab_ans_51.Text = String.Empty
+        mainf.lab_ans_prs_111.Text = String.Empty
         mainf.SolutionRow6Label.Text = String.Empty
         mainf.EighthLabel.Text = String.Empty
-        mainf.EquationInput5.Text = String.Empty
-        mainf.EquationInput4.Text = String.Empty
+        mainf.lab_ans_71.Text = String.Empty
+        mainf.lab_ans_prs_131.Text = String.Empty
         mainf = Nothing
 
     End Sub

@@ -104,7 +104,7 @@ Partial Module FormulaSolver
 
             .EquationInput1.Text = 2
             .EquationInput2.Text = 3
-            .EleventhLabel.Text = 4
+            .EquationInput3.Text = 4
             .EquationInput4.Text = 5
             .EquationInput5.Text = 6
             .EquationInput6.Text = 7

@@ -475,20 +475,20 @@ Partial Module FormulaSolver
     Public Sub HideAllPanels()
         Dim Form1r = MainForm.DefInstance
 
-        Form1r.ClickMenuItemS().Visible = False
-        Form1r.ClickMenuItemR().Visible = False
-        Form1r.ClickMenuItemQ().Visible = False
-        Form1r.ClickMenuItemP().Visible = False
-        Form1r.HoverMenuItemD().Visible = False
-        Form1r.ClickMenuItemO().Visible = False
+        Form1r.EquationLabel2().Visible = False
+        Form1r.EquationLabel1().Visible = False
+        Form1r.LabelEleven().Visible = False
+        Form1r.LabelTen().Visible = False
+        Form1r.LabelNine().Visible = False
+        Form1r.LabelEight().Visible = False
         Form1r.LabelSeven().Visible = False
-        Form1r.ClickMenuItemN().Visible = False
-        Form1r.ClickMenuItemM().Visible = False
+        Form1r.LabelSix().Visible = False
+        Form1r.LabelFive().Visible = False
         Form1r.EquationInput2().Visible = False
         Form1r.EquationInput10().Visible = False
         Form1r.EquationInput1().Visible = False
         Form1r.ToggleOutputButton().Visible = False
-        Form1r.EleventhLabel().Visible = False
+        Form1r.EquationInput3().Visible = False
         Form1r.EquationInput4().Visible = False
         Form1r.EquationInput5().Visible = False
         Form1r.EquationInput6().Visible = False

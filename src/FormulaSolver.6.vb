@@ -78,18 +78,18 @@ Partial Module FormulaSolver
                     With frmsolutions.DefInstance
                         .lab_ans_1.Visible = True
                         .Answer2Label.Visible = True
-                        .LabSLP.Visible = True
+                        .Answer3Label.Visible = True
                         .AnswerPrs7Label.Visible = True
                         .AnswerPrs8Label.Visible = True
                         .AnswerPrs9Label.Visible = True
                         .lab_ans_1.Text = ResourceStrings.GetString(634816052)
                         .Answer2Label.Text = ResourceStrings.GetString(634816017)
-                        .LabSLP.Text = ResourceStrings.GetString(634816240)
+                        .Answer3Label.Text = ResourceStrings.GetString(634816240)
                         ' Each sum takes seven fields, and all of them must hold numbers, because
                         ' one blank field stops the whole calculation.
-                        firstTerm = CDbl(MainForm.DefInstance.SixteenthMenuItem.Text) + CDbl(MainForm.DefInstance.FourteenthMenuItem.Text) + CDbl(MainForm.DefInstance.TxtUpd3.Text) + CDbl(MainForm.DefInstance.EighthMenuItem.Text) + CDbl(MainForm.DefInstance.TxtOut.Text) + CDbl(MainForm.DefInstance.FifthMenuItem.Text) + CDbl(MainForm.DefInstance.TenthMenuItem.Text)
-                        secondTerm = CDbl(MainForm.DefInstance.LabelSlot14.Text) + CDbl(MainForm.DefInstance.LabelSlot13.Text) + CDbl(MainForm.DefInstance.TxtDown3.Text) + CDbl(MainForm.DefInstance.NineteenthMenuItem.Text) + CDbl(MainForm.DefInstance.SeventeenthMenuItem.Text) + CDbl(MainForm.DefInstance.NinthMenuItem.Text) + CDbl(MainForm.DefInstance.LabelSlot10.Text)
-                        thirdTerm = CDbl(MainForm.DefInstance.LabelSlot09.Text) + CDbl(MainForm.DefInstance.LabelSlot08.Text) + CDbl(MainForm.DefInstance.FifteenthMenuItem.Text) + CDbl(MainForm.DefInstance.FileExplorerMenuItem.Text) + CDbl(MainForm.DefInstance.TxtOthLoss.Text) + CDbl(MainForm.DefInstance.LabelSlot04.Text) + CDbl(MainForm.DefInstance.txtothloss3.Text)
+                        firstTerm = CDbl(MainForm.DefInstance.SixteenthMenuItem.Text) + CDbl(MainForm.DefInstance.FourteenthMenuItem.Text) + CDbl(MainForm.DefInstance.LabelSlot17.Text) + CDbl(MainForm.DefInstance.EighthMenuItem.Text) + CDbl(MainForm.DefInstance.LabelSlot18.Text) + CDbl(MainForm.DefInstance.FifthMenuItem.Text) + CDbl(MainForm.DefInstance.TenthMenuItem.Text)
+                        secondTerm = CDbl(MainForm.DefInstance.LabelSlot14.Text) + CDbl(MainForm.DefInstance.LabelSlot13.Text) + CDbl(MainForm.DefInstance.LabelSlot19.Text) + CDbl(MainForm.DefInstance.NineteenthMenuItem.Text) + CDbl(MainForm.DefInstance.SeventeenthMenuItem.Text) + CDbl(MainForm.DefInstance.NinthMenuItem.Text) + CDbl(MainForm.DefInstance.LabelSlot10.Text)
+                        thirdTerm = CDbl(MainForm.DefInstance.LabelSlot09.Text) + CDbl(MainForm.DefInstance.LabelSlot08.Text) + CDbl(MainForm.DefInstance.FifteenthMenuItem.Text) + CDbl(MainForm.DefInstance.FileExplorerMenuItem.Text) + CDbl(MainForm.DefInstance.LabelSlot20.Text) + CDbl(MainForm.DefInstance.LabelSlot04.Text) + CDbl(MainForm.DefInstance.LabelSlot21.Text)
                         ' The denominator is 0.567 + s - s^2. For s = 0.5 it is 0.817. It reaches
                         ' zero near s ≈ 1.404, where the result becomes infinite.
                         .AnswerPrs7Label.Text = Format((CDbl(MainForm.DefInstance.GetOpenButton.Text) / (0.567 + firstTerm - Pow(firstTerm, 2))), NumberFormat)
@@ -130,7 +130,7 @@ Partial Module FormulaSolver
                     .AnswerPrs7Label.Visible = True
                     .lab_ans_1.Text = ResourceStrings.GetString(634814777)
                     .lab_solution.Text = ResourceStrings.GetString(634814737)
-                    firstTerm = CDbl(MainForm.DefInstance.SixteenthMenuItem.Text) + CDbl(MainForm.DefInstance.FourteenthMenuItem.Text) + CDbl(MainForm.DefInstance.TxtUpd3.Text) + CDbl(MainForm.DefInstance.EighthMenuItem.Text) + CDbl(MainForm.DefInstance.TxtOut.Text) + CDbl(MainForm.DefInstance.FifthMenuItem.Text)
+                    firstTerm = CDbl(MainForm.DefInstance.SixteenthMenuItem.Text) + CDbl(MainForm.DefInstance.FourteenthMenuItem.Text) + CDbl(MainForm.DefInstance.LabelSlot17.Text) + CDbl(MainForm.DefInstance.EighthMenuItem.Text) + CDbl(MainForm.DefInstance.LabelSlot18.Text) + CDbl(MainForm.DefInstance.FifthMenuItem.Text)
                     ' FifthLabel is added on top of the six-field sum before dividing by
                     ' GetOpenButton.
                     firstTerm = firstTerm + CDbl(MainForm.DefInstance.FifthLabel.Text)
@@ -248,8 +248,8 @@ Partial Module FormulaSolver
                 If Val(MainForm.DefInstance.EquationComboBox.Text) > 0 Then
                     firstTerm = firstTerm + CDbl(MainForm.DefInstance.EquationComboBox.Text) * 11.6
                 End If
-                If Val(MainForm.DefInstance.GetMenuSeparatorOne.Text) > 0 Then
-                    firstTerm = firstTerm + CDbl(MainForm.DefInstance.GetMenuSeparatorOne.Text) * 8.5
+                If Val(MainForm.DefInstance.t23.Text) > 0 Then
+                    firstTerm = firstTerm + CDbl(MainForm.DefInstance.t23.Text) * 8.5
                 End If
                 If Val(MainForm.DefInstance.GetFormatComboBox.Text) > 0 Then
                     firstTerm = firstTerm + CDbl(MainForm.DefInstance.GetFormatComboBox.Text) * 6.1

@@ -34,7 +34,7 @@ Module FormulaSolver
             ' Each case follows the same order: selection text, captions and visibility, formula
             ' text, then calculation.
             Select Case mode
-                ' Only mode 1 shows GetMenuSeparatorOne and the larger group of labels and menu
+                ' Only mode 1 shows t23 and the larger group of labels and menu
                 ' items from TenthMenuItem to LabelSlot21.
                 Case 1
                     .ComboBoxSelection.Text = ResourceStrings.caq(634814651)
@@ -45,13 +45,13 @@ Module FormulaSolver
                     .ButtonSlot05.Text = ResourceStrings.caq(634760596)
                     .FourthSplitContainer.Text = ResourceStrings.caq(634760583)
                     .EquationComboBox.Text = ResourceStrings.caq(634760289)
-                    .GetMenuSeparatorOne.Text = ResourceStrings.caq(634814625)
+                    .t23.Text = ResourceStrings.caq(634814625)
                     .ButtonSlot02.Visible = True
                     .ButtonSlot04.Visible = True
                     .ButtonSlot05.Visible = True
                     .FourthSplitContainer.Visible = True
                     .EquationComboBox.Visible = True
-                    .GetMenuSeparatorOne.Visible = True
+                    .t23.Visible = True
                     .SixteenthMenuItem.Visible = True
                     .FourteenthMenuItem.Visible = True
                     .LabelSlot17.Visible = True
@@ -250,7 +250,7 @@ Module FormulaSolver
             .ButtonSlot05.Visible = False
             .FourthSplitContainer.Visible = False
             .EquationComboBox.Visible = False
-            .GetMenuSeparatorOne.Visible = False
+            .t23.Visible = False
             .LabelSlot15.Visible = False
             .LabelSlot16.Visible = False
             .LabelSlot12.Visible = False

@@ -7,125 +7,127 @@ Partial Module FormulaSolver
     Private Sub SetVisibleControls(ByVal count As Byte)
         With WindowsApplication4.MainForm.DefInstance
             ' Each count shows that many caption controls and that many input controls, paired in
-            ' a fixed order: S with EquationInput10, R with EquationInput1, Q with EquationInput2,
-            ' P with EleventhLabel, HoverMenuItemD with EquationInput4, then O, LabelSeven, N, M
-            ' and L with EquationInput5 to EquationInput9. For example, a count of 4 shows S, R, Q
-            ' and P with EquationInput10, EquationInput1, EquationInput2 and EleventhLabel.
+            ' a fixed order: EquationLabel2 with EquationInput10, EquationLabel1 with
+            ' EquationInput1, LabelEleven with EquationInput2, LabelTen with EquationInput3,
+            ' LabelNine with EquationInput4, then LabelEight, LabelSeven, LabelSix, LabelFive and
+            ' ClickMenuItemL with EquationInput5 to EquationInput9. For example, a count of 4 shows
+            ' the first four captions with EquationInput10, EquationInput1, EquationInput2 and
+            ' EquationInput3.
             Select Case count
                 Case 1
-                    .ClickMenuItemS.Visible = True
+                    .EquationLabel2.Visible = True
                     .EquationInput10.Visible = True
                 Case 2
-                    .ClickMenuItemS.Visible = True
-                    .ClickMenuItemR.Visible = True
+                    .EquationLabel2.Visible = True
+                    .EquationLabel1.Visible = True
                     .EquationInput10.Visible = True
                     .EquationInput1.Visible = True
                 Case 3
-                    .ClickMenuItemS.Visible = True
-                    .ClickMenuItemR.Visible = True
-                    .ClickMenuItemQ.Visible = True
+                    .EquationLabel2.Visible = True
+                    .EquationLabel1.Visible = True
+                    .LabelEleven.Visible = True
                     .EquationInput10.Visible = True
                     .EquationInput1.Visible = True
                     .EquationInput2.Visible = True
                 Case 4
-                    .ClickMenuItemS.Visible = True
-                    .ClickMenuItemR.Visible = True
-                    .ClickMenuItemQ.Visible = True
-                    .ClickMenuItemP.Visible = True
+                    .EquationLabel2.Visible = True
+                    .EquationLabel1.Visible = True
+                    .LabelEleven.Visible = True
+                    .LabelTen.Visible = True
                     .EquationInput10.Visible = True
                     .EquationInput1.Visible = True
                     .EquationInput2.Visible = True
-                    .EleventhLabel.Visible = True
+                    .EquationInput3.Visible = True
                 Case 5
-                    .ClickMenuItemS.Visible = True
-                    .ClickMenuItemR.Visible = True
-                    .ClickMenuItemQ.Visible = True
-                    .ClickMenuItemP.Visible = True
-                    .HoverMenuItemD.Visible = True
+                    .EquationLabel2.Visible = True
+                    .EquationLabel1.Visible = True
+                    .LabelEleven.Visible = True
+                    .LabelTen.Visible = True
+                    .LabelNine.Visible = True
                     .EquationInput10.Visible = True
                     .EquationInput1.Visible = True
                     .EquationInput2.Visible = True
-                    .EleventhLabel.Visible = True
+                    .EquationInput3.Visible = True
                     .EquationInput4.Visible = True
                 Case 6
-                    .ClickMenuItemS.Visible = True
-                    .ClickMenuItemR.Visible = True
-                    .ClickMenuItemQ.Visible = True
-                    .ClickMenuItemP.Visible = True
-                    .HoverMenuItemD.Visible = True
-                    .ClickMenuItemO.Visible = True
+                    .EquationLabel2.Visible = True
+                    .EquationLabel1.Visible = True
+                    .LabelEleven.Visible = True
+                    .LabelTen.Visible = True
+                    .LabelNine.Visible = True
+                    .LabelEight.Visible = True
                     .EquationInput10.Visible = True
                     .EquationInput1.Visible = True
                     .EquationInput2.Visible = True
-                    .EleventhLabel.Visible = True
+                    .EquationInput3.Visible = True
                     .EquationInput4.Visible = True
                     .EquationInput5.Visible = True
                 Case 7
-                    .ClickMenuItemS.Visible = True
-                    .ClickMenuItemR.Visible = True
-                    .ClickMenuItemQ.Visible = True
-                    .ClickMenuItemP.Visible = True
-                    .HoverMenuItemD.Visible = True
-                    .ClickMenuItemO.Visible = True
+                    .EquationLabel2.Visible = True
+                    .EquationLabel1.Visible = True
+                    .LabelEleven.Visible = True
+                    .LabelTen.Visible = True
+                    .LabelNine.Visible = True
+                    .LabelEight.Visible = True
                     .LabelSeven.Visible = True
                     .EquationInput10.Visible = True
                     .EquationInput1.Visible = True
                     .EquationInput2.Visible = True
-                    .EleventhLabel.Visible = True
+                    .EquationInput3.Visible = True
                     .EquationInput4.Visible = True
                     .EquationInput5.Visible = True
                     .EquationInput6.Visible = True
                 Case 8
-                    .ClickMenuItemS.Visible = True
-                    .ClickMenuItemR.Visible = True
-                    .ClickMenuItemQ.Visible = True
-                    .ClickMenuItemP.Visible = True
-                    .HoverMenuItemD.Visible = True
-                    .ClickMenuItemO.Visible = True
+                    .EquationLabel2.Visible = True
+                    .EquationLabel1.Visible = True
+                    .LabelEleven.Visible = True
+                    .LabelTen.Visible = True
+                    .LabelNine.Visible = True
+                    .LabelEight.Visible = True
                     .LabelSeven.Visible = True
-                    .ClickMenuItemN.Visible = True
+                    .LabelSix.Visible = True
                     .EquationInput10.Visible = True
                     .EquationInput1.Visible = True
                     .EquationInput2.Visible = True
-                    .EleventhLabel.Visible = True
+                    .EquationInput3.Visible = True
                     .EquationInput4.Visible = True
                     .EquationInput5.Visible = True
                     .EquationInput6.Visible = True
                     .EquationInput7.Visible = True
                 Case 9
-                    .ClickMenuItemS.Visible = True
-                    .ClickMenuItemR.Visible = True
-                    .ClickMenuItemQ.Visible = True
-                    .ClickMenuItemP.Visible = True
-                    .HoverMenuItemD.Visible = True
-                    .ClickMenuItemO.Visible = True
+                    .EquationLabel2.Visible = True
+                    .EquationLabel1.Visible = True
+                    .LabelEleven.Visible = True
+                    .LabelTen.Visible = True
+                    .LabelNine.Visible = True
+                    .LabelEight.Visible = True
                     .LabelSeven.Visible = True
-                    .ClickMenuItemN.Visible = True
-                    .ClickMenuItemM.Visible = True
+                    .LabelSix.Visible = True
+                    .LabelFive.Visible = True
                     .EquationInput10.Visible = True
                     .EquationInput1.Visible = True
                     .EquationInput2.Visible = True
-                    .EleventhLabel.Visible = True
+                    .EquationInput3.Visible = True
                     .EquationInput4.Visible = True
                     .EquationInput5.Visible = True
                     .EquationInput6.Visible = True
                     .EquationInput7.Visible = True
                     .EquationInput8.Visible = True
                 Case 10
-                    .ClickMenuItemS.Visible = True
-                    .ClickMenuItemR.Visible = True
-                    .ClickMenuItemQ.Visible = True
-                    .ClickMenuItemP.Visible = True
-                    .HoverMenuItemD.Visible = True
-                    .ClickMenuItemO.Visible = True
+                    .EquationLabel2.Visible = True
+                    .EquationLabel1.Visible = True
+                    .LabelEleven.Visible = True
+                    .LabelTen.Visible = True
+                    .LabelNine.Visible = True
+                    .LabelEight.Visible = True
                     .LabelSeven.Visible = True
-                    .ClickMenuItemN.Visible = True
-                    .ClickMenuItemM.Visible = True
+                    .LabelSix.Visible = True
+                    .LabelFive.Visible = True
                     .ClickMenuItemL.Visible = True
                     .EquationInput10.Visible = True
                     .EquationInput1.Visible = True
                     .EquationInput2.Visible = True
-                    .EleventhLabel.Visible = True
+                    .EquationInput3.Visible = True
                     .EquationInput4.Visible = True
                     .EquationInput5.Visible = True
                     .EquationInput6.Visible = True
@@ -147,91 +149,91 @@ Partial Module FormulaSolver
                     ' each case. A new case has to keep the two equal, or a field will appear
                     ' without a caption or a caption without a field.
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634805743)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634805680)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634805368)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634805743)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634805680)
+                    .LabelEleven.Text = ResourceStrings.GetString(634805368)
                     _captionText = ResourceStrings.GetString(634805319)
                 Case 2
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634805291)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634805488)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634805435)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634805291)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634805488)
+                    .LabelEleven.Text = ResourceStrings.GetString(634805435)
                     _captionText = ResourceStrings.GetString(634805319)
                 Case 3
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634805414)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634805680)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634806134)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634805435)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634805414)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634805680)
+                    .LabelEleven.Text = ResourceStrings.GetString(634806134)
+                    .LabelTen.Text = ResourceStrings.GetString(634805435)
                     _captionText = ResourceStrings.GetString(634805319)
                 Case 4
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634806064)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806270)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634805414)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634806064)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806270)
+                    .LabelEleven.Text = ResourceStrings.GetString(634805414)
                     _captionText = ResourceStrings.GetString(634805319)
                 Case 5
                     SetVisibleControls(5)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634806193)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634805887)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634805435)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634805680)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634806134)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634806193)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634805887)
+                    .LabelEleven.Text = ResourceStrings.GetString(634805435)
+                    .LabelTen.Text = ResourceStrings.GetString(634805680)
+                    .LabelNine.Text = ResourceStrings.GetString(634806134)
                     _captionText = ResourceStrings.GetString(634805319)
                 Case 6
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634806064)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806193)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634805435)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634806134)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634806064)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806193)
+                    .LabelEleven.Text = ResourceStrings.GetString(634805435)
+                    .LabelTen.Text = ResourceStrings.GetString(634806134)
                     _captionText = ResourceStrings.GetString(634805319)
                 Case 8
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634805811)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806006)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634805435)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634805811)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806006)
+                    .LabelEleven.Text = ResourceStrings.GetString(634805435)
                     _captionText = ResourceStrings.GetString(634805929)
                 Case 9
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634805906)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806006)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634805435)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634804587)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634805906)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806006)
+                    .LabelEleven.Text = ResourceStrings.GetString(634805435)
+                    .LabelTen.Text = ResourceStrings.GetString(634804587)
                     _captionText = ResourceStrings.GetString(634805929)
                 Case 10
                     SetVisibleControls(4)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634804510)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634804715)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634805435)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634804587)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634804510)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634804715)
+                    .LabelEleven.Text = ResourceStrings.GetString(634805435)
+                    .LabelTen.Text = ResourceStrings.GetString(634804587)
                     _captionText = ResourceStrings.GetString(634805929)
                 Case 11
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634804652)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634805906)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634805680)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634804652)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634805906)
+                    .LabelEleven.Text = ResourceStrings.GetString(634805680)
                     _captionText = ResourceStrings.GetString(634805929)
                 Case 12
                     SetVisibleControls(3)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634804510)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634805906)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634804346)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634804510)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634805906)
+                    .LabelEleven.Text = ResourceStrings.GetString(634804346)
                     _captionText = ResourceStrings.GetString(634805929)
                 Case 13
                     SetVisibleControls(5)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634804305)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634805906)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634805680)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634806134)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634805435)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634804305)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634805906)
+                    .LabelEleven.Text = ResourceStrings.GetString(634805680)
+                    .LabelTen.Text = ResourceStrings.GetString(634806134)
+                    .LabelNine.Text = ResourceStrings.GetString(634805435)
                     _captionText = ResourceStrings.GetString(634805929)
                 Case 14
                     SetVisibleControls(5)
-                    .ClickMenuItemS.Text = ResourceStrings.GetString(634805906)
-                    .ClickMenuItemR.Text = ResourceStrings.GetString(634806006)
-                    .ClickMenuItemQ.Text = ResourceStrings.GetString(634804257)
-                    .ClickMenuItemP.Text = ResourceStrings.GetString(634804227)
-                    .HoverMenuItemD.Text = ResourceStrings.GetString(634804587)
+                    .EquationLabel2.Text = ResourceStrings.GetString(634805906)
+                    .EquationLabel1.Text = ResourceStrings.GetString(634806006)
+                    .LabelEleven.Text = ResourceStrings.GetString(634804257)
+                    .LabelTen.Text = ResourceStrings.GetString(634804227)
+                    .LabelNine.Text = ResourceStrings.GetString(634804587)
                     _captionText = ResourceStrings.GetString(634805929)
             End Select
         End With

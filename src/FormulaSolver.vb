@@ -361,12 +361,12 @@ Partial Module FormulaSolver
 
         With MainForm.DefInstance
             ' Text is a String. The integer 0 becomes "0" through implicit conversion, which needs
-            ' Option Strict to be off. EleventhLabel is reset together with the inputs.
+            ' Option Strict to be off. EquationInput3 is reset together with the inputs.
             .EquationInput10().Text = 0
             .EquationInput9().Text = 0
             .EquationInput1().Text = 0
             .EquationInput2().Text = 0
-            .EleventhLabel().Text = 0
+            .EquationInput3().Text = 0
             .EquationInput4().Text = 0
             .EquationInput5().Text = 0
             .EquationInput6().Text = 0
@@ -387,25 +387,25 @@ Partial Module FormulaSolver
         With MainForm.DefInstance
             .panel_equations.Visible = True
             .ActionButton().Visible = False
-            .ClickMenuItemS().Visible = True
-            .ClickMenuItemS().Enabled = True
-            .ClickMenuItemR().Visible = True
-            .ClickMenuItemR().Enabled = True
-            .ClickMenuItemQ().Visible = True
-            .ClickMenuItemQ().Enabled = True
-            .ClickMenuItemP().Visible = True
-            .ClickMenuItemP().Enabled = True
-            .HoverMenuItemD().Visible = True
-            .HoverMenuItemD().Enabled = True
-            .ClickMenuItemO().Visible = True
-            .ClickMenuItemO().Enabled = True
+            .EquationLabel2().Visible = True
+            .EquationLabel2().Enabled = True
+            .EquationLabel1().Visible = True
+            .EquationLabel1().Enabled = True
+            .LabelEleven().Visible = True
+            .LabelEleven().Enabled = True
+            .LabelTen().Visible = True
+            .LabelTen().Enabled = True
+            .LabelNine().Visible = True
+            .LabelNine().Enabled = True
+            .LabelEight().Visible = True
+            .LabelEight().Enabled = True
 
             .LabelSeven().Visible = True
             .LabelSeven().Enabled = True
-            .ClickMenuItemN().Visible = True
-            .ClickMenuItemN().Enabled = True
-            .ClickMenuItemM().Visible = True
-            .ClickMenuItemM().Enabled = True
+            .LabelSix().Visible = True
+            .LabelSix().Enabled = True
+            .LabelFive().Visible = True
+            .LabelFive().Enabled = True
             .ClickMenuItemL().Visible = True
             .ClickMenuItemL().Enabled = True
 
@@ -416,8 +416,8 @@ Partial Module FormulaSolver
             .EquationInput2().Visible = True
             .EquationInput2().Enabled = True
 
-            .EleventhLabel().Visible = True
-            .EleventhLabel().Enabled = True
+            .EquationInput3().Visible = True
+            .EquationInput3().Enabled = True
             .EquationInput4().Visible = True
             .EquationInput4().Enabled = True
 
@@ -472,25 +472,25 @@ Partial Module FormulaSolver
             .GetFirstStatusLabel().Visible = False
             .ConvertPanel().Visible = False
             .GetFirstStatusLabel().Visible = False
-            .ClickMenuItemS().Visible = False
-            .ClickMenuItemS().Enabled = False
-            .ClickMenuItemR().Visible = False
-            .ClickMenuItemR().Enabled = False
-            .ClickMenuItemQ().Visible = False
-            .ClickMenuItemQ().Enabled = False
-            .ClickMenuItemP().Visible = False
-            .ClickMenuItemP().Enabled = False
-            .HoverMenuItemD().Visible = False
-            .HoverMenuItemD().Enabled = False
-            .ClickMenuItemO().Visible = False
-            .ClickMenuItemO().Enabled = False
+            .EquationLabel2().Visible = False
+            .EquationLabel2().Enabled = False
+            .EquationLabel1().Visible = False
+            .EquationLabel1().Enabled = False
+            .LabelEleven().Visible = False
+            .LabelEleven().Enabled = False
+            .LabelTen().Visible = False
+            .LabelTen().Enabled = False
+            .LabelNine().Visible = False
+            .LabelNine().Enabled = False
+            .LabelEight().Visible = False
+            .LabelEight().Enabled = False
 
             .LabelSeven().Visible = False
             .LabelSeven().Enabled = False
-            .ClickMenuItemN().Visible = False
-            .ClickMenuItemN().Enabled = False
-            .ClickMenuItemM().Visible = False
-            .ClickMenuItemM().Enabled = False
+            .LabelSix().Visible = False
+            .LabelSix().Enabled = False
+            .LabelFive().Visible = False
+            .LabelFive().Enabled = False
             .ClickMenuItemL().Visible = False
             .ClickMenuItemL().Enabled = False
 
@@ -501,8 +501,8 @@ Partial Module FormulaSolver
             .EquationInput2().Visible = False
             .EquationInput2().Enabled = False
 
-            .EleventhLabel().Visible = False
-            .EleventhLabel().Enabled = False
+            .EquationInput3().Visible = False
+            .EquationInput3().Enabled = False
             .EquationInput4().Visible = False
             .EquationInput4().Enabled = False
 

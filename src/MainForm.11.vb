@@ -140,7 +140,7 @@ Partial Public Class MainForm
 
                 FormulaSolver._startTimeText = Now_
 
-                frmsplash.DefInstance.GetDateLabel.Text = FormulaSolver._startTimeText
+                frmsplash.DefInstance.Lab_date.Text = FormulaSolver._startTimeText
                 frmsplash.DefInstance.ShowDialog()
                 mainWindow.ShowDialog()
             ElseIf Check = foi Then

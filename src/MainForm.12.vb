@@ -462,17 +462,17 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' This handler and the ones after it up to RunCommand21 have the same body as RunCommand02.
-    ''' None of them carries a Handles clause here.
+    ''' RunCommand03 to 05 take the player's Enter, Leave and Move; the rest carry no Handles clause.
     ''' </summary>
-    Private Sub RunCommand03(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RunCommand03(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Enter
         FormulaSolver.ResetSelection()
     End Sub
 
-    Private Sub RunCommand04(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RunCommand04(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Leave
         FormulaSolver.ResetSelection()
     End Sub
 
-    Private Sub RunCommand05(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RunCommand05(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxWindowsMediaPlayer1.Move
         FormulaSolver.ResetSelection()
     End Sub
 
@@ -560,7 +560,7 @@ Partial Public Class MainForm
 		End If
     End Sub
 
-	Private Sub ProcessMenuKeyChoice(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+	Private Sub ProcessMenuKeyChoice(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EquationInput10.KeyPress, EquationInput1.KeyPress, EquationInput2.KeyPress, EquationInput4.KeyPress, EquationInput5.KeyPress, EquationInput6.KeyPress, EquationInput7.KeyPress, EquationInput8.KeyPress, EquationInput9.KeyPress
 
 		Dim availableentrys As Short = CShort(Asc(e.KeyChar))
 		Dim stcmb As Control() = Nothing

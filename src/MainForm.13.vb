@@ -43,7 +43,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub HandleTreeNodeAction(sender As Object, e As EventArgs)
+    Private Sub HandleTreeNodeAction(sender As Object, e As EventArgs) Handles CalculateButton.Click
         ' There is no Try here: with no node selected this throws to the caller.
         Dim a_st As TreeNode = treeView1.SelectedNode.Parent
         FormulaSolver.ResetSolutionTexts()
@@ -98,7 +98,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub OpenToolButtonDialog(sender As Object, e As EventArgs)
+    Private Sub OpenToolButtonDialog(sender As Object, e As EventArgs) Handles ButtonSlot03.Click
         Dim str As String = ButtonSlot03.Text
 
         If str = ResourceStrings.GetString(634760508) Then
@@ -119,7 +119,7 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub OpenSecondaryToolDialog(sender As Object, e As EventArgs)
+    Private Sub OpenSecondaryToolDialog(sender As Object, e As EventArgs) Handles ButtonSlot02.Click
         Dim str As String = ButtonSlot02.Text
 
         If str = ResourceStrings.GetString(634760643) Then
@@ -143,7 +143,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub OpenAdDialog(sender As Object, e As EventArgs)
+    Private Sub OpenAdDialog(sender As Object, e As EventArgs) Handles ButtonSlot04.Click
         Dim str As String = ButtonSlot04.Text
 
         ' OpenAzDialog tests the same two keys with the forms the other way round.
@@ -154,7 +154,7 @@ Partial Public Class MainForm
         End If
         calc_chem()
     End Sub
-    Private Sub OpenAzDialog(sender As Object, e As EventArgs)
+    Private Sub OpenAzDialog(sender As Object, e As EventArgs) Handles ButtonSlot05.Click
         Dim str As String = ButtonSlot05.Text
 
         If str = ResourceStrings.GetString(634760596) Then
@@ -164,18 +164,18 @@ Partial Public Class MainForm
         End If
         calc_chem()
     End Sub
-    Private Sub OpenApDialog(sender As Object, e As EventArgs)
-        Dim str As String = SetButtonSlot05.Text
+    Private Sub OpenApDialog(sender As Object, e As EventArgs) Handles FourthSplitContainer.Click
+        Dim str As String = FourthSplitContainer.Text
 
         If str = ResourceStrings.GetString(634760583) Then
             MainForm4.GetDefInstance().ShowDialog()
         ElseIf str = ResourceStrings.GetString(634760304) Then
-            WeightCalculatorForm.GetDefaultInstance().ShowDialog()
+            WeightCalculatorForm.DefInstance.ShowDialog()
         End If
         calc_chem()
     End Sub
-    Private Sub OpenBdBgDialog(sender As Object, e As EventArgs)
-        Dim str As String = SetButtonSlot04.Text
+    Private Sub OpenBdBgDialog(sender As Object, e As EventArgs) Handles EquationComboBox.Click
+        Dim str As String = EquationComboBox.Text
 
         If str = ResourceStrings.GetString(634760289) Then
             CalculatorForm6.GetDefaultInstance().ShowDialog()
@@ -609,7 +609,8 @@ Erhand:
 
     Private Sub MapKeyToSelection(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txt_a6.KeyPress, txt_f6.KeyPress, txt_a5.KeyPress, txt_f5.KeyPress _
                 , txt_a4.KeyPress, txt_f4.KeyPress, txt_x3.KeyPress, txt_a3.KeyPress, txt_f3.KeyPress, txt_x2.KeyPress _
-                , txt_a2.KeyPress, txt_f2.KeyPress, txt_x1.KeyPress, txt_a1.KeyPress, txt_f1.KeyPress
+                , txt_a2.KeyPress, txt_f2.KeyPress, txt_x1.KeyPress, txt_a1.KeyPress, txt_f1.KeyPress _
+                , txt_x4.KeyPress, txt_x5.KeyPress, txt_x6.KeyPress
 
 
         '(32) Blank)
@@ -631,8 +632,8 @@ Erhand:
                 ' being off.
                 Dim txt As String = sender.Name.ToString
                 ' The index follows the control name: txt_f1 to txt_f6 give 1 to 6, txt_x1 to
-                ' txt_x3 give 7 to 9, and txt_a1 to txt_a6 give 10 to 15. A renamed box matches no
-                ' case and clears nothing.
+                ' txt_x3 give 7 to 9, txt_a1 to txt_a6 give 10 to 15, and txt_x4 to txt_x6 give 16
+                ' to 18. A renamed box matches no case and clears nothing.
                 Select Case txt
 
                     Case "txt_f1"
@@ -674,6 +675,12 @@ Erhand:
 
                     Case "txt_a6"
                         FormulaSolver.ClearAllEntries(15)
+                    Case "txt_x4"
+                        FormulaSolver.ClearAllEntries(16)
+                    Case "txt_x5"
+                        FormulaSolver.ClearAllEntries(17)
+                    Case "txt_x6"
+                        FormulaSolver.ClearAllEntries(18)
 
                 End Select
         End Select

@@ -75,8 +75,8 @@ Partial Public Class MainForm
         FormulaSolver.SummaryRowBase = 1
         FormulaSolver.HeadersInitialized = 0
         en_okay.Enabled = True
-        GetBrowseButton().Rows.Clear()
-        GetBrowseButton().Refresh()
+        StreamGrid.Rows.Clear()
+        StreamGrid.Refresh()
 prob:
         ' Errors 1 to 1000 show a message, and 3009, 30010 and 30014 resume silently. Any other
         ' number leaves the Sub without resuming.

@@ -46,7 +46,7 @@ Partial Public Class MainForm
 #End Region
 
 #Region "Change Application Icon"
-    Public Sub ToolStripMenuhome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub ToolStripMenuhome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuhome.Click
 
         Try
 
@@ -155,7 +155,7 @@ Partial Public Class MainForm
     Sub setlayout(ByVal iorientvalue As Integer)
         If iorientvalue = 0 Then
 
-            Prosimsplit.Orientation = Orientation.Horizontal
+            Splitprosim.Orientation = Orientation.Horizontal
             Splitprosim.Orientation = Orientation.Vertical
             ' Both branches place the splitter at 65% of the whole form's size, not of the
             ' container's size. For example, a form 1000 pixels wide gives a distance of 650. Any
@@ -163,7 +163,7 @@ Partial Public Class MainForm
             Splitprosim.SplitterDistance = Me.Width * 0.65
 
         Else
-            Prosimsplit.Orientation = Orientation.Vertical
+            Splitprosim.Orientation = Orientation.Vertical
             Splitprosim.Orientation = Orientation.Horizontal
             Splitprosim.SplitterDistance = Me.Height * 0.65
 
@@ -195,7 +195,8 @@ Partial Public Class MainForm
 #End Region
 
 #Region "Drop Down Button Events"
-    Private Sub ShowHelpForm(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowHelpForm(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpFilesToolStripMenuItem.Click, _
+        HelpToolStripMenuItem1.Click
 
         DialogFactory.Forms.HelpForm.Show()
 
@@ -302,29 +303,29 @@ Partial Public Class MainForm
     Private Sub DivideDisplayByThousand(ByVal sender As Object, ByVal e As System.EventArgs)
         ' CDbl is culture-aware and throws on an empty or non-numeric display, and nothing here
         ' catches it. For example, "2500" becomes "2.5".
-        teq.Text = CStr(CDbl(teq.Text) / 1000)
+        richcalcdisplay.Text = CStr(CDbl(richcalcdisplay.Text) / 1000)
     End Sub
     Public Sub prom_solve()
         Dim value As Double, expression, ch As String, result, trimmed As String, length As Byte, index As Byte
 
         Try
 
-            expression = Trim(teq.Text)
+            expression = Trim(richcalcdisplay.Text)
             expression = Replace(expression, ResourceStrings.GetString(634698752), String.Empty)
             ' Both variant symbols are mapped to one form before evaluation. The result loop below
             ' applies the same mapping, so the two places must stay in step.
             expression = Replace(expression, ResourceStrings.GetString(634702701), ResourceStrings.GetString(634770637), 1, -1, CompareMethod.Binary)
             expression = Replace(expression, ResourceStrings.GetString(634714501), ResourceStrings.GetString(634770637), 1, -1, CompareMethod.Binary)
-            teq.Text = expression
-            teq.SelectionLength = 0
-            teq.SelectionLength = Len(expression)
+            richcalcdisplay.Text = expression
+            richcalcdisplay.SelectionLength = 0
+            richcalcdisplay.SelectionLength = Len(expression)
             FormulaSolver.ShiftPending = True
 
-            If FormulaSolver.TryEvaluate(expression, value, 0, teq, teq) Then
+            If FormulaSolver.TryEvaluate(expression, value, 0, richcalcdisplay, richcalcdisplay) Then
 
-                teq.Text = CStr(value)
+                richcalcdisplay.Text = CStr(value)
                 result = String.Empty
-                trimmed = Trim(teq.Text)
+                trimmed = Trim(richcalcdisplay.Text)
                 ' length and index are Byte, so a result longer than 255 characters makes this
                 ' assignment throw OverflowException. The empty Catch swallows it, and the display
                 ' keeps the raw CStr(value) text.
@@ -344,8 +345,8 @@ Partial Public Class MainForm
                     result = result & ch
 
                 Next index
-                teq.Text = result
-                teq.SelectionStart = Len(teq.Text)
+                richcalcdisplay.Text = result
+                richcalcdisplay.SelectionStart = Len(richcalcdisplay.Text)
                 ' The trimmed input is compared with the last stored result, not with the new
                 ' result. Solving an unchanged result again therefore adds nothing, while any edit
                 ' adds a new entry. This needs _entryHistory to exist, so ResetState must have run
@@ -356,11 +357,11 @@ Partial Public Class MainForm
                     ' _historyIndex is a Short, so it overflows after 32767 entries, and that
                     ' exception is also swallowed.
                     ReDim Preserve _entryHistory(_historyIndex)
-                    _entryHistory(_historyIndex) = teq.Text
+                    _entryHistory(_historyIndex) = richcalcdisplay.Text
                     _historyLastIndex = _historyIndex
                 End If
             End If
-            teq.Focus()
+            richcalcdisplay.Focus()
 
         Catch ex As Exception
 
@@ -417,22 +418,22 @@ Partial Public Class MainForm
         ' caret is a Short, so a display longer than 32767 characters overflows it. There is no
         ' Try here, so the exception reaches the caller.
         Dim caret As Short
-        caret = teq.SelectionStart
+        caret = richcalcdisplay.SelectionStart
 
         ' Mid is 1-based, so the first part keeps caret characters and the second starts just past
         ' the selection, which is overwritten. For example, "12345" with caret 2 and selection
         ' length 1, inserting "9", gives "12" & "9" & "45" = "12945", and the caret ends at 3.
-        teq.Text = Mid(teq.Text, 1, caret) & text _
-        & Mid(teq.Text, caret + 1 + teq.SelectionLength)
+        richcalcdisplay.Text = Mid(richcalcdisplay.Text, 1, caret) & text _
+        & Mid(richcalcdisplay.Text, caret + 1 + richcalcdisplay.SelectionLength)
 
         ' The old selection is collapsed before the caret is placed after the inserted text.
         ' Without this, the inserted text could stay selected and be replaced by the next
         ' keystroke.
-        teq.SelectionStart = 0
-        teq.SelectionLength = Len(teq.Text)
-        teq.SelectionLength = 0
-        teq.SelectionStart = caret + Len(text)
-        teq.Focus()
+        richcalcdisplay.SelectionStart = 0
+        richcalcdisplay.SelectionLength = Len(richcalcdisplay.Text)
+        richcalcdisplay.SelectionLength = 0
+        richcalcdisplay.SelectionStart = caret + Len(text)
+        richcalcdisplay.Focus()
 
     End Sub
 
@@ -564,7 +565,7 @@ Partial Public Class MainForm
 
 
     Private Sub ClearDisplayClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button26.Click
-        teq.Text = String.Empty
+        richcalcdisplay.Text = String.Empty
         _doubleS = 0.0
         _doubleT = 0.0
         Label108.Text = String.Empty
@@ -614,33 +615,33 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub ClearAndSendKeysClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelEntry.Click
-        teq.Text = String.Empty
+        richcalcdisplay.Text = String.Empty
         ' SendKeys sends to whichever control has focus. Right after this button is clicked, that
-        ' is normally the button itself, not teq.
+        ' is normally the button itself, not richcalcdisplay.
         SendKeys.Send(ResourceStrings.GetString(634770405))
 
     End Sub
 
 
-    Private Sub CopyDisplayClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CopyDisplayClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripBtncopycalc.Click
         Dim d As DataObject = New DataObject()
 
-        d.SetData(DataFormats.Text, teq.Text)
+        d.SetData(DataFormats.Text, richcalcdisplay.Text)
         ' The data object is set without asking the clipboard to keep a copy. The copied text is
         ' therefore not kept once the application exits.
         Clipboard.SetDataObject(d)
 
     End Sub
 
-    Private Sub PasteDisplayClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PasteDisplayClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripBtnpastecalc.Click
         If Clipboard.GetDataObject().GetDataPresent(DataFormats.Text) = False Then
             MsgBox(ResourceStrings.GetString(634770386), MsgBoxStyle.Exclamation, Application.ProductName.ToString)
         Else
 
             ' Pasted text is always appended at the end, unlike the buttons, which insert at the
             ' caret. The caret is then moved to the end.
-            teq.Text += Clipboard.GetDataObject().GetData(DataFormats.Text)
-            teq.Select(teq.Text.Length, 0)
+            richcalcdisplay.Text += Clipboard.GetDataObject().GetData(DataFormats.Text)
+            richcalcdisplay.Select(richcalcdisplay.Text.Length, 0)
 
         End If
     End Sub
@@ -660,7 +661,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub ToggleAngleLabelsClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToggleAngleLabelsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DegToolStripMenuItem1.Click, RadToolStripMenuItem1.Click
         If DegreeLabel.Visible = True Then
             DegreeLabel.Visible = False
             RadianLabel.Visible = True
@@ -674,7 +675,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub ToggleHyperbolicModeClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToggleHyperbolicModeClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles HypToolStripMenuItem.Click, HypToolStripMenuItem1.Click
         If HyperbolicLabel.Visible = True Then
 
             FormulaSolver.CurrentFunction = ResourceStrings.GetString(634770410)
@@ -686,7 +687,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub ToggleAngleModeClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToggleAngleModeClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DegToolStripMenuItem.Click, RadToolStripMenuItem.Click
         If DegreeLabel.Visible = True Then
             DegreeLabel.Visible = False
             RadianLabel.Visible = True

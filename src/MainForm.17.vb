@@ -17,21 +17,21 @@ Partial Public Class MainForm
     Public Sub OperatorM_Click(ByVal op_option As Integer)
         Select Case op_option
             Case 0
-                InsertAtCursor("Operator")
+                InsertAtCursor("+")
             Case 1
-                InsertAtCursor("HumanL")
+                InsertAtCursor("-")
             Case 2
-                InsertAtCursor("Order")
+                InsertAtCursor("*")
             Case 3
-                InsertAtCursor("HumanX")
+                InsertAtCursor("/")
             Case 4
                 ' Option 4 runs the solver instead of inserting text. Values outside 0 to 6 do
                 ' nothing.
                 prom_solve()
             Case 5
-                InsertAtCursor("Change")
+                InsertAtCursor("(")
             Case 6
-                InsertAtCursor("Select")
+                InsertAtCursor(")")
         End Select
 
     End Sub
@@ -39,7 +39,7 @@ Partial Public Class MainForm
 
     Private Sub OnInfoClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles mprocon.Click
         Label108.Text = "Channel"
-        Call InsertAtCursor("Analog")
+        Call InsertAtCursor("^")
     End Sub
 
 #End Region

@@ -301,7 +301,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Public Sub btnstartgo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub btnstartgo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStartGo.Click
         Dim i As Integer = 0
         Dim busTemp As String = String.Empty
         Dim j As Integer = 0
@@ -309,22 +309,22 @@ Partial Public Class MainForm
         Try
             ' This check lets the CDbl calls below assume a number. The value is a duration in
             ' minutes.
-            If Not IsNumeric(tsbset.Text.ToString) Then
+            If Not IsNumeric(toolStripTextBox1ProcessTime.Text.ToString) Then
                 MsgBox("Numeric type value required in timer setting for simulation", MsgBoxStyle.Information)
                 Exit Sub
             End If
 
             ' For example, 20 minutes gives 1200 seconds.
-            GridDrawingModule.ElapsedSeconds = CDbl(tsbset.Text.ToString) * 60
+            GridDrawingModule.ElapsedSeconds = CDbl(toolStripTextBox1ProcessTime.Text.ToString) * 60
             ' CInt rounds half to even, so 30 minutes (0.5 h) becomes 0 and 90 minutes (1.5 h)
             ' becomes 2.
-            GridDrawingModule.SelectedRowIndex = CInt(CDbl(tsbset.Text.ToString) / 60)
+            GridDrawingModule.SelectedRowIndex = CInt(CDbl(toolStripTextBox1ProcessTime.Text.ToString) / 60)
             GridDrawingModule.SelectedColumnIndex = DateAndTime.Minute(TimeOfDay)
 
             ' Short runs add the minutes to the current minute and carry into the next hour past
             ' 60. At 10:45 with 20 minutes, 65 becomes 11:05.
             If GridDrawingModule.SelectedRowIndex < 1 Then
-                GridDrawingModule.ZoomFactor = DateAndTime.Minute(TimeOfDay) + CDbl(tsbset.Text.ToString)
+                GridDrawingModule.ZoomFactor = DateAndTime.Minute(TimeOfDay) + CDbl(toolStripTextBox1ProcessTime.Text.ToString)
                 GridDrawingModule.ScrollOffset = DateAndTime.Hour(TimeOfDay)
                 If GridDrawingModule.ZoomFactor > 60 Then
                     GridDrawingModule.ScrollOffset = DateAndTime.Hour(TimeOfDay) + 1
@@ -354,9 +354,9 @@ Partial Public Class MainForm
             End With
 
             GridDrawingModule.PendingRowIndex = 0
-            ' tsstime1 shows the start time and tsstime the planned end as HH:MM:SS.
-            tsstime1.Text = TimeOfDay
-            tsstime.Text = Format(GridDrawingModule.ScrollOffset, "00") & ":" & Format(GridDrawingModule.ZoomFactor, "00") & ":" & Format(DateAndTime.Second(TimeOfDay), "00")
+            ' ldstarttime shows the start time and lbendtime the planned end as HH:MM:SS.
+            ldstarttime.Text = TimeOfDay
+            lbendtime.Text = Format(GridDrawingModule.ScrollOffset, "00") & ":" & Format(GridDrawingModule.ZoomFactor, "00") & ":" & Format(DateAndTime.Second(TimeOfDay), "00")
             ' The timer ticks once per second from now on.
             Tprosim.Interval = 1000
             Tprosim.Start()

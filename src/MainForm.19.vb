@@ -290,8 +290,8 @@ Partial Public Class MainForm
         End Try
     End Sub 'OnProsimTick
 
-    Public Sub btnsettingsgo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        My.Forms.NewFromBluePrint.ShowDialog()
+    Public Sub btnsettingsgo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSettingsGo.Click
+        My.Forms.processsettings.ShowDialog()
     End Sub
 
     Private Sub EnableCrossModeRw(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -311,12 +311,12 @@ Partial Public Class MainForm
     End Sub
 
     '----Printing----------------------------------------------------------------
-    Public Sub ToolStripButton1printpreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub ToolStripButton1printpreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolStripButton1PrintPreview.Click
 
-        PrintFormControl.PrinterSettings.DefaultPageSettings.Landscape = True
-        PrintFormControl.PrintAction = System.Drawing.Printing.PrintAction.PrintToPreview
-        PrintFormControl.Form = Me
-        PrintFormControl.Print(Me, PrintForm.PrintOption.FullWindow)
+        printForm1.PrinterSettings.DefaultPageSettings.Landscape = True
+        printForm1.PrintAction = System.Drawing.Printing.PrintAction.PrintToPreview
+        printForm1.Form = Me
+        printForm1.Print(Me, PrintForm.PrintOption.FullWindow)
 
     End Sub
 

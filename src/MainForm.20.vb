@@ -165,14 +165,10 @@ Partial Public Class MainForm
 
 
     'ToolStripButton2 chemnew_Click
-    Public Sub ToolStripButton2chemnew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub ToolStripButton2chemnew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolStripButton2ChemNew.Click
         ' ClearDrawing runs after ConfirmedAction whatever that call does.
         DrawingModule.ConfirmedAction()
         DrawingModule.ClearDrawing()
-    End Sub
-    Private Sub ResetView()
-        DrawingModule.ClearDrawing()
-
     End Sub
 
     Public Function saveprosimfile(ByVal sfilename As String, ByVal icount As Integer) As Boolean
@@ -247,7 +243,7 @@ Partial Public Class MainForm
 
     End Function
     'OPEN CHEM drawing
-    Public Sub ToolStripButton3chemopen_Click(sender As Object, e As EventArgs)
+    Public Sub ToolStripButton3chemopen_Click(sender As Object, e As EventArgs) Handles toolStripButton3ChemOpen.Click
         Dim fs As Stream = Nothing
         Dim savedstr As String = String.Empty
         Dim istrcnt As Integer = 0
@@ -372,7 +368,7 @@ Partial Public Class MainForm
     End Sub
 
     'SAVE CHEM FILE
-    Public Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
 
         Dim filesave As SaveFileDialog = New SaveFileDialog()
         Dim cntlist As ArrayList = New ArrayList

@@ -15,7 +15,7 @@ Partial Public Class MainForm
             ' The file is read only while the menu is empty, so it loads once; if the file is
             ' missing the error is shown and the menu stays empty, so the next call tries
             ' again.
-            If TipMenuItem.DropDownItems.Count = 0 Then
+            If StructuresToolStripMenuItem.DropDownItems.Count = 0 Then
                 athr = New System.IO.StreamReader(Application.StartupPath + "\Data_Sets.ini")
                 If Not IsNothing(athr) Then
                     tt = athr.ReadLine
@@ -27,10 +27,10 @@ Partial Public Class MainForm
                             ' all menus; the click handlers search it by menu text.
                             DrawingModule._spareNames.Add(tt)
                             at = tt.Split("^"c)
-                            TipMenuItem.DropDownItems.Add(at(0))
+                            StructuresToolStripMenuItem.DropDownItems.Add(at(0))
                             ' doters matches the index of the item just added, which holds
                             ' because the menu was empty before the loop.
-                            AddHandler TipMenuItem.DropDownItems.Item(doters).Click, AddressOf Me.mysturcture_Click
+                            AddHandler StructuresToolStripMenuItem.DropDownItems.Item(doters).Click, AddressOf Me.mysturcture_Click
                             doters += 1
                         End If
                         tt = athr.ReadLine
@@ -292,7 +292,7 @@ Partial Public Class MainForm
     Private Sub ResetView(ByVal sender As Object, ByVal e As EventArgs)
         DrawingModule.AddCanvasLabel(False, Nothing)
     End Sub
-    Private Sub RefreshMarkers(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Splitprosim.Click
+    Private Sub RefreshMarkers(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim diproite As System.Windows.Forms.Label
         Dim fg As String = String.Empty
         Dim diproi() As System.Windows.Forms.Control
@@ -320,7 +320,7 @@ Partial Public Class MainForm
             Next
         End If
     End Sub
-    Private Sub OnPanelDragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Splitprosim.DragDrop
+    Private Sub OnPanelDragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
         Dim diproi As PaintEventArgs = Nothing
         Dim ff As Object = Nothing
         Try
@@ -340,7 +340,7 @@ Partial Public Class MainForm
     ''' arms the line, box and ellipse modes; with any other cursor LineCounter is left
     ''' untouched.
     ''' </summary>
-    Private Sub OnMouseUpRecordShape(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Splitprosim.MouseDown
+    Private Sub OnMouseUpRecordShape(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Dim al As Single
         Dim fort As Single
         Dim strokeprosim As String = String.Empty
@@ -439,7 +439,7 @@ Partial Public Class MainForm
             MsgBox("" & ex.Message.ToString)
         End Try
     End Sub
-    Private Sub OnMouseMovePreview(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Splitprosim.MouseMove
+    Private Sub OnMouseMovePreview(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Dim diproi As PaintEventArgs = Nothing
         Dim al As Single
         Dim fort As Single
@@ -485,7 +485,7 @@ Partial Public Class MainForm
         End Try
 
     End Sub
-    Private Sub OnMouseUpRepaint(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Splitprosim.MouseUp
+    Private Sub OnMouseUpRepaint(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Dim diproi As PaintEventArgs = Nothing
         Try
             GridDrawingModule.DrawGridConnections(sender, diproi)
@@ -498,10 +498,10 @@ Partial Public Class MainForm
     End Sub
     ''' <summary>
     ''' Panel2 is cleared to white before all stored records are drawn again, so a preview drawn
-    ''' during a move does not survive a paint. This and the empty handler above both handle the
-    ''' same Paint event.
+    ''' during a move does not survive a paint. createprosimmenus joins it to Panel2.Paint, where the
+    ''' drawing happens.
     ''' </summary>
-    Private Sub OnPanel2Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Splitprosim.Paint
+    Private Sub OnPanel2Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         Try
             Splitprosim.Panel2.CreateGraphics().Clear(Color.White)
             GridDrawingModule.DrawGridConnections(sender, e)
@@ -510,7 +510,7 @@ Partial Public Class MainForm
             MsgBox("" & ex.Message.ToString)
         End Try
     End Sub
-    Public Sub ToolStripButton1NewDesign_Click(sender As Object, e As EventArgs)
+    Public Sub ToolStripButton1NewDesign_Click(sender As Object, e As EventArgs) Handles toolStripButton1NewDesign.Click
         ' Adds one empty row to the data grid.
         grddata.Rows.Add()
     End Sub
@@ -539,7 +539,7 @@ Partial Public Class MainForm
             doters = 0
             ' The file is read only while ExportRows is empty, so later builds of this menu
             ' reuse the cached list.
-            If HintMenuItem.DropDownItems.Count = 0 Then
+            If ColorToolStripMenuItem.DropDownItems.Count = 0 Then
                 If GridDrawingModule.ExportRows.Count = 0 Then
                     grhs = New System.IO.StreamReader(Application.StartupPath + "\Colours_used.ini")
                     If Not IsNothing(grhs) Then
@@ -558,11 +558,11 @@ Partial Public Class MainForm
                 ' read.
                 doters = 0
                 For Each it In GridDrawingModule.ExportRows
-                    HintMenuItem.DropDownItems.Add(it)
+                    ColorToolStripMenuItem.DropDownItems.Add(it)
                     ' Each item is tinted with the colour its own name gives through
                     ' Color.FromName.
-                    HintMenuItem.DropDownItems.Item(doters).BackColor = Color.FromName(it)
-                    AddHandler HintMenuItem.DropDownItems.Item(doters).Click, AddressOf Me.mycolourprosim_Click
+                    ColorToolStripMenuItem.DropDownItems.Item(doters).BackColor = Color.FromName(it)
+                    AddHandler ColorToolStripMenuItem.DropDownItems.Item(doters).Click, AddressOf Me.mycolourprosim_Click
                     doters += 1
                 Next
             End If

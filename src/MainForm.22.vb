@@ -112,27 +112,27 @@ Partial Public Class MainForm
     Private Sub SetLineWidthFromText(ByVal sender As Object, ByVal e As EventArgs)
         'lets user change the line width in prosim
         Try
-            If Not ToolStripTextBox5.Text = String.Empty Then
+            If Not ToolStriplinewidthprosim.Text = String.Empty Then
                 ' Empty text keeps the stored width. If the assignment throws, the message is
                 ' shown and the old width stays.
-                GetSettings().linewidthprosim = ToolStripTextBox5.Text
+                GetSettings().linewidthprosim = ToolStriplinewidthprosim.Text
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error")  ' shows eny exception message to the user
         End Try
     End Sub
 
-    Public Sub ToolStripButton2newgraph_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripButton2newgraph_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2newgraph.Click
         'clears everything from the graph
         'clears all data from the table stored on the the memory
 
-        If FormulaSolver.IsFormOpen("graphsettings") = True Then
+        If FormulaSolver.IsFormOpen(ResourceStrings.caq(634696752)) = True Then
             ' The open check comes first because touching the default form instance would create
             ' it just to be cleared. The grid columns and rows are emptied before the form is
             ' closed.
-            graphsettings.graphdataview.Columns.Clear()
-            graphsettings.graphdataview.Rows.Clear()
-            graphsettings.Close()
+            frmGraphData.graphdataview.Columns.Clear()
+            frmGraphData.graphdataview.Rows.Clear()
+            frmGraphData.Close()
         End If
 
         GraphChart.Titles.Clear()
@@ -143,7 +143,7 @@ Partial Public Class MainForm
         GraphChart.ChartAreas.Add("ProSimGraphs")
     End Sub
 
-    Public Sub ToolStripButton3savegraph_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripButton3savegraph_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton3savegraph.Click
         Dim tusave As New SaveFileDialog
         Dim settings As ArrayList = New ArrayList
         Dim series As ArrayList = New ArrayList
@@ -239,7 +239,7 @@ Partial Public Class MainForm
                         End If
 
                         settings.Add("Chart1.Series(i).Palette = " & CInt(GraphChart.Series(i).Palette).ToString) 'palette colour
-                        settings.Add("Chart1.Series(i).MarkerSize = " & CInt(GraphChart.Series(i).BorderDashStyle).ToString) 'series style
+                        settings.Add("Chart1.Series(i).BorderDashStyle = " & CInt(GraphChart.Series(i).BorderDashStyle).ToString) 'series style
                         settings.Add("Chart1.Series(i).BackHatchStyle = " & CInt(GraphChart.Series(i).BackHatchStyle).ToString) 'back hatch
                         settings.Add("Chart1.Series(i).IsVisibleInLegend = " & GraphChart.Series(i).IsVisibleInLegend.ToString) 'if legend is displayed
 
@@ -291,20 +291,20 @@ Partial Public Class MainForm
     End Sub
 
 
-    Public Sub ToolStripButton2Settingsgraph_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripButton2Settingsgraph_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2Settingsgraph.Click
         'displays graph settings form
-        If FormulaSolver.IsFormOpen("graphsettings") = True Then
+        If FormulaSolver.IsFormOpen(ResourceStrings.caq(634696752)) = True Then
             ' An open settings form is reused rather than shown again; in both branches it ends up
             ' in front.
-            graphsettings.BringToFront()
+            frmGraphData.BringToFront()
         Else
-            graphsettings.Show()
-            graphsettings.BringToFront()
+            frmGraphData.Show()
+            frmGraphData.BringToFront()
         End If
 
     End Sub
 
-    Public Sub ToolStripButton2copygraph_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripButton2copygraph_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2copygraph.Click
         Dim finaltype As String = String.Empty
 
         Try

@@ -36,7 +36,7 @@ Partial Public Class MainForm
             End Select
 
         Catch ex As Exception
-            MsgNormal(ex.Message.ToString, "gphmenucnt_Click")
+            MediaPlayerUtils.ShowMessage(ex.Message.ToString, "gphmenucnt_Click")
         End Try
 
 
@@ -75,12 +75,12 @@ Partial Public Class MainForm
 
                         End If
                     Catch ex As Exception
-                        MsgNormal(ex.Message.ToString, "deletemenu_Click")
+                        MediaPlayerUtils.ShowMessage(ex.Message.ToString, "deletemenu_Click")
                     End Try
 
             End Select
         Catch ex As Exception
-            MsgNormal(ex.Message.ToString, "gphmenupros_Click")
+            MediaPlayerUtils.ShowMessage(ex.Message.ToString, "gphmenupros_Click")
         End Try
 
 
@@ -95,13 +95,13 @@ Partial Public Class MainForm
                 ToggleRunFlag(sender, e)
             Case "exptoclipboard"
                 RemoveItemsInSelection(sender, e)
-            Case "Copy"
+            Case "copy"
                 EnableCrossModeRw(sender, e)
             Case "paste"
                 EnableCrossModeSd(sender, e)
             Case "selectall"
                 EnableCrossModeSf(sender, e)
-            Case "Delete"
+            Case "delete"
                 EmptyHandlerD(sender, e)
 
             Case "start"
@@ -130,13 +130,13 @@ Partial Public Class MainForm
                 ToggleRunFlag(sender, e)
             Case "exptoclipboard"
                 ClearItemsInRegion(sender, e)
-            Case "Copy"
+            Case "copy"
                 EnableLineDrawing(sender, e)
             Case "paste"
                 EnableRectangleDrawing(sender, e)
             Case "selectall"
                 EnableEllipseDrawing(sender, e)
-            Case "Delete"
+            Case "delete"
                 ResetView(sender, e)
             Case "print"
                 Printchemdes_Click(sender, e)
@@ -504,7 +504,7 @@ Partial Public Class MainForm
 
 
             'make wheel of colours 
-            If MenuItem142().DropDownItems.Count = 0 Then 'add color buttons
+            If ColourToolStripMenuItemchem1.DropDownItems.Count = 0 Then 'add color buttons
 
                 ' The file is read only while ExportRows is empty, so it is read at most once per
                 ' run even if the menu is rebuilt. Each line is one colour name.
@@ -530,11 +530,11 @@ Partial Public Class MainForm
                 ' kcnt indexes the item just added. That holds only because the drop-down was
                 ' empty before this loop.
                 For Each tc In GridDrawingModule.ExportRows
-                    MenuItem142().DropDownItems.Add(tc)
+                    ColourToolStripMenuItemchem1.DropDownItems.Add(tc)
                     ' The button's BackColor is the value the click handler saves, so the colour
                     ' comes from Color.FromName of the file text.
-                    MenuItem142().DropDownItems(kcnt).BackColor = Color.FromName(tc)
-                    AddHandler MenuItem142().DropDownItems(kcnt).Click,
+                    ColourToolStripMenuItemchem1.DropDownItems(kcnt).BackColor = Color.FromName(tc)
+                    AddHandler ColourToolStripMenuItemchem1.DropDownItems(kcnt).Click,
                       AddressOf mycolourchemdes_Click
 
 
@@ -544,7 +544,7 @@ Partial Public Class MainForm
             End If
 
         Catch ex As Exception
-            MsgNormal("colour problem" & ex.Message.ToString, "color problem")
+            MediaPlayerUtils.ShowMessage("colour problem" & ex.Message.ToString, "color problem")
 
         Finally
             If Not stri Is Nothing Then
@@ -565,7 +565,7 @@ Partial Public Class MainForm
             SettingsModule.GetSettings().Save()
 
         Catch ex As Exception
-            MsgNormal(ex.Message.ToString, "mycolourchemdes_Click")
+            MediaPlayerUtils.ShowMessage(ex.Message.ToString, "mycolourchemdes_Click")
         End Try
     End Sub
 

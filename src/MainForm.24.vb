@@ -122,7 +122,7 @@ Partial Public Class MainForm
             End If
             ' Graphics from CreateGraphics are not kept across repaints, so the page is wiped and
             ' every stored shape is redrawn to make the removals visible.
-            ThirdTabPage.CreateGraphics().Clear(Color.White)
+            tabchemdesigner.CreateGraphics().Clear(Color.White)
             GridDrawingModule.DrawStoredShapes(ResourceStrings.caq(634680979))
         Catch fgh
             ' Any parse or removal failure lands here. Items already removed before the failure
@@ -195,34 +195,34 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Public Sub ToolStripButton1print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        PrintFormControl.PrinterSettings.DefaultPageSettings.Landscape = True
+    Public Sub ToolStripButton1print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolStripButton1Print.Click
+        printForm1.PrinterSettings.DefaultPageSettings.Landscape = True
         ' PrintToPrinter sends the page straight to the default printer with no dialog. Landscape
         ' is set on every call because the settings object is shared with the other print
         ' handlers.
-        PrintFormControl.PrintAction = System.Drawing.Printing.PrintAction.PrintToPrinter
+        printForm1.PrintAction = System.Drawing.Printing.PrintAction.PrintToPrinter
         ' Form must be assigned before Print, which captures this form's client area without the
         ' title bar or borders.
-        PrintFormControl.Form = Me
-        PrintFormControl.Print(Me, PrintForm.PrintOption.CompatibleModeClientAreaOnly)
+        printForm1.Form = Me
+        printForm1.Print(Me, PrintForm.PrintOption.CompatibleModeClientAreaOnly)
     End Sub
 
-    Public Sub Printchemdes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        PrintFormControl.PrinterSettings.DefaultPageSettings.Landscape = True
-        PrintFormControl.PrintAction = System.Drawing.Printing.PrintAction.PrintToPrinter
-        PrintFormControl.Form = Me
-        PrintFormControl.Print(Me, PrintForm.PrintOption.CompatibleModeClientAreaOnly)
+    Public Sub Printchemdes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Printchemdes.Click
+        printForm1.PrinterSettings.DefaultPageSettings.Landscape = True
+        printForm1.PrintAction = System.Drawing.Printing.PrintAction.PrintToPrinter
+        printForm1.Form = Me
+        printForm1.Print(Me, PrintForm.PrintOption.CompatibleModeClientAreaOnly)
     End Sub
 
-    Public Sub Printpreviewchemdes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        PrintFormControl.PrinterSettings.DefaultPageSettings.Landscape = True
+    Public Sub Printpreviewchemdes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Printpreviewchemdes.Click
+        printForm1.PrinterSettings.DefaultPageSettings.Landscape = True
         ' This handler differs from the two above only in showing a preview instead of printing.
-        PrintFormControl.PrintAction = System.Drawing.Printing.PrintAction.PrintToPreview
-        PrintFormControl.Form = Me
-        PrintFormControl.Print(Me, PrintForm.PrintOption.CompatibleModeClientAreaOnly)
+        printForm1.PrintAction = System.Drawing.Printing.PrintAction.PrintToPreview
+        printForm1.Form = Me
+        printForm1.Print(Me, PrintForm.PrintOption.CompatibleModeClientAreaOnly)
     End Sub
 
-    Public Sub ToolStripButton1stop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub ToolStripButton1stop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolStripButton1Stop.Click
 
         ' Stopping the timer halts further ticks only; no simulation state is reset here.
         Tprosim.Stop()
@@ -233,7 +233,7 @@ Partial Public Class MainForm
         ' Pending selections are dropped before the redraw, so no region is left selected and a
         ' later region delete does nothing until a new selection is made.
         DrawingModule._pendingSelections.Clear()
-        ThirdTabPage.CreateGraphics().Clear(Color.White)
+        tabchemdesigner.CreateGraphics().Clear(Color.White)
         GridDrawingModule.DrawStoredShapes(ResourceStrings.caq(634680979))
     End Sub
 
@@ -254,7 +254,8 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub RunWorkflow(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub RunWorkflow(ByVal e As Object, ByVal z As EventArgs) Handles AboutToolStripMenuItem.Click, _
+        AboutToolStripMenuItem1.Click
         ' Only opens the about view; no workflow step runs here.
         FormulaSolver.ShowAbout()
 
@@ -279,11 +280,11 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663309), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest03(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest03(ByVal e As Object, ByVal z As EventArgs) Handles ag.MouseClick, ag.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666765), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest04(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest04(ByVal e As Object, ByVal z As EventArgs) Handles aI.MouseClick, aI.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666163), e)
     End Sub
 
@@ -303,15 +304,15 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663458), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest09(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest09(ByVal e As Object, ByVal z As EventArgs) Handles au.MouseClick, au.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666813), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest10(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest10(ByVal e As Object, ByVal z As EventArgs) Handles lbb.MouseClick, lbb.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634775629), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest11(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest11(ByVal e As Object, ByVal z As EventArgs) Handles ba.MouseClick, ba.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665180), e)
     End Sub
 
@@ -327,11 +328,11 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663616), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest15(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest15(ByVal e As Object, ByVal z As EventArgs) Handles c.MouseClick, c.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666186), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest16(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest16(ByVal e As Object, ByVal z As EventArgs) Handles cd.MouseClick, cd.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666789), e)
     End Sub
 
@@ -347,19 +348,19 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663082), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest20(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest20(ByVal e As Object, ByVal z As EventArgs) Handles co.MouseClick, co.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666517), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest21(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest21(ByVal e As Object, ByVal z As EventArgs) Handles cr.MouseClick, cr.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665221), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest22(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest22(ByVal e As Object, ByVal z As EventArgs) Handles cs.MouseClick, cs.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665156), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest23(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest23(ByVal e As Object, ByVal z As EventArgs) Handles cu.MouseClick, cu.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666973), e)
     End Sub
 
@@ -383,7 +384,7 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634666343), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest29(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest29(ByVal e As Object, ByVal z As EventArgs) Handles fe.MouseClick, fe.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665342), e)
     End Sub
 
@@ -391,11 +392,11 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663028), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest31(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest31(ByVal e As Object, ByVal z As EventArgs) Handles fr.MouseClick, fr.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666148), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest32(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest32(ByVal e As Object, ByVal z As EventArgs) Handles ga.MouseClick, ga.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666211), e)
     End Sub
 
@@ -415,11 +416,11 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663232), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest37(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest37(ByVal e As Object, ByVal z As EventArgs) Handles hf.MouseClick, hf.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665371), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest38(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest38(ByVal e As Object, ByVal z As EventArgs) Handles hg.MouseClick, hg.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666837), e)
     End Sub
 
@@ -431,11 +432,11 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634775604), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest41(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest41(ByVal e As Object, ByVal z As EventArgs) Handles ir.MouseClick, ir.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666609), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest42(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest42(ByVal e As Object, ByVal z As EventArgs) Handles lbk.MouseClick, lbk.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634775587), e)
     End Sub
 
@@ -463,7 +464,7 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663175), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest49(ByVal e As Object, ByVal z As EventArgs) Handles li.MouseClick, li.MouseHover
+    Private Sub OnPeriodicDataRequest49(ByVal e As Object, ByVal z As EventArgs) Handles ca.MouseClick, ca.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665983), e)
     End Sub
 
@@ -471,15 +472,15 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663382), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest51(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest51(ByVal e As Object, ByVal z As EventArgs) Handles mg.MouseClick, mg.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665794), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest52(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest52(ByVal e As Object, ByVal z As EventArgs) Handles mn.MouseClick, mn.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665317), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest53(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest53(ByVal e As Object, ByVal z As EventArgs) Handles mo.MouseClick, mo.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665259), e)
     End Sub
 
@@ -487,7 +488,7 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634666373), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest55(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest55(ByVal e As Object, ByVal z As EventArgs) Handles na.MouseClick, na.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665769), e)
     End Sub
 
@@ -495,11 +496,11 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634775571), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest57(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest57(ByVal e As Object, ByVal z As EventArgs) Handles nb.MouseClick, nb.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665235), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest58(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest58(ByVal e As Object, ByVal z As EventArgs) Handles ni.MouseClick, ni.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666542), e)
     End Sub
 
@@ -515,7 +516,7 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634666398), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest62(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest62(ByVal e As Object, ByVal z As EventArgs) Handles os.MouseClick, os.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666715), e)
     End Sub
 
@@ -527,7 +528,7 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634666420), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest65(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest65(ByVal e As Object, ByVal z As EventArgs) Handles pd.MouseClick, pd.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666584), e)
     End Sub
 
@@ -547,7 +548,7 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663846), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest70(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest70(ByVal e As Object, ByVal z As EventArgs) Handles pt.MouseClick, pt.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666890), e)
     End Sub
 
@@ -555,19 +556,19 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663758), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest72(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest72(ByVal e As Object, ByVal z As EventArgs) Handles ra.MouseClick, ra.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634664974), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest73(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest73(ByVal e As Object, ByVal z As EventArgs) Handles rb.MouseClick, rb.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665108), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest74(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest74(ByVal e As Object, ByVal z As EventArgs) Handles re.MouseClick, re.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666690), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest75(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest75(ByVal e As Object, ByVal z As EventArgs) Handles rh.MouseClick, rh.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666567), e)
     End Sub
 
@@ -575,19 +576,19 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663482), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest77(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest77(ByVal e As Object, ByVal z As EventArgs) Handles ru.MouseClick, ru.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666665), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest78(ByVal e As Object, ByVal z As EventArgs) Handles lbs.MouseClick, lbs.MouseHover
+    Private Sub OnPeriodicDataRequest78(ByVal e As Object, ByVal z As EventArgs) Handles Label.MouseClick, Label.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634772880), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest79(ByVal e As Object, ByVal z As EventArgs) Handles lbsb.MouseClick, lbsb.MouseHover
+    Private Sub OnPeriodicDataRequest79(ByVal e As Object, ByVal z As EventArgs) Handles SubBlockLabel.MouseClick, SubBlockLabel.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634775562), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest80(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest80(ByVal e As Object, ByVal z As EventArgs) Handles sc.MouseClick, sc.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634664999), e)
     End Sub
 
@@ -595,7 +596,7 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634666245), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest82(ByVal e As Object, ByVal z As EventArgs) Handles lbpsi.MouseClick, lbpsi.MouseHover
+    Private Sub OnPeriodicDataRequest82(ByVal e As Object, ByVal z As EventArgs) Handles PsiLabel.MouseClick, PsiLabel.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634775553), e)
     End Sub
 
@@ -607,11 +608,11 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634666070), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest85(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest85(ByVal e As Object, ByVal z As EventArgs) Handles sr.MouseClick, sr.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665132), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest86(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest86(ByVal e As Object, ByVal z As EventArgs) Handles ta.MouseClick, ta.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665292), e)
     End Sub
 
@@ -619,7 +620,7 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663105), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest88(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest88(ByVal e As Object, ByVal z As EventArgs) Handles tc.MouseClick, tc.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666647), e)
     End Sub
 
@@ -631,7 +632,7 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634666270), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest91(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest91(ByVal e As Object, ByVal z As EventArgs) Handles ti1.MouseClick, ti1.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634775800), e)
     End Sub
 
@@ -647,7 +648,7 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663907), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest95(ByVal e As Object, ByVal z As EventArgs)
+    Private Sub OnPeriodicDataRequest95(ByVal e As Object, ByVal z As EventArgs) Handles une.MouseClick, une.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634775799), e)
     End Sub
 

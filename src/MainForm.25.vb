@@ -4,7 +4,8 @@ Partial Public Class MainForm
     Inherits Form
     Implements IWMPCdrom
 
-    Private Sub HandlePeriodicRequest01(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandlePeriodicRequest01(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles unh.MouseClick, unh.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634775790), sender)
     End Sub
 
@@ -13,11 +14,13 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634775781), sender)
     End Sub
 
-    Private Sub HandlePeriodicRequest03(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandlePeriodicRequest03(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles uno.MouseClick, uno.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634775772), sender)
     End Sub
 
-    Private Sub HandlePeriodicRequest04(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandlePeriodicRequest04(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles unp.MouseClick, unp.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634775755), sender)
     End Sub
 
@@ -31,20 +34,23 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634775737), sender)
     End Sub
 
-    Private Sub HandlePeriodicRequest07(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandlePeriodicRequest07(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles unq.MouseClick, unq.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634775728), sender)
     End Sub
 
-    Private Sub HandlePeriodicRequest08(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandlePeriodicRequest08(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles uns.MouseClick, uns.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634775727), sender)
     End Sub
 
-    Private Sub HandlePeriodicRequest09(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandlePeriodicRequest09(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles v.MouseClick, v.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665452), sender)
     End Sub
 
     Private Sub HandlePeriodicRequest10(ByVal sender As Object, ByVal e As System.EventArgs) _
-        Handles lbw.MouseClick, lbw.MouseHover
+        Handles WordLabel.MouseClick, WordLabel.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634775718), sender)
     End Sub
 
@@ -53,7 +59,8 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663433), sender)
     End Sub
 
-    Private Sub HandlePeriodicRequest12(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandlePeriodicRequest12(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles y.MouseClick, y.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665040), sender)
     End Sub
 
@@ -62,11 +69,13 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663357), sender)
     End Sub
 
-    Private Sub HandlePeriodicRequest14(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandlePeriodicRequest14(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles zn.MouseClick, zn.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634666997), sender)
     End Sub
 
-    Private Sub HandlePeriodicRequest15(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandlePeriodicRequest15(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles zr.MouseClick, zr.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665065), sender)
     End Sub
 
@@ -111,22 +120,22 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub HandlePeriodicRequest16(ByVal sender As Object, ByVal e As System.EventArgs) _
-        Handles lbuut.MouseClick, lbuut.MouseHover
+        Handles UutLabel.MouseClick, UutLabel.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634775687), sender)
     End Sub
 
     Private Sub HandlePeriodicRequest17(ByVal sender As Object, ByVal e As System.EventArgs) _
-        Handles lbfl.MouseClick, lbfl.MouseHover
+        Handles FlLabel.MouseClick, FlLabel.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634776445), sender)
     End Sub
 
     Private Sub HandlePeriodicRequest18(ByVal sender As Object, ByVal e As System.EventArgs) _
-        Handles lbuup.MouseClick, lbuup.MouseHover
+        Handles UupLabel.MouseClick, UupLabel.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634776436), sender)
     End Sub
 
     Private Sub HandlePeriodicRequest19(ByVal sender As Object, ByVal e As System.EventArgs) _
-        Handles lblv.MouseClick, lblv.MouseHover
+        Handles LvLabel.MouseClick, LvLabel.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634776418), sender)
     End Sub
 
@@ -136,7 +145,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub HandlePeriodicRequest21(ByVal sender As Object, ByVal e As System.EventArgs) _
-        Handles lbuuo.MouseClick, lbuuo.MouseHover
+        Handles UuoLabel.MouseClick, UuoLabel.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634776407), sender)
     End Sub
 
@@ -165,11 +174,17 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663540), sender)
     End Sub
 
-    Private Sub HandlePeriodicRequest23(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandlePeriodicRequest23(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles be.MouseClick, be.MouseHover
         getperiodic_data(1, ResourceStrings.caq(634665751), sender)
     End Sub
 
-    Private Sub ShowUnitHelp(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowUnitHelp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChemDataToolStripMenuItem.Click, _
+        ChemMathsDroidToolStripMenuItem.Click, EngineerToolsToolStripMenuItem.Click, HealthMaintainToolStripMenuItem.Click, _
+        LottoRandomNumberToolStripMenuItem.Click, NutritionHealthToolStripMenuItem.Click, UnitsConvertToolStripMenuItem.Click, _
+        ChemDataToolStripMenuItem1.Click, ChemMathsDroidToolStripMenuItem1.Click, EngineerToolsToolStripMenuItem1.Click, _
+        HealthMaintainToolStripMenuItem1.Click, LottoRandomNumberToolStripMenuItem1.Click, NutritionHealthToolStripMenuItem1.Click, _
+        UnitsConvertToolStripMenuItem1.Click
 
         Try
 

@@ -182,7 +182,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Sub txt_unitvalue_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_unitvalue.KeyPress
+    Sub txt_unitvalue_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_unitvalue.KeyPress, txtconvert.KeyPress
         Dim keyascii As Integer = AscW(e.KeyChar)
         Dim numrpressed As Boolean = Char.IsNumber(e.KeyChar)
         Dim alphapressed As Boolean = Char.IsLetter(e.KeyChar)

@@ -16,10 +16,9 @@ Partial Public Class MainForm
     Friend WithEvents fromMusicListMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents yesClearMenuItem As System.Windows.Forms.ToolStripMenuItem
     ''' <summary>
-    ''' Private, unlike the Friend fields around it, so only code in this class can reach this image
-    ''' list.
+    ''' The icon list that the media page's trees and buttons take their images from.
     ''' </summary>
-    Private WithEvents imageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents SetIconImageList As System.Windows.Forms.ImageList
     Friend WithEvents moveToBurnViewMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents filesizeMenuItem As System.Windows.Forms.ToolStripMenuItem
     ''' <summary>

@@ -17,25 +17,12 @@ Partial Public Class MainForm
     ''' This label is Public as well, so the same rule about outside callers applies.
     ''' </summary>
     Public WithEvents lab_ans_11 As System.Windows.Forms.Label
-    Friend WithEvents labAnsPrs71 As System.Windows.Forms.Label
-    Friend WithEvents labAnsPrs81 As System.Windows.Forms.Label
-    Friend WithEvents labAns21 As System.Windows.Forms.Label
-    Friend WithEvents labAnsPrs101 As System.Windows.Forms.Label
-    Friend WithEvents labAnsPrs91 As System.Windows.Forms.Label
-    Friend WithEvents labAns41 As System.Windows.Forms.Label
-    Friend WithEvents labAns31 As System.Windows.Forms.Label
-    Friend WithEvents labAnsPrs121 As System.Windows.Forms.Label
-    Friend WithEvents labAnsPrs111 As System.Windows.Forms.Label
-    Friend WithEvents labAns61 As System.Windows.Forms.Label
-    Friend WithEvents labAns51 As System.Windows.Forms.Label
-    Friend WithEvents labAnsPrs131 As System.Windows.Forms.Label
-    Friend WithEvents labAns71 As System.Windows.Forms.Label
     ''' <summary>
     ''' This label is Public, so outside code can reach it and a rename can break that code.
     ''' </summary>
     Public WithEvents lbtitleresults As System.Windows.Forms.Label
     Friend WithEvents symbolsUsedMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fileExplorerMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fileExplorerMenuItem As System.Windows.Forms.Label
     Friend WithEvents resultLabel As System.Windows.Forms.Label
     ''' <summary>
     ''' This container is Public, unlike the Friend split containers above, so its panels and

@@ -65,25 +65,14 @@ Partial Public Class MainForm
     Friend WithEvents ClickMenuItemN As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItemH As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TextChangedComboBox As System.Windows.Forms.ToolStripComboBox
-    Friend WithEvents MainToolStrip3 As System.Windows.Forms.ToolStrip
-    Friend WithEvents NewGraphButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents SaveGraphButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents CopyGraphButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents PrintGraphButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents SplitButton As System.Windows.Forms.ToolStripSplitButton
-    Friend WithEvents ClickMenuItemO As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HoverMenuItemD As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents OpenGraphButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents SettingsGraphButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents GraphChart As System.Windows.Forms.DataVisualization.Charting.Chart
-    Friend WithEvents FontPicker As System.Windows.Forms.FontDialog
+    Friend WithEvents FontPicker As New System.Windows.Forms.FontDialog
     Friend WithEvents ClickMenuItemP As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClickMenuItemQ As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClickMenuItemR As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClickMenuItemS As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClickMenuItemT As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PrintPreviewButton2 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents PrintPageButton As System.Windows.Forms.ToolStripButton
     ''' <summary>
     ''' Public like the other text box, so outside code can replace it and move its event handlers
     ''' with it.

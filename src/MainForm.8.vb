@@ -27,7 +27,7 @@ Partial Public Class MainForm
     Friend WithEvents MenuItem092 As ToolStripMenuItem
     Friend WithEvents MenuItem113 As ToolStripMenuItem
     Friend WithEvents MenuItem123 As ToolStripMenuItem
-    Friend WithEvents ComboBoxSelection As ToolStripComboBox
+    Friend WithEvents ComboBoxSelection As Label
     Friend WithEvents MenuItem143 As ToolStripMenuItem
     Friend WithEvents PrintButton2 As ToolStripButton
     Friend WithEvents PrintPreviewButton3 As ToolStripButton

@@ -15,7 +15,7 @@ Partial Public Class MainForm
     ''' ToolStripButton2OpenDesign_Click reads these back by field position, so the order of fields
     ''' is shared with the loader.
     ''' </summary>
-    Public Sub ToolStripButton1savedesign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub ToolStripButton1savedesign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolStripButton1SaveDesign.Click
         Dim savefiledlg As New SaveFileDialog
         Dim arrlist As New ArrayList
         Dim arrtxtlist As New ArrayList
@@ -50,8 +50,8 @@ Partial Public Class MainForm
                     For j = 0 To .Rows.Count - 1
                         ' Rows missing either key cell produce no record.
                         If Not IsNothing(.Rows(j).Cells(strGraphAxes).Value) And Not IsNothing(.Rows(j).Cells(strGraphColumnName).Value) Then
-                            GridDrawingModule.CurrentPageName = .Rows(j).Cells(strGraphAxes).Value.ToString & "|" & .Rows(j).Cells(strGraphColumnName).Value.ToString
-                            ' A panel item is named by its axes and column values joined with "|".
+                            GridDrawingModule.CurrentPageName = .Rows(j).Cells(strGraphAxes).Value.ToString & "_" & .Rows(j).Cells(strGraphColumnName).Value.ToString
+                            ' A panel item is named by its axes and column values joined with "_", as createpiccontrol names it.
                             ' Only the first match is saved.
                             striface = GridDrawingModule.FindControlsInTab(GridDrawingModule.CurrentPageName, "designpanel")
                             If striface.Length > 0 Then
@@ -118,7 +118,7 @@ Partial Public Class MainForm
     ''' characters or fewer are ignored. Any exception stops reading the rest of the file, and items
     ''' already loaded stay on the panel.
     ''' </summary>
-    Public Sub ToolStripButton2OpenDesign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub ToolStripButton2OpenDesign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolStripButton2OpenDesign.Click
         Dim strasymbol() As String
         Dim strmstream As IO.Stream = Nothing
         Dim strfileread As IO.StreamReader
@@ -141,9 +141,19 @@ Partial Public Class MainForm
 
                     Do While Not strautoitem Is Nothing
 
+                        ' Save writes each field of a record on its own line: the record is the
+                        ' "type|name" line and the lines up to the next record's first line.
+                        Dim strrecordline As String = strfileread.ReadLine
+                        Dim arrrecord As New ArrayList(strautoitem.Split(New Char() {"|"c}, 2))
+                        Do While Not strrecordline Is Nothing AndAlso Not (strrecordline.StartsWith(typputitem & "|") Or strrecordline.StartsWith("puttextbox|") Or strrecordline.StartsWith("labelcontrol|"))
+                            arrrecord.Add(strrecordline)
+                            strrecordline = strfileread.ReadLine
+                        Loop
+
                         If strautoitem.Length > 4 Then
 
-                            strasymbol = strautoitem.Split(GridDrawingModule.FieldSeparators, StringSplitOptions.RemoveEmptyEntries)
+                            strasymbol = CType(arrrecord.ToArray(GetType(String)), String())
+                            strautoitem = String.Join(GridDrawingModule.FieldSeparators(0), strasymbol)
 
                             Select Case strasymbol(0)
                                 Case typputitem
@@ -158,13 +168,13 @@ Partial Public Class MainForm
                                     End If
                                     selectadditem(irowselect, 0, True, strasymbol(1), strautoitem)
                                 Case "puttextbox"
-                                    GridDrawingModule.LineRecords.Add(strautoitem.Substring(12, strautoitem.Length - 12))
+                                    GridDrawingModule.LineRecords.Add(String.Join(vbCrLf, strasymbol, 1, strasymbol.Length - 1))
                                 Case "labelcontrol"
                                     createlabel(True, strasymbol)
                             End Select
 
                         End If
-                        strautoitem = strfileread.ReadLine
+                        strautoitem = strrecordline
                     Loop
                     strfileread.Close()
                 End If
@@ -251,11 +261,11 @@ Partial Public Class MainForm
 
                 For i = 0 To arrdata.Length - 1
                     ' Only fields containing splithlcontrol are written to cells. The text before
-                    ' the first "|" names the column and the text after it is the value; any
+                    ' the first splithlcontrol names the column and the text after it is the value; any
                     ' further pieces are ignored.
                     If arrdata(i).Contains(splithlcontrol) Then
                         Dim strsplitstring() As String
-                        strsplitstring = arrdata(i).Split("|"c)
+                        strsplitstring = arrdata(i).Split(splithlcontrol)
                         .Rows(irow).Cells(strsplitstring(0)).Value = strsplitstring(1)
                     End If
                 Next
@@ -376,7 +386,7 @@ Partial Public Class MainForm
         Dim i As Integer
         i = 0
         If Not IsNothing((e.Row.Cells(0).Value)) And Not IsNothing(e.Row.Cells(1).Value) Then
-            istrname = e.Row.Cells(0).Value.ToString & "|" & e.Row.Cells(1).Value.ToString
+            istrname = e.Row.Cells(0).Value.ToString & "_" & e.Row.Cells(1).Value.ToString
 
             GridDrawingModule.ChoiceValues.Remove(istrname)
 
@@ -415,7 +425,7 @@ Partial Public Class MainForm
                 If beverything = False Then
                     For i = 0 To .Rows.Count - 1
                         If Not IsNothing((.Rows(i).Cells(0).Value)) And Not IsNothing(.Rows(i).Cells(1).Value) Then
-                            strdeleteddisplayitem = .Rows(i).Cells(0).Value.ToString & "|" & .Rows(i).Cells(1).Value.ToString
+                            strdeleteddisplayitem = .Rows(i).Cells(0).Value.ToString & "_" & .Rows(i).Cells(1).Value.ToString
                             Splitprosim.Panel2.Controls.RemoveByKey(strdeleteddisplayitem)
 
                             GridDrawingModule.ChoiceValues.Remove(strdeleteddisplayitem)
@@ -432,7 +442,7 @@ Partial Public Class MainForm
                 Else
                     For i = 0 To .Rows.Count - 1
                         If Not IsNothing((.Rows(i).Cells(0).Value)) And Not IsNothing(.Rows(i).Cells(1).Value) Then
-                            strdeleteddisplayitem = .Rows(i).Cells(0).Value.ToString & "|" & .Rows(i).Cells(1).Value.ToString
+                            strdeleteddisplayitem = .Rows(i).Cells(0).Value.ToString & "_" & .Rows(i).Cells(1).Value.ToString
                             Splitprosim.Panel2.Controls.RemoveByKey(strdeleteddisplayitem)
 
                         End If
@@ -462,7 +472,7 @@ Partial Public Class MainForm
         End Try
 
     End Sub
-    Public Sub ToolStripButton2cleareverything_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub ToolStripButton2cleareverything_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolStripButton2ClearEverything.Click
         deletedisplay(True)
     End Sub
     ''' <summary>
@@ -625,7 +635,7 @@ Partial Public Class MainForm
 
             For icount = 0 To dGV.Rows.Count - 1
                 If Not IsNothing((dGV.Rows(icount).Cells(0).Value)) And Not IsNothing(dGV.Rows(icount).Cells(1).Value) Then
-                    If itemdelete = dGV.Rows(icount).Cells(0).Value.ToString & "|" & dGV.Rows(icount).Cells(1).Value.ToString Then
+                    If itemdelete = dGV.Rows(icount).Cells(0).Value.ToString & "_" & dGV.Rows(icount).Cells(1).Value.ToString Then
                         ' Leaving the loop right after RemoveAt keeps the index and the loop bound
                         ' from running past the shortened row list. Duplicate keys lose only one
                         ' row.

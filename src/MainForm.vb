@@ -142,13 +142,13 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Color holds the last chosen colour and changes only when ShowDialog returns OK.
     ''' </summary>
-    Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
+    Friend WithEvents SetColorDialog As System.Windows.Forms.ColorDialog
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents pan_heat As System.Windows.Forms.Panel
     Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
+    Friend WithEvents StreamGrid As System.Windows.Forms.DataGridView
     Friend WithEvents DataGridHeat As System.Windows.Forms.DataGridView
-    Friend WithEvents molgrid As System.Windows.Forms.DataGridView
+    Friend WithEvents cis As System.Windows.Forms.DataGridView
     Friend WithEvents PBHBal1 As System.Windows.Forms.PictureBox
     Friend WithEvents pbStreams As System.Windows.Forms.PictureBox
     Friend WithEvents Column14 As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -185,7 +185,7 @@ Partial Public Class MainForm
     Friend WithEvents HelpFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents webmenugoforward As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents menuwebsearch As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents tstxt As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents menuwebgo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menuwebrefresh As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuhome As System.Windows.Forms.ToolStripMenuItem
@@ -217,7 +217,7 @@ Partial Public Class MainForm
     ''' position 0 is the item's Text. Adding many items between BeginUpdate and EndUpdate avoids a
     ''' repaint after each one.
     ''' </summary>
-    Friend WithEvents lstmusicplay As System.Windows.Forms.ListView
+    Friend WithEvents MusicListView As System.Windows.Forms.ListView
     Friend WithEvents coltype As System.Windows.Forms.ColumnHeader
     Friend WithEvents colsize As System.Windows.Forms.ColumnHeader
     Friend WithEvents colalbum As System.Windows.Forms.ColumnHeader
@@ -352,7 +352,7 @@ Partial Public Class MainForm
     ''' The loading rules for WebBrowser2 apply here too. Each WebBrowser keeps its own history, so
     ''' GoBack and GoForward affect only the control they are called on.
     ''' </summary>
-    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents PreviewBrowser As System.Windows.Forms.WebBrowser
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents QuitProgramToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
@@ -457,7 +457,6 @@ Partial Public Class MainForm
     Friend WithEvents ToolStripButton2printgraph As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSplitButton3toolsgraph As System.Windows.Forms.ToolStripSplitButton
     Friend WithEvents DataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SeriesdataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripButton2opengraph As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton2Settingsgraph As System.Windows.Forms.ToolStripButton
     ''' <summary>
@@ -465,7 +464,6 @@ Partial Public Class MainForm
     ''' many points redraws the chart after each change unless Points.SuspendUpdates is called
     ''' first.
     ''' </summary>
-    Friend WithEvents PChart1 As System.Windows.Forms.DataVisualization.Charting.Chart
     ''' <summary>
     ''' Color is offered and returned only while ShowColor is True, and Font is replaced only on an
     ''' OK result.
@@ -836,17 +834,6 @@ Partial Public Class MainForm
     ''' old image is disposed.
     ''' </summary>
     Friend WithEvents picbox_equations As System.Windows.Forms.PictureBox
-    Friend WithEvents TextBox_equ2 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox_equ3 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox_equ4 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox_equ5 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox_equ6 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox_equ7 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox_equ8 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox_equ9 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox_equ10 As System.Windows.Forms.TextBox
-    Friend WithEvents P_cal As System.Windows.Forms.Button
-    Friend WithEvents TextBox_equ1 As System.Windows.Forms.TextBox
     Friend WithEvents lab_equname As System.Windows.Forms.Label
     Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
     ''' <summary>

@@ -72,8 +72,8 @@ Friend Class MainForm2
 			ConsumCS = GetInput3.Text * 0.095 + ConsumCS
 		End If
 		
-		WindowsApplication4.MainForm.DefInstance._h_h_31.Text = ConsumDebit
-		WindowsApplication4.MainForm.DefInstance._h_h_21.Text = AllonPart
+		WindowsApplication4.MainForm.DefInstance.LabelSlot17.Text = ConsumDebit
+		WindowsApplication4.MainForm.DefInstance.LabelSlot19.Text = AllonPart
 		WindowsApplication4.MainForm.DefInstance.FifteenthMenuItem.Text = ConsumCS
 		Me.Close()
 		Exit Sub

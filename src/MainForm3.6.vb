@@ -9,14 +9,14 @@ Partial Friend NotInheritable Class MainForm3
     ''' … 99. GetSecondTextBoxes()(i-1) holds the right-hand side of equation i. For 2*x1 + 1*x2 =
     ''' 5, index 0 holds 2, index 10 holds 1 and second box 0 holds 5.
     ''' </summary>
-    Private Sub OnCalculateClick(ByVal c As Object, ByVal e As System.EventArgs)
+    Private Sub OnCalculateClick(ByVal c As Object, ByVal e As System.EventArgs) Handles _executeButton.Click
         ' Any runtime error jumps to ErrorExit, such as an empty or non-numeric box or a Short
         ' overflow. Labels already written by earlier sweeps keep their text.
         On Error GoTo ErrorExit
         ' The count is reset so that each run writes its last three estimates to slots 0, 1 and 2.
         ' Without the reset, a second click would continue at slot 3 and beyond.
         _filledCount = 0
-        Dim next1, next2, next3, next4, next5, next6, next7, next8, next9 As Object
+        Dim next1, next2, next3, next4, next5, next6, next7, next8, next9, next10 As Object
         ' The starting guesses stay as box text until the late-bound products below convert them
         ' to Double. A blank guess box used by a formula therefore raises a conversion error.
         ' Guesses for unknowns above the chosen size are read but never used.
@@ -276,6 +276,7 @@ Partial Friend NotInheritable Class MainForm3
                             GetLabelGroup06()(_filledCount).Text = CStr(next6)
                             GetFirstLabels()(_filledCount).Text = CStr(next7)
                             GetEighthResultLabels()(_filledCount).Text = CStr(next8)
+                            GetThirdLabels()(_filledCount).Text = CStr(next9)
                             _filledCount += 1
                         End If
                         x1 = next1
@@ -301,7 +302,7 @@ Partial Friend NotInheritable Class MainForm3
                         next7 = 1 / CDbl(GetFirstTextBoxes()(66).Text) * (CDbl(GetSecondTextBoxes()(6).Text) - CDbl(GetFirstTextBoxes()(6).Text) * x1 - CDbl(GetFirstTextBoxes()(16).Text) * x2 - CDbl(GetFirstTextBoxes()(26).Text) * x3 - CDbl(GetFirstTextBoxes()(36).Text) * x4 - CDbl(GetFirstTextBoxes()(46).Text) * x5 - CDbl(GetFirstTextBoxes()(56).Text) * x6 - CDbl(GetFirstTextBoxes()(76).Text) * x8 - CDbl(GetFirstTextBoxes()(86).Text) * x9 - CDbl(GetFirstTextBoxes()(96).Text) * x10)
                         next8 = 1 / CDbl(GetFirstTextBoxes()(77).Text) * (CDbl(GetSecondTextBoxes()(7).Text) - CDbl(GetFirstTextBoxes()(7).Text) * x1 - CDbl(GetFirstTextBoxes()(17).Text) * x2 - CDbl(GetFirstTextBoxes()(27).Text) * x3 - CDbl(GetFirstTextBoxes()(37).Text) * x4 - CDbl(GetFirstTextBoxes()(47).Text) * x5 - CDbl(GetFirstTextBoxes()(57).Text) * x6 - CDbl(GetFirstTextBoxes()(67).Text) * x7 - CDbl(GetFirstTextBoxes()(87).Text) * x9 - CDbl(GetFirstTextBoxes()(97).Text) * x10)
                         next9 = 1 / CDbl(GetFirstTextBoxes()(88).Text) * (CDbl(GetSecondTextBoxes()(8).Text) - CDbl(GetFirstTextBoxes()(8).Text) * x1 - CDbl(GetFirstTextBoxes()(18).Text) * x2 - CDbl(GetFirstTextBoxes()(28).Text) * x3 - CDbl(GetFirstTextBoxes()(38).Text) * x4 - CDbl(GetFirstTextBoxes()(48).Text) * x5 - CDbl(GetFirstTextBoxes()(58).Text) * x6 - CDbl(GetFirstTextBoxes()(68).Text) * x7 - CDbl(GetFirstTextBoxes()(78).Text) * x8 - CDbl(GetFirstTextBoxes()(98).Text) * x10)
-                        next9 = 1 / CDbl(GetFirstTextBoxes()(99).Text) * (CDbl(GetSecondTextBoxes()(9).Text) - CDbl(GetFirstTextBoxes()(9).Text) * x1 - CDbl(GetFirstTextBoxes()(19).Text) * x2 - CDbl(GetFirstTextBoxes()(29).Text) * x3 - CDbl(GetFirstTextBoxes()(39).Text) * x4 - CDbl(GetFirstTextBoxes()(49).Text) * x5 - CDbl(GetFirstTextBoxes()(59).Text) * x6 - CDbl(GetFirstTextBoxes()(69).Text) * x7 - CDbl(GetFirstTextBoxes()(79).Text) * x8 - CDbl(GetFirstTextBoxes()(89).Text) * x9)
+                        next10 = 1 / CDbl(GetFirstTextBoxes()(99).Text) * (CDbl(GetSecondTextBoxes()(9).Text) - CDbl(GetFirstTextBoxes()(9).Text) * x1 - CDbl(GetFirstTextBoxes()(19).Text) * x2 - CDbl(GetFirstTextBoxes()(29).Text) * x3 - CDbl(GetFirstTextBoxes()(39).Text) * x4 - CDbl(GetFirstTextBoxes()(49).Text) * x5 - CDbl(GetFirstTextBoxes()(59).Text) * x6 - CDbl(GetFirstTextBoxes()(69).Text) * x7 - CDbl(GetFirstTextBoxes()(79).Text) * x8 - CDbl(GetFirstTextBoxes()(89).Text) * x9)
                         If Val(GetIterationsBox().Text) - FormulaSolver.CurrentRowIndex <= 2 Then
                             GetLabelGroup01()(_filledCount).Text = CStr(next1)
                             GetLabelGroup02()(_filledCount).Text = CStr(next2)
@@ -311,7 +312,8 @@ Partial Friend NotInheritable Class MainForm3
                             GetLabelGroup06()(_filledCount).Text = CStr(next6)
                             GetFirstLabels()(_filledCount).Text = CStr(next7)
                             GetEighthResultLabels()(_filledCount).Text = CStr(next8)
-                            GetFourthLabels()(_filledCount).Text = CStr(next9)
+                            GetThirdLabels()(_filledCount).Text = CStr(next9)
+                            GetFourthLabels()(_filledCount).Text = CStr(next10)
                             _filledCount += 1
                         End If
                         x1 = next1
@@ -323,6 +325,7 @@ Partial Friend NotInheritable Class MainForm3
                         x7 = next7
                         x8 = next8
                         x9 = next9
+                        x10 = next10
                     Next
                 End If
         End Select

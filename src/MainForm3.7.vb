@@ -6,7 +6,7 @@ Partial Friend NotInheritable Class MainForm3
     ''' SectionBox01 is shown here, and the inputs are enabled. The other Show methods show exactly
     ''' one different panel and disable the same controls.
     ''' </summary>
-    Private Sub ShowGameScreen(ByVal c As Object, ByVal e As System.EventArgs)
+    Private Sub ShowGameScreen(ByVal c As Object, ByVal e As System.EventArgs) Handles _cmdOperMatButton.Click
         GetLabelGroup07()(0).Visible = True
         GetLabelGroup07()(1).Visible = True
         GetLabelGroup07()(1).Text = ResourceStrings.GetString(634723925)
@@ -21,7 +21,7 @@ Partial Friend NotInheritable Class MainForm3
         GetSectionBox01().Visible = True
     End Sub
 
-    Private Sub ShowMenu(ByVal c As Object, ByVal e As System.EventArgs)
+    Private Sub ShowMenu(ByVal c As Object, ByVal e As System.EventArgs) Handles _cmdMat1Button.Click
         GetLabelGroup07()(0).Visible = False
         GetLabelGroup07()(1).Text = ResourceStrings.GetString(634722601)
         GetSectionGroup1().Visible = False
@@ -35,7 +35,7 @@ Partial Friend NotInheritable Class MainForm3
         GetSectionBox01().Visible = False
     End Sub
 
-    Private Sub ShowOptions(ByVal c As Object, ByVal e As System.EventArgs)
+    Private Sub ShowOptions(ByVal c As Object, ByVal e As System.EventArgs) Handles _cmdMat2Button.Click
         GetLabelGroup07()(0).Visible = False
         GetLabelGroup07()(1).Text = ResourceStrings.GetString(634722805)
         GetSectionGroup1().Visible = False
@@ -49,7 +49,7 @@ Partial Friend NotInheritable Class MainForm3
         GetSectionBox01().Visible = False
     End Sub
 
-    Private Sub ShowIntroAndReset(ByVal c As Object, ByVal e As System.EventArgs)
+    Private Sub ShowIntroAndReset(ByVal c As Object, ByVal e As System.EventArgs) Handles _cmdSolMatButton.Click
         GetLabelGroup07()(0).Visible = False
         GetLabelGroup07()(1).Text = ResourceStrings.GetString(634722692)
         GetSectionGroup1().Visible = True
@@ -65,7 +65,7 @@ Partial Friend NotInheritable Class MainForm3
         ClearGrids(GetClearButton(), New System.EventArgs())
     End Sub
 
-    Private Sub ClearGrids(ByVal c As Object, ByVal e As System.EventArgs)
+    Private Sub ClearGrids(ByVal c As Object, ByVal e As System.EventArgs) Handles _cm1Button.Click
         On Error GoTo L0
         ' The loop counter is the field FormulaSolver.CurrentRowIndex, not a local, so after these
         ' loops it holds 3 and any other code reading it sees that value.
@@ -130,7 +130,7 @@ L0:
         GetSectionGroup1().Width = GetGroupBox1().Width
     End Sub
 
-    Private Sub BuildGrid(ByVal c As Object, ByVal e As System.EventArgs)
+    Private Sub BuildGrid(ByVal c As Object, ByVal e As System.EventArgs) Handles _importMatrixButton.Click
         On Error GoTo L0
         ' Both indexes start at 100, so BuildGrid writes only text boxes from 100 upward.
         Me._rowIndex = 100
@@ -158,7 +158,7 @@ L0:
         ErrorHandler.HandleError(99)
     End Sub
 
-    Private Sub LoadLevelRows(ByVal c As Object, ByVal e As System.EventArgs)
+    Private Sub LoadLevelRows(ByVal c As Object, ByVal e As System.EventArgs) Handles _applyButton.Click
         On Error GoTo L0
         Dim str1 As String = GetSectionCombo().Text
         Select Case str1
@@ -212,7 +212,7 @@ L0:
         ErrorHandler.HandleError(99)
     End Sub
 
-    Private Sub ResetBoard(ByVal c As Object, ByVal e As System.EventArgs)
+    Private Sub ResetBoard(ByVal c As Object, ByVal e As System.EventArgs) Handles _matResetButton.Click
         On Error GoTo L0
         Me._colsB = 0
         Me._blockOffset2 = 100
@@ -233,7 +233,7 @@ L0:
         ErrorHandler.HandleError(99)
     End Sub
 
-    Private Sub ValidateAndStart(ByVal c As Object, ByVal e As System.EventArgs)
+    Private Sub ValidateAndStart(ByVal c As Object, ByVal e As System.EventArgs) Handles _addMatrixButton.Click
         On Error GoTo L0
         ' Val reads only leading digits and returns 0 for empty or non-numeric text, so an empty
         ' section passes this check. A section equal to the workload is also allowed.

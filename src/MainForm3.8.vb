@@ -6,7 +6,7 @@ Partial Friend Class MainForm3
     ''' Writes the product of the two grids into the result labels. Result (i, j) = sum over k of
     ''' second(i, k) * first(k, j), so the grid at 100 is the left factor.
     ''' </summary>
-    Private Sub CalculateValues(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub CalculateValues(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _multiplyMatrixButton.Click
         On Error GoTo ManejoErrores
         ' A row number larger than the size is refused before any label is changed. Val reads
         ' non-numeric text as 0, so such text passes this check.
@@ -157,7 +157,7 @@ ManejoErrores:
     ''' <summary>
     ''' Maps the size to _blockOffset = 10 - size, then refreshes the grid through FillVisibleCells.
     ''' </summary>
-    Private Sub OnSizeChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub OnSizeChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _matsetButton.Click
         On Error GoTo ManejoErrores
         ' Val turns non-numeric text into 0, which this range check then refuses.
         If Val(GetInputBox61().Text) < 2 Or Val(GetInputBox61().Text) > 10 Then
@@ -215,7 +215,7 @@ ManejoErrores:
         End If
     End Sub
 
-    Private Sub OnGenerateClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub OnGenerateClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _subtractMatrixButton.Click
         On Error GoTo ManejoErrores
         If Val(GetRowInputBox().Text) > Val(GetInputBox61().Text) Then
             MsgBox(ResourceStrings.caq(634722526), MsgBoxStyle.Information)
@@ -233,7 +233,7 @@ ManejoErrores:
     Private Sub ClearSelection()
     End Sub
 
-    Private Sub OnExitClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub OnExitClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _modeButton.Click
         GetInstance().Close()
     End Sub
 
@@ -260,7 +260,7 @@ ManejoErrores:
     ''' Fills only the second grid (the left factor of the product) with a rotation by the angle in
     ''' GetInputBox24.
     ''' </summary>
-    Private Sub ApplyRotationMatrix(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub ApplyRotationMatrix(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _rantButton.Click
         On Error GoTo ManejoErrores
         ' CDbl raises an error on empty or non-numeric size text, and no cell is written.
         Dim mulmij As Double = CDbl(GetInputBox61().Text)

@@ -8,7 +8,7 @@ Partial Friend NotInheritable Class MainForm3
     ''' −cos2θ]. Box 24's text is converted to a number implicitly, so non-numeric text raises an
     ''' error and jumps to fin.
     ''' </summary>
-    Private Sub OnTrigTextChanged(ByVal c As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnTrigTextChanged(ByVal c As System.Object, ByVal e As System.EventArgs) Handles _rflexButton.Click
         On Error GoTo fin
         Dim i As String = GetInputBox61().Text
         If i = "2" Then
@@ -40,7 +40,7 @@ fin:
     ''' Same layout as the reflection handler, but with a rotation by θ: row 0 is (cos θ, sin θ) and
     ''' row 1 is (−sin θ, cos θ).
     ''' </summary>
-    Private Sub OnTrigValueChanged(ByVal c As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnTrigValueChanged(ByVal c As System.Object, ByVal e As System.EventArgs) Handles _exportMatrixButton.Click
         On Error GoTo fin
         ' Assigning the text to a Double raises an error on non-numeric input, which jumps to fin.
         Dim i As Double = GetInputBox61().Text
@@ -67,7 +67,7 @@ fin:
         ErrorHandler.HandleError(99)
     End Sub
 
-    Private Sub OnApplyModeClick(ByVal c As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnApplyModeClick(ByVal c As System.Object, ByVal e As System.EventArgs) Handles _t1Button.Click
         On Error GoTo fin
         ' A level above the grid size is refused before any cell is copied.
         If Val(GetLevelBox().Text) > Val(GetInputBox61().Text) Then
@@ -168,9 +168,9 @@ fin:
     End Sub
 
     ''' <summary>
-    ''' Runs whenever the form is activated and writes first grid minus second grid into the result.
+    ''' Writes first grid minus second grid into the result.
     ''' </summary>
-    Public Sub FillDifference() Handles Me.Activated
+    Public Sub FillDifference()
         On Error GoTo fin
         Dim row, i As Integer
         _blockOffset2 = 100
@@ -195,7 +195,7 @@ fin:
     ''' <summary>
     ''' Transposes the first grid into the result, so result row r is input column r.
     ''' </summary>
-    Public Sub CopyRowsFromTable1() Handles MyBase.Load
+    Public Sub CopyRowsFromTable1()
         On Error GoTo fin
         Dim row, i As Integer
         _colsB = 0
@@ -217,7 +217,7 @@ fin:
         ErrorHandler.HandleError(99)
     End Sub
 
-    Private Sub OnCopyModeClick(ByVal c As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnCopyModeClick(ByVal c As System.Object, ByVal e As System.EventArgs) Handles _t2Button.Click
         On Error GoTo fin
         If Val(GetLevelBox().Text) > Val(GetInputBox61().Text) Then
             MsgBox(ResourceStrings.GetString(634722526), MsgBoxStyle.Information)

@@ -90,9 +90,9 @@ Friend NotInheritable Class MainForm4
 		temp3 = ValueInput6.Text * 0.078 + temp3
 		End If
 
-		WindowsApplication4.MainForm.DefInstance._nti_0.Text = temp1
+		WindowsApplication4.MainForm.DefInstance.LabelSlot18.Text = temp1
 		WindowsApplication4.MainForm.DefInstance.SeventeenthMenuItem.Text = temp2
-		WindowsApplication4.MainForm.DefInstance._nti_2.Text = temp3
+		WindowsApplication4.MainForm.DefInstance.LabelSlot20.Text = temp3
 
 		GetDefInstance().Close()
 
@@ -101,9 +101,9 @@ Friend NotInheritable Class MainForm4
 Findtextbox:
 
 		If Err.Number > 0 Then
-			WindowsApplication4.MainForm.DefInstance._nti_0.Text = "_ _"
+			WindowsApplication4.MainForm.DefInstance.LabelSlot18.Text = "_ _"
 			WindowsApplication4.MainForm.DefInstance.SeventeenthMenuItem.Text = "_ _"
-			WindowsApplication4.MainForm.DefInstance._nti_2.Text = "_ _"
+			WindowsApplication4.MainForm.DefInstance.LabelSlot20.Text = "_ _"
 		End If
 
 	End Sub

@@ -85,7 +85,7 @@ Module MediaPlayerUtils
         Try
             ' The play form's progress bar moves from 5 to 100 as the steps finish. After an error
             ' it stays at the last step reached.
-            My.Forms.play.progress5.Value = 5
+            My.Forms.frmdisprogress.mediaProgressBar1.Value = 5
             ' DriveCount must be set before fncgetdrives runs, because it sets that loop's upper
             ' bound.
             DriveCount = MainForm.DefInstance.AxWindowsMediaPlayer1.cdromCollection.count
@@ -121,21 +121,21 @@ Module MediaPlayerUtils
             MainForm.DefInstance.NavigationTree.ImageList = MainForm.DefInstance.SetIconImageList
             MainForm.DefInstance.SetFolderTree.ImageList = MainForm.DefInstance.SetIconImageList
             MainForm.DefInstance.ButtonSlot02.ImageIndex = 69
-            MainForm.DefInstance.SetToolStripPlayButton.ImageIndex = 49
+            MainForm.DefInstance.ToolStripavplay.ImageIndex = 49
             MainForm.DefInstance.pdf.ImageIndex = 53
             MainForm.DefInstance.SetToolStripPauseButton.ImageIndex = 67
             MainForm.DefInstance.SetToolStripNextButton.ImageIndex = 68
             MainForm.DefInstance.PrincipalToolStripButton.ImageIndex = 71
-            MainForm.DefInstance.SetToolStripMuteButton.ImageIndex = 70
+            MainForm.DefInstance.ToolStripavmute.ImageIndex = 70
             MainForm.DefInstance.btn_media_vision.ImageIndex = 19
-            MainForm.DefInstance.SetRefreshButton.ImageIndex = 53
-            MainForm.DefInstance.SetStopButton.ImageIndex = 67
+            MainForm.DefInstance.ToolStripBtnrefreshview.ImageIndex = 53
+            MainForm.DefInstance.ToolStripavstop.ImageIndex = 67
             MainForm.DefInstance.SetExportButton.ImageIndex = 66
             MainForm.DefInstance.SetSaveButton.ImageIndex = 72
             MainForm.DefInstance.SetPrintButton.ImageIndex = 71
             MainForm.DefInstance.btn_cmd_getall.ImageIndex = 70
-            MainForm.DefInstance.SetOpenButton.ImageIndex = 0
-            MainForm.DefInstance.SetSettingsButton.ImageIndex = 68
+            MainForm.DefInstance.ToolStripbtnopen.ImageIndex = 0
+            MainForm.DefInstance.ToolStripmnusettings.ImageIndex = 68
 
             My.Forms.form5.tvmedia.ImageList = MainForm.DefInstance.SetIconImageList
             My.Forms.form5.l3.ImageIndex = 76
@@ -146,17 +146,17 @@ Module MediaPlayerUtils
             ' Player balance is scaled down by ten for the up-down control, so 40 gives 4 and -100
             ' gives -10. The control's range must allow this.
             If MainForm.DefInstance.AxWindowsMediaPlayer1.settings.balance = 0 Then
-                MainForm.DefInstance.BalanceUpDown.Value = MainForm.DefInstance.AxWindowsMediaPlayer1.settings.balance
+                MainForm.DefInstance.balupdown.Value = MainForm.DefInstance.AxWindowsMediaPlayer1.settings.balance
             Else
-                MainForm.DefInstance.BalanceUpDown.Value = CDec(MainForm.DefInstance.AxWindowsMediaPlayer1.settings.balance / 10)
+                MainForm.DefInstance.balupdown.Value = CDec(MainForm.DefInstance.AxWindowsMediaPlayer1.settings.balance / 10)
             End If
             MainForm.DefInstance.AxWindowsMediaPlayer1.uiMode = "Mini"
             MainForm.DefInstance.AxWindowsMediaPlayer1.enableContextMenu = True
             MainForm.DefInstance.AxWindowsMediaPlayer1.ContextMenuStrip = MainForm.DefInstance.mnumediaplayer
             '_____________________________
-            My.Forms.play.progress5.Value = 15
+            My.Forms.frmdisprogress.mediaProgressBar1.Value = 15
             DriveItems = load_cdrom_inform(False)
-            My.Forms.play.progress5.Value = 20
+            My.Forms.frmdisprogress.mediaProgressBar1.Value = 20
             CdromDrives = load_cdrom_inform(True)
             lbltag = MainForm.DefInstance.SetViewComboBox
             ' The view combo starts with a fixed caption, so drive names begin at index 1 and
@@ -165,23 +165,23 @@ Module MediaPlayerUtils
             For Each drivename In CdromDrives
                 lbltag.Items.Add(drivename)
             Next
-            My.Forms.play.progress5.Value = 40
+            My.Forms.frmdisprogress.mediaProgressBar1.Value = 40
             lbltag.SelectedIndex = 0
             lblrip = MainForm.DefInstance.SetToolStripSelector
             For Each drivename In CdromDrives
                 lblrip.Items.Add(drivename)
             Next
-            ' Index 0 needs at least one CD-ROM drive. With none, this assignment raises and the
-            ' handler ends the setup here.
-            lblrip.SelectedIndex = 0
-            My.Forms.play.progress5.Value = 60
+            ' Index 0 needs at least one CD-ROM drive. With none, nothing is selected and the
+            ' setup goes on.
+            If lblrip.Items.Count > 0 Then lblrip.SelectedIndex = 0
+            My.Forms.frmdisprogress.mediaProgressBar1.Value = 60
 
-            c = MainForm.DefInstance.MediaTabControl.TabPages("TabPage33").Controls.Find("myWebBrowser", True)
+            c = MainForm.DefInstance.TabControl1.TabPages("TabPage33").Controls.Find("myWebBrowser", True)
             If c.Length > 0 Then
                 If c(0).Enabled = False Then
                     c(0).Enabled = True
                 End If
-                MainForm.DefInstance.setwebvalues(MainForm.DefInstance.MediaTabControl)
+                MainForm.DefInstance.setwebvalues(MainForm.DefInstance.TabControl1)
             End If
 
             '____________________________________________________________________
@@ -209,7 +209,7 @@ Module MediaPlayerUtils
                 MainForm.DefInstance.AxWindowsMediaPlayer1.settings.autoStart = False
             End If
 
-            My.Forms.play.progress5.Value = 80
+            My.Forms.frmdisprogress.mediaProgressBar1.Value = 80
             '______________________________________________________________
 
             cmbplaylist = MainForm.DefInstance.cmdmlists
@@ -241,7 +241,7 @@ Module MediaPlayerUtils
             End If
 
             '_____________________________________________________________
-            My.Forms.play.progress5.Value = 90
+            My.Forms.frmdisprogress.mediaProgressBar1.Value = 90
             ' These comparisons are case-sensitive. The saved name is checked against the
             ' capitalised placeholder that cleanallplalists writes, and the combo text against the
             ' lower-case one written here.
@@ -250,7 +250,7 @@ Module MediaPlayerUtils
                 start_play(SelectedPlaylistName)
             End If
             FormulaSolver.ResetSolutionTexts()
-            My.Forms.play.progress5.Value = 100
+            My.Forms.frmdisprogress.mediaProgressBar1.Value = 100
         Catch ex As Exception
             ShowError(ex.Message.ToString, ResourceStrings.caq(634707880))
         End Try
@@ -605,7 +605,7 @@ Module MediaPlayerUtils
         Dim filename As String
         Dim medialongname As String
         Dim objFolder As Shell32.Folder
-        Dim objShell As Object = System.Activator.CreateInstance(System.Type.GetTypeFromProgID("Shell.Application"))
+        Dim objShell As Object = CreateObject("Shell.Application")
         Dim longpath As String
         Dim lstitmusic As System.Windows.Forms.ListViewItem
         objFolder = objShell.[Namespace](0) 'get desktop
@@ -1094,7 +1094,7 @@ Module MediaPlayerUtils
                         shortname = CStr(valuefromcdrom(0))
                         longname = CStr(valuefromcdrom(1))
                         stringchange = String.Concat(longname, "\", shortname)
-                        If MainForm.DefInstance.RichTextBoxSlot01.Text.Length < 8 Then
+                        If MainForm.DefInstance.labtracktotaltime.Text.Length < 8 Then
                             tracksnfo = getITunes(stringchange)(0).ToString
                             strig_Position = tracksnfo
                             durat = TimeSpan.Parse(tracksnfo).TotalSeconds
@@ -1104,8 +1104,8 @@ Module MediaPlayerUtils
                             lstinfoinform = getdriveinformation(longname.Substring(0, longname.IndexOf("\") + 1))
                             MainForm.DefInstance.ResultTextBox.Text = CStr(lstinfoinform(1))
                         Else
-                            strig_Position = MainForm.DefInstance.RichTextBoxSlot01.Text
-                            durat = TimeSpan.Parse(MainForm.DefInstance.RichTextBoxSlot01.Text).TotalSeconds
+                            strig_Position = MainForm.DefInstance.labtracktotaltime.Text
+                            durat = TimeSpan.Parse(MainForm.DefInstance.labtracktotaltime.Text).TotalSeconds
                         End If
                     Else
                         strig_Position = control.currentItem.durationString
@@ -1116,8 +1116,8 @@ Module MediaPlayerUtils
                     StringDurNow = control.currentPositionString
                     Position = control.currentPosition 'in seconds
 
-                    MainForm.DefInstance.SetMainToolStripLabel.Text = StringDurNow
-                    MainForm.DefInstance.RichTextBoxSlot01.Text = strig_Position
+                    MainForm.DefInstance.ToolStripstatuslb.Text = StringDurNow
+                    MainForm.DefInstance.labtracktotaltime.Text = strig_Position
                     ' The position is turned into a percentage of the length. For example, 90 s of
                     ' a 180 s track gives 50. When the length is zero, dur2 stays at 0.
                     If durat > 0 Then
@@ -1315,7 +1315,7 @@ Module MediaPlayerUtils
         Dim medialongname As String
         Dim fileextension As String
         Dim objFolder As Shell32.Folder
-        Dim objShell As Object = System.Activator.CreateInstance(System.Type.GetTypeFromProgID("Shell.Application"))
+        Dim objShell As Object = CreateObject("Shell.Application")
         Dim addstring As System.TimeSpan
         Dim fileinform As String
         Dim swz2 As String
@@ -1327,7 +1327,7 @@ Module MediaPlayerUtils
         medialongname = String.Empty
         fileextension = String.Empty
         strExt = String.Empty
-        swz2 = "Keywords"
+        swz2 = TimeSpan.Zero.ToString
         extensreturn = String.Empty
         Try
             If oper.ToLower = "playlist" Then
@@ -1345,9 +1345,9 @@ Module MediaPlayerUtils
                 ' raises and ends the whole scan.
                 If (ResourceStrings.caq(634709326) + extensreturn.ToUpper = strFileName.Name.Substring(0, 6).ToUpper Or strFileName.Name.ToLower = "playlist") AndAlso ResourceStrings.caq(634709307) = strFileName.Name.Substring(strFileName.Name.LastIndexOf(ResourceStrings.caq(634706902)), 4).ToUpper Then
                     fileinform = objFolder.GetDetailsOf(strFileName, 27)
-                    ' Only column values that contain ";" and parse as a TimeSpan are added to the
+                    ' Only column values that contain ":" and parse as a TimeSpan are added to the
                     ' total.
-                    If fileinform.Contains(";") AndAlso TimeSpan.TryParse(fileinform, addstring) Then
+                    If fileinform.Contains(":") AndAlso TimeSpan.TryParse(fileinform, addstring) Then
                         swz2 = TimeSpan.Parse(swz2).Add(addstring).ToString
                     End If
                 End If
@@ -1369,7 +1369,7 @@ Module MediaPlayerUtils
         Dim medialongname As String
         Dim fileextension As String
         Dim objFolder As Shell32.Folder
-        Dim objShell As Object = System.Activator.CreateInstance(System.Type.GetTypeFromProgID("Shell.Application"))
+        Dim objShell As Object = CreateObject("Shell.Application")
         Dim addstring As System.TimeSpan
         Dim pos As String
         Dim durationvalue As String
@@ -1380,7 +1380,7 @@ Module MediaPlayerUtils
         medialongname = String.Empty
         fileextension = String.Empty
         strExt = String.Empty
-        durationvalue = "Keywords"
+        durationvalue = TimeSpan.Zero.ToString
         Try
             objFolder = objShell.[Namespace](System.IO.Path.GetDirectoryName(mdeiaextension))
             For Each pname As Shell32.FolderItem2 In objFolder.Items()
@@ -1388,7 +1388,7 @@ Module MediaPlayerUtils
                 ' result is a one-item list that screeninformation reads as a time string.
                 If ResourceStrings.caq(634709307) = pname.Name.Substring(pname.Name.LastIndexOf(ResourceStrings.caq(634706902)), 4).ToUpper Then
                     pos = objFolder.GetDetailsOf(pname, 27)
-                    If pos.Contains(";") AndAlso TimeSpan.TryParse(pos, addstring) Then
+                    If pos.Contains(":") AndAlso TimeSpan.TryParse(pos, addstring) Then
                         durationvalue = TimeSpan.Parse(durationvalue).Add(addstring).ToString
                     End If
                 End If
@@ -1440,7 +1440,7 @@ Module MediaPlayerUtils
         Dim medialongname As String
         Dim lstitmusic As System.Windows.Forms.ListViewItem
         Dim objFolder As Shell32.Folder
-        Dim objShell As Object = System.Activator.CreateInstance(System.Type.GetTypeFromProgID("Shell.Application"))
+        Dim objShell As Object = CreateObject("Shell.Application")
         Dim extension As String
         Dim longpath As String
         objFolder = objShell.[Namespace](0) 'get desktop
@@ -1451,7 +1451,7 @@ Module MediaPlayerUtils
         longpath = String.Empty
         timsp = False
         listtimespan = New ArrayList
-        extension = "Keywords"
+        extension = TimeSpan.Zero.ToString
         Try
             If image.Count > 0 Then
                 objFolder = objShell.[Namespace](System.IO.Path.GetDirectoryName(CStr(image(0))))
@@ -1627,7 +1627,7 @@ Module MediaPlayerUtils
         Dim filename As String
         Dim medialongname As String
         Dim objFolder As Shell32.Folder
-        Dim objShell As Object = System.Activator.CreateInstance(System.Type.GetTypeFromProgID("Shell.Application"))
+        Dim objShell As Object = CreateObject("Shell.Application")
         Dim longpath As String
         Dim lstitmusic As System.Windows.Forms.ListViewItem
         objFolder = objShell.[Namespace](0) 'get desktop
@@ -1686,7 +1686,7 @@ Module MediaPlayerUtils
         Dim filename As String
         Dim medialongname As String
         Dim objFolder As Shell32.Folder
-        Dim objShell As Object = System.Activator.CreateInstance(System.Type.GetTypeFromProgID("Shell.Application"))
+        Dim objShell As Object = CreateObject("Shell.Application")
         Dim longpath As String
         Dim lstitmusic As System.Windows.Forms.ListViewItem
         objFolder = objShell.[Namespace](0) 'get desktop
@@ -2041,17 +2041,17 @@ Module MediaPlayerUtils
         Try
             MainForm.DefInstance.MediaTreeView.BackColor = SettingsModule.GetSettings().treenetwork
             MainForm.DefInstance.SetFolderTree.BackColor = SettingsModule.GetSettings().treenetwork
-            MainForm.DefInstance.SetTreeContextMenu.BackColor = SettingsModule.GetSettings().mnuaudiovideoopts
-            MainForm.DefInstance.SetListContextMenu.BackColor = SettingsModule.GetSettings().mnuaudiovideoopts
-            MainForm.DefInstance.MainContextMenu.BackColor = SettingsModule.GetSettings().mnuaudiovideoopts
-            MainForm.DefInstance.SecondaryContextMenu.BackColor = SettingsModule.GetSettings().mnuaudiovideoopts
+            MainForm.DefInstance.mnuDiskFolder.BackColor = SettingsModule.GetSettings().mnuaudiovideoopts
+            MainForm.DefInstance.ContMStripmusiclist.BackColor = SettingsModule.GetSettings().mnuaudiovideoopts
+            MainForm.DefInstance.mnumediaplayer.BackColor = SettingsModule.GetSettings().mnuaudiovideoopts
+            MainForm.DefInstance.mnuplaylistview.BackColor = SettingsModule.GetSettings().mnuaudiovideoopts
             MainForm.DefInstance.ToolsDropDownButton.BackColor = SettingsModule.GetSettings().mnuaudiovideoopts
             MainForm.DefInstance.MusicListView.BackColor = SettingsModule.GetSettings().lstmusicplay
             MainForm.DefInstance.SetPlaylistView.BackColor = SettingsModule.GetSettings().lstmusicplay
             MainForm.DefInstance.SetTrackListView.BackColor = SettingsModule.GetSettings().lstmusicplay
             ' Every tab page of both tab controls gets the same colour from the settings.
-            For c = 0 To MainForm.DefInstance.MediaTabControl.TabCount - 1
-                MainForm.DefInstance.MediaTabControl.TabPages(c).BackColor = SettingsModule.GetSettings().TabControl1
+            For c = 0 To MainForm.DefInstance.TabControl1.TabCount - 1
+                MainForm.DefInstance.TabControl1.TabPages(c).BackColor = SettingsModule.GetSettings().TabControl1
             Next
             For c = 0 To MainForm.DefInstance.tabmain.TabCount - 1
                 MainForm.DefInstance.tabmain.TabPages(c).BackColor = SettingsModule.GetSettings().TabControl1
@@ -2122,6 +2122,44 @@ Module MediaPlayerUtils
         End Try
     End Sub
 
+#End Region
+
+#Region "machine and paths"
+    ''' <summary>
+    ''' Reads the machine's CD-ROM drives: their number, and the capacity of the first one holding a
+    ''' disc, which the burn page measures its playlist against.
+    ''' </summary>
+    Public Sub Get_Machine_Properties()
+        Dim drive As System.IO.DriveInfo
+        Try
+            DriveCount = 0
+            For Each drive In System.IO.DriveInfo.GetDrives
+                If drive.DriveType = System.IO.DriveType.CDRom Then
+                    DriveCount += 1
+                    If TotalBytes = 0 And drive.IsReady Then TotalBytes = drive.TotalSize
+                End If
+            Next
+        Catch ex As Exception
+            ShowError(ex.Message.ToString, "machine properties")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Creates the folders under the program's folder that it writes into: lib (drive and
+    ''' navigation lists), Prosimagefolder (chemistry drawings) and proSimGraphs\My Charts (charts).
+    ''' </summary>
+    Public Sub Initialize_paths()
+        Dim folder As String
+        Try
+            For Each folder In New String() {"\lib", "\Prosimagefolder", "\proSimGraphs\My Charts"}
+                If Not System.IO.Directory.Exists(Application.StartupPath & folder) Then
+                    System.IO.Directory.CreateDirectory(Application.StartupPath & folder)
+                End If
+            Next
+        Catch ex As Exception
+            ShowError(ex.Message.ToString, "paths")
+        End Try
+    End Sub
 #End Region
 
 End Module

@@ -43,4 +43,18 @@ Module TreeNodeCache
     Dim trv_prosimdata_node_varam_ap As TreeNode
     Dim trv_prosimdata_node_varam_ar As TreeNode
     Dim trv_prosimdata_node_varam_misc As TreeNode
+
+    ''' <summary>
+    ''' Data page: opens the item the picked node names.
+    ''' </summary>
+    Public Sub HandleSelection(ByVal c As String, ByVal d As Integer, ByVal f As Integer)
+        FormulaSolver.StartProcess(c, String.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Units tree's spreadsheet group: opens the spreadsheet the picked node names.
+    ''' </summary>
+    Public Sub ReadSpreadsheet(ByVal c As String, ByVal e As Integer, ByVal f As Integer)
+        FormulaSolver.StartProcess(c, String.Empty)
+    End Sub
 End Module

@@ -43,13 +43,12 @@ Friend NotInheritable Class UnitSettingsDialog
     Private Sub btnok_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnok.Click
         Dim coun As Integer
         Dim lcregk As Microsoft.Win32.RegistryKey
-        Dim sendok As String = "0"
+        Dim sendok As String = String.Empty
         lcregk = Nothing
         coun = 0
         Try
             lcregk = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(FormulaSolver._stringValueSeven, True)
-            ' sendok already holds one zero, so the loop leaves Value + 1 zeros after the point: 3
-            ' gives "0.0000", and 0 gives "0.0".
+            ' The loop leaves Value zeros after the point: 2 gives "0.00", and 0 gives "0.".
             For coun = 1 To CInt(numdecplaces.Value)
                 sendok &= "0"
             Next

@@ -84,7 +84,7 @@ Partial Public Class frmGraphData
         End If
     End Sub
 
-    Private Sub OnDrawGraphClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnDrawGraphClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripbtnplotdata.Click, ToolStripMenuItem1plotgraph.Click
         DrawPlotGraph()
     End Sub
 
@@ -93,7 +93,7 @@ Partial Public Class frmGraphData
     ''' Clears the grid, the shared chart and _graphItems, then adds one chart area back so the
     ''' chart still has an area to draw in.
     ''' </summary>
-    Private Sub ReloadGraphData(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReloadGraphData(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripcleardata.Click, ToolStripMenuItem1cleardata.Click
         Dim curchart As New Chart
         curchart = MainForm.DefInstance.GraphChart
         Try
@@ -110,7 +110,7 @@ Partial Public Class frmGraphData
     End Sub
 
 
-    Private Sub OnPasteEmptyClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnPasteEmptyClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStrippastedata.Click, PasteClipboardDataToolStripMenuItem.Click, ImportMenuItem.Click
         MainForm.DefInstance.paste_data(0, String.Empty)
     End Sub
 
@@ -173,15 +173,15 @@ Partial Public Class frmGraphData
                     ' _isInitialized is True only while these controls take values from the chart.
                     _isInitialized = True
                     TextBox2.Text = chart.Titles.Item(ResourceStrings.caq(634696907)).Text.ToString()
-                    TitleColorLink1.LinkColor = chart.Titles.Item(ResourceStrings.caq(634696907)).ForeColor
-                    TitleFontLink1.Font = chart.Titles.Item(ResourceStrings.caq(634696907)).Font
+                    lnktitlefontcolor.LinkColor = chart.Titles.Item(ResourceStrings.caq(634696907)).ForeColor
+                    lnktitlefont.Font = chart.Titles.Item(ResourceStrings.caq(634696907)).Font
                     TextBox5.Text = chart.Titles.Item(ResourceStrings.caq(634696897)).Text.ToString()
                     LinkLabel11.LinkColor = chart.Titles.Item(ResourceStrings.caq(634696897)).ForeColor
                     LinkLabel7.Font = chart.Titles.Item(ResourceStrings.caq(634696897)).Font
 
-                    TitleTextBox3.Text = chart.Titles.Item(ResourceStrings.caq(634696894)).Text.ToString()
-                    TitleColorLink3.LinkColor = chart.Titles.Item(ResourceStrings.caq(634696894)).ForeColor
-                    TitleFontLink3.Font = chart.Titles.Item(ResourceStrings.caq(634696894)).Font
+                    txtyaxis2.Text = chart.Titles.Item(ResourceStrings.caq(634696894)).Text.ToString()
+                    lnky2color.LinkColor = chart.Titles.Item(ResourceStrings.caq(634696894)).ForeColor
+                    lnky2axisfont.Font = chart.Titles.Item(ResourceStrings.caq(634696894)).Font
 
                     TextBox3.Text = chart.Titles.Item(ResourceStrings.caq(634696874)).Text.ToString()
                     LinkLabel9.LinkColor = chart.Titles.Item(ResourceStrings.caq(634696874)).ForeColor
@@ -233,7 +233,7 @@ Partial Public Class frmGraphData
     End Sub
 
 
-    Private Sub OnOptionsTabChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnOptionsTabChanged(ByVal sender As Object, ByVal e As EventArgs) Handles GraphEditTabControl.SelectedIndexChanged
         Dim countxyes As Integer = 0
         Dim chart As New Chart
         chart = MainForm.DefInstance.GraphChart
@@ -271,7 +271,7 @@ Partial Public Class frmGraphData
     ''' The series is found by the name in SeriesComboBox.Text, so that text must name an existing
     ''' series.
     ''' </summary>
-    Private Sub LoadSeriesSettings(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub LoadSeriesSettings(ByVal sender As Object, ByVal e As EventArgs) Handles SeriesComboBox.SelectedIndexChanged
         Dim countxyes As Integer = 0
         Dim name As String = SeriesComboBox.Text.ToString()
         Dim chart As New Chart
@@ -306,7 +306,7 @@ Partial Public Class frmGraphData
         End If
     End Sub
 
-    Private Sub OnSeriesColorLinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub OnSeriesColorLinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Dim mychart As New Chart
         mychart = MainForm.DefInstance.GraphChart
         ' Any result other than Cancel applies the color. The dialog belongs to MainForm and is
@@ -319,7 +319,7 @@ Partial Public Class frmGraphData
         End If
     End Sub
 
-    Private Sub ApplyMarkerStyle(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ApplyMarkerStyle(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBox2.SelectedIndexChanged
         Dim studentmechart As New Chart
         studentmechart = MainForm.DefInstance.GraphChart
         ' Text matching none of the cases leaves the marker style unchanged.
@@ -347,7 +347,7 @@ Partial Public Class frmGraphData
         End Select
     End Sub
 
-    Private Sub OnSeriesFontLinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub OnSeriesFontLinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         Dim mychart As New Chart
         mychart = MainForm.DefInstance.GraphChart
         ' Same pattern as the color link. Any result other than Cancel applies the font to both

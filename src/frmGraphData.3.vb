@@ -5,76 +5,76 @@ Partial Public Class frmGraphData
 
 #Region " Properties "
 
-    Private Sub ChooseMarkerBorderColor(ByVal c As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub ChooseMarkerBorderColor(ByVal c As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         Dim ch As New Chart
         ch = MainForm.DefInstance.GraphChart
         ' Cancel leaves both the label colour and the series unchanged. The series changed is the
-        ' one named in cmbserieslist.
+        ' one named in SeriesComboBox.
         If MainForm.DefInstance.SetColorDialog.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
             LinkLabel2.BackColor = MainForm.DefInstance.SetColorDialog.Color
-            ch.Series.Item(cmbserieslist.Text).MarkerBorderColor = MainForm.DefInstance.SetColorDialog.Color
+            ch.Series.Item(SeriesComboBox.Text).MarkerBorderColor = MainForm.DefInstance.SetColorDialog.Color
         End If
     End Sub
 
-    Private Sub ChooseMarkerColor(ByVal c As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub ChooseMarkerColor(ByVal c As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
         Dim ch As New Chart
         ch = MainForm.DefInstance.GraphChart
         If MainForm.DefInstance.SetColorDialog.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
             LinkLabel4.BackColor = MainForm.DefInstance.SetColorDialog.Color
-            ch.Series.Item(cmbserieslist.Text).MarkerColor = MainForm.DefInstance.SetColorDialog.Color
+            ch.Series.Item(SeriesComboBox.Text).MarkerColor = MainForm.DefInstance.SetColorDialog.Color
         End If
     End Sub
 
-    Private Sub SetMarkerSize(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub SetMarkerSize(ByVal c As Object, ByVal e As EventArgs) Handles SeriesMarkerSizeBox.ValueChanged
         Dim ch As New Chart
         ch = MainForm.DefInstance.GraphChart
-        ch.Series.Item(cmbserieslist.Text).MarkerSize = CInt(nudmarkersize.Value)
+        ch.Series.Item(SeriesComboBox.Text).MarkerSize = CInt(SeriesMarkerSizeBox.Value)
     End Sub
 
-    Private Sub SetMarkerStep(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub SetMarkerStep(ByVal c As Object, ByVal e As EventArgs) Handles NumericUpDown1.ValueChanged
         Dim ch As New Chart
         Try
             ' An empty selection changes nothing, and a name with no matching series ends in the
             ' Catch.
-            If Not (cmbserieslist.Text = String.Empty) Then
+            If Not (SeriesComboBox.Text = String.Empty) Then
                 ch = MainForm.DefInstance.GraphChart
-                ch.Series.Item(cmbserieslist.Text).MarkerStep = CInt(NumericUpDown1.Value)
+                ch.Series.Item(SeriesComboBox.Text).MarkerStep = CInt(NumericUpDown1.Value)
             End If
         Catch ex As Exception
             MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634697420))
         End Try
     End Sub
 
-    Private Sub SetMarkerBorderWidth(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub SetMarkerBorderWidth(ByVal c As Object, ByVal e As EventArgs) Handles NumericUpDown2.ValueChanged
         Dim ch As New Chart
         Try
-            If Not (cmbserieslist.Text = String.Empty) Then
+            If Not (SeriesComboBox.Text = String.Empty) Then
                 ch = MainForm.DefInstance.GraphChart
-                ch.Series.Item(cmbserieslist.Text).MarkerBorderWidth = CInt(NumericUpDown2.Value)
+                ch.Series.Item(SeriesComboBox.Text).MarkerBorderWidth = CInt(NumericUpDown2.Value)
             End If
         Catch ex As Exception
             MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634697379))
         End Try
     End Sub
 
-    Private Sub SetSeriesBorderWidth(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub SetSeriesBorderWidth(ByVal c As Object, ByVal e As EventArgs) Handles NumericUpDown3.ValueChanged
         Dim ch As New Chart
         Try
-            If Not (cmbserieslist.Text = String.Empty) Then
+            If Not (SeriesComboBox.Text = String.Empty) Then
                 ch = MainForm.DefInstance.GraphChart
-                ch.Series.Item(cmbserieslist.Text).BorderWidth = CInt(NumericUpDown3.Value)
+                ch.Series.Item(SeriesComboBox.Text).BorderWidth = CInt(NumericUpDown3.Value)
             End If
         Catch ex As Exception
             MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634696059))
         End Try
     End Sub
 
-    Private Sub SetAxisLabel(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub SetAxisLabel(ByVal c As Object, ByVal e As EventArgs) Handles TextBox1.TextChanged
         Dim ch As New Chart
         Try
-            If Not (cmbserieslist.Text = String.Empty) Then
+            If Not (SeriesComboBox.Text = String.Empty) Then
                 ch = MainForm.DefInstance.GraphChart
-                ch.Series.Item(cmbserieslist.Text).AxisLabel = TextBox1.Text
+                ch.Series.Item(SeriesComboBox.Text).AxisLabel = TextBox1.Text
             End If
         Catch ex As Exception
             MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634696025))
@@ -82,7 +82,7 @@ Partial Public Class frmGraphData
     End Sub
 
 
-    Private Sub HandleTopTitleEdit(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub HandleTopTitleEdit(ByVal c As Object, ByVal e As EventArgs) Handles TextBox2.TextChanged
         Try
             ' Titles are rebuilt only while _isInitialized is False.
             If _isInitialized = False Then
@@ -107,30 +107,30 @@ Partial Public Class frmGraphData
             ch.Titles.Add(CStr(0)).Name = ResourceStrings.GetString(634696907)
             ch.Titles.Item(ResourceStrings.GetString(634696907)).Text = TextBox2.Text.ToString
             ch.Titles.Item(ResourceStrings.GetString(634696907)).Docking = Docking.Top
-            ' Title colours are read from each label's ForeColor.
-            ch.Titles.Item(ResourceStrings.GetString(634696907)).ForeColor = lnktitlefontcolor.ForeColor
+            ' Title colours are read from each label's LinkColor, where the colour pickers put them.
+            ch.Titles.Item(ResourceStrings.GetString(634696907)).ForeColor = lnktitlefontcolor.LinkColor
             ch.Titles.Item(ResourceStrings.GetString(634696907)).Font = lnktitlefont.Font
             ch.Titles.Add(CStr(1)).Name = ResourceStrings.GetString(634696897)
             ch.Titles.Item(ResourceStrings.GetString(634696897)).Text = TextBox5.Text.ToString
             ch.Titles.Item(ResourceStrings.GetString(634696897)).Docking = Docking.Left
-            ch.Titles.Item(ResourceStrings.GetString(634696897)).ForeColor = LinkLabel11.ForeColor
+            ch.Titles.Item(ResourceStrings.GetString(634696897)).ForeColor = LinkLabel11.LinkColor
             ch.Titles.Item(ResourceStrings.GetString(634696897)).Font = LinkLabel7.Font
             ch.Titles.Add(CStr(2)).Name = ResourceStrings.GetString(634696894)
             ch.Titles.Item(ResourceStrings.GetString(634696894)).Text = txtyaxis2.Text.ToString
             ch.Titles.Item(ResourceStrings.GetString(634696894)).Docking = Docking.Right
-            ch.Titles.Item(ResourceStrings.GetString(634696894)).ForeColor = lnky2color.ForeColor
+            ch.Titles.Item(ResourceStrings.GetString(634696894)).ForeColor = lnky2color.LinkColor
             ch.Titles.Item(ResourceStrings.GetString(634696894)).Font = lnky2axisfont.Font
             ch.Titles.Add(CStr(3)).Name = ResourceStrings.GetString(634696874)
             ch.Titles.Item(ResourceStrings.GetString(634696874)).Text = TextBox3.Text.ToString
             ch.Titles.Item(ResourceStrings.GetString(634696874)).Docking = Docking.Bottom
-            ch.Titles.Item(ResourceStrings.GetString(634696874)).ForeColor = LinkLabel9.ForeColor
+            ch.Titles.Item(ResourceStrings.GetString(634696874)).ForeColor = LinkLabel9.LinkColor
             ch.Titles.Item(ResourceStrings.GetString(634696874)).Font = LinkLabel5.Font
         Catch ex As Exception
             MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634695964))
         End Try
     End Sub
 
-    Private Sub HandleLeftTitleEdit(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub HandleLeftTitleEdit(ByVal c As Object, ByVal e As EventArgs) Handles TextBox5.TextChanged
         Try
             If _isInitialized = False Then
                 setgraphtitles()
@@ -140,7 +140,7 @@ Partial Public Class frmGraphData
         End Try
     End Sub
 
-    Private Sub HandleRightTitleEdit(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub HandleRightTitleEdit(ByVal c As Object, ByVal e As EventArgs) Handles txtyaxis2.TextChanged
         Try
             If _isInitialized = False Then
                 setgraphtitles()
@@ -150,7 +150,7 @@ Partial Public Class frmGraphData
         End Try
     End Sub
 
-    Private Sub HandleBottomTitleEdit(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub HandleBottomTitleEdit(ByVal c As Object, ByVal e As EventArgs) Handles TextBox3.TextChanged
         Try
             If _isInitialized = False Then
                 setgraphtitles()
@@ -160,7 +160,7 @@ Partial Public Class frmGraphData
         End Try
     End Sub
 
-    Private Sub ChooseTopTitleLinkColor(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub ChooseTopTitleLinkColor(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnktitlefontcolor.LinkClicked
         Dim ch As New Chart
         ch = MainForm.DefInstance.GraphChart
         Try
@@ -173,7 +173,7 @@ Partial Public Class frmGraphData
         End Try
     End Sub
 
-    Private Sub ChooseLeftTitleLinkColor(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub ChooseLeftTitleLinkColor(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel11.LinkClicked
         Dim ch As New Chart
         ch = MainForm.DefInstance.GraphChart
         Try
@@ -185,7 +185,7 @@ Partial Public Class frmGraphData
             MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634695777))
         End Try
     End Sub
-    Private Sub ChooseRightTitleLinkColor(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub ChooseRightTitleLinkColor(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnky2color.LinkClicked
         Dim ch As New Chart
         ch = MainForm.DefInstance.GraphChart
         If MainForm.DefInstance.SetColorDialog.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
@@ -193,7 +193,7 @@ Partial Public Class frmGraphData
             setgraphtitles()
         End If
     End Sub
-    Private Sub ChooseBottomTitleLinkColor(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub ChooseBottomTitleLinkColor(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel9.LinkClicked
         Dim ch As New Chart
         ch = MainForm.DefInstance.GraphChart
         If MainForm.DefInstance.SetColorDialog.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
@@ -201,7 +201,7 @@ Partial Public Class frmGraphData
             setgraphtitles()
         End If
     End Sub
-    Private Sub ChooseTopTitleFont(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub ChooseTopTitleFont(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnktitlefont.LinkClicked
         Dim ch As New Chart
         ch = MainForm.DefInstance.GraphChart
         If MainForm.DefInstance.FontPicker.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
@@ -210,7 +210,7 @@ Partial Public Class frmGraphData
         End If
     End Sub
 
-    Private Sub ChooseLeftTitleFont(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub ChooseLeftTitleFont(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel7.LinkClicked
         Dim ch As New Chart
         ch = MainForm.DefInstance.GraphChart
         If MainForm.DefInstance.FontPicker.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
@@ -219,7 +219,7 @@ Partial Public Class frmGraphData
         End If
     End Sub
 
-    Private Sub ChooseRightTitleFont(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub ChooseRightTitleFont(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnky2axisfont.LinkClicked
         Dim ch As New Chart
         ch = MainForm.DefInstance.GraphChart
         If MainForm.DefInstance.FontPicker.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
@@ -228,7 +228,7 @@ Partial Public Class frmGraphData
         End If
     End Sub
 
-    Private Sub ChooseBottomTitleFont(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub ChooseBottomTitleFont(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
         Dim ch As New Chart
         ch = MainForm.DefInstance.GraphChart
         If MainForm.DefInstance.FontPicker.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
@@ -381,7 +381,7 @@ Partial Public Class frmGraphData
         End Try
     End Sub
 
-    Private Sub AddDataRow(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub AddDataRow(ByVal c As Object, ByVal e As EventArgs) Handles ToolStripButton1insertrow.Click, InsertRowToolStripMenuItem.Click
         Try
             ' A grid with no columns cannot take a row, so the first column is created before the
             ' first row.
@@ -396,7 +396,7 @@ Partial Public Class frmGraphData
         End Try
     End Sub
 
-    Private Sub AddDataColumn(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub AddDataColumn(ByVal c As Object, ByVal e As EventArgs) Handles ToolStripButton2insertcolumn.Click, AddNewColumnToolStripMenuItem.Click
         Try
             ' Names come from the count, so 3 columns give Column_4. After a removal the next name
             ' can repeat one still present.
@@ -408,7 +408,7 @@ Partial Public Class frmGraphData
     End Sub
 
 
-    Private Sub RemoveSelectedRows(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub RemoveSelectedRows(ByVal c As Object, ByVal e As EventArgs) Handles ToolStripMenuItem1deleterow.Click
         Dim removerow As Integer
         removerow = 0
         Dim rowstodeletelist As New ArrayList
@@ -440,7 +440,7 @@ Partial Public Class frmGraphData
         End Try
     End Sub
 
-    Private Sub RemoveSelectedColumn(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub RemoveSelectedColumn(ByVal c As Object, ByVal e As EventArgs) Handles ToolStripMenuItem1deletecolumn.Click
         Dim removerow As Integer
         removerow = 0
         Dim rowstodeletelist As New ArrayList
@@ -450,8 +450,9 @@ Partial Public Class frmGraphData
             ' removed.
             If Not (_dataIndex = 0) And Not (_dataIndex = -1) Then
                 ' Only the points are cleared; the series stays in the chart and is looked up by
-                ' the column's Name.
-                MainForm.DefInstance.GraphChart.Series.Item(graphdataview.Columns(_dataIndex).Name).Points.Clear()
+                ' the name DrawPlotGraph gave it: the row 0 cell, else the column's header text.
+                If CheckBox1.Checked And Not IsNothing(graphdataview.Item(_dataIndex, 0).Value) Then itemstring = graphdataview.Item(_dataIndex, 0).Value.ToString Else itemstring = graphdataview.Columns(_dataIndex).HeaderText
+                MainForm.DefInstance.GraphChart.Series.Item(itemstring).Points.Clear()
                 graphdataview.Columns.RemoveAt(_dataIndex)
             End If
         Catch ex As Exception
@@ -463,23 +464,23 @@ Partial Public Class frmGraphData
         End Try
     End Sub
 
-    Private Sub RememberSeriesSelection(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub RememberSeriesSelection(ByVal c As Object, ByVal e As EventArgs) Handles ExtraDataCheckBox.CheckedChanged, ShowGridCheckBox.CheckedChanged
         Dim flagseriesexists As Boolean
         Dim iobjectindex As Integer = 0
         flagseriesexists = False
         Try
-            If Not (cmbserieslist.Text = String.Empty) Then
+            If Not (SeriesComboBox.Text = String.Empty) Then
                 For iobjectindex = 0 To _graphItems.Count - 1
-                    ' Entries are "name,True" or "name,False". Every entry containing the name
-                    ' followed by a comma is overwritten, and a new one is added only when none
-                    ' matched.
-                    If _graphItems(iobjectindex).Contains(cmbserieslist.Text & ",") Then
-                        _graphItems(iobjectindex) = cmbserieslist.Text & "," & UsecheckEnable3D.Checked.ToString
+                    ' Entries are "name,3D,own area", e.g. "A,True,False". Every entry containing
+                    ' the name followed by a comma is overwritten, and a new one is added only when
+                    ' none matched.
+                    If _graphItems(iobjectindex).Contains(SeriesComboBox.Text & ",") Then
+                        _graphItems(iobjectindex) = SeriesComboBox.Text & "," & ExtraDataCheckBox.Checked.ToString & "," & ShowGridCheckBox.Checked.ToString
                         flagseriesexists = True
                     End If
                 Next
                 If flagseriesexists = False Then
-                    _graphItems.Add(cmbserieslist.Text & "," & UsecheckEnable3D.Checked.ToString)
+                    _graphItems.Add(SeriesComboBox.Text & "," & ExtraDataCheckBox.Checked.ToString & "," & ShowGridCheckBox.Checked.ToString)
                 End If
             End If
         Catch ex As Exception
@@ -490,7 +491,7 @@ Partial Public Class frmGraphData
     ''' <summary>
     ''' Only stores the shared setting; the chart changes on the next DrawPlotGraph.
     ''' </summary>
-    Private Sub SetXValuesEnabled(ByVal c As Object, ByVal e As EventArgs)
+    Private Sub SetXValuesEnabled(ByVal c As Object, ByVal e As EventArgs) Handles ShowXValuesCheckBox.CheckedChanged
         If ShowXValuesCheckBox.Checked = True Then
             SettingsModule.GetSettings().gphxvalues = True
         Else

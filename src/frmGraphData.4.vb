@@ -114,7 +114,7 @@ Partial Public Class frmGraphData
     ''' functions return NaN or Infinity rather than throwing, so points outside a formula's domain
     ''' go into the tables as text; only conversion errors reach the Catch.
     ''' </summary>
-    Private Sub GenerateGraphPoints(ByVal c As Object, ByVal e As System.EventArgs)
+    Private Sub GenerateGraphPoints(ByVal c As Object, ByVal e As System.EventArgs) Handles ApplyButton.Click
         Dim cx As Double = 0 ' Value of X
         Dim cy As String = String.Empty 'Value of Y
         Dim yV As String = String.Empty

@@ -11,60 +11,60 @@ Partial Class frmGraphData
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.MainToolStrip = New System.Windows.Forms.ToolStrip()
-        Me.ToolButton1 = New System.Windows.Forms.ToolStripButton()
-        Me.ToolButton2 = New System.Windows.Forms.ToolStripButton()
-        Me.ToolButton3 = New System.Windows.Forms.ToolStripButton()
-        Me.ToolButton4 = New System.Windows.Forms.ToolStripButton()
-        Me.ToolButton5 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
+        Me.ToolStripcleardata = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStrippastedata = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripbtnplotdata = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton1insertrow = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton2insertcolumn = New System.Windows.Forms.ToolStripButton()
         Me.graphdataview = New System.Windows.Forms.DataGridView()
-        Me.DataColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
-        Me.MainTabControl = New System.Windows.Forms.TabControl()
-        Me.TabPage1 = New System.Windows.Forms.TabPage()
+        Me.GraphEditTabControl = New System.Windows.Forms.TabControl()
+        Me.TabPagegraphdata = New System.Windows.Forms.TabPage()
         Me.ShowXValuesCheckBox = New System.Windows.Forms.CheckBox()
-        Me.TabPage3 = New System.Windows.Forms.TabPage()
+        Me.TabPage1titles = New System.Windows.Forms.TabPage()
         Me.LinkLabel5 = New System.Windows.Forms.LinkLabel()
-        Me.LinkLabel6 = New System.Windows.Forms.LinkLabel()
+        Me.lnky2axisfont = New System.Windows.Forms.LinkLabel()
         Me.LinkLabel7 = New System.Windows.Forms.LinkLabel()
-        Me.LinkLabel8 = New System.Windows.Forms.LinkLabel()
+        Me.lnktitlefont = New System.Windows.Forms.LinkLabel()
         Me.LinkLabel9 = New System.Windows.Forms.LinkLabel()
-        Me.LinkLabel10 = New System.Windows.Forms.LinkLabel()
+        Me.lnky2color = New System.Windows.Forms.LinkLabel()
         Me.LinkLabel11 = New System.Windows.Forms.LinkLabel()
-        Me.LinkLabel12 = New System.Windows.Forms.LinkLabel()
+        Me.lnktitlefontcolor = New System.Windows.Forms.LinkLabel()
         Me.TextBox3 = New System.Windows.Forms.TextBox()
-        Me.Label13 = New System.Windows.Forms.Label()
-        Me.TextBox4 = New System.Windows.Forms.TextBox()
-        Me.Label14 = New System.Windows.Forms.Label()
+        Me.Label5bottom = New System.Windows.Forms.Label()
+        Me.txtyaxis2 = New System.Windows.Forms.TextBox()
+        Me.Label4right = New System.Windows.Forms.Label()
         Me.TextBox5 = New System.Windows.Forms.TextBox()
-        Me.Label15 = New System.Windows.Forms.Label()
+        Me.Label3grsideleft = New System.Windows.Forms.Label()
         Me.TextBox2 = New System.Windows.Forms.TextBox()
-        Me.Label12 = New System.Windows.Forms.Label()
-        Me.TabPage2 = New System.Windows.Forms.TabPage()
+        Me.lbgraphtitle = New System.Windows.Forms.Label()
+        Me.TabPagegraphsettings = New System.Windows.Forms.TabPage()
         Me.ShowGridCheckBox = New System.Windows.Forms.CheckBox()
         Me.ExtraDataCheckBox = New System.Windows.Forms.CheckBox()
-        Me.NumericUpDown4 = New System.Windows.Forms.NumericUpDown()
-        Me.Label11 = New System.Windows.Forms.Label()
+        Me.SeriesMarkerSizeBox = New System.Windows.Forms.NumericUpDown()
+        Me.Label2 = New System.Windows.Forms.Label()
         Me.LinkLabel4 = New System.Windows.Forms.LinkLabel()
-        Me.Label10 = New System.Windows.Forms.Label()
+        Me.lbmarkerpointcolour = New System.Windows.Forms.Label()
         Me.LinkLabel2 = New System.Windows.Forms.LinkLabel()
         Me.LinkLabel3 = New System.Windows.Forms.LinkLabel()
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
-        Me.Label9 = New System.Windows.Forms.Label()
+        Me.Label2MarkerStyle = New System.Windows.Forms.Label()
         Me.NumericUpDown1 = New System.Windows.Forms.NumericUpDown()
         Me.NumericUpDown2 = New System.Windows.Forms.NumericUpDown()
         Me.NumericUpDown3 = New System.Windows.Forms.NumericUpDown()
-        Me.Label3 = New System.Windows.Forms.Label()
-        Me.Label4 = New System.Windows.Forms.Label()
-        Me.Label5 = New System.Windows.Forms.Label()
-        Me.Label6 = New System.Windows.Forms.Label()
-        Me.Label7 = New System.Windows.Forms.Label()
-        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label7MarkerStep = New System.Windows.Forms.Label()
+        Me.Label6MarkerBorderWidth = New System.Windows.Forms.Label()
+        Me.lbMarkerBorderColor = New System.Windows.Forms.Label()
+        Me.Label4Font = New System.Windows.Forms.Label()
+        Me.Label3Color = New System.Windows.Forms.Label()
+        Me.Label2BorderWidth = New System.Windows.Forms.Label()
         Me.ComboBox2 = New System.Windows.Forms.ComboBox()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
-        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label2xaxislb = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.SeriesComboBox = New System.Windows.Forms.ComboBox()
         Me.OptionsTab = New System.Windows.Forms.TabPage()
         Me.AutoScaleCheckBox = New System.Windows.Forms.CheckBox()
         Me.ApplyButton = New System.Windows.Forms.Button()
@@ -85,30 +85,30 @@ Partial Class frmGraphData
         Me.AxisNameLabel = New System.Windows.Forms.Label()
         Me.AxisUnitLabel = New System.Windows.Forms.Label()
         Me.SeriesNameLabel = New System.Windows.Forms.Label()
-        Me.Label16 = New System.Windows.Forms.Label()
+        Me.GraphLabel6 = New System.Windows.Forms.Label()
         Me.StepSizeBox = New System.Windows.Forms.NumericUpDown()
         Me.NoteLabel = New System.Windows.Forms.Label()
         Me.ScaleBox = New System.Windows.Forms.NumericUpDown()
-        Me.ContextMenu1 = New System.Windows.Forms.ContextMenuStrip(Me._components)
-        Me.MenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Separator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ContextMenuStrip1graphs = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me.ToolStripMenuItem1plotgraph = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.ImportMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.MenuItem7 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Separator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.MenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Separator3 = New System.Windows.Forms.ToolStripSeparator()
-        Me.MenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.MenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.MenuItem5 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.MenuItem6 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PasteClipboardDataToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripMenuItem1cleardata = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripMenuItem1deleterow = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem1deletecolumn = New System.Windows.Forms.ToolStripMenuItem()
+        Me.InsertRowToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AddNewColumnToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExportMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.MainToolStrip.SuspendLayout()
+        Me.ToolStrip1.SuspendLayout()
         CType(Me.graphdataview, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.MainTabControl.SuspendLayout()
-        Me.TabPage1.SuspendLayout()
-        Me.TabPage3.SuspendLayout()
-        Me.TabPage2.SuspendLayout()
-        CType(Me.NumericUpDown4, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GraphEditTabControl.SuspendLayout()
+        Me.TabPagegraphdata.SuspendLayout()
+        Me.TabPage1titles.SuspendLayout()
+        Me.TabPagegraphsettings.SuspendLayout()
+        CType(Me.SeriesMarkerSizeBox, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.NumericUpDown2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.NumericUpDown3, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -122,64 +122,64 @@ Partial Class frmGraphData
         CType(Me.AxisOffsetBox, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.StepSizeBox, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ScaleBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.ContextMenu1.SuspendLayout()
+        Me.ContextMenuStrip1graphs.SuspendLayout()
         Me.SuspendLayout()
         '
-        'MainToolStrip
+        'ToolStrip1
         '
-        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolButton1, Me.ToolButton2, Me.ToolButton3, Me.ToolButton4, Me.ToolButton5})
-        Me.MainToolStrip.Location = New System.Drawing.Point(0, 0)
-        Me.MainToolStrip.Name = ResourceStrings.caq(634693140)
-        Me.MainToolStrip.Size = New System.Drawing.Size(927, 25)
-        Me.MainToolStrip.TabIndex = 0
-        Me.MainToolStrip.Text = ResourceStrings.caq(634693140)
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripcleardata, Me.ToolStrippastedata, Me.ToolStripbtnplotdata, Me.ToolStripButton1insertrow, Me.ToolStripButton2insertcolumn})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip1.Name = ResourceStrings.caq(634693140)
+        Me.ToolStrip1.Size = New System.Drawing.Size(927, 25)
+        Me.ToolStrip1.TabIndex = 0
+        Me.ToolStrip1.Text = ResourceStrings.caq(634693140)
         '
-        'ToolButton1
+        'ToolStripcleardata
         '
-        Me.ToolButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButton1.Image = CType(resources.GetObject(ResourceStrings.caq(634693371)), System.Drawing.Image)
-        Me.ToolButton1.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolButton1.Name = ResourceStrings.caq(634693348)
-        Me.ToolButton1.Size = New System.Drawing.Size(23, 22)
-        Me.ToolButton1.Text = ResourceStrings.caq(634693315)
+        Me.ToolStripcleardata.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripcleardata.Image = CType(resources.GetObject(ResourceStrings.caq(634693371)), System.Drawing.Image)
+        Me.ToolStripcleardata.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripcleardata.Name = ResourceStrings.caq(634693348)
+        Me.ToolStripcleardata.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripcleardata.Text = ResourceStrings.caq(634693315)
         '
-        'ToolButton2
+        'ToolStrippastedata
         '
-        Me.ToolButton2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButton2.Image = CType(resources.GetObject(ResourceStrings.caq(634693288)), System.Drawing.Image)
-        Me.ToolButton2.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolButton2.Name = ResourceStrings.caq(634693257)
-        Me.ToolButton2.Size = New System.Drawing.Size(23, 22)
-        Me.ToolButton2.Text = ResourceStrings.caq(634691952)
+        Me.ToolStrippastedata.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStrippastedata.Image = CType(resources.GetObject(ResourceStrings.caq(634693288)), System.Drawing.Image)
+        Me.ToolStrippastedata.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStrippastedata.Name = ResourceStrings.caq(634693257)
+        Me.ToolStrippastedata.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStrippastedata.Text = ResourceStrings.caq(634691952)
         '
-        'ToolButton3
+        'ToolStripbtnplotdata
         '
-        Me.ToolButton3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButton3.Image = CType(resources.GetObject(ResourceStrings.caq(634691933)), System.Drawing.Image)
-        Me.ToolButton3.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolButton3.Name = ResourceStrings.caq(634691900)
-        Me.ToolButton3.Size = New System.Drawing.Size(23, 22)
-        Me.ToolButton3.Text = ResourceStrings.caq(634691865)
+        Me.ToolStripbtnplotdata.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripbtnplotdata.Image = CType(resources.GetObject(ResourceStrings.caq(634691933)), System.Drawing.Image)
+        Me.ToolStripbtnplotdata.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripbtnplotdata.Name = ResourceStrings.caq(634691900)
+        Me.ToolStripbtnplotdata.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripbtnplotdata.Text = ResourceStrings.caq(634691865)
         '
-        'ToolButton4
+        'ToolStripButton1insertrow
         '
-        Me.ToolButton4.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButton4.Image = CType(resources.GetObject(ResourceStrings.caq(634691840)), System.Drawing.Image)
-        Me.ToolButton4.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolButton4.Name = ResourceStrings.caq(634692058)
-        Me.ToolButton4.Size = New System.Drawing.Size(23, 22)
-        Me.ToolButton4.Text = ResourceStrings.caq(634692026)
-        Me.ToolButton4.ToolTipText = ResourceStrings.caq(634692026)
+        Me.ToolStripButton1insertrow.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton1insertrow.Image = CType(resources.GetObject(ResourceStrings.caq(634691840)), System.Drawing.Image)
+        Me.ToolStripButton1insertrow.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton1insertrow.Name = ResourceStrings.caq(634692058)
+        Me.ToolStripButton1insertrow.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripButton1insertrow.Text = ResourceStrings.caq(634692026)
+        Me.ToolStripButton1insertrow.ToolTipText = ResourceStrings.caq(634692026)
         '
-        'ToolButton5
+        'ToolStripButton2insertcolumn
         '
-        Me.ToolButton5.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolButton5.Image = CType(resources.GetObject(ResourceStrings.caq(634692009)), System.Drawing.Image)
-        Me.ToolButton5.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolButton5.Name = ResourceStrings.caq(634691968)
-        Me.ToolButton5.Size = New System.Drawing.Size(23, 22)
-        Me.ToolButton5.Text = ResourceStrings.caq(634691685)
-        Me.ToolButton5.ToolTipText = ResourceStrings.caq(634691685)
+        Me.ToolStripButton2insertcolumn.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton2insertcolumn.Image = CType(resources.GetObject(ResourceStrings.caq(634692009)), System.Drawing.Image)
+        Me.ToolStripButton2insertcolumn.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton2insertcolumn.Name = ResourceStrings.caq(634691968)
+        Me.ToolStripButton2insertcolumn.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripButton2insertcolumn.Text = ResourceStrings.caq(634691685)
+        Me.ToolStripButton2insertcolumn.ToolTipText = ResourceStrings.caq(634691685)
         '
         'graphdataview
         '
@@ -194,7 +194,7 @@ Partial Class frmGraphData
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.graphdataview.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.graphdataview.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.graphdataview.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataColumn1})
+        Me.graphdataview.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1})
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle2.Font = New System.Drawing.Font(ResourceStrings.caq(634690269), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -218,10 +218,10 @@ Partial Class frmGraphData
         Me.graphdataview.Size = New System.Drawing.Size(911, 370)
         Me.graphdataview.TabIndex = 1
         '
-        'DataColumn1
+        'Column1
         '
-        Me.DataColumn1.HeaderText = ResourceStrings.caq(634691645)
-        Me.DataColumn1.Name = ResourceStrings.caq(634691631)
+        Me.Column1.HeaderText = ResourceStrings.caq(634691645)
+        Me.Column1.Name = ResourceStrings.caq(634691631)
         '
         'CheckBox1
         '
@@ -236,33 +236,33 @@ Partial Class frmGraphData
         Me.CheckBox1.Text = ResourceStrings.caq(634691584)
         Me.CheckBox1.UseVisualStyleBackColor = True
         '
-        'MainTabControl
+        'GraphEditTabControl
         '
-        Me.MainTabControl.Controls.Add(Me.TabPage1)
-        Me.MainTabControl.Controls.Add(Me.TabPage3)
-        Me.MainTabControl.Controls.Add(Me.TabPage2)
-        Me.MainTabControl.Controls.Add(Me.OptionsTab)
-        Me.MainTabControl.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.MainTabControl.Location = New System.Drawing.Point(0, 25)
-        Me.MainTabControl.Margin = New System.Windows.Forms.Padding(4)
-        Me.MainTabControl.Name = ResourceStrings.caq(634691800)
-        Me.MainTabControl.SelectedIndex = 0
-        Me.MainTabControl.Size = New System.Drawing.Size(927, 448)
-        Me.MainTabControl.TabIndex = 3
+        Me.GraphEditTabControl.Controls.Add(Me.TabPagegraphdata)
+        Me.GraphEditTabControl.Controls.Add(Me.TabPage1titles)
+        Me.GraphEditTabControl.Controls.Add(Me.TabPagegraphsettings)
+        Me.GraphEditTabControl.Controls.Add(Me.OptionsTab)
+        Me.GraphEditTabControl.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GraphEditTabControl.Location = New System.Drawing.Point(0, 25)
+        Me.GraphEditTabControl.Margin = New System.Windows.Forms.Padding(4)
+        Me.GraphEditTabControl.Name = ResourceStrings.caq(634691800)
+        Me.GraphEditTabControl.SelectedIndex = 0
+        Me.GraphEditTabControl.Size = New System.Drawing.Size(927, 448)
+        Me.GraphEditTabControl.TabIndex = 3
         '
-        'TabPage1
+        'TabPagegraphdata
         '
-        Me.TabPage1.BackColor = System.Drawing.SystemColors.Window
-        Me.TabPage1.Controls.Add(Me.ShowXValuesCheckBox)
-        Me.TabPage1.Controls.Add(Me.graphdataview)
-        Me.TabPage1.Controls.Add(Me.CheckBox1)
-        Me.TabPage1.Location = New System.Drawing.Point(4, 25)
-        Me.TabPage1.Margin = New System.Windows.Forms.Padding(4)
-        Me.TabPage1.Name = ResourceStrings.caq(634691777)
-        Me.TabPage1.Padding = New System.Windows.Forms.Padding(4)
-        Me.TabPage1.Size = New System.Drawing.Size(919, 419)
-        Me.TabPage1.TabIndex = 0
-        Me.TabPage1.Text = ResourceStrings.caq(634691754)
+        Me.TabPagegraphdata.BackColor = System.Drawing.SystemColors.Window
+        Me.TabPagegraphdata.Controls.Add(Me.ShowXValuesCheckBox)
+        Me.TabPagegraphdata.Controls.Add(Me.graphdataview)
+        Me.TabPagegraphdata.Controls.Add(Me.CheckBox1)
+        Me.TabPagegraphdata.Location = New System.Drawing.Point(4, 25)
+        Me.TabPagegraphdata.Margin = New System.Windows.Forms.Padding(4)
+        Me.TabPagegraphdata.Name = ResourceStrings.caq(634691777)
+        Me.TabPagegraphdata.Padding = New System.Windows.Forms.Padding(4)
+        Me.TabPagegraphdata.Size = New System.Drawing.Size(919, 419)
+        Me.TabPagegraphdata.TabIndex = 0
+        Me.TabPagegraphdata.Text = ResourceStrings.caq(634691754)
         '
         'ShowXValuesCheckBox
         '
@@ -275,32 +275,32 @@ Partial Class frmGraphData
         Me.ShowXValuesCheckBox.Text = ResourceStrings.caq(634691717)
         Me.ShowXValuesCheckBox.UseVisualStyleBackColor = True
         '
-        'TabPage3
+        'TabPage1titles
         '
-        Me.TabPage3.BackColor = System.Drawing.SystemColors.Window
-        Me.TabPage3.Controls.Add(Me.LinkLabel5)
-        Me.TabPage3.Controls.Add(Me.LinkLabel6)
-        Me.TabPage3.Controls.Add(Me.LinkLabel7)
-        Me.TabPage3.Controls.Add(Me.LinkLabel8)
-        Me.TabPage3.Controls.Add(Me.LinkLabel9)
-        Me.TabPage3.Controls.Add(Me.LinkLabel10)
-        Me.TabPage3.Controls.Add(Me.LinkLabel11)
-        Me.TabPage3.Controls.Add(Me.LinkLabel12)
-        Me.TabPage3.Controls.Add(Me.TextBox3)
-        Me.TabPage3.Controls.Add(Me.Label13)
-        Me.TabPage3.Controls.Add(Me.TextBox4)
-        Me.TabPage3.Controls.Add(Me.Label14)
-        Me.TabPage3.Controls.Add(Me.TextBox5)
-        Me.TabPage3.Controls.Add(Me.Label15)
-        Me.TabPage3.Controls.Add(Me.TextBox2)
-        Me.TabPage3.Controls.Add(Me.Label12)
-        Me.TabPage3.Location = New System.Drawing.Point(4, 25)
-        Me.TabPage3.Margin = New System.Windows.Forms.Padding(4)
-        Me.TabPage3.Name = ResourceStrings.caq(634692447)
-        Me.TabPage3.Padding = New System.Windows.Forms.Padding(4)
-        Me.TabPage3.Size = New System.Drawing.Size(919, 419)
-        Me.TabPage3.TabIndex = 2
-        Me.TabPage3.Text = ResourceStrings.caq(634692418)
+        Me.TabPage1titles.BackColor = System.Drawing.SystemColors.Window
+        Me.TabPage1titles.Controls.Add(Me.LinkLabel5)
+        Me.TabPage1titles.Controls.Add(Me.lnky2axisfont)
+        Me.TabPage1titles.Controls.Add(Me.LinkLabel7)
+        Me.TabPage1titles.Controls.Add(Me.lnktitlefont)
+        Me.TabPage1titles.Controls.Add(Me.LinkLabel9)
+        Me.TabPage1titles.Controls.Add(Me.lnky2color)
+        Me.TabPage1titles.Controls.Add(Me.LinkLabel11)
+        Me.TabPage1titles.Controls.Add(Me.lnktitlefontcolor)
+        Me.TabPage1titles.Controls.Add(Me.TextBox3)
+        Me.TabPage1titles.Controls.Add(Me.Label5bottom)
+        Me.TabPage1titles.Controls.Add(Me.txtyaxis2)
+        Me.TabPage1titles.Controls.Add(Me.Label4right)
+        Me.TabPage1titles.Controls.Add(Me.TextBox5)
+        Me.TabPage1titles.Controls.Add(Me.Label3grsideleft)
+        Me.TabPage1titles.Controls.Add(Me.TextBox2)
+        Me.TabPage1titles.Controls.Add(Me.lbgraphtitle)
+        Me.TabPage1titles.Location = New System.Drawing.Point(4, 25)
+        Me.TabPage1titles.Margin = New System.Windows.Forms.Padding(4)
+        Me.TabPage1titles.Name = ResourceStrings.caq(634692447)
+        Me.TabPage1titles.Padding = New System.Windows.Forms.Padding(4)
+        Me.TabPage1titles.Size = New System.Drawing.Size(919, 419)
+        Me.TabPage1titles.TabIndex = 2
+        Me.TabPage1titles.Text = ResourceStrings.caq(634692418)
         '
         'LinkLabel5
         '
@@ -313,16 +313,16 @@ Partial Class frmGraphData
         Me.LinkLabel5.TabStop = True
         Me.LinkLabel5.Text = ResourceStrings.caq(634692380)
         '
-        'LinkLabel6
+        'lnky2axisfont
         '
-        Me.LinkLabel6.AutoSize = True
-        Me.LinkLabel6.Location = New System.Drawing.Point(761, 79)
-        Me.LinkLabel6.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.LinkLabel6.Name = ResourceStrings.caq(634692361)
-        Me.LinkLabel6.Size = New System.Drawing.Size(36, 17)
-        Me.LinkLabel6.TabIndex = 31
-        Me.LinkLabel6.TabStop = True
-        Me.LinkLabel6.Text = ResourceStrings.caq(634692380)
+        Me.lnky2axisfont.AutoSize = True
+        Me.lnky2axisfont.Location = New System.Drawing.Point(761, 79)
+        Me.lnky2axisfont.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lnky2axisfont.Name = ResourceStrings.caq(634692361)
+        Me.lnky2axisfont.Size = New System.Drawing.Size(36, 17)
+        Me.lnky2axisfont.TabIndex = 31
+        Me.lnky2axisfont.TabStop = True
+        Me.lnky2axisfont.Text = ResourceStrings.caq(634692380)
         '
         'LinkLabel7
         '
@@ -335,16 +335,16 @@ Partial Class frmGraphData
         Me.LinkLabel7.TabStop = True
         Me.LinkLabel7.Text = ResourceStrings.caq(634692380)
         '
-        'LinkLabel8
+        'lnktitlefont
         '
-        Me.LinkLabel8.AutoSize = True
-        Me.LinkLabel8.Location = New System.Drawing.Point(761, 18)
-        Me.LinkLabel8.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.LinkLabel8.Name = ResourceStrings.caq(634692574)
-        Me.LinkLabel8.Size = New System.Drawing.Size(36, 17)
-        Me.LinkLabel8.TabIndex = 29
-        Me.LinkLabel8.TabStop = True
-        Me.LinkLabel8.Text = ResourceStrings.caq(634692380)
+        Me.lnktitlefont.AutoSize = True
+        Me.lnktitlefont.Location = New System.Drawing.Point(761, 18)
+        Me.lnktitlefont.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lnktitlefont.Name = ResourceStrings.caq(634692574)
+        Me.lnktitlefont.Size = New System.Drawing.Size(36, 17)
+        Me.lnktitlefont.TabIndex = 29
+        Me.lnktitlefont.TabStop = True
+        Me.lnktitlefont.Text = ResourceStrings.caq(634692380)
         '
         'LinkLabel9
         '
@@ -357,16 +357,16 @@ Partial Class frmGraphData
         Me.LinkLabel9.TabStop = True
         Me.LinkLabel9.Text = ResourceStrings.caq(634692513)
         '
-        'LinkLabel10
+        'lnky2color
         '
-        Me.LinkLabel10.AutoSize = True
-        Me.LinkLabel10.Location = New System.Drawing.Point(604, 79)
-        Me.LinkLabel10.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.LinkLabel10.Name = ResourceStrings.caq(634692508)
-        Me.LinkLabel10.Size = New System.Drawing.Size(49, 17)
-        Me.LinkLabel10.TabIndex = 27
-        Me.LinkLabel10.TabStop = True
-        Me.LinkLabel10.Text = ResourceStrings.caq(634692513)
+        Me.lnky2color.AutoSize = True
+        Me.lnky2color.Location = New System.Drawing.Point(604, 79)
+        Me.lnky2color.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lnky2color.Name = ResourceStrings.caq(634692508)
+        Me.lnky2color.Size = New System.Drawing.Size(49, 17)
+        Me.lnky2color.TabIndex = 27
+        Me.lnky2color.TabStop = True
+        Me.lnky2color.Text = ResourceStrings.caq(634692513)
         '
         'LinkLabel11
         '
@@ -379,16 +379,16 @@ Partial Class frmGraphData
         Me.LinkLabel11.TabStop = True
         Me.LinkLabel11.Text = ResourceStrings.caq(634692513)
         '
-        'LinkLabel12
+        'lnktitlefontcolor
         '
-        Me.LinkLabel12.AutoSize = True
-        Me.LinkLabel12.Location = New System.Drawing.Point(604, 18)
-        Me.LinkLabel12.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.LinkLabel12.Name = ResourceStrings.caq(634692198)
-        Me.LinkLabel12.Size = New System.Drawing.Size(49, 17)
-        Me.LinkLabel12.TabIndex = 25
-        Me.LinkLabel12.TabStop = True
-        Me.LinkLabel12.Text = ResourceStrings.caq(634692513)
+        Me.lnktitlefontcolor.AutoSize = True
+        Me.lnktitlefontcolor.Location = New System.Drawing.Point(604, 18)
+        Me.lnktitlefontcolor.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lnktitlefontcolor.Name = ResourceStrings.caq(634692198)
+        Me.lnktitlefontcolor.Size = New System.Drawing.Size(49, 17)
+        Me.lnktitlefontcolor.TabIndex = 25
+        Me.lnktitlefontcolor.TabStop = True
+        Me.lnktitlefontcolor.Text = ResourceStrings.caq(634692513)
         '
         'TextBox3
         '
@@ -398,33 +398,33 @@ Partial Class frmGraphData
         Me.TextBox3.Size = New System.Drawing.Size(317, 22)
         Me.TextBox3.TabIndex = 11
         '
-        'Label13
+        'Label5bottom
         '
-        Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(11, 111)
-        Me.Label13.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label13.Name = ResourceStrings.caq(634692143)
-        Me.Label13.Size = New System.Drawing.Size(144, 17)
-        Me.Label13.TabIndex = 10
-        Me.Label13.Text = ResourceStrings.caq(634692124)
+        Me.Label5bottom.AutoSize = True
+        Me.Label5bottom.Location = New System.Drawing.Point(11, 111)
+        Me.Label5bottom.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label5bottom.Name = ResourceStrings.caq(634692143)
+        Me.Label5bottom.Size = New System.Drawing.Size(144, 17)
+        Me.Label5bottom.TabIndex = 10
+        Me.Label5bottom.Text = ResourceStrings.caq(634692124)
         '
-        'TextBox4
+        'txtyaxis2
         '
-        Me.TextBox4.Location = New System.Drawing.Point(277, 79)
-        Me.TextBox4.Margin = New System.Windows.Forms.Padding(4)
-        Me.TextBox4.Name = ResourceStrings.caq(634692351)
-        Me.TextBox4.Size = New System.Drawing.Size(317, 22)
-        Me.TextBox4.TabIndex = 9
+        Me.txtyaxis2.Location = New System.Drawing.Point(277, 79)
+        Me.txtyaxis2.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtyaxis2.Name = ResourceStrings.caq(634692351)
+        Me.txtyaxis2.Size = New System.Drawing.Size(317, 22)
+        Me.txtyaxis2.TabIndex = 9
         '
-        'Label14
+        'Label4right
         '
-        Me.Label14.AutoSize = True
-        Me.Label14.Location = New System.Drawing.Point(11, 79)
-        Me.Label14.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label14.Name = ResourceStrings.caq(634692315)
-        Me.Label14.Size = New System.Drawing.Size(129, 17)
-        Me.Label14.TabIndex = 8
-        Me.Label14.Text = ResourceStrings.caq(634692297)
+        Me.Label4right.AutoSize = True
+        Me.Label4right.Location = New System.Drawing.Point(11, 79)
+        Me.Label4right.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label4right.Name = ResourceStrings.caq(634692315)
+        Me.Label4right.Size = New System.Drawing.Size(129, 17)
+        Me.Label4right.TabIndex = 8
+        Me.Label4right.Text = ResourceStrings.caq(634692297)
         '
         'TextBox5
         '
@@ -434,15 +434,15 @@ Partial Class frmGraphData
         Me.TextBox5.Size = New System.Drawing.Size(317, 22)
         Me.TextBox5.TabIndex = 7
         '
-        'Label15
+        'Label3grsideleft
         '
-        Me.Label15.AutoSize = True
-        Me.Label15.Location = New System.Drawing.Point(11, 47)
-        Me.Label15.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label15.Name = ResourceStrings.caq(634692242)
-        Me.Label15.Size = New System.Drawing.Size(125, 17)
-        Me.Label15.TabIndex = 6
-        Me.Label15.Text = ResourceStrings.caq(634695035)
+        Me.Label3grsideleft.AutoSize = True
+        Me.Label3grsideleft.Location = New System.Drawing.Point(11, 47)
+        Me.Label3grsideleft.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label3grsideleft.Name = ResourceStrings.caq(634692242)
+        Me.Label3grsideleft.Size = New System.Drawing.Size(125, 17)
+        Me.Label3grsideleft.TabIndex = 6
+        Me.Label3grsideleft.Text = ResourceStrings.caq(634695035)
         '
         'TextBox2
         '
@@ -452,50 +452,50 @@ Partial Class frmGraphData
         Me.TextBox2.Size = New System.Drawing.Size(317, 22)
         Me.TextBox2.TabIndex = 5
         '
-        'Label12
+        'lbgraphtitle
         '
-        Me.Label12.AutoSize = True
-        Me.Label12.Location = New System.Drawing.Point(11, 15)
-        Me.Label12.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label12.Name = ResourceStrings.caq(634694985)
-        Me.Label12.Size = New System.Drawing.Size(121, 17)
-        Me.Label12.TabIndex = 4
-        Me.Label12.Text = ResourceStrings.caq(634694974)
+        Me.lbgraphtitle.AutoSize = True
+        Me.lbgraphtitle.Location = New System.Drawing.Point(11, 15)
+        Me.lbgraphtitle.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lbgraphtitle.Name = ResourceStrings.caq(634694985)
+        Me.lbgraphtitle.Size = New System.Drawing.Size(121, 17)
+        Me.lbgraphtitle.TabIndex = 4
+        Me.lbgraphtitle.Text = ResourceStrings.caq(634694974)
         '
-        'TabPage2
+        'TabPagegraphsettings
         '
-        Me.TabPage2.BackColor = System.Drawing.SystemColors.Window
-        Me.TabPage2.Controls.Add(Me.ShowGridCheckBox)
-        Me.TabPage2.Controls.Add(Me.ExtraDataCheckBox)
-        Me.TabPage2.Controls.Add(Me.NumericUpDown4)
-        Me.TabPage2.Controls.Add(Me.Label11)
-        Me.TabPage2.Controls.Add(Me.LinkLabel4)
-        Me.TabPage2.Controls.Add(Me.Label10)
-        Me.TabPage2.Controls.Add(Me.LinkLabel2)
-        Me.TabPage2.Controls.Add(Me.LinkLabel3)
-        Me.TabPage2.Controls.Add(Me.LinkLabel1)
-        Me.TabPage2.Controls.Add(Me.Label9)
-        Me.TabPage2.Controls.Add(Me.NumericUpDown1)
-        Me.TabPage2.Controls.Add(Me.NumericUpDown2)
-        Me.TabPage2.Controls.Add(Me.NumericUpDown3)
-        Me.TabPage2.Controls.Add(Me.Label3)
-        Me.TabPage2.Controls.Add(Me.Label4)
-        Me.TabPage2.Controls.Add(Me.Label5)
-        Me.TabPage2.Controls.Add(Me.Label6)
-        Me.TabPage2.Controls.Add(Me.Label7)
-        Me.TabPage2.Controls.Add(Me.Label8)
-        Me.TabPage2.Controls.Add(Me.ComboBox2)
-        Me.TabPage2.Controls.Add(Me.TextBox1)
-        Me.TabPage2.Controls.Add(Me.Label2)
-        Me.TabPage2.Controls.Add(Me.Label1)
-        Me.TabPage2.Controls.Add(Me.ComboBox1)
-        Me.TabPage2.Location = New System.Drawing.Point(4, 25)
-        Me.TabPage2.Margin = New System.Windows.Forms.Padding(4)
-        Me.TabPage2.Name = ResourceStrings.caq(634694948)
-        Me.TabPage2.Padding = New System.Windows.Forms.Padding(4)
-        Me.TabPage2.Size = New System.Drawing.Size(919, 419)
-        Me.TabPage2.TabIndex = 1
-        Me.TabPage2.Text = ResourceStrings.caq(634694913)
+        Me.TabPagegraphsettings.BackColor = System.Drawing.SystemColors.Window
+        Me.TabPagegraphsettings.Controls.Add(Me.ShowGridCheckBox)
+        Me.TabPagegraphsettings.Controls.Add(Me.ExtraDataCheckBox)
+        Me.TabPagegraphsettings.Controls.Add(Me.SeriesMarkerSizeBox)
+        Me.TabPagegraphsettings.Controls.Add(Me.Label2)
+        Me.TabPagegraphsettings.Controls.Add(Me.LinkLabel4)
+        Me.TabPagegraphsettings.Controls.Add(Me.lbmarkerpointcolour)
+        Me.TabPagegraphsettings.Controls.Add(Me.LinkLabel2)
+        Me.TabPagegraphsettings.Controls.Add(Me.LinkLabel3)
+        Me.TabPagegraphsettings.Controls.Add(Me.LinkLabel1)
+        Me.TabPagegraphsettings.Controls.Add(Me.Label2MarkerStyle)
+        Me.TabPagegraphsettings.Controls.Add(Me.NumericUpDown1)
+        Me.TabPagegraphsettings.Controls.Add(Me.NumericUpDown2)
+        Me.TabPagegraphsettings.Controls.Add(Me.NumericUpDown3)
+        Me.TabPagegraphsettings.Controls.Add(Me.Label7MarkerStep)
+        Me.TabPagegraphsettings.Controls.Add(Me.Label6MarkerBorderWidth)
+        Me.TabPagegraphsettings.Controls.Add(Me.lbMarkerBorderColor)
+        Me.TabPagegraphsettings.Controls.Add(Me.Label4Font)
+        Me.TabPagegraphsettings.Controls.Add(Me.Label3Color)
+        Me.TabPagegraphsettings.Controls.Add(Me.Label2BorderWidth)
+        Me.TabPagegraphsettings.Controls.Add(Me.ComboBox2)
+        Me.TabPagegraphsettings.Controls.Add(Me.TextBox1)
+        Me.TabPagegraphsettings.Controls.Add(Me.Label2xaxislb)
+        Me.TabPagegraphsettings.Controls.Add(Me.Label1)
+        Me.TabPagegraphsettings.Controls.Add(Me.SeriesComboBox)
+        Me.TabPagegraphsettings.Location = New System.Drawing.Point(4, 25)
+        Me.TabPagegraphsettings.Margin = New System.Windows.Forms.Padding(4)
+        Me.TabPagegraphsettings.Name = ResourceStrings.caq(634694948)
+        Me.TabPagegraphsettings.Padding = New System.Windows.Forms.Padding(4)
+        Me.TabPagegraphsettings.Size = New System.Drawing.Size(919, 419)
+        Me.TabPagegraphsettings.TabIndex = 1
+        Me.TabPagegraphsettings.Text = ResourceStrings.caq(634694913)
         '
         'ShowGridCheckBox
         '
@@ -517,23 +517,23 @@ Partial Class frmGraphData
         Me.ExtraDataCheckBox.Text = ResourceStrings.caq(634695095)
         Me.ExtraDataCheckBox.UseVisualStyleBackColor = True
         '
-        'NumericUpDown4
+        'SeriesMarkerSizeBox
         '
-        Me.NumericUpDown4.Location = New System.Drawing.Point(664, 312)
-        Me.NumericUpDown4.Margin = New System.Windows.Forms.Padding(4)
-        Me.NumericUpDown4.Name = ResourceStrings.caq(634695067)
-        Me.NumericUpDown4.Size = New System.Drawing.Size(116, 22)
-        Me.NumericUpDown4.TabIndex = 26
+        Me.SeriesMarkerSizeBox.Location = New System.Drawing.Point(664, 312)
+        Me.SeriesMarkerSizeBox.Margin = New System.Windows.Forms.Padding(4)
+        Me.SeriesMarkerSizeBox.Name = ResourceStrings.caq(634695067)
+        Me.SeriesMarkerSizeBox.Size = New System.Drawing.Size(116, 22)
+        Me.SeriesMarkerSizeBox.TabIndex = 26
         '
-        'Label11
+        'Label2
         '
-        Me.Label11.AutoSize = True
-        Me.Label11.Location = New System.Drawing.Point(408, 315)
-        Me.Label11.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label11.Name = ResourceStrings.caq(634684650)
-        Me.Label11.Size = New System.Drawing.Size(91, 17)
-        Me.Label11.TabIndex = 25
-        Me.Label11.Text = ResourceStrings.caq(634695055)
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(408, 315)
+        Me.Label2.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label2.Name = ResourceStrings.caq(634684650)
+        Me.Label2.Size = New System.Drawing.Size(91, 17)
+        Me.Label2.TabIndex = 25
+        Me.Label2.Text = ResourceStrings.caq(634695055)
         '
         'LinkLabel4
         '
@@ -546,15 +546,15 @@ Partial Class frmGraphData
         Me.LinkLabel4.TabStop = True
         Me.LinkLabel4.Text = ResourceStrings.caq(634694745)
         '
-        'Label10
+        'lbmarkerpointcolour
         '
-        Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(11, 285)
-        Me.Label10.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label10.Name = ResourceStrings.caq(634694722)
-        Me.Label10.Size = New System.Drawing.Size(133, 17)
-        Me.Label10.TabIndex = 23
-        Me.Label10.Text = ResourceStrings.caq(634694696)
+        Me.lbmarkerpointcolour.AutoSize = True
+        Me.lbmarkerpointcolour.Location = New System.Drawing.Point(11, 285)
+        Me.lbmarkerpointcolour.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lbmarkerpointcolour.Name = ResourceStrings.caq(634694722)
+        Me.lbmarkerpointcolour.Size = New System.Drawing.Size(133, 17)
+        Me.lbmarkerpointcolour.TabIndex = 23
+        Me.lbmarkerpointcolour.Text = ResourceStrings.caq(634694696)
         '
         'LinkLabel2
         '
@@ -589,15 +589,15 @@ Partial Class frmGraphData
         Me.LinkLabel1.TabStop = True
         Me.LinkLabel1.Text = ResourceStrings.caq(634694830)
         '
-        'Label9
+        'Label2MarkerStyle
         '
-        Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(12, 222)
-        Me.Label9.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label9.Name = ResourceStrings.caq(634694813)
-        Me.Label9.Size = New System.Drawing.Size(95, 17)
-        Me.Label9.TabIndex = 16
-        Me.Label9.Text = ResourceStrings.caq(634694789)
+        Me.Label2MarkerStyle.AutoSize = True
+        Me.Label2MarkerStyle.Location = New System.Drawing.Point(12, 222)
+        Me.Label2MarkerStyle.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label2MarkerStyle.Name = ResourceStrings.caq(634694813)
+        Me.Label2MarkerStyle.Size = New System.Drawing.Size(95, 17)
+        Me.Label2MarkerStyle.TabIndex = 16
+        Me.Label2MarkerStyle.Text = ResourceStrings.caq(634694789)
         '
         'NumericUpDown1
         '
@@ -627,65 +627,65 @@ Partial Class frmGraphData
         Me.NumericUpDown3.Size = New System.Drawing.Size(116, 22)
         Me.NumericUpDown3.TabIndex = 13
         '
-        'Label3
+        'Label7MarkerStep
         '
-        Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(12, 356)
-        Me.Label3.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label3.Name = ResourceStrings.caq(634695468)
-        Me.Label3.Size = New System.Drawing.Size(93, 17)
-        Me.Label3.TabIndex = 12
-        Me.Label3.Text = ResourceStrings.caq(634695445)
+        Me.Label7MarkerStep.AutoSize = True
+        Me.Label7MarkerStep.Location = New System.Drawing.Point(12, 356)
+        Me.Label7MarkerStep.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label7MarkerStep.Name = ResourceStrings.caq(634695468)
+        Me.Label7MarkerStep.Size = New System.Drawing.Size(93, 17)
+        Me.Label7MarkerStep.TabIndex = 12
+        Me.Label7MarkerStep.Text = ResourceStrings.caq(634695445)
         '
-        'Label4
+        'Label6MarkerBorderWidth
         '
-        Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(12, 326)
-        Me.Label4.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label4.Name = ResourceStrings.caq(634695673)
-        Me.Label4.Size = New System.Drawing.Size(147, 17)
-        Me.Label4.TabIndex = 11
-        Me.Label4.Text = ResourceStrings.caq(634695643)
+        Me.Label6MarkerBorderWidth.AutoSize = True
+        Me.Label6MarkerBorderWidth.Location = New System.Drawing.Point(12, 326)
+        Me.Label6MarkerBorderWidth.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label6MarkerBorderWidth.Name = ResourceStrings.caq(634695673)
+        Me.Label6MarkerBorderWidth.Size = New System.Drawing.Size(147, 17)
+        Me.Label6MarkerBorderWidth.TabIndex = 11
+        Me.Label6MarkerBorderWidth.Text = ResourceStrings.caq(634695643)
         '
-        'Label5
+        'lbMarkerBorderColor
         '
-        Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(11, 253)
-        Me.Label5.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label5.Name = ResourceStrings.caq(634695623)
-        Me.Label5.Size = New System.Drawing.Size(144, 17)
-        Me.Label5.TabIndex = 10
-        Me.Label5.Text = ResourceStrings.caq(634695597)
+        Me.lbMarkerBorderColor.AutoSize = True
+        Me.lbMarkerBorderColor.Location = New System.Drawing.Point(11, 253)
+        Me.lbMarkerBorderColor.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lbMarkerBorderColor.Name = ResourceStrings.caq(634695623)
+        Me.lbMarkerBorderColor.Size = New System.Drawing.Size(144, 17)
+        Me.lbMarkerBorderColor.TabIndex = 10
+        Me.lbMarkerBorderColor.Text = ResourceStrings.caq(634695597)
         '
-        'Label6
+        'Label4Font
         '
-        Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(12, 174)
-        Me.Label6.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label6.Name = ResourceStrings.caq(634695561)
-        Me.Label6.Size = New System.Drawing.Size(80, 17)
-        Me.Label6.TabIndex = 9
-        Me.Label6.Text = ResourceStrings.caq(634695288)
+        Me.Label4Font.AutoSize = True
+        Me.Label4Font.Location = New System.Drawing.Point(12, 174)
+        Me.Label4Font.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label4Font.Name = ResourceStrings.caq(634695561)
+        Me.Label4Font.Size = New System.Drawing.Size(80, 17)
+        Me.Label4Font.TabIndex = 9
+        Me.Label4Font.Text = ResourceStrings.caq(634695288)
         '
-        'Label7
+        'Label3Color
         '
-        Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(11, 143)
-        Me.Label7.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label7.Name = ResourceStrings.caq(634695277)
-        Me.Label7.Size = New System.Drawing.Size(85, 17)
-        Me.Label7.TabIndex = 8
-        Me.Label7.Text = ResourceStrings.caq(634695251)
+        Me.Label3Color.AutoSize = True
+        Me.Label3Color.Location = New System.Drawing.Point(11, 143)
+        Me.Label3Color.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label3Color.Name = ResourceStrings.caq(634695277)
+        Me.Label3Color.Size = New System.Drawing.Size(85, 17)
+        Me.Label3Color.TabIndex = 8
+        Me.Label3Color.Text = ResourceStrings.caq(634695251)
         '
-        'Label8
+        'Label2BorderWidth
         '
-        Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(12, 102)
-        Me.Label8.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label8.Name = ResourceStrings.caq(634695239)
-        Me.Label8.Size = New System.Drawing.Size(99, 17)
-        Me.Label8.TabIndex = 7
-        Me.Label8.Text = ResourceStrings.caq(634695215)
+        Me.Label2BorderWidth.AutoSize = True
+        Me.Label2BorderWidth.Location = New System.Drawing.Point(12, 102)
+        Me.Label2BorderWidth.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label2BorderWidth.Name = ResourceStrings.caq(634695239)
+        Me.Label2BorderWidth.Size = New System.Drawing.Size(99, 17)
+        Me.Label2BorderWidth.TabIndex = 7
+        Me.Label2BorderWidth.Text = ResourceStrings.caq(634695215)
         '
         'ComboBox2
         '
@@ -704,15 +704,15 @@ Partial Class frmGraphData
         Me.TextBox1.Size = New System.Drawing.Size(196, 22)
         Me.TextBox1.TabIndex = 3
         '
-        'Label2
+        'Label2xaxislb
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(12, 70)
-        Me.Label2.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.Label2.Name = ResourceStrings.caq(634695407)
-        Me.Label2.Size = New System.Drawing.Size(89, 17)
-        Me.Label2.TabIndex = 2
-        Me.Label2.Text = ResourceStrings.caq(634695379)
+        Me.Label2xaxislb.AutoSize = True
+        Me.Label2xaxislb.Location = New System.Drawing.Point(12, 70)
+        Me.Label2xaxislb.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label2xaxislb.Name = ResourceStrings.caq(634695407)
+        Me.Label2xaxislb.Size = New System.Drawing.Size(89, 17)
+        Me.Label2xaxislb.TabIndex = 2
+        Me.Label2xaxislb.Text = ResourceStrings.caq(634695379)
         '
         'Label1
         '
@@ -724,14 +724,14 @@ Partial Class frmGraphData
         Me.Label1.TabIndex = 1
         Me.Label1.Text = ResourceStrings.caq(634695367)
         '
-        'ComboBox1
+        'SeriesComboBox
         '
-        Me.ComboBox1.FormattingEnabled = True
-        Me.ComboBox1.Location = New System.Drawing.Point(279, 22)
-        Me.ComboBox1.Margin = New System.Windows.Forms.Padding(4)
-        Me.ComboBox1.Name = ResourceStrings.caq(634695343)
-        Me.ComboBox1.Size = New System.Drawing.Size(356, 24)
-        Me.ComboBox1.TabIndex = 0
+        Me.SeriesComboBox.FormattingEnabled = True
+        Me.SeriesComboBox.Location = New System.Drawing.Point(279, 22)
+        Me.SeriesComboBox.Margin = New System.Windows.Forms.Padding(4)
+        Me.SeriesComboBox.Name = ResourceStrings.caq(634695343)
+        Me.SeriesComboBox.Size = New System.Drawing.Size(356, 24)
+        Me.SeriesComboBox.TabIndex = 0
         '
         'OptionsTab
         '
@@ -754,7 +754,7 @@ Partial Class frmGraphData
         Me.OptionsTab.Controls.Add(Me.AxisNameLabel)
         Me.OptionsTab.Controls.Add(Me.AxisUnitLabel)
         Me.OptionsTab.Controls.Add(Me.SeriesNameLabel)
-        Me.OptionsTab.Controls.Add(Me.Label16)
+        Me.OptionsTab.Controls.Add(Me.GraphLabel6)
         Me.OptionsTab.Controls.Add(Me.StepSizeBox)
         Me.OptionsTab.Controls.Add(Me.NoteLabel)
         Me.OptionsTab.Controls.Add(Me.ScaleBox)
@@ -933,14 +933,14 @@ Partial Class frmGraphData
         Me.SeriesNameLabel.TabIndex = 45
         Me.SeriesNameLabel.Text = ResourceStrings.caq(634694518)
         '
-        'Label16
+        'GraphLabel6
         '
-        Me.Label16.AutoSize = True
-        Me.Label16.Location = New System.Drawing.Point(52, 273)
-        Me.Label16.Name = ResourceStrings.caq(634694497)
-        Me.Label16.Size = New System.Drawing.Size(28, 17)
-        Me.Label16.TabIndex = 43
-        Me.Label16.Text = ResourceStrings.caq(634694492)
+        Me.GraphLabel6.AutoSize = True
+        Me.GraphLabel6.Location = New System.Drawing.Point(52, 273)
+        Me.GraphLabel6.Name = ResourceStrings.caq(634694497)
+        Me.GraphLabel6.Size = New System.Drawing.Size(28, 17)
+        Me.GraphLabel6.TabIndex = 43
+        Me.GraphLabel6.Text = ResourceStrings.caq(634694492)
         '
         'StepSizeBox
         '
@@ -973,23 +973,23 @@ Partial Class frmGraphData
         Me.ScaleBox.TabIndex = 48
         Me.ScaleBox.Value = New Decimal(New Integer() {1, 0, 0, 65536})
         '
-        'ContextMenu1
+        'ContextMenuStrip1graphs
         '
-        Me.ContextMenu1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem1, Me.Separator1, Me.ImportMenuItem, Me.MenuItem7, Me.Separator2, Me.MenuItem4, Me.Separator3, Me.MenuItem2, Me.MenuItem3, Me.MenuItem5, Me.MenuItem6, Me.ExportMenuItem})
-        Me.ContextMenu1.Name = ResourceStrings.caq(634694430)
-        Me.ContextMenu1.Size = New System.Drawing.Size(220, 238)
+        Me.ContextMenuStrip1graphs.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1plotgraph, Me.ToolStripSeparator1, Me.ImportMenuItem, Me.PasteClipboardDataToolStripMenuItem, Me.ToolStripSeparator2, Me.ToolStripMenuItem1cleardata, Me.ToolStripSeparator3, Me.ToolStripMenuItem1deleterow, Me.ToolStripMenuItem1deletecolumn, Me.InsertRowToolStripMenuItem, Me.AddNewColumnToolStripMenuItem, Me.ExportMenuItem})
+        Me.ContextMenuStrip1graphs.Name = ResourceStrings.caq(634694430)
+        Me.ContextMenuStrip1graphs.Size = New System.Drawing.Size(220, 238)
         '
-        'MenuItem1
+        'ToolStripMenuItem1plotgraph
         '
-        Me.MenuItem1.Name = ResourceStrings.caq(634694648)
-        Me.MenuItem1.Size = New System.Drawing.Size(219, 24)
-        Me.MenuItem1.Text = ResourceStrings.caq(634694622)
-        Me.MenuItem1.ToolTipText = ResourceStrings.caq(634694605)
+        Me.ToolStripMenuItem1plotgraph.Name = ResourceStrings.caq(634694648)
+        Me.ToolStripMenuItem1plotgraph.Size = New System.Drawing.Size(219, 24)
+        Me.ToolStripMenuItem1plotgraph.Text = ResourceStrings.caq(634694622)
+        Me.ToolStripMenuItem1plotgraph.ToolTipText = ResourceStrings.caq(634694605)
         '
-        'Separator1
+        'ToolStripSeparator1
         '
-        Me.Separator1.Name = ResourceStrings.caq(634694562)
-        Me.Separator1.Size = New System.Drawing.Size(216, 6)
+        Me.ToolStripSeparator1.Name = ResourceStrings.caq(634694562)
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(216, 6)
         '
         'ImportMenuItem
         '
@@ -997,54 +997,54 @@ Partial Class frmGraphData
         Me.ImportMenuItem.Size = New System.Drawing.Size(219, 24)
         Me.ImportMenuItem.Text = ResourceStrings.caq(634694241)
         '
-        'MenuItem7
+        'PasteClipboardDataToolStripMenuItem
         '
-        Me.MenuItem7.Name = ResourceStrings.caq(634694217)
-        Me.MenuItem7.Size = New System.Drawing.Size(219, 24)
-        Me.MenuItem7.Text = ResourceStrings.caq(634694183)
+        Me.PasteClipboardDataToolStripMenuItem.Name = ResourceStrings.caq(634694217)
+        Me.PasteClipboardDataToolStripMenuItem.Size = New System.Drawing.Size(219, 24)
+        Me.PasteClipboardDataToolStripMenuItem.Text = ResourceStrings.caq(634694183)
         '
-        'Separator2
+        'ToolStripSeparator2
         '
-        Me.Separator2.Name = ResourceStrings.caq(634694156)
-        Me.Separator2.Size = New System.Drawing.Size(216, 6)
+        Me.ToolStripSeparator2.Name = ResourceStrings.caq(634694156)
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(216, 6)
         '
-        'MenuItem4
+        'ToolStripMenuItem1cleardata
         '
-        Me.MenuItem4.Name = ResourceStrings.caq(634694378)
-        Me.MenuItem4.Size = New System.Drawing.Size(219, 24)
-        Me.MenuItem4.Text = ResourceStrings.caq(634694344)
-        Me.MenuItem4.ToolTipText = ResourceStrings.caq(634694334)
+        Me.ToolStripMenuItem1cleardata.Name = ResourceStrings.caq(634694378)
+        Me.ToolStripMenuItem1cleardata.Size = New System.Drawing.Size(219, 24)
+        Me.ToolStripMenuItem1cleardata.Text = ResourceStrings.caq(634694344)
+        Me.ToolStripMenuItem1cleardata.ToolTipText = ResourceStrings.caq(634694334)
         '
-        'Separator3
+        'ToolStripSeparator3
         '
-        Me.Separator3.Name = ResourceStrings.caq(634694299)
-        Me.Separator3.Size = New System.Drawing.Size(216, 6)
+        Me.ToolStripSeparator3.Name = ResourceStrings.caq(634694299)
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(216, 6)
         '
-        'MenuItem2
+        'ToolStripMenuItem1deleterow
         '
-        Me.MenuItem2.Name = ResourceStrings.caq(634694273)
-        Me.MenuItem2.Size = New System.Drawing.Size(219, 24)
-        Me.MenuItem2.Text = ResourceStrings.caq(634697063)
-        Me.MenuItem2.ToolTipText = ResourceStrings.caq(634697046)
+        Me.ToolStripMenuItem1deleterow.Name = ResourceStrings.caq(634694273)
+        Me.ToolStripMenuItem1deleterow.Size = New System.Drawing.Size(219, 24)
+        Me.ToolStripMenuItem1deleterow.Text = ResourceStrings.caq(634697063)
+        Me.ToolStripMenuItem1deleterow.ToolTipText = ResourceStrings.caq(634697046)
         '
-        'MenuItem3
+        'ToolStripMenuItem1deletecolumn
         '
-        Me.MenuItem3.Name = ResourceStrings.caq(634697003)
-        Me.MenuItem3.Size = New System.Drawing.Size(219, 24)
-        Me.MenuItem3.Text = ResourceStrings.caq(634696974)
-        Me.MenuItem3.ToolTipText = ResourceStrings.caq(634697202)
+        Me.ToolStripMenuItem1deletecolumn.Name = ResourceStrings.caq(634697003)
+        Me.ToolStripMenuItem1deletecolumn.Size = New System.Drawing.Size(219, 24)
+        Me.ToolStripMenuItem1deletecolumn.Text = ResourceStrings.caq(634696974)
+        Me.ToolStripMenuItem1deletecolumn.ToolTipText = ResourceStrings.caq(634697202)
         '
-        'MenuItem5
+        'InsertRowToolStripMenuItem
         '
-        Me.MenuItem5.Name = ResourceStrings.caq(634697169)
-        Me.MenuItem5.Size = New System.Drawing.Size(219, 24)
-        Me.MenuItem5.Text = ResourceStrings.caq(634697136)
+        Me.InsertRowToolStripMenuItem.Name = ResourceStrings.caq(634697169)
+        Me.InsertRowToolStripMenuItem.Size = New System.Drawing.Size(219, 24)
+        Me.InsertRowToolStripMenuItem.Text = ResourceStrings.caq(634697136)
         '
-        'MenuItem6
+        'AddNewColumnToolStripMenuItem
         '
-        Me.MenuItem6.Name = ResourceStrings.caq(634697126)
-        Me.MenuItem6.Size = New System.Drawing.Size(219, 24)
-        Me.MenuItem6.Text = ResourceStrings.caq(634696826)
+        Me.AddNewColumnToolStripMenuItem.Name = ResourceStrings.caq(634697126)
+        Me.AddNewColumnToolStripMenuItem.Size = New System.Drawing.Size(219, 24)
+        Me.AddNewColumnToolStripMenuItem.Text = ResourceStrings.caq(634696826)
         '
         'ExportMenuItem
         '
@@ -1057,9 +1057,9 @@ Partial Class frmGraphData
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(927, 473)
-        Me.ContextMenuStrip = Me.ContextMenu1
-        Me.Controls.Add(Me.MainTabControl)
-        Me.Controls.Add(Me.MainToolStrip)
+        Me.ContextMenuStrip = Me.ContextMenuStrip1graphs
+        Me.Controls.Add(Me.GraphEditTabControl)
+        Me.Controls.Add(Me.ToolStrip1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject(ResourceStrings.caq(634683753)), System.Drawing.Icon)
         Me.Margin = New System.Windows.Forms.Padding(4)
@@ -1067,17 +1067,17 @@ Partial Class frmGraphData
         Me.MinimizeBox = False
         Me.Name = ResourceStrings.caq(634696752)
         Me.Text = ResourceStrings.caq(634696741)
-        Me.MainToolStrip.ResumeLayout(False)
-        Me.MainToolStrip.PerformLayout()
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
         CType(Me.graphdataview, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.MainTabControl.ResumeLayout(False)
-        Me.TabPage1.ResumeLayout(False)
-        Me.TabPage1.PerformLayout()
-        Me.TabPage3.ResumeLayout(False)
-        Me.TabPage3.PerformLayout()
-        Me.TabPage2.ResumeLayout(False)
-        Me.TabPage2.PerformLayout()
-        CType(Me.NumericUpDown4, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GraphEditTabControl.ResumeLayout(False)
+        Me.TabPagegraphdata.ResumeLayout(False)
+        Me.TabPagegraphdata.PerformLayout()
+        Me.TabPage1titles.ResumeLayout(False)
+        Me.TabPage1titles.PerformLayout()
+        Me.TabPagegraphsettings.ResumeLayout(False)
+        Me.TabPagegraphsettings.PerformLayout()
+        CType(Me.SeriesMarkerSizeBox, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.NumericUpDown2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.NumericUpDown3, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1092,7 +1092,7 @@ Partial Class frmGraphData
         CType(Me.AxisOffsetBox, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.StepSizeBox, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ScaleBox, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.ContextMenu1.ResumeLayout(False)
+        Me.ContextMenuStrip1graphs.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

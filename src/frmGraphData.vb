@@ -18,49 +18,49 @@ Partial Public Class frmGraphData
     Friend WithEvents ToolStripcleardata As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStrippastedata As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripbtnplotdata As System.Windows.Forms.ToolStripButton
-    Friend WithEvents CheckBoxlegenddata As System.Windows.Forms.CheckBox
-    Friend WithEvents tabgraphsettings As System.Windows.Forms.TabControl
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GraphEditTabControl As System.Windows.Forms.TabControl
     Friend WithEvents TabPagegraphdata As System.Windows.Forms.TabPage
     Friend WithEvents TabPagegraphsettings As System.Windows.Forms.TabPage
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents ComboBox1series As System.Windows.Forms.ComboBox
-    Friend WithEvents TextBox1xaxistb As System.Windows.Forms.TextBox
+    Friend WithEvents SeriesComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents Label2xaxislb As System.Windows.Forms.Label
-    Friend WithEvents cmdmarkerstyle As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
     Friend WithEvents Label7MarkerStep As System.Windows.Forms.Label
     Friend WithEvents Label6MarkerBorderWidth As System.Windows.Forms.Label
     Friend WithEvents lbMarkerBorderColor As System.Windows.Forms.Label
     Friend WithEvents Label4Font As System.Windows.Forms.Label
     Friend WithEvents Label3Color As System.Windows.Forms.Label
     Friend WithEvents Label2BorderWidth As System.Windows.Forms.Label
-    Friend WithEvents nummarkerstep As System.Windows.Forms.NumericUpDown
-    Friend WithEvents nummarkerborderwidth As System.Windows.Forms.NumericUpDown
-    Friend WithEvents numborderwidth As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown3 As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label2MarkerStyle As System.Windows.Forms.Label
-    Friend WithEvents llpointcolor As System.Windows.Forms.LinkLabel
-    Friend WithEvents llmarkerbordercolor As System.Windows.Forms.LinkLabel
-    Friend WithEvents llpointfont As System.Windows.Forms.LinkLabel
-    Friend WithEvents llmarkerpointcolour As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel4 As System.Windows.Forms.LinkLabel
     Friend WithEvents lbmarkerpointcolour As System.Windows.Forms.Label
-    Friend WithEvents nummarkersize As System.Windows.Forms.NumericUpDown
+    Friend WithEvents SeriesMarkerSizeBox As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents TabPage1titles As System.Windows.Forms.TabPage
-    Friend WithEvents txtboxgraphtitle As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents lbgraphtitle As System.Windows.Forms.Label
-    Friend WithEvents txtboxgraphtitlebottom As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
     Friend WithEvents Label5bottom As System.Windows.Forms.Label
-    Friend WithEvents txtboxgraphtitleright As System.Windows.Forms.TextBox
+    Friend WithEvents txtyaxis2 As System.Windows.Forms.TextBox
     Friend WithEvents Label4right As System.Windows.Forms.Label
-    Friend WithEvents txtboxgraphtitleleft As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
     Friend WithEvents Label3grsideleft As System.Windows.Forms.Label
-    Friend WithEvents LinkLabel5bottomfont As System.Windows.Forms.LinkLabel
-    Friend WithEvents LinkLabel6rightfont As System.Windows.Forms.LinkLabel
-    Friend WithEvents LinkLabel7leftfont As System.Windows.Forms.LinkLabel
-    Friend WithEvents LinkLabel8topfont As System.Windows.Forms.LinkLabel
-    Friend WithEvents LinkLabel1bottomcolour As System.Windows.Forms.LinkLabel
-    Friend WithEvents LinkLabel2rightcolour As System.Windows.Forms.LinkLabel
-    Friend WithEvents LinkLabel3leftcolor As System.Windows.Forms.LinkLabel
-    Friend WithEvents LinkLabel4topcolour As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel5 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnky2axisfont As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel7 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnktitlefont As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel9 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnky2color As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel11 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnktitlefontcolor As System.Windows.Forms.LinkLabel
     Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ContextMenuStrip1graphs As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents ToolStripMenuItem1plotgraph As System.Windows.Forms.ToolStripMenuItem
@@ -75,34 +75,6 @@ Partial Public Class frmGraphData
     Friend WithEvents ToolStripButton1insertrow As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton2insertcolumn As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents chkgraph3d As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox1graphxvalues As System.Windows.Forms.CheckBox
-    Friend WithEvents TabPage1pregraphs As System.Windows.Forms.TabPage
-    Friend WithEvents lbgrapheq As System.Windows.Forms.Label
-    Friend WithEvents Labgraphtype As System.Windows.Forms.Label
-    Friend WithEvents nNum4 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents nNum6 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents nNum3 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents minxaxis As System.Windows.Forms.NumericUpDown
-    Friend WithEvents nNum2 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents nNum5 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents nNum1 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents labminx As System.Windows.Forms.Label
-    Friend WithEvents labmaxx As System.Windows.Forms.Label
-    Friend WithEvents labstep As System.Windows.Forms.Label
-    Friend WithEvents labgr6 As System.Windows.Forms.Label
-    Friend WithEvents maxxaxis As System.Windows.Forms.NumericUpDown
-    Friend WithEvents labgr5 As System.Windows.Forms.Label
-    Friend WithEvents numstep As System.Windows.Forms.NumericUpDown
-    Friend WithEvents labgr4 As System.Windows.Forms.Label
-    Friend WithEvents labgr3 As System.Windows.Forms.Label
-    Friend WithEvents labgr2 As System.Windows.Forms.Label
-    Friend WithEvents labgr1 As System.Windows.Forms.Label
-    Friend WithEvents btnaddgraph As System.Windows.Forms.Button
-    Friend WithEvents chkcleargraphdata As System.Windows.Forms.CheckBox
-    Friend WithEvents PasteRowsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CopyToClipboardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents chknewchartarea As System.Windows.Forms.CheckBox
 
 #Region "graph data grid properties"
 

@@ -14,16 +14,16 @@ Public Class frmgraphdisplay
     End Sub
 
     ''' <summary>
-    ''' Apply edits point tempglobal2 of the last series and keeps the dialog open. An empty box
+    ''' Apply edits point tempglobal2 of the clicked series and keeps the dialog open. An empty box
     ''' leaves its value unchanged; non-numeric text throws on conversion.
     ''' </summary>
     Sub triggerapplygraph(ByVal sender As Object, ByVal e As EventArgs) Handles ApplyGraphButton.Click
         If XValueTextBox.Text.ToString <> String.Empty Then
-            MainForm.DefInstance.GraphChart.Series(MainForm.DefInstance.GraphChart.Series.Count - 1).Points(tempglobal2).XValue = XValueTextBox.Text
+            MainForm.DefInstance.GraphChart.Series(ChartMenuHandlers.CurrentLabel).Points(tempglobal2).XValue = XValueTextBox.Text
         End If
 
         If YValueTextBox.Text.ToString <> String.Empty Then
-            MainForm.DefInstance.GraphChart.Series(MainForm.DefInstance.GraphChart.Series.Count - 1).Points(tempglobal2).YValues(0) = YValueTextBox.Text
+            MainForm.DefInstance.GraphChart.Series(ChartMenuHandlers.CurrentLabel).Points(tempglobal2).YValues(0) = YValueTextBox.Text
         End If
     End Sub
 
@@ -36,6 +36,7 @@ Public Class frmgraphdisplay
 
         SeriesValueLabel.Text = ChartMenuHandlers.CurrentLabel
         ChartAreaValueLabel.Text = ChartMenuHandlers.chrtre
+        tempglobal2 = CInt(ChartMenuHandlers.ZeroValueText)
     End Sub
 
 End Class

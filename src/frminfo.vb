@@ -17,9 +17,9 @@ Public Class frminfo
                 ' Every selected playlist row must have at least four subitems, or reading index 3
                 ' throws.
                 tempRow = listviewvar.SelectedItems.Item(idxCount).SubItems.Item(3).Text
-                temp.Add(tempRow & ": " & row)
+                temp.Add(tempRow & "\" & row)
             Next
-            MediaPlayerUtils.GetWinFileDetails(temp, infoListView, LabTotalTimeLabel)
+            MediaPlayerUtils.updatelistviewplaylistboxwithlist(temp, infoListView, LabTotalTimeLabel)
         Else
             MsgBox("No row info selected", MsgBoxStyle.Information, "Select Atleast One")
             ' With no selection, the window closes from Load before anything is filled in.

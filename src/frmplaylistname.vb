@@ -20,13 +20,13 @@ Public Class frmplaylistname
 
                     ' Without a selection the list stays empty, and CreatePlaylist still runs with
                     ' it.
-                    If MainForm.DefInstance.ActionButton.SelectedItems.Count > 0 Then
+                    If MainForm.DefInstance.MusicListView.SelectedItems.Count > 0 Then
 
-                        For intcount = 0 To MainForm.DefInstance.ActionButton.SelectedItems.Count - 1
+                        For intcount = 0 To MainForm.DefInstance.MusicListView.SelectedItems.Count - 1
 
-                            playlistname = MainForm.DefInstance.ActionButton.SelectedItems(intcount).Text
+                            playlistname = MainForm.DefInstance.MusicListView.SelectedItems(intcount).Text
 
-                            selectedplayfilesdirectory = MainForm.DefInstance.ActionButton.SelectedItems(intcount).SubItems(3).Text
+                            selectedplayfilesdirectory = MainForm.DefInstance.MusicListView.SelectedItems(intcount).SubItems(3).Text
 
                             ' Stored as directory^filename; the directory comes from sub-item 3 of
                             ' the main list's item.

@@ -11,7 +11,7 @@ Partial Class frmsolutions
 
     Private components As System.ComponentModel.IContainer
     Friend WithEvents Answer2Label As System.Windows.Forms.Label
-    Friend WithEvents lab_ans_3 As System.Windows.Forms.Label
+    Friend WithEvents Answer3Label As System.Windows.Forms.Label
     Friend WithEvents Answer4Label As System.Windows.Forms.Label
     Friend WithEvents Answer5Label As System.Windows.Forms.Label
     Friend WithEvents SolveButton As System.Windows.Forms.Button
@@ -32,7 +32,7 @@ Partial Class frmsolutions
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmsolutions))
         Me.lab_ans_1 = New System.Windows.Forms.Label()
         Me.Answer2Label = New System.Windows.Forms.Label()
-        Me.lab_ans_3 = New System.Windows.Forms.Label()
+        Me.Answer3Label = New System.Windows.Forms.Label()
         Me.Answer4Label = New System.Windows.Forms.Label()
         Me.Answer5Label = New System.Windows.Forms.Label()
         Me.Answer6Label = New System.Windows.Forms.Label()
@@ -66,14 +66,14 @@ Partial Class frmsolutions
         Me.Answer2Label.TabIndex = 1
         Me.Answer2Label.Text = ResourceStrings.caq(634684650)
         '
-        'lab_ans_3
+        'Answer3Label
         '
-        Me.lab_ans_3.BackColor = System.Drawing.SystemColors.Window
-        Me.lab_ans_3.Location = New System.Drawing.Point(8, 189)
-        Me.lab_ans_3.Name = ResourceStrings.caq(634702488)
-        Me.lab_ans_3.Size = New System.Drawing.Size(286, 33)
-        Me.lab_ans_3.TabIndex = 2
-        Me.lab_ans_3.Text = ResourceStrings.caq(634684433)
+        Me.Answer3Label.BackColor = System.Drawing.SystemColors.Window
+        Me.Answer3Label.Location = New System.Drawing.Point(8, 189)
+        Me.Answer3Label.Name = ResourceStrings.caq(634702488)
+        Me.Answer3Label.Size = New System.Drawing.Size(286, 33)
+        Me.Answer3Label.TabIndex = 2
+        Me.Answer3Label.Text = ResourceStrings.caq(634684433)
         '
         'Answer4Label
         '
@@ -212,7 +212,7 @@ Partial Class frmsolutions
         Me.Controls.Add(Me.Answer6Label)
         Me.Controls.Add(Me.Answer5Label)
         Me.Controls.Add(Me.Answer4Label)
-        Me.Controls.Add(Me.lab_ans_3)
+        Me.Controls.Add(Me.Answer3Label)
         Me.Controls.Add(Me.Answer2Label)
         Me.Controls.Add(Me.lab_ans_1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D

@@ -125,7 +125,7 @@ Namespace Global.AxWMPLib
         Private ReadOnly _controls As PlayerControls
         Private ReadOnly _library As New Library
         Private ReadOnly _settings As New PlayerSettings
-        Private ReadOnly _cdroms As New CdromCollection
+        Private ReadOnly _cdroms As New NoDrives
         Private _playlist As WMPLib.IWMPPlaylist
         Private _current As WMPLib.IWMPMedia
         Private _state As WMPLib.WMPPlayState = WMPLib.WMPPlayState.wmppsUndefined
@@ -435,7 +435,7 @@ Namespace Global.AxWMPLib
         End Class
 
         ''' <summary>No CD-ROM drive is found on this machine, so the collection is empty.</summary>
-        Private NotInheritable Class CdromCollection
+        Private NotInheritable Class NoDrives
             Implements WMPLib.IWMPCdromCollection
 
             Public ReadOnly Property count As Integer Implements WMPLib.IWMPCdromCollection.count

@@ -1,0 +1,233 @@
+Imports System.Reflection
+Imports WindowsApplication4
+
+''' <summary>
+''' The formula jobs of the main window, driven through its own controls: the equations page
+''' brings the formula tree, a picked formula lays out its input boxes, the calculate button solves
+''' it; the expression calculator's buttons; the number format dialog. Message boxes and other
+''' modal forms are closed as they come up, so no test waits on a dialog.
+''' </summary>
+<Collection("MainForm")>
+Public Class FormulaTests
+
+    Private ReadOnly main As MainForm = MainForm.DefInstance
+
+    Private Shared Sub Click(ByVal target As Object)
+        target.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {GetType(EventArgs)}, Nothing).Invoke(target, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Runs the action and returns the modal forms it showed, closing each.</summary>
+    Private Shared Function Modals(ByVal action As Action) As List(Of Form)
+        Dim seen As New List(Of Form)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.Modal Then
+                                       seen.Add(f)
+                                       f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return seen
+    End Function
+
+    ''' <summary>Shows the window on the equations page, which builds the formula tree.</summary>
+    Private Sub OpenEquations()
+        Modals(Sub() main.Show())
+        main.tabmain.SelectedTab = main.Tabunits
+        main.tabmain.SelectedTab = main.Tabequations
+    End Sub
+
+    ''' <summary>Picks item index of group parent in the formula tree, as a click does.</summary>
+    Private Function Pick(ByVal parent As Integer, ByVal index As Integer) As List(Of Form)
+        Return Modals(Sub() main.treeView1.SelectedNode = main.treeView1.Nodes(parent).Nodes(index))
+    End Function
+
+    Private Sub Unknown(ByVal first As Boolean, ByVal second As Boolean)
+        FormulaSolver.SolveForFirst = first : FormulaSolver.SolveForSecond = second
+        FormulaSolver.SolveForThird = False : FormulaSolver.SolveForFourth = False : FormulaSolver.SolveForFifth = False
+    End Sub
+
+    <Fact>
+    Public Sub EquationsPageShowsTheFormulaTree()
+        OpenEquations()
+        Assert.Equal(ResourceStrings.GetString(634753100), FormulaSolver.StartPage)
+        Assert.Equal(37, main.treeView1.Nodes.Count)
+        Assert.Equal(ResourceStrings.caq(634724622), main.treeView1.Nodes(32).Nodes(11).Text)
+        main.tabmain.SelectedTab = main.Tabunits
+        Assert.Equal(ResourceStrings.GetString(634753076), FormulaSolver.StartPage)
+    End Sub
+
+    <Fact>
+    Public Sub FirstFormulaShowsItsBoxesAndSolvesWithSteps()
+        Dim format As String = FormulaSolver.NumberFormat
+        FormulaSolver.NumberFormat = "0.###"
+        Try
+            OpenEquations()
+            Pick(32, 11)
+            ' Four captioned boxes: the first term, the coefficient, and the two points.
+            Assert.Equal(ResourceStrings.caq(634727687), main.EquationLabel2.Text)
+            Assert.Equal(ResourceStrings.caq(634727811), main.LabelTen.Text)
+            Assert.True(main.EquationInput3.Visible)
+            main.EquationInput10.Text = "10"
+            main.EquationInput1.Text = "0.001"
+            main.EquationInput2.Text = "20"
+            main.EquationInput3.Text = "120"
+            Modals(Sub() Click(main.CalculateButton))
+            ' 10 * (1 + 0.001 * (120 - 20)): the difference 100, then 11.
+            Assert.Equal("100", frmsolutions.DefInstance.AnswerPrs7Label.Text)
+            Assert.Equal(ResourceStrings.caq(634728288) & " + 100", main.lab_ans_11.Text)
+            Assert.Equal(ResourceStrings.caq(634728255) & " + 11", main.lab_ans_prs_81.Text)
+        Finally
+            FormulaSolver.NumberFormat = format
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NumericFormulaSolvesForTheChosenUnknown()
+        Dim format As String = FormulaSolver.NumberFormat
+        FormulaSolver.NumberFormat = "0.###"
+        Try
+            OpenEquations()
+            ' Group 12, eighth item: SetStepLabels 8 and RecalculateValue 44, three boxes.
+            Pick(12, 7)
+            Assert.True(main.EquationInput2.Visible)
+            Assert.Equal(ResourceStrings.GetString(634882439), main.EquationLabel2.Text)
+            Unknown(True, False)
+            main.EquationInput10.Text = String.Empty
+            main.EquationInput1.Text = "3"
+            main.EquationInput2.Text = "4"
+            Modals(Sub() Click(main.CalculateButton))
+            Assert.Equal("12", main.EquationInput10.Text)
+            Unknown(False, True)
+            main.EquationInput1.Text = String.Empty
+            Modals(Sub() Click(main.CalculateButton))
+            Assert.Equal("3", main.EquationInput1.Text)
+        Finally
+            Unknown(False, False)
+            FormulaSolver.NumberFormat = format
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ALetterInABoxShowsTheErrorInTheAnswers()
+        OpenEquations()
+        Pick(32, 11)
+        main.EquationInput10.Text = "10"
+        main.EquationInput1.Text = "x"
+        main.EquationInput2.Text = "20"
+        main.EquationInput3.Text = "120"
+        Modals(Sub() Click(main.CalculateButton))
+        Assert.Equal(ResourceStrings.caq(634906204), main.lab_ans_11.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyBoxCountsAsZero()
+        Dim format As String = FormulaSolver.NumberFormat
+        FormulaSolver.NumberFormat = "0.###"
+        Try
+            OpenEquations()
+            Pick(32, 11)
+            main.EquationInput10.Text = "10"
+            main.EquationInput1.Text = "0.001"
+            main.EquationInput2.Text = String.Empty
+            main.EquationInput3.Text = "120"
+            Modals(Sub() Click(main.CalculateButton))
+            ' 10 * (1 + 0.001 * 120)
+            Assert.Equal(ResourceStrings.caq(634728255) & " + 11.2", main.lab_ans_prs_81.Text)
+        Finally
+            FormulaSolver.NumberFormat = format
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ItemsWithoutASolverChangeNoBox()
+        OpenEquations()
+        ' Group 12, items 18 to 22 have a layout but no solver of the same shape.
+        Pick(12, 18)
+        Unknown(True, False)
+        Try
+            main.EquationInput10.Text = "unchanged"
+            main.EquationInput1.Text = "1"
+            Modals(Sub() Click(main.CalculateButton))
+            Assert.Equal("unchanged", main.EquationInput10.Text)
+        Finally
+            Unknown(False, False)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CalculatorButtonsEvaluateAnExpression()
+        Modals(Sub() main.Show())
+        main.tabmain.SelectedTab = main.TabPageContent
+        Click(main.Button26)
+        For Each b As Control In {main._Number_2, main.Button30, main._Number_3, main.Button29, main._Number_4}
+            Click(b)
+        Next
+        Assert.Equal("2+3*4", main.richcalcdisplay.Text)
+        Click(main.calc_Operator_4)
+        Assert.Equal("14", main.richcalcdisplay.Text)
+        Click(main.Button26)
+        For Each b As Control In {main.Button19, main._Number_2, main.Button30, main._Number_3, main.Button18, main.Button29, main._Number_4}
+            Click(b)
+        Next
+        Click(main.calc_Operator_4)
+        Assert.Equal("20", main.richcalcdisplay.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CalculatorCopiesAndPastesItsDisplay()
+        Modals(Sub() main.Show())
+        main.tabmain.SelectedTab = main.TabPageContent
+        main.richcalcdisplay.Text = "2+3"
+        main.ToolStripBtncopycalc.PerformClick()
+        main.ToolStripBtnpastecalc.PerformClick()
+        Assert.Equal("2+32+3", main.richcalcdisplay.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SettingsMenuSetsTwoDecimalPlaces()
+        Dim format As String = FormulaSolver.NumberFormat
+        Dim key As String = FormulaSolver._stringValueSeven
+        FormulaSolver._stringValueSeven = "wa4-formula-tests"
+        Microsoft.Win32.Registry.LocalMachine.CreateSubKey(FormulaSolver._stringValueSeven).Close()
+        Try
+            Dim dialog As UnitSettingsDialog = UnitSettingsDialog.GetInstance()
+            Dim t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   If dialog.Visible Then
+                                       t.Stop()
+                                       dialog.numdecplaces.Value = 2
+                                       dialog.chkscinotation.Checked = False
+                                       dialog.btnok.PerformClick()
+                                   End If
+                               End Sub
+            t.Start()
+            main.ToolStripMenuItem9.PerformClick()
+            t.Dispose()
+            Assert.Equal("0.00", FormulaSolver.NumberFormat)
+            Assert.Equal("0.00", CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(FormulaSolver._stringValueSeven).GetValue("Unitset")))
+            OpenEquations()
+            Pick(12, 7)
+            Unknown(True, False)
+            main.EquationInput10.Text = String.Empty
+            main.EquationInput1.Text = "3"
+            main.EquationInput2.Text = "4"
+            Modals(Sub() Click(main.CalculateButton))
+            Assert.Equal("12.00", main.EquationInput10.Text)
+        Finally
+            Unknown(False, False)
+            Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree(FormulaSolver._stringValueSeven)
+            FormulaSolver._stringValueSeven = key
+            FormulaSolver.NumberFormat = format
+        End Try
+    End Sub
+
+End Class
