@@ -629,12 +629,12 @@ Module ChartMenuHandlers
         ' handler.
         menuItem.DropDownItems.Clear()
 
-        menuItem.DropDownItems.Add("Azul")
-        menuItem.DropDownItems.Add("Vermelho")
-        menuItem.DropDownItems.Add("Verde")
+        menuItem.DropDownItems.Add("Tracejado")
+        menuItem.DropDownItems.Add("Tracejado-Ponto")
+        menuItem.DropDownItems.Add("Tracejado-Ponto-Ponto")
+        menuItem.DropDownItems.Add("Ponto")
         menuItem.DropDownItems.Add("Nenhum")
-        menuItem.DropDownItems.Add("Tamanho")
-        menuItem.DropDownItems.Add("Estilo")
+        menuItem.DropDownItems.Add("Sólido")
 
 
         For index = 0 To menuItem.DropDownItems.Count - 1

@@ -174,6 +174,8 @@ Module DrawingModule
             Txtnewlabel.ForeColor = SettingsModule.GetSettings().colourchemdestext
         End If
         Txtnewlabel.Name = Labelname
+        ' ShowChemTypingBox keeps the Tag as the name of the label that txchemtyping writes back to.
+        Txtnewlabel.Tag = Labelname
         Txtnewlabel.BackColor = LabelBackColor
         Txtnewlabel.Location = LabelLocation
         Txtnewlabel.Text = Labeltext

@@ -186,7 +186,7 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub OpenAoDialog(sender As Object, e As EventArgs)
+    Private Sub OpenAoDialog(sender As Object, e As EventArgs) Handles t23.Click
         CalculatorForm2.GetInstance().ShowDialog()
         calc_chem()
     End Sub
@@ -290,9 +290,9 @@ Partial Public Class MainForm
 
             ResultListView.View = View.Details
 
-            SetPlaylistView.View = View.Details
+            lstvwBurn.View = View.Details
 
-            SetTrackListView.View = View.Details
+            vwRipTracksList.View = View.Details
 
             ' This must follow the read of ProgressStep above, which it takes as its argument.
             setlayout(MediaPlayerUtils.ProgressStep)

@@ -137,9 +137,12 @@ Partial Public Class MainForm
         ' Every new picture starts at the same spot, on top of earlier ones, until it is dragged.
         picallmotor.Location = New Point(100, 200) 'Location of Device
         Splitprosim.Panel2.Controls.Add(picallmotor)
-        ' Image.FromFile keeps the file open while the image lives, and throws if the file is
-        ' missing under the Images folder.
-        picallmotor.Image = System.Drawing.Image.FromFile(Application.StartupPath + "\Images\" + imagefile)
+        ' Image.FromFile keeps the file open while the image lives. A picture that cannot be
+        ' read leaves the blue box without an image and the item is still placed.
+        Try
+            picallmotor.Image = System.Drawing.Image.FromFile(Application.StartupPath + "\Images\" + imagefile)
+        Catch ex As Exception
+        End Try
         picallmotor.SizeMode = PictureBoxSizeMode.StretchImage
 
         AddHandler picallmotor.MouseDoubleClick, AddressOf TogglePanel

@@ -247,8 +247,8 @@ Partial Public Class MainForm
                     For icount = 0 To .Rows.Count - 1
                         ' The ddlinkfrom test ignores case, but the Select Case below does
                         ' not, so a name such as "Valve" matches no device.
-                        If IsNothing(.Rows(icount).Cells("ncliname").Value) = False AndAlso .Rows(icount).Cells("ncliname").Value.ToString.ToLower <> "ddlinkfrom" Then
-                            Select Case (.Rows(icount).Cells("ncliname").Value.ToString)
+                        If IsNothing(.Rows(icount).Cells(colname).Value) = False AndAlso .Rows(icount).Cells(colname).Value.ToString.ToLower <> "ddlinkfrom" Then
+                            Select Case (.Rows(icount).Cells(colname).Value.ToString)
                                 Case "flowmeter"
                                     ' ResultRows is shared and replaced for every row. It
                                     ' holds only the current row's data when each device
@@ -405,9 +405,9 @@ Partial Public Class MainForm
     Private Sub CommitTypingOnEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txttyping.KeyPress
         Dim currentcontrol As Control()
         ' Enter and Escape both commit the typed text. A label with the stored name must exist
-        ' on tabprosim, or currentcontrol(0) fails.
+        ' on the design panel, where createlabel puts it, or currentcontrol(0) fails.
         If e.KeyChar = Convert.ToChar(13) Or e.KeyChar = Convert.ToChar(27) Then
-            currentcontrol = GridDrawingModule.FindControlsInTab(GridDrawingModule.CurrentPageName, "tabprosim")
+            currentcontrol = GridDrawingModule.FindControlsInTab(GridDrawingModule.CurrentPageName, "designpanel")
             Dim currentlabel As Label = CType(currentcontrol(0), Label)
             ' Each commit re-applies the configured prosim font and colour to the label.
             currentlabel.Font = SettingsModule.GetSettings().fontprosim

@@ -334,7 +334,7 @@ Partial Public Class MainForm
             newpc.Name = substrarr1(0) & "n" & CStr(DrawingModule._activeControlKeys.Count + 1)
             newpc.Location = New Point(100, 200)
         End If
-        tabmain.TabPages("TabMainpage").Controls.Add(newpc)
+        tabmain.TabPages("tabspace").Controls.Add(newpc)
         ' When locked, "(drawimage)" is removed and the path is resolved under the startup
         ' folder's Prosimequipimages.
         If FormulaSolver._isLockedFlag Then
@@ -347,7 +347,11 @@ Partial Public Class MainForm
                 fullselect = substrarr1(1)
             End If
         End If
-        newpc.Image = System.Drawing.Image.FromFile(fullselect)
+        ' A picture that cannot be read leaves the box empty and the item is still placed.
+        Try
+            newpc.Image = System.Drawing.Image.FromFile(fullselect)
+        Catch ex As Exception
+        End Try
         ' ImageLocation is what the save routine writes back, so it must hold the path used to
         ' load the image.
         newpc.ImageLocation = fullselect

@@ -81,7 +81,7 @@ Partial Public Class MainForm
         Dim doters As Integer = 0
         Try
             doters = 0
-            If FirstHoverMenuItem.DropDownItems.Count = 0 Then
+            If CompoundsToolStripMenuItem.DropDownItems.Count = 0 Then
                 athr = New System.IO.StreamReader(Application.StartupPath + "\Compounds.ini")
                 If Not IsNothing(athr) Then
                     tt = athr.ReadLine
@@ -89,8 +89,8 @@ Partial Public Class MainForm
                         If tt.Contains("~") Then
                             DrawingModule._spareNames.Add(tt)
                             at = tt.Split("^"c)
-                            FirstHoverMenuItem.DropDownItems.Add(at(0))
-                            AddHandler FirstHoverMenuItem.DropDownItems.Item(doters).Click, AddressOf Me.mycompounds_Click
+                            CompoundsToolStripMenuItem.DropDownItems.Add(at(0))
+                            AddHandler CompoundsToolStripMenuItem.DropDownItems.Item(doters).Click, AddressOf Me.mycompounds_Click
                             doters += 1
                         End If
                         tt = athr.ReadLine
@@ -135,17 +135,17 @@ Partial Public Class MainForm
         Dim doters As Integer = 0
         Try
             doters = 0
-            If SecondHoverMenuItem.DropDownItems.Count = 0 Then
+            If SymbolsToolStripMenuItem.DropDownItems.Count = 0 Then
                 athr = New System.IO.StreamReader(Application.StartupPath + "\Symbols.ini")
                 If Not IsNothing(athr) Then
                     tt = athr.ReadLine
-                    SecondHoverMenuItem.DropDownItems.Clear()
+                    SymbolsToolStripMenuItem.DropDownItems.Clear()
                     Do Until tt Is Nothing
                         If tt.Contains("~") Then
                             DrawingModule._spareNames.Add(tt)
                             at = tt.Split("^"c)
-                            SecondHoverMenuItem.DropDownItems.Add(at(0))
-                            AddHandler SecondHoverMenuItem.DropDownItems.Item(doters).Click, AddressOf Me.mysymbols_Click
+                            SymbolsToolStripMenuItem.DropDownItems.Add(at(0))
+                            AddHandler SymbolsToolStripMenuItem.DropDownItems.Item(doters).Click, AddressOf Me.mysymbols_Click
                             doters += 1
                         End If
                         tt = athr.ReadLine

@@ -171,7 +171,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub FormatChartToolTip(ByVal e As Object, ByVal z As ToolTipEventArgs)
+    Private Sub FormatChartToolTip(ByVal e As Object, ByVal z As ToolTipEventArgs) Handles GraphChart.GetToolTipText
         ' Check selected chart element and set tooltip text
         Dim result As HitTestResult = GraphChart.HitTest(z.X, z.Y)
 
@@ -464,7 +464,7 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634663175), e)
     End Sub
 
-    Private Sub OnPeriodicDataRequest49(ByVal e As Object, ByVal z As EventArgs) Handles ca.MouseClick, ca.MouseHover
+    Private Sub OnPeriodicDataRequest49(ByVal e As Object, ByVal z As EventArgs)
         getperiodic_data(1, ResourceStrings.caq(634665983), e)
     End Sub
 

@@ -46,7 +46,7 @@ Partial Public Class MainForm
     ''' Reads back a chart written by ToolStripButton3savegraph_Click: the title lines, then one
     ''' block per series that starts with its Series.Add line.
     ''' </summary>
-    Public Sub ToolStripButton2opengraph_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripButton2opengraph_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2opengraph.Click
         Dim tuopen As New OpenFileDialog
         Try
             tuopen.InitialDirectory = Application.StartupPath & "/proSimGraphs/My Charts/"
@@ -132,7 +132,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Pastes the clipboard's rows into the graph data window and plots them.
     ''' </summary>
-    Public Sub ToolStripButton2pastegraph_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripButton2pastegraph_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2pastegraph.Click
         Try
             ToolStripButton2Settingsgraph_Click(sender, e)
             paste_data(0, String.Empty)
@@ -142,7 +142,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Public Sub ToolStripButton2printgraph_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripButton2printgraph_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2printgraph.Click
         Dim pd As New PrintDialog
         Try
             pd.Document = GraphPrintDocument
@@ -154,7 +154,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Public Sub ToolStripButton1graphprintpreview_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripButton1graphprintpreview_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton1graphprintpreview.Click
         Dim pv As New PrintPreviewDialog
         Try
             pv.Document = GraphPrintDocument
@@ -164,7 +164,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Public Sub ToolStripButton2graphprintpage_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripButton2graphprintpage_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2graphprintpage.Click
         Dim ps As New PageSetupDialog
         Try
             ps.Document = GraphPrintDocument

@@ -336,6 +336,8 @@ Partial Public Class MainForm
             End If
 
             lbllabel.Name = strlabelname
+            ' ShowTypingBox keeps the Tag as the name of the label that txttyping writes back to.
+            lbllabel.Tag = strlabelname
             ' In the load branch colourlabel is never assigned, so it is Color.Empty and the label
             ' takes its parent's background.
             lbllabel.BackColor = colourlabel

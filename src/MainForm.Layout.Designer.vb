@@ -67,8 +67,6 @@ Partial Public Class MainForm
     Friend WithEvents SeventhMenuItem As System.Windows.Forms.Label
     Friend WithEvents EleventhMenuItem As System.Windows.Forms.Label
     Friend WithEvents GetConvertMenuItem As System.Windows.Forms.Label
-    Friend WithEvents airmassTextBox As System.Windows.Forms.Label
-    Friend WithEvents comp_18 As System.Windows.Forms.Label
     Friend WithEvents LabelSlot01 As System.Windows.Forms.Label
     Friend WithEvents LabelSlot07 As System.Windows.Forms.Label
     Friend WithEvents SetLabelSlot09 As System.Windows.Forms.Label
@@ -135,21 +133,11 @@ Partial Public Class MainForm
     Friend WithEvents TextBoxSlot06 As System.Windows.Forms.TextBox
     ' Media page.
     Friend WithEvents MediaTreeView As System.Windows.Forms.TreeView
-    Friend WithEvents SetDrivesTreeView As System.Windows.Forms.TreeView
-    Friend WithEvents SetTrackListView As System.Windows.Forms.ListView
     Friend WithEvents SetRipProgressBar As System.Windows.Forms.ProgressBar
     Friend WithEvents SetSecondRadioOption As System.Windows.Forms.RadioButton
     Friend WithEvents SetThirdRadioOption As System.Windows.Forms.RadioButton
-    Friend WithEvents SetToolStripSelector As System.Windows.Forms.ToolStripComboBox
-    Friend WithEvents SetFolderTree As System.Windows.Forms.TreeView
-    Friend WithEvents SetPlaylistView As System.Windows.Forms.ListView
-    Friend WithEvents SetSecondProgressBar As System.Windows.Forms.ProgressBar
-    Friend WithEvents FourteenthLabel As System.Windows.Forms.Label
     Friend WithEvents SetFirstStatusLabel As System.Windows.Forms.Label
     Friend WithEvents NinthLabel As System.Windows.Forms.Label
-    Friend WithEvents SetSecondRadioButton As System.Windows.Forms.RadioButton
-    Friend WithEvents SetViewComboBox As System.Windows.Forms.ToolStripComboBox
-    Friend WithEvents SetRefreshTimer As System.Windows.Forms.Timer
     Friend WithEvents SetPositionTrackBar As System.Windows.Forms.TrackBar
     Friend WithEvents SetToolStripPauseButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents SetToolStripNextButton As System.Windows.Forms.ToolStripButton
@@ -191,18 +179,19 @@ Partial Public Class MainForm
 
     ' Names of the process grid's columns, as MainForm.18 reads its cells by them: item name and
     ' number, the two input and two output links, the upper and lower limits with their outlets,
-    ' the total and the per-cent volume.
-    Friend Const colname As String = "colItemName"
-    Friend Const colunit As String = "colItemNumber"
-    Friend Const colcatname As String = "colItemInput"
-    Friend Const collabel As String = "colItemInput1"
-    Friend Const colinputmeth As String = "colItemOutput"
-    Friend Const colslider As String = "colItemOutput2"
-    Friend Const colupslimit As String = "colHighPercentage"
-    Friend Const coldownslimit As String = "colOutHighPercent"
-    Friend Const coldontfind As String = "colLowPercentage"
-    Friend Const colstarvation As String = "colOutLowPercent"
-    Friend Const colchlrec As String = "colTotVolume"
+    ' the total and the per-cent volume. The columns carry the hidden names GridDrawingModule
+    ' reads them by.
+    Friend ReadOnly colname As String = ResourceStrings.GetString(634675257)
+    Friend ReadOnly colunit As String = ResourceStrings.GetString(634675229)
+    Friend ReadOnly colcatname As String = ResourceStrings.GetString(634675440)
+    Friend ReadOnly collabel As String = ResourceStrings.GetString(634675403)
+    Friend ReadOnly colinputmeth As String = ResourceStrings.GetString(634675372)
+    Friend ReadOnly colslider As String = ResourceStrings.GetString(634675332)
+    Friend ReadOnly colupslimit As String = ResourceStrings.GetString(634678722)
+    Friend ReadOnly coldownslimit As String = ResourceStrings.GetString(634678680)
+    Friend ReadOnly coldontfind As String = ResourceStrings.GetString(634678376)
+    Friend ReadOnly colstarvation As String = ResourceStrings.GetString(634675795)
+    Friend ReadOnly colchlrec As String = ResourceStrings.GetString(634771861)
     Friend Const coltimeblock As String = "colPerVolume"
 
     ''' <summary>
@@ -722,6 +711,9 @@ Partial Public Class MainForm
         Me.fromMusicListMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.yesClearMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SetIconImageList = New System.Windows.Forms.ImageList(Me.components)
+        ' The icons were in the resources, which are not recreated: blank images hold the places
+        ' the code's ImageIndex values (0 to 76) point at, so a button or tree shows no icon.
+        For i As Integer = 0 To 76 : Me.SetIconImageList.Images.Add(New System.Drawing.Bitmap(16, 16)) : Next
         Me.moveToBurnViewMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.filesizeMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnumediaplayer = New System.Windows.Forms.ContextMenuStrip()
@@ -2004,8 +1996,6 @@ Partial Public Class MainForm
         Me.SeventhMenuItem = New System.Windows.Forms.Label()
         Me.EleventhMenuItem = New System.Windows.Forms.Label()
         Me.GetConvertMenuItem = New System.Windows.Forms.Label()
-        Me.airmassTextBox = New System.Windows.Forms.Label()
-        Me.comp_18 = New System.Windows.Forms.Label()
         Me.LabelSlot01 = New System.Windows.Forms.Label()
         Me.LabelSlot07 = New System.Windows.Forms.Label()
         Me.SetLabelSlot09 = New System.Windows.Forms.Label()
@@ -2069,21 +2059,11 @@ Partial Public Class MainForm
         Me.TextBoxSlot05 = New System.Windows.Forms.TextBox()
         Me.TextBoxSlot06 = New System.Windows.Forms.TextBox()
         Me.MediaTreeView = New System.Windows.Forms.TreeView()
-        Me.SetDrivesTreeView = New System.Windows.Forms.TreeView()
-        Me.SetTrackListView = New System.Windows.Forms.ListView()
         Me.SetRipProgressBar = New System.Windows.Forms.ProgressBar()
         Me.SetSecondRadioOption = New System.Windows.Forms.RadioButton()
         Me.SetThirdRadioOption = New System.Windows.Forms.RadioButton()
-        Me.SetToolStripSelector = New System.Windows.Forms.ToolStripComboBox()
-        Me.SetFolderTree = New System.Windows.Forms.TreeView()
-        Me.SetPlaylistView = New System.Windows.Forms.ListView()
-        Me.SetSecondProgressBar = New System.Windows.Forms.ProgressBar()
-        Me.FourteenthLabel = New System.Windows.Forms.Label()
         Me.SetFirstStatusLabel = New System.Windows.Forms.Label()
         Me.NinthLabel = New System.Windows.Forms.Label()
-        Me.SetSecondRadioButton = New System.Windows.Forms.RadioButton()
-        Me.SetViewComboBox = New System.Windows.Forms.ToolStripComboBox()
-        Me.SetRefreshTimer = New System.Windows.Forms.Timer(Me.components)
         Me.SetPositionTrackBar = New System.Windows.Forms.TrackBar()
         Me.SetToolStripPauseButton = New System.Windows.Forms.ToolStripButton()
         Me.SetToolStripNextButton = New System.Windows.Forms.ToolStripButton()
@@ -2296,6 +2276,7 @@ Partial Public Class MainForm
         Me.txtSaveLocation.Name = "txtSaveLocation"
         Me.labRipLocation.Name = "labRipLocation"
         Me.vwRipTracksList.Name = "vwRipTracksList"
+        Me.vwRipTracksList.CheckBoxes = True
         Me.tabBurn.Name = "tabBurn"
         Me.lbFileSize.Name = "lbFileSize"
         Me.label102.Name = "label102"
@@ -2303,6 +2284,7 @@ Partial Public Class MainForm
         Me.label104.Name = "label104"
         Me.progressBarFilesPercentage.Name = "progressBarFilesPercentage"
         Me.lstvwBurn.Name = "lstvwBurn"
+        Me.lstvwBurn.CheckBoxes = True
         Me.treeView1.Name = "treeView1"
         Me.tabmain.Name = "tabmain"
         Me.Tabunits.Name = ResourceStrings.GetString(634654484)
@@ -2483,37 +2465,38 @@ Partial Public Class MainForm
         Me.webPageMenuItem.Name = "webPageMenuItem"
         Me.lbSurCityStatMenuItem.Name = "lbSurCityStatMenuItem"
         Me.grdData.Name = "grdData"
-        Me.colItemName.Name = "colItemName"
-        Me.colItemNumber.Name = "colItemNumber"
-        Me.colItemInput.Name = "colItemInput"
-        Me.colItemInput1.Name = "colItemInput1"
-        Me.colItemOutput.Name = "colItemOutput"
-        Me.colItemOutput2.Name = "colItemOutput2"
-        Me.colVesselVolume.Name = "colVesselVolume"
-        Me.colVesselPerOverfill.Name = "colVesselPerOverfill"
-        Me.colTxtManualValue.Name = "colTxtManualValue"
-        Me.colManual.Name = "colManual"
-        Me.colOpenPercent.Name = "colOpenPercent"
-        Me.colTime.Name = "colTime"
-        Me.colTimeTxt.Name = "colTimeTxt"
-        Me.colTxtTimeOpenPer.Name = "colTxtTimeOpenPer"
-        Me.colTankCheck.Name = "colTankCheck"
-        Me.colTankNumber.Name = "colTankNumber"
-        Me.colVessFlowOutPercent.Name = "colVessFlowOutPercent"
-        Me.colCrtlValve.Name = "colCrtlValve"
-        Me.colCrtlValveNo.Name = "colCrtlValveNo"
-        Me.colProport.Name = "colProport"
-        Me.colHLevel.Name = "colHLevel"
-        Me.colLLevel.Name = "colLLevel"
-        Me.colHighPercentage.Name = "colHighPercentage"
-        Me.colOutHighPercent.Name = "colOutHighPercent"
-        Me.colLowPercentage.Name = "colLowPercentage"
-        Me.colOutLowPercent.Name = "colOutLowPercent"
-        Me.colFlowIn.Name = "colFlowIn"
-        Me.colFlowIn1.Name = "colFlowIn1"
-        Me.colFlowOut.Name = "colFlowOut"
-        Me.colFlowOut1.Name = "colFlowOut1"
-        Me.colTotVolume.Name = "colTotVolume"
+        Me.colItemName.Name = ResourceStrings.GetString(634675257)
+        Me.colItemName.Items.AddRange(New Object() {"valve", "ejector", "control", "selectc", "schedule"})
+        Me.colItemNumber.Name = ResourceStrings.GetString(634675229)
+        Me.colItemInput.Name = ResourceStrings.GetString(634675440)
+        Me.colItemInput1.Name = ResourceStrings.GetString(634675403)
+        Me.colItemOutput.Name = ResourceStrings.GetString(634675372)
+        Me.colItemOutput2.Name = ResourceStrings.GetString(634675332)
+        Me.colVesselVolume.Name = ResourceStrings.GetString(634676053)
+        Me.colVesselPerOverfill.Name = ResourceStrings.GetString(634676210)
+        Me.colTxtManualValue.Name = ResourceStrings.GetString(634675754)
+        Me.colManual.Name = ResourceStrings.GetString(634676181)
+        Me.colOpenPercent.Name = ResourceStrings.GetString(634676124)
+        Me.colTime.Name = ResourceStrings.GetString(634675881)
+        Me.colTimeTxt.Name = ResourceStrings.GetString(634675838)
+        Me.colTxtTimeOpenPer.Name = ResourceStrings.GetString(634676007)
+        Me.colTankCheck.Name = ResourceStrings.GetString(634675929)
+        Me.colTankNumber.Name = ResourceStrings.GetString(634675727)
+        Me.colVessFlowOutPercent.Name = ResourceStrings.GetString(634676137)
+        Me.colCrtlValve.Name = ResourceStrings.GetString(634678619)
+        Me.colCrtlValveNo.Name = ResourceStrings.GetString(634675843)
+        Me.colProport.Name = ResourceStrings.GetString(634678585)
+        Me.colHLevel.Name = ResourceStrings.GetString(634678553)
+        Me.colLLevel.Name = ResourceStrings.GetString(634678780)
+        Me.colHighPercentage.Name = ResourceStrings.GetString(634678722)
+        Me.colOutHighPercent.Name = ResourceStrings.GetString(634678680)
+        Me.colLowPercentage.Name = ResourceStrings.GetString(634678376)
+        Me.colOutLowPercent.Name = ResourceStrings.GetString(634675795)
+        Me.colFlowIn.Name = ResourceStrings.GetString(634678339)
+        Me.colFlowIn1.Name = ResourceStrings.GetString(634678307)
+        Me.colFlowOut.Name = ResourceStrings.GetString(634678275)
+        Me.colFlowOut1.Name = ResourceStrings.GetString(634678497)
+        Me.colTotVolume.Name = ResourceStrings.GetString(634771861)
         Me.colPerVolume.Name = "colPerVolume"
         Me.toolStrip1.Name = "toolStrip1"
         Me.toolStripButton1SaveDesign.Name = "toolStripButton1SaveDesign"
@@ -3174,7 +3157,7 @@ Partial Public Class MainForm
         Me.Column13.Name = "Column13"
         Me.SplitContainermain.Name = "SplitContainermain"
         Me.SplitContainertreeviewinstru.Name = "SplitContainertreeviewinstru"
-        Me.tabmediaweb.Name = "tabmediaweb"
+        Me.tabmediaweb.Name = "TabPage33"
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.AudioToolsToolStripMenuItem.Name = "AudioToolsToolStripMenuItem"
         Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
@@ -3209,7 +3192,8 @@ Partial Public Class MainForm
         Me.ToolStripBtnmusiclistmenu.Name = "ToolStripBtnmusiclistmenu"
         Me.treenetwork.Name = "treenetwork"
         Me.MusicListView.Name = "MusicListView"
-        Me.WebBrowser2.Name = "WebBrowser2"
+        Me.MusicListView.View = System.Windows.Forms.View.Details
+        Me.WebBrowser2.Name = "myWebBrowser"
         Me.panvidcontrols.Name = "panvidcontrols"
         Me.toolstripav.Name = "toolstripav"
         Me.ToolStripavstop.Name = "ToolStripavstop"
@@ -3863,8 +3847,6 @@ Partial Public Class MainForm
         Me.SeventhMenuItem.Name = "SeventhMenuItem"
         Me.EleventhMenuItem.Name = "EleventhMenuItem"
         Me.GetConvertMenuItem.Name = "GetConvertMenuItem"
-        Me.airmassTextBox.Name = "airmassTextBox"
-        Me.comp_18.Name = "comp_18"
         Me.LabelSlot01.Name = "LabelSlot01"
         Me.LabelSlot07.Name = "LabelSlot07"
         Me.SetLabelSlot09.Name = "SetLabelSlot09"
@@ -3928,20 +3910,11 @@ Partial Public Class MainForm
         Me.TextBoxSlot05.Name = "TextBoxSlot05"
         Me.TextBoxSlot06.Name = "TextBoxSlot06"
         Me.MediaTreeView.Name = "MediaTreeView"
-        Me.SetDrivesTreeView.Name = "SetDrivesTreeView"
-        Me.SetTrackListView.Name = "SetTrackListView"
         Me.SetRipProgressBar.Name = "SetRipProgressBar"
         Me.SetSecondRadioOption.Name = "SetSecondRadioOption"
         Me.SetThirdRadioOption.Name = "SetThirdRadioOption"
-        Me.SetToolStripSelector.Name = "SetToolStripSelector"
-        Me.SetFolderTree.Name = "SetFolderTree"
-        Me.SetPlaylistView.Name = "SetPlaylistView"
-        Me.SetSecondProgressBar.Name = "SetSecondProgressBar"
-        Me.FourteenthLabel.Name = "FourteenthLabel"
         Me.SetFirstStatusLabel.Name = "SetFirstStatusLabel"
         Me.NinthLabel.Name = "NinthLabel"
-        Me.SetSecondRadioButton.Name = "SetSecondRadioButton"
-        Me.SetViewComboBox.Name = "SetViewComboBox"
         Me.SetPositionTrackBar.Name = "SetPositionTrackBar"
         Me.SetToolStripPauseButton.Name = "SetToolStripPauseButton"
         Me.SetToolStripNextButton.Name = "SetToolStripNextButton"
@@ -4096,7 +4069,7 @@ Partial Public Class MainForm
         Me.CalculateButton.SetBounds(6, 276, 120, 24)
         Me.panel_equations.Dock = System.Windows.Forms.DockStyle.Fill
         Me.EquationInput10.SetBounds(266, 6, 120, 22)
-        Me.EquationComboBox.SetBounds(136, 276, 120, 22)
+        Me.EquationComboBox.SetBounds(136, 396, 120, 22)
         Me.ResultRichTextBox.SetBounds(6, 540, 420, 200)
         Me.ResultComboBox.SetBounds(266, 276, 120, 22)
         Me._stream_info_1.SetBounds(6, 20, 120, 22)
@@ -5083,8 +5056,6 @@ Partial Public Class MainForm
         Me.SeventhMenuItem.SetBounds(526, 370, 120, 22)
         Me.EleventhMenuItem.SetBounds(656, 370, 120, 22)
         Me.GetConvertMenuItem.SetBounds(6, 396, 120, 22)
-        Me.airmassTextBox.SetBounds(136, 396, 120, 22)
-        Me.comp_18.SetBounds(266, 396, 120, 22)
         Me.LabelSlot01.SetBounds(396, 396, 120, 22)
         Me.LabelSlot07.SetBounds(526, 396, 120, 22)
         Me.SetLabelSlot09.SetBounds(656, 396, 120, 22)
@@ -5148,18 +5119,11 @@ Partial Public Class MainForm
         Me.TextBoxSlot05.SetBounds(396, 136, 120, 22)
         Me.TextBoxSlot06.SetBounds(526, 136, 120, 22)
         Me.MediaTreeView.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SetDrivesTreeView.SetBounds(6, 618, 420, 200)
-        Me.SetTrackListView.SetBounds(6, 824, 420, 200)
         Me.SetRipProgressBar.SetBounds(656, 6, 120, 22)
         Me.SetSecondRadioOption.SetBounds(6, 124, 120, 22)
         Me.SetThirdRadioOption.SetBounds(136, 124, 120, 22)
-        Me.SetFolderTree.SetBounds(6, 592, 420, 200)
-        Me.SetPlaylistView.SetBounds(6, 798, 420, 200)
-        Me.SetSecondProgressBar.SetBounds(396, 32, 120, 22)
-        Me.FourteenthLabel.SetBounds(526, 32, 120, 22)
         Me.SetFirstStatusLabel.SetBounds(656, 32, 120, 22)
         Me.NinthLabel.SetBounds(6, 58, 120, 22)
-        Me.SetSecondRadioButton.SetBounds(266, 46, 120, 22)
         Me.SetPositionTrackBar.SetBounds(6, 32, 120, 22)
         Me.NavigationTree.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TreeView5.Dock = System.Windows.Forms.DockStyle.Fill
@@ -5192,13 +5156,13 @@ Partial Public Class MainForm
         Me.ex_layout.AutoScroll = True
         Me.vwRipTracksList.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.colchkrip, Me.coltrackname, Me.colTpye, Me.colfext, Me.coltag, Me.colGood, Me.colStyle})
         Me.lstvwBurn.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.columnHeader3, Me.ColumnHeader4})
-        Me.grdData.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colItemName, Me.colItemNumber, Me.colItemInput, Me.colItemInput1, Me.colItemOutput, Me.colItemOutput2, Me.colVesselVolume, Me.colVesselPerOverfill, Me.colTxtManualValue, Me.colManual, Me.colOpenPercent, Me.colTime, Me.colTimeTxt, Me.colTxtTimeOpenPer, Me.colTankCheck, Me.colTankNumber, Me.colVessFlowOutPercent, Me.colCrtlValve, Me.colCrtlValveNo, Me.colProport, Me.colHLevel, Me.colLLevel, Me.colHighPercentage, Me.colOutHighPercent, Me.colLowPercentage, Me.colOutLowPercent, Me.colFlowIn, Me.colFlowIn1, Me.colFlowOut, Me.colFlowOut1, Me.colTotVolume, Me.colPerVolume, Me.colitemoutput1, Me.collevel, Me.collowlevel})
-        Me.MusicListView.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.colfileName, Me.collength, Me.colLocation, Me.coltype, Me.colsize, Me.colalbum, Me.colrate, Me.coldateacc, Me.coldatemod, Me.colrating})
+        Me.grdData.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colItemName, Me.colItemNumber, Me.colItemInput, Me.colItemInput1, Me.colItemOutput, Me.colItemOutput2, Me.colVesselVolume, Me.colVesselPerOverfill, Me.colTxtManualValue, Me.colManual, Me.colOpenPercent, Me.colTime, Me.colTimeTxt, Me.colTxtTimeOpenPer, Me.colTankCheck, Me.colTankNumber, Me.colVessFlowOutPercent, Me.colCrtlValve, Me.colCrtlValveNo, Me.colProport, Me.colHLevel, Me.colLLevel, Me.colHighPercentage, Me.colOutHighPercent, Me.colLowPercentage, Me.colOutLowPercent, Me.colFlowIn, Me.colFlowIn1, Me.colFlowOut, Me.colFlowOut1, Me.colTotVolume, Me.colPerVolume})
+        Me.MusicListView.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.colfileName, Me.collength, Me.coltype, Me.colLocation, Me.colsize, Me.colalbum, Me.colrate, Me.coldateacc, Me.coldatemod, Me.colrating})
         Me.dataGridViewData.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.column2})
         Me.cis.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column14, Me.Column15, Me.Column16, Me.Column17, Me.Column18, Me.Column19, Me.Column20, Me.Column21, Me.Column22, Me.Column0, Me.Column4, Me.Column5, Me.Column3, Me.Column6, Me.Column7, Me.Column8, Me.Column9, Me.Column10, Me.Column11, Me.Column12, Me.Column13})
-        Me.toolStripRip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolStripLabelLbDrive, Me.toolStripCmdCdrom, Me.toolStripBtnGetFiles, Me.toolStripBtnSelectAllFiles, Me.toolStripBtnClearAllSelected, Me.toolStripBtnInvertSelection, Me.toolStripBtnRipFiles, Me.toolStripSeparator14, Me.toolStripBtnStopRipping, Me.lbStatusRip, Me.SetToolStripSelector})
+        Me.toolStripRip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolStripLabelLbDrive, Me.toolStripCmdCdrom, Me.toolStripBtnGetFiles, Me.toolStripBtnSelectAllFiles, Me.toolStripBtnClearAllSelected, Me.toolStripBtnInvertSelection, Me.toolStripBtnRipFiles, Me.toolStripSeparator14, Me.toolStripBtnStopRipping, Me.lbStatusRip})
         Me.toolStripBurn.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolStripLabelLbDrive2, Me.toolStripCmdBurnCd, Me.btnEjectCd, Me.toolStripBtnFileExplorer, Me.toolStripBtnSelectAllFilesBurn, Me.toolStripBtnRemoveFiles, Me.toolStripBtnClearFileList, Me.lbFileSizes, Me.toolStripBtnChkFileSize, Me.toolStripBtnBurnSelectedBurn, Me.toolStripSeparator18, Me.toolStripBtnStopBurn})
-        Me.toolStripBurn.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolStripSeparator15, Me.toolStripSeparator19, Me.toolStripSeparator20, Me.toolStripSeparator21, Me.btnEraseCd, Me.lbStatusBurn, Me.toolStripBtnRefresh, Me.SetViewComboBox})
+        Me.toolStripBurn.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolStripSeparator15, Me.toolStripSeparator19, Me.toolStripSeparator20, Me.toolStripSeparator21, Me.btnEraseCd, Me.lbStatusBurn, Me.toolStripBtnRefresh})
         Me.mnuDiskFolder.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.windowsExploreMenuItem, Me.addFilesToPlayMenuItem, Me.refreshViewMenuItem, Me.toolStripSeparator8, Me.toolStripAddItem, Me.addSubItemMenuItem, Me.toolStripSeparator9, Me.toolStripRemoveItem, Me.toolStripSeparator16, Me.switchMenuItem, Me.launchInWebrowserMenuItem, Me.SetDeleteMenuItem})
         Me.mnuDiskFolder.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SetSwitchMenuItem, Me.SetReportMenuItem, Me.SetRenameMenuItem, Me.SetMoveMenuItem})
         Me.webBrowserContMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.openInNewTabMenuItem, Me.webContextMenuItem, Me.printMenuItem, Me.printPreviewMenuItem, Me.mnuPrintDialog, Me.saveAsMenuItem, Me.copyMenuItem, Me.mnuCopyWeb, Me.mnuPasteWeb, Me.mnuCutWeb, Me.mnuPageCache, Me.mnuUseCachePage})
@@ -5281,7 +5245,7 @@ Partial Public Class MainForm
         Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.kn, Me.rgas, Me.planke, Me.epson, Me.cme, Me.btnce, Me.cav, Me.lght, Me.Button22, Me.Button23, Me.grav, Me.CosButton})
         Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.SinButton, Me.Label108, Me.Line2, Me.Line1, Me.ToolStripcalculator, Me.MainToolStrip})
         Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.EquationLabel1, Me.EquationLabel2, Me.LogoPictureBox, Me.EquationInput1, Me.EquationInput2, Me.EquationInput3, Me.EquationInput4, Me.EquationInput5, Me.EquationInput6, Me.EquationInput7, Me.EquationInput8, Me.EquationInput9})
-        Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.CalculateButton, Me.EquationInput10, Me.EquationComboBox, Me.ResultRichTextBox, Me.ResultComboBox, Me.ComboBoxSelection, Me.LabelEleven, Me.LabelTen, Me.LabelNine, Me.LabelEight, Me.LabelSeven, Me.LabelSix})
+        Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.CalculateButton, Me.EquationInput10, Me.ResultRichTextBox, Me.ResultComboBox, Me.ComboBoxSelection, Me.LabelEleven, Me.LabelTen, Me.LabelNine, Me.LabelEight, Me.LabelSeven, Me.LabelSix})
         Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.LabelFive, Me.ClickMenuItemL, Me.TextBoxSlot01, Me.TextBoxSlot04, Me.txt_ans_61, Me.ToggleOutputButton, Me.chk_POIs_1, Me.chk_POIs_2, Me.chk_POIs_3, Me.chk_POIs_4, Me.chk_POIs_5, Me.chk_POIs_6})
         Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.chk_POIs_7, Me.chk_POIs_8, Me.chk_POIs_9, Me.chk_POIs_10})
         Me.Frame2_truss.Controls.AddRange(New System.Windows.Forms.Control() {Me.EquationLabel3, Me.EquationLabel4, Me.EquationLabel5, Me.EquationLabel6, Me.EquationLabel7, Me.EquationLabel8, Me.EquationLabel9, Me.EquationLabel10, Me.EquationLabel11, Me.EquationLabel12, Me.EquationLabel13, Me.EquationLabel14})
@@ -5301,12 +5265,12 @@ Partial Public Class MainForm
         Me.Frammol.Controls.AddRange(New System.Windows.Forms.Control() {Me.ncomp, Me.unitf, Me.compn, Me.mol_okay, Me.Command4, Me.ptable, Me.mol_clear, Me.comp_name, Me._data_1_0, Me._data_1_1, Me._data_1_2, Me._data_1_3})
         Me.Frammol.Controls.AddRange(New System.Windows.Forms.Control() {Me._data_1_4, Me.mol_print, Me.mol_save, Me.Label44, Me.Label45, Me._data_label_0, Me._data_label_1, Me._data_label_2, Me._data_label_3, Me.Label46, Me.cis})
         Me.SplitContainer2.Panel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.AxWindowsMediaPlayer1, Me.panvidcontrols})
-        Me.tabRip.Controls.AddRange(New System.Windows.Forms.Control() {Me.lbOverallProg, Me.txtRipProgress, Me.chkVbr, Me.tbQuality, Me.tbBitrate, Me.gpbxEncoder, Me.SetDrivesTreeView, Me.SetTrackListView, Me.SetRipProgressBar, Me.toolStripRip})
+        Me.tabRip.Controls.AddRange(New System.Windows.Forms.Control() {Me.lbOverallProg, Me.txtRipProgress, Me.chkVbr, Me.tbQuality, Me.tbBitrate, Me.gpbxEncoder, Me.SetRipProgressBar, Me.toolStripRip})
         Me.gpbxEncoder.Controls.AddRange(New System.Windows.Forms.Control() {Me.radOptMed, Me.radOptWav, Me.radOptLame, Me.treeDrives, Me.txtQuality, Me.cmdQualityRate, Me.label40, Me.cmdBitrate, Me.label41, Me.label50, Me.label100, Me.cmdMusFormat})
         Me.gpbxEncoder.Controls.AddRange(New System.Windows.Forms.Control() {Me.cmdCodec, Me.cmdEncoder, Me.button10, Me.label101, Me.button11, Me.pbTrackRip, Me.lbRip1, Me.lbPro1, Me.lbRip011, Me.progRiping, Me.btnSelFolder, Me.txtSaveLocation})
         Me.gpbxEncoder.Controls.AddRange(New System.Windows.Forms.Control() {Me.labRipLocation, Me.vwRipTracksList, Me.SetSecondRadioOption, Me.SetThirdRadioOption})
         Me.tabBurn.Controls.AddRange(New System.Windows.Forms.Control() {Me.lbFileSize, Me.label102, Me.label103, Me.label104, Me.progressBarFilesPercentage, Me.lstvwBurn, Me.lbFilesBurnPercentage, Me.treeBurn, Me.lbTotalSpace, Me.lbFreeSpace, Me.grpCdTypeBurn, Me.lbdiscspacewarning})
-        Me.tabBurn.Controls.AddRange(New System.Windows.Forms.Control() {Me.SetFolderTree, Me.SetPlaylistView, Me.SetSecondProgressBar, Me.FourteenthLabel, Me.SetFirstStatusLabel, Me.NinthLabel})
+        Me.tabBurn.Controls.AddRange(New System.Windows.Forms.Control() {Me.SetFirstStatusLabel, Me.NinthLabel})
         Me.SplitContainertreeviewinstru.Panel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.treeView1})
         Me.SplitContainermain.Panel2.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabmain})
         Me.Frame8.Controls.AddRange(New System.Windows.Forms.Control() {Me.f_text, Me.tops_text, Me.Command5, Me.R_flux, Me.bots_text, Me.Rel_vol, Me.rel_strip, Me.Line40, Me.Line39, Me.Line38, Me.Line37, Me.Line36})
@@ -5319,7 +5283,7 @@ Partial Public Class MainForm
         Me.Frame10.Controls.AddRange(New System.Windows.Forms.Control() {Me.ch1m, Me.ch1mw, Me.ch2m, Me.ch2mw, Me.ch3m, Me.ch3mw, Me.ch4m, Me.ch4mw, Me.acon, Me.bcon, Me.ccon, Me.mmswap})
         Me.Frame10.Controls.AddRange(New System.Windows.Forms.Control() {Me.vch1, Me.vch2, Me.vch3, Me.calch, Me._Label9_5, Me._Label9_1, Me._Label9_2, Me._Label9_3, Me._Label2_4, Me._Label3_4, Me._Label2_1, Me._Label3_1})
         Me.Frame10.Controls.AddRange(New System.Windows.Forms.Control() {Me._Label2_2, Me._Label3_2, Me._Label2_3, Me._Label3_3, Me._Line1_2, Me.Line44, Me.Line43, Me.Label68, Me.Label69, Me._Label7_5})
-        Me.grpCdTypeBurn.Controls.AddRange(New System.Windows.Forms.Control() {Me.radAudio, Me.radData, Me.lbCdromName, Me.txtCdVolume, Me.lbSpaceRqd, Me.lbSizeBlank, Me.lbDriveTime, Me.progBurnBar, Me.SetSecondRadioButton, Me.toolStripBurn})
+        Me.grpCdTypeBurn.Controls.AddRange(New System.Windows.Forms.Control() {Me.radAudio, Me.radData, Me.lbCdromName, Me.txtCdVolume, Me.lbSpaceRqd, Me.lbSizeBlank, Me.lbDriveTime, Me.progBurnBar, Me.toolStripBurn})
         Me.Splitprosim.Panel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.grdData})
         Me.tabprosim.Controls.AddRange(New System.Windows.Forms.Control() {Me.Splitprosim, Me.toolStrip1, Me.StatusStrip1})
         Me.tabchemdesigner.Controls.AddRange(New System.Windows.Forms.Control() {Me.txchemtyping, Me.toolStrip2})
@@ -5346,7 +5310,7 @@ Partial Public Class MainForm
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.ButtonSlot03, Me.ButtonSlot04, Me.ButtonSlot05, Me.FourthSplitContainer, Me.ButtonOne, Me.SetButtonSlot01, Me.SetButtonSlot02, Me.SetButtonSlot03, Me.SetButtonSlot04, Me.SetButtonSlot05, Me.SetBrowseButton, Me.SixteenthMenuItem})
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.FourteenthMenuItem, Me.LabelSlot17, Me.EighthMenuItem, Me.LabelSlot18, Me.FifthMenuItem, Me.TenthMenuItem, Me.LabelSlot14, Me.LabelSlot13, Me.LabelSlot19, Me.NineteenthMenuItem, Me.SeventeenthMenuItem, Me.NinthMenuItem})
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.LabelSlot10, Me.LabelSlot09, Me.LabelSlot08, Me.FifteenthMenuItem, Me.LabelSlot20, Me.LabelSlot04, Me.LabelSlot21, Me.GetOpenButton, Me.FifthLabel, Me.GetExtractMenuItem, Me.LabelSlot22, Me.txtReIn})
-        Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.LabelSlot11, Me.LabelSlot12, Me.LabelSlot15, Me.LabelSlot16, Me.SeventhMenuItem, Me.EleventhMenuItem, Me.GetConvertMenuItem, Me.airmassTextBox, Me.comp_18, Me.LabelSlot01, Me.LabelSlot07, Me.SetLabelSlot09})
+        Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.LabelSlot11, Me.LabelSlot12, Me.LabelSlot15, Me.LabelSlot16, Me.SeventhMenuItem, Me.EleventhMenuItem, Me.GetConvertMenuItem, Me.EquationComboBox, Me.LabelSlot01, Me.LabelSlot07, Me.SetLabelSlot09})
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.SetLabelSlot12, Me.SetLabelSlot13, Me.SetLabelSlot14, Me.SetLabelSlot18, Me.SetLabelSlot19, Me.SetLabelSlot20, Me.SetLabelSlot21, Me.CountLabel03, Me.CountLabel05, Me.CountLabel10, Me.CountLabel19, Me.SolutionRow1PartnerLabel})
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.SolutionRow3CopyLabel, Me.SolutionRow4PartnerLabel, Me.SolutionRow5CopyLabel, Me.SolutionRow6Label, Me.EighteenthMenuItem, Me.LabelSlot06, Me.EighthLabel, Me.GetRotateMenuItem, Me.t2, Me.GetTimeLabel, Me.GetCountLabel, Me.t5})
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.FifthSeparator, Me.FourthSeparator, Me.GetFileCountLabel, Me.GetReportMenuItem, Me.FirstSeparator, Me.GetDeleteMenuItem, Me.t12, Me.t13, Me.t19, Me.t20, Me.t23, Me.GetFormatComboBox})

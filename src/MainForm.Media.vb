@@ -17,8 +17,8 @@ Partial Public Class MainForm
             MediaPlayerUtils.loadnavigationtree()
             MediaPlayerUtils.applyfonts()
             MediaPlayerUtils.applycolors()
-            AddHandler SetPlaylistView.ItemChecked, AddressOf OnListItemChecked
-            AddHandler SetPlaylistView.ItemCheck, AddressOf OnListItemCheck
+            AddHandler lstvwBurn.ItemChecked, AddressOf OnListItemChecked
+            AddHandler lstvwBurn.ItemCheck, AddressOf OnListItemCheck
             timmusic.Start()
             timermenu.Start()
             My.Forms.frmdisprogress.Close()
@@ -96,30 +96,30 @@ Partial Public Class MainForm
         Return lstmedia
     End Function
 
-    Private Sub playSelectedMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles playSelectedMenuItem.Click
+    Private Sub playSelectedMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles playSelectedMenuItem.Click, PlaySelectedToolStripMenuItem.Click
         MediaPlayerUtils.startplaylistmedia(SelectedMusicFiles())
     End Sub
 
-    Private Sub fromPlayMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles fromPlayMenuItem.Click
+    Private Sub fromPlayMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles fromPlayMenuItem.Click, FromPlayToolStripMenuItem.Click
         MediaPlayerUtils.removeplaylistitems(SelectedMusicFiles())
     End Sub
 
-    Private Sub fromMusicListMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles fromMusicListMenuItem.Click
+    Private Sub fromMusicListMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles fromMusicListMenuItem.Click, FromMusicListToolStripMenuItem.Click
         For Each ml As ListViewItem In MusicListView.SelectedItems
             ml.Remove()
         Next
     End Sub
 
-    Private Sub yesClearMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles yesClearMenuItem.Click
+    Private Sub yesClearMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles yesClearMenuItem.Click, YesClearToolStripMenuItem.Click
         MusicListView.Items.Clear()
     End Sub
 
-    Private Sub moveToBurnViewMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles moveToBurnViewMenuItem.Click
+    Private Sub moveToBurnViewMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles moveToBurnViewMenuItem.Click, MoveToBurnViewToolStripMenuItem.Click
         MediaPlayerUtils.getmediacamerext(SelectedMusicFiles())
         burnfilesamountdisplay()
     End Sub
 
-    Private Sub filesizeMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles filesizeMenuItem.Click
+    Private Sub filesizeMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles filesizeMenuItem.Click, FilesizeToolStripMenuItem.Click
         burnfilesamountdisplay()
         My.Forms.frminfoplaylist.ShowDialog()
     End Sub
@@ -128,7 +128,7 @@ Partial Public Class MainForm
         My.Forms.frminfo.ShowDialog()
     End Sub
 
-    Private Sub playMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles playMenuItem1.Click
+    Private Sub playMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles playMenuItem1.Click, PlayToolStripMenuItem1.Click
         AxWindowsMediaPlayer1.Ctlcontrols.play()
     End Sub
 
@@ -147,14 +147,15 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Opens files into the music list.
     ''' </summary>
-    Public Sub ToolStripButton1_Click_1(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripButton1_Click_1(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripbtnopen.Click
         OpenFileDialog1.Multiselect = True
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            MediaPlayerUtils.getmusiccdromformatselected(New ArrayList(OpenFileDialog1.FileNames))
+            ' The media routines split paths at "\".
+            MediaPlayerUtils.getmusiccdromformatselected(New ArrayList(OpenFileDialog1.FileNames.Select(Function(f) f.Replace("/", "\")).ToArray()))
         End If
     End Sub
 
-    Public Sub ToolStripavplay_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripavplay_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripavplay.Click
         MediaPlayerUtils.cdrompalyit(String.Empty)
     End Sub
 
@@ -169,7 +170,7 @@ Partial Public Class MainForm
     ''' </summary>
     Public Sub burnfilesamountdisplay()
         Dim lstmedia As New ArrayList
-        For Each itm As ListViewItem In SetPlaylistView.CheckedItems
+        For Each itm As ListViewItem In lstvwBurn.CheckedItems
             lstmedia.Add(String.Concat(itm.SubItems(1).Text, "\", itm.Text))
         Next
         MediaPlayerUtils.getimage(lstmedia)
@@ -179,9 +180,9 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Loads the tracks of the CD in the selected drive into the music list.
     ''' </summary>
-    Public Sub ToolStripBtnimportcdrom_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripBtnimportcdrom_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripBtnimportcdrom.Click
         Try
-            MediaPlayerUtils.getmusiccdromformatselected(MediaPlayerUtils.load_cdrom_inform(rtncdromdriveinteger(SetToolStripSelector.Text), True))
+            MediaPlayerUtils.getmusiccdromformatselected(MediaPlayerUtils.load_cdrom_inform(rtncdromdriveinteger(toolStripCmdCdrom.Text), True))
         Catch ex As Exception
             MediaPlayerUtils.ShowError(ex.Message.ToString, "cdrom files grabber")
         End Try
@@ -190,10 +191,10 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Chooses files for the burn view.
     ''' </summary>
-    Public Sub ToolStripBtnfileexplorer_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripBtnfileexplorer_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripbtnexplorer.Click
         OpenFileDialog1.Multiselect = True
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            MediaPlayerUtils.getmediacamerext(New ArrayList(OpenFileDialog1.FileNames))
+            MediaPlayerUtils.getmediacamerext(New ArrayList(OpenFileDialog1.FileNames.Select(Function(f) f.Replace("/", "\")).ToArray()))
             burnfilesamountdisplay()
         End If
     End Sub
@@ -204,36 +205,36 @@ Partial Public Class MainForm
     ''' </summary>
     Public Sub ToolStripavstop_Click(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            MediaPlayerUtils.TotalBytes = CLng(MediaPlayerUtils.getdriveinformation(SetViewComboBox.Text)(3))
+            MediaPlayerUtils.TotalBytes = CLng(MediaPlayerUtils.getdriveinformation(toolStripCmdBurnCd.Text)(3))
         Catch ex As Exception
             MediaPlayerUtils.ShowError(ex.Message.ToString, "belong to the information drives")
         End Try
     End Sub
 
     Private Sub btnEraseCd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEraseCd.Click
-        MediaPlayerUtils.Getcdrommediaplaylist(0, SetViewComboBox.Text)
+        MediaPlayerUtils.Getcdrommediaplaylist(0, toolStripCmdBurnCd.Text)
     End Sub
 
     Private Sub toolStripBtnBurnSelectedBurn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles toolStripBtnBurnSelectedBurn.Click
         burnfilesamountdisplay()
-        MediaPlayerUtils.Getcdrommediaplaylist(3, SetViewComboBox.Text)
+        MediaPlayerUtils.Getcdrommediaplaylist(3, toolStripCmdBurnCd.Text)
     End Sub
 
     Private Sub toolStripBtnStopBurn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles toolStripBtnStopBurn.Click
-        MediaPlayerUtils.Getcdrommediaplaylist(4, SetViewComboBox.Text)
+        MediaPlayerUtils.Getcdrommediaplaylist(4, toolStripCmdBurnCd.Text)
     End Sub
 
     Private Sub btnEjectCd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEjectCd.Click
-        MediaPlayerUtils.Getcdrommediaplaylist(8, SetViewComboBox.Text)
+        MediaPlayerUtils.Getcdrommediaplaylist(8, toolStripCmdBurnCd.Text)
     End Sub
 
     ''' <summary>
     ''' Shows the burn progress while a burn runs.
     ''' </summary>
     Private Sub timBurning_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles timBurning.Tick
-        Dim lstprogress As ArrayList = MediaPlayerUtils.Getcdrommediaplaylist(7, SetViewComboBox.Text)
+        Dim lstprogress As ArrayList = MediaPlayerUtils.Getcdrommediaplaylist(7, toolStripCmdBurnCd.Text)
         If lstprogress.Count > 0 Then
-            SetSecondProgressBar.Value = CInt(lstprogress(0))
+            progressBarFilesPercentage.Value = CInt(lstprogress(0))
         End If
     End Sub
 #End Region
@@ -243,31 +244,31 @@ Partial Public Class MainForm
         FormulaSolver.NavigateBrowser(tstxt.Text)
     End Sub
 
-    Public Sub menuwebgo_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub menuwebgo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles menuwebgo.Click
         SearchForFiles(0)
     End Sub
 
-    Public Sub webmenugoforward_Click(ByVal sender As Object, ByVal e As EventArgs) Handles forwardMenuItem.Click
+    Public Sub webmenugoforward_Click(ByVal sender As Object, ByVal e As EventArgs) Handles forwardMenuItem.Click, webmenugoforward.Click, ForwardToolStripMenuItem.Click
         PreviewBrowser.GoForward()
     End Sub
 
-    Private Sub backMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles backMenuItem.Click
+    Private Sub backMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles backMenuItem.Click, BackToolStripMenuItem.Click
         PreviewBrowser.GoBack()
     End Sub
 
-    Public Sub menuwebrefresh_Click(ByVal sender As Object, ByVal e As EventArgs) Handles refreshMenuItem.Click
+    Public Sub menuwebrefresh_Click(ByVal sender As Object, ByVal e As EventArgs) Handles refreshMenuItem.Click, menuwebrefresh.Click, RefreshToolStripMenuItem.Click
         PreviewBrowser.Refresh()
     End Sub
 
-    Public Sub menuwebstop_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub menuwebstop_Click(ByVal sender As Object, ByVal e As EventArgs) Handles menuwebstop.Click
         PreviewBrowser.Stop()
     End Sub
 
-    Public Sub WebPageToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub WebPageToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles WebPageToolStripMenuItem.Click
         FormulaSolver.OpenLink(tstxt.Text)
     End Sub
 
-    Public Sub ToolStripBtnswitch_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripBtnswitch_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripBtnswitch.Click
         If tabmain.SelectedTab Is tabmedia Then
             tabmain.SelectedTab = tabmediaweb
         Else
@@ -275,7 +276,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Public Sub ToolStripMenuItem10_Click(ByVal sender As Object, ByVal e As EventArgs) Handles addCurrentWebPageMenuItem.Click
+    Public Sub ToolStripMenuItem10_Click(ByVal sender As Object, ByVal e As EventArgs) Handles addCurrentWebPageMenuItem.Click, AddToFavsToolStripMenuItem.Click
         My.Forms.frmiedialogfavs.ShowDialog()
     End Sub
 

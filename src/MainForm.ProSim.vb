@@ -68,39 +68,42 @@ Partial Public Class MainForm
     Public Const splithlcontrol As String = ","
     ' Default of a link cell: no link (valve_start and OnProsimTick skip "ddlinkfrom").
     Public Const typValue As String = "ddlinkfrom"
-    ' grddata column names, in save order. Columns 0 and 1 name the item (type_number).
-    Public Const strGraphAxes As String = "ncliname"
-    Public Const strGraphColumnName As String = "vclicoltabname"
-    Public Const striftark As String = "gridicoltabname"
-    Public Const striftblue As String = "gridoperated"
-    Public Const strGraphDroplistSelection As String = "gridnote"
-    Public Const strGraphOrtwin As String = "griddinote"
-    Public Const strGraphNormCheck As String = "gridmantype"
-    Public Const strGraphType As String = "gridnmanautomode"
-    Public Const strGraphAlarmCheck As String = "gridnsubgrpnbr"
-    Public Const strGraphConnectType As String = "griddeadlock"
-    Public Const striftpink As String = "gridlinkfromname"
-    Public Const GraphSet As String = "gridoperationtime"
-    Public Const striftmagenta As String = "griddemandfrom"
-    Public Const striftgreen As String = "gridlinkvolume"
-    Public Const GraphStop As String = "gridfromposition"
-    Public Const GraphGo As String = "gridblowdown"
-    Public Const GraphRequest As String = "gridupto"
-    Public Const GraphProcedure As String = "gridupringvol"
-    Public Const GraphDisplayfile As String = "gridpres"
-    Public Const strguid As String = "griddumadata"
-    Public Const GraphDown As String = "gridloadlvmgt"
-    Public Const GraphBypass As String = "gridrlmincap"
-    Public Const strNormHigh As String = "gridrlmaxcap"
-    Public Const strNormLow As String = "gridmass"
-    Public Const GraphPlot As String = "gridav"
-    Public Const GraphUp As String = "gridnextvol"
-    Public Const strprnt As String = "gridcurrentvol"
-    Public Const GraphPicInspector As String = "gridloweriy"
-    Public Const GraphPicProcedure As String = "gridavglevel"
-    Public Const GraphPicColour As String = "griddemand"
-    Public Const strGraphSymbol As String = "gridavgdemand"
-    Public Const stricontrol As String = "gridlinkupto"
+    ' grddata columns that the design code names: each is the hidden name its column carries in
+    ' the layout. The item name and number (the key name_number of its picture), the six link
+    ' lists (RefreshComboChoices; a new item's link cells start at typValue), the check boxes a
+    ' new item clears and the text cells it sets to "-1".
+    Public ReadOnly strGraphAxes As String = ResourceStrings.GetString(634675257)
+    Public ReadOnly strGraphColumnName As String = ResourceStrings.GetString(634675229)
+    Public ReadOnly striftark As String = ResourceStrings.GetString(634675440)
+    Public ReadOnly striftblue As String = ResourceStrings.GetString(634675403)
+    Public ReadOnly strGraphDroplistSelection As String = ResourceStrings.GetString(634675440)
+    Public ReadOnly strGraphOrtwin As String = ResourceStrings.GetString(634675403)
+    Public ReadOnly strGraphNormCheck As String = ResourceStrings.GetString(634676053)
+    Public ReadOnly strGraphType As String = ResourceStrings.GetString(634676181)
+    Public ReadOnly strGraphAlarmCheck As String = ResourceStrings.GetString(634676210)
+    Public ReadOnly strGraphConnectType As String = ResourceStrings.GetString(634675881)
+    Public ReadOnly striftpink As String = ResourceStrings.GetString(634675372)
+    Public ReadOnly GraphSet As String = ResourceStrings.GetString(634676124)
+    Public ReadOnly striftmagenta As String = ResourceStrings.GetString(634675332)
+    Public ReadOnly striftgreen As String = ResourceStrings.GetString(634675727)
+    Public ReadOnly GraphStop As String = ResourceStrings.GetString(634675838)
+    Public ReadOnly GraphGo As String = ResourceStrings.GetString(634676007)
+    Public ReadOnly GraphRequest As String = ResourceStrings.GetString(634676137)
+    Public ReadOnly GraphProcedure As String = ResourceStrings.GetString(634678722)
+    Public ReadOnly GraphDisplayfile As String = ResourceStrings.GetString(634678680)
+    Public ReadOnly strguid As String = ResourceStrings.GetString(634675929)
+    Public ReadOnly GraphDown As String = ResourceStrings.GetString(634678376)
+    Public ReadOnly GraphBypass As String = ResourceStrings.GetString(634675795)
+    Public ReadOnly strNormHigh As String = ResourceStrings.GetString(634675372)
+    Public ReadOnly strNormLow As String = ResourceStrings.GetString(634675754)
+    Public ReadOnly GraphPlot As String = ResourceStrings.GetString(634675332)
+    Public ReadOnly GraphUp As String = ResourceStrings.GetString(634675727)
+    Public ReadOnly strprnt As String = ResourceStrings.GetString(634675843)
+    Public ReadOnly GraphPicInspector As String = ResourceStrings.GetString(634678585)
+    Public ReadOnly GraphPicProcedure As String = ResourceStrings.GetString(634678553)
+    Public ReadOnly GraphPicColour As String = ResourceStrings.GetString(634678780)
+    Public ReadOnly strGraphSymbol As String = ResourceStrings.GetString(634678619)
+    Public ReadOnly stricontrol As String = ResourceStrings.GetString(634675843)
     ' Rows picked for provariables_Deleteall.
     Public prostrprnt As New ArrayList
 
@@ -139,19 +142,17 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Value of column scolumn in the row that the link cell avalues(ilink) ("column,name_tab")
-    ''' names; 0 when there is no link, no such row or no number.
+    ''' Value of column scolumn in the row whose item (name_number) the link cell avalues(ilink)
+    ''' ("column,name_number") names; 0 when there is no link, no such row or no number.
     ''' </summary>
     Private Function prosim_linkvalue(ByVal avalues As ArrayList, ByVal ilink As Integer, ByVal scolumn As String) As Double
         Dim values() As String = avalues(ilink).Split(",")
-        Dim sr() As String
         Dim ibreak As Integer
         prosim_linkvalue = 0
         If values(1).ToLower = "ddlinkfrom" Or values(1).ToLower = "none" Or Not values(1).Contains("_") Then Exit Function
-        sr = values(1).Split("_"c)
         For ibreak = 0 To grddata.Rows.Count - 1
-            If Not IsNothing(grddata.Rows(ibreak).Cells("ncliname").Value) And Not IsNothing(grddata.Rows(ibreak).Cells("vclicoltabname").Value) Then
-                If grddata.Rows(ibreak).Cells("ncliname").Value.ToString.ToLower = sr(0).ToLower And grddata.Rows(ibreak).Cells("vclicoltabname").Value.ToString.ToLower = sr(1).ToLower Then
+            If Not IsNothing(grddata.Rows(ibreak).Cells(strGraphAxes).Value) And Not IsNothing(grddata.Rows(ibreak).Cells(strGraphColumnName).Value) Then
+                If (grddata.Rows(ibreak).Cells(strGraphAxes).Value.ToString & "_" & grddata.Rows(ibreak).Cells(strGraphColumnName).Value.ToString).ToLower = values(1).ToLower Then
                     If IsNumeric(grddata.Rows(ibreak).Cells(scolumn).Value) Then prosim_linkvalue = CDbl(grddata.Rows(ibreak).Cells(scolumn).Value)
                 End If
             End If
@@ -159,70 +160,89 @@ Partial Public Class MainForm
     End Function
 
     ''
-    '' flowmeter function: reads the flow (griddemand) of the item its first link names
+    '' flowmeter function: the flow in is the flow out of the item its input link names, and
+    '' passes on as its own flow out
     ''
     Public Sub flowmeter_start(ByVal avalues As ArrayList, ByVal irow As Integer)
         Dim _paintArgs As PaintEventArgs = Nothing
-        grddata.Rows(irow).Cells("griddemand").Value = prosim_linkvalue(avalues, 2, "griddemand")
-        grddata.Rows(irow).Cells("gridavgdemand").Value = (Val(grddata.Rows(irow).Cells("gridavgdemand").Value) * GridDrawingModule.PendingRowIndex + CDbl(grddata.Rows(irow).Cells("griddemand").Value)) / (GridDrawingModule.PendingRowIndex + 1)
-        GridDrawingModule.DrawGridConnections(Nothing, _paintArgs)
-    End Sub
-
-    ''
-    '' pump function: in auto mode the flow is the speed percent (gridupringvol) of the capacity
-    '' (gridrlmaxcap); otherwise the demand of the item its first link names
-    ''
-    Public Sub pump_start(ByVal avalues As ArrayList, ByVal irow As Integer)
-        Dim _paintArgs As PaintEventArgs = Nothing
         With grddata.Rows(irow)
-            If .Cells("gridnmanautomode").Value = True Then
-                .Cells("griddemand").Value = Val(.Cells("gridrlmaxcap").Value) * (Val(.Cells("gridupringvol").Value) / 100)
-            Else
-                .Cells("griddemand").Value = prosim_linkvalue(avalues, 2, "griddemand")
-            End If
+            .Cells(colFlowIn.Name).Value = prosim_linkvalue(avalues, colItemInput.Index, colFlowOut.Name)
+            .Cells(colFlowOut.Name).Value = .Cells(colFlowIn.Name).Value
         End With
         GridDrawingModule.DrawGridConnections(Nothing, _paintArgs)
     End Sub
 
     ''
-    '' vessel function: the volume grows by the inflow (first link) and falls by the outflow
-    '' (second link), kept between 0 and the capacity; the level is the volume in percent
+    '' pump function: the flow out is the open per cent of its capacity (the vessel volume cell);
+    '' the flow in is the flow out of the item its input link names
+    ''
+    Public Sub pump_start(ByVal avalues As ArrayList, ByVal irow As Integer)
+        Dim _paintArgs As PaintEventArgs = Nothing
+        With grddata.Rows(irow)
+            .Cells(colFlowIn.Name).Value = prosim_linkvalue(avalues, colItemInput.Index, colFlowOut.Name)
+            .Cells(colFlowOut.Name).Value = Val(.Cells(colVesselVolume.Name).Value) * Val(.Cells(colOpenPercent.Name).Value) / 100
+        End With
+        GridDrawingModule.DrawGridConnections(Nothing, _paintArgs)
+    End Sub
+
+    ''
+    '' vessel function: the volume grows by the flow in (the flow out of the item its input link
+    '' names) and falls by the flow in of the item its output link names, kept between 0 and the
+    '' vessel volume; the per cent volume is the level
     ''
     Public Sub vessel_start(ByVal avalues As ArrayList, ByVal irow As Integer)
         Dim _paintArgs As PaintEventArgs = Nothing
         Dim dvolume As Double
         With grddata.Rows(irow)
-            dvolume = Val(.Cells("gridcurrentvol").Value) + prosim_linkvalue(avalues, 2, "griddemand") - prosim_linkvalue(avalues, 3, "griddemand")
+            .Cells(colFlowIn.Name).Value = prosim_linkvalue(avalues, colItemInput.Index, colFlowOut.Name)
+            .Cells(colFlowOut.Name).Value = prosim_linkvalue(avalues, colItemOutput.Index, colFlowIn.Name)
+            dvolume = Val(.Cells(colTotVolume.Name).Value) + CDbl(.Cells(colFlowIn.Name).Value) - CDbl(.Cells(colFlowOut.Name).Value)
             If dvolume < 0 Then dvolume = 0
-            If Val(.Cells("gridrlmaxcap").Value) > 0 And dvolume > Val(.Cells("gridrlmaxcap").Value) Then dvolume = Val(.Cells("gridrlmaxcap").Value)
-            .Cells("gridnextvol").Value = .Cells("gridcurrentvol").Value
-            .Cells("gridcurrentvol").Value = dvolume
-            If Val(.Cells("gridrlmaxcap").Value) > 0 Then .Cells("gridavglevel").Value = 100.0 * dvolume / Val(.Cells("gridrlmaxcap").Value)
+            If Val(.Cells(colVesselVolume.Name).Value) > 0 And dvolume > Val(.Cells(colVesselVolume.Name).Value) Then dvolume = Val(.Cells(colVesselVolume.Name).Value)
+            .Cells(colTotVolume.Name).Value = dvolume
+            If Val(.Cells(colVesselVolume.Name).Value) > 0 Then .Cells(colPerVolume.Name).Value = 100.0 * dvolume / Val(.Cells(colVesselVolume.Name).Value)
         End With
         GridDrawingModule.DrawGridConnections(Nothing, _paintArgs)
     End Sub
 
     ''
-    '' control function: compares the level (gridavglevel) of the item its first link names with
-    '' the set point (gridupto) and writes the output percent (gridupringvol), 0 to 100
+    '' control function: moves its open per cent (0 to 100) by the amount the per cent volume of the
+    '' item its input link names lies above its high per cent set point
     ''
     Public Sub control_start(ByVal avalues As ArrayList, ByVal irow As Integer)
         Dim _paintArgs As PaintEventArgs = Nothing
         Dim doutput As Double
         With grddata.Rows(irow)
-            .Cells("gridloweriy").Value = prosim_linkvalue(avalues, 2, "gridavglevel")
-            doutput = Val(.Cells("gridupringvol").Value) + (Val(.Cells("gridupto").Value) - CDbl(.Cells("gridloweriy").Value))
+            doutput = Val(.Cells(colOpenPercent.Name).Value) + prosim_linkvalue(avalues, colItemInput.Index, colPerVolume.Name) - Val(.Cells(colHighPercentage.Name).Value)
             If doutput < 0 Then doutput = 0
             If doutput > 100 Then doutput = 100
-            .Cells("gridupringvol").Value = doutput
+            .Cells(colOpenPercent.Name).Value = doutput
         End With
         GridDrawingModule.DrawGridConnections(Nothing, _paintArgs)
     End Sub
 
     ''' <summary>
+    ''' Writes the text typed in txchemtyping back to the canvas label that ShowChemTypingBox
+    ''' opened it over (its name is in CurrentPageName), as CommitTypingOnEnter does for the
+    ''' design panel's labels with the chemistry font and colour.
+    ''' </summary>
+    Private Sub CommitChemTypingOnEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txchemtyping.KeyPress
+        Dim currentcontrol As Control()
+        If e.KeyChar = Convert.ToChar(13) Or e.KeyChar = Convert.ToChar(27) Then
+            currentcontrol = tabmain.TabPages("tabspace").Controls.Find(GridDrawingModule.CurrentPageName, False)
+            currentcontrol(0).Font = SettingsModule.GetSettings().fontchemdes
+            currentcontrol(0).ForeColor = SettingsModule.GetSettings().colourchemdestext
+            currentcontrol(0).Text = txchemtyping.Text
+            txchemtyping.Visible = False
+            txchemtyping.ReadOnly = True
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Builds the context menus of the design panel, the design grid and the chemistry canvas
     ''' (promenu_Click, gphmenupros_Click and chemenucnt_Click tell their items apart by Name) and
-    ''' joins the design panel and its tool menus to their handlers (Form Load).
+    ''' joins the design panel, the chemistry canvas and their tool menus to their handlers (Form
+    ''' Load).
     ''' </summary>
     Private Sub createprosimmenus(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim mnupro As New ContextMenuStrip
@@ -256,19 +276,52 @@ Partial Public Class MainForm
             AddHandler DotToolStripMenuItem.Click, AddressOf SetLineTypeTwo
             AddHandler DashDotToolStripMenuItem.Click, AddressOf SetLineTypeThree
             AddHandler DashDotDotToolStripMenuItem.Click, AddressOf SetLineTypeFour
-            AddHandler StartCapToolStripMenuItem.Click, AddressOf SetStartLineZero
+            AddHandler NoneToolStripMenuItem.Click, AddressOf SetStartLineZero
             AddHandler ArrowAnchorSTToolStripMenuItem.Click, AddressOf SetStartLineOne
-            AddHandler EndCapToolStripMenuItem.Click, AddressOf SetEndLineZero
+            AddHandler RoundAnchorSTToolStripMenuItem.Click, AddressOf SetStartLineTwo
+            AddHandler NoneToolStripMenuItem1.Click, AddressOf SetEndLineZero
             AddHandler ArrowAnchorToolStripMenuItem.Click, AddressOf SetEndLineOne
+            AddHandler RoundAnchorENToolStripMenuItem.Click, AddressOf SetEndLineTwo
             AddHandler ToolStriplinewidthprosim.TextChanged, AddressOf SetLineWidthFromText
             AddHandler ColorToolStripMenuItem.MouseEnter, AddressOf LoadColourMenu
             AddHandler TextFontColourToolStripMenuItem.Click, AddressOf ChooseFontAndColour
             AddHandler LineToolStripMenuItem.Click, AddressOf EnableCrossModeRw
+            AddHandler SquareToolStripMenuItem.Click, AddressOf EnableCrossModeSd
+            AddHandler CircleToolStripMenuItem.Click, AddressOf EnableCrossModeSf
+            AddHandler AddTextToolStripMenuItem.Click, AddressOf RebuildLabels
             AddHandler SelectToolToolStripMenuItem.Click, AddressOf OnToggleLineMode
             AddHandler DeleteToolStripMenuItemprosim.Click, AddressOf OnDeleteClick
-            AddHandler ClearScreenToolStripMenuItems1.Click, AddressOf ToolStripButton2cleareverything_Click
             AddHandler btnclearprosimselbox.Click, AddressOf RemoveItemsInSelection
             AddHandler btnclearselectionchem.Click, AddressOf ClearItemsInRegion
+
+            ' The chemistry canvas and its tool menus.
+            AddHandler GetMenuSeparatorOne().MouseClick, AddressOf HandleDrawingClick
+            AddHandler GetMenuSeparatorOne().MouseMove, AddressOf DrawRubberBand
+            AddHandler GetMenuSeparatorOne().MouseUp, AddressOf HandleCanvasMouseUp
+            AddHandler GetMenuSeparatorOne().Paint, AddressOf CanvasPaint
+            AddHandler GetMenuSeparatorOne().DragDrop, AddressOf ClearCanvas
+            AddHandler ClearScreenToolStripMenuItems1.Click, AddressOf ToolStripButton2chemnew_Click
+            AddHandler DeleteToolStripMenuItems1.Click, AddressOf ClearItemsInRegion
+            AddHandler LineToolStripMenuItem1.Click, AddressOf EnableLineDrawing
+            AddHandler SquareToolStripMenuItem1.Click, AddressOf EnableRectangleDrawing
+            AddHandler CircleToolStripMenuItem1.Click, AddressOf EnableEllipseDrawing
+            AddHandler AddTextToolStripMenuItem1.Click, AddressOf ResetDrawingState
+            AddHandler FontToolStripMenuItem1.Click, AddressOf ChooseFont2
+            AddHandler StructuresToolStripMenuItem.MouseEnter, AddressOf LoadStructureMenu
+            AddHandler CompoundsToolStripMenuItem.MouseEnter, AddressOf LoadCompoundsMenu
+            AddHandler SymbolsToolStripMenuItem.MouseEnter, AddressOf LoadSymbolsMenu
+            AddHandler ColourToolStripMenuItemchem1.MouseEnter, AddressOf LoadColourItems
+            AddHandler ToolStripMenuItem39solidchem.Click, AddressOf SetLineTypeZero2
+            AddHandler ToolStripMenuItem39dotchem.Click, AddressOf SetLineTypeOne2
+            AddHandler ToolStripMenuItem39dashdotchem.Click, AddressOf SetLineTypeTwo2
+            AddHandler ToolStripMenuItem39dashdotdotchem.Click, AddressOf SetLineTypeThree2
+            AddHandler ToolStripMenuItem39dashchem.Click, AddressOf SetLineTypeFour2
+            AddHandler nonechem.Click, AddressOf SetStartLineZero2
+            AddHandler ArrowAnchorStartchem.Click, AddressOf SetStartLineOne2
+            AddHandler RoundAnchorStartchem.Click, AddressOf SetStartLineTwo2
+            AddHandler noneendchem.Click, AddressOf SetEndLineZero2
+            AddHandler ArrowAnchorEndchem.Click, AddressOf SetEndLineOne2
+            AddHandler RoundAnchorEndchem.Click, AddressOf SetEndLineTwo2
         Catch ex As Exception
             MediaPlayerUtils.aaw(ex.Message.ToString, "createprosimmenus")
         End Try

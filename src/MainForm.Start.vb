@@ -17,9 +17,9 @@ Partial Public Class MainForm
     ''' Gives the media page's lists and folder tree their context menus (Form Load).
     ''' </summary>
     Private Sub createcontectmnu()
-        SetPlaylistView.ContextMenuStrip = mnuplaylistview
+        lstvwBurn.ContextMenuStrip = mnuplaylistview
         MusicListView.ContextMenuStrip = ContMStripmusiclist
-        SetFolderTree.ContextMenuStrip = mnuDiskFolder
+        treeBurn.ContextMenuStrip = mnuDiskFolder
     End Sub
 
 End Class

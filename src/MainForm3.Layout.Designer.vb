@@ -438,6 +438,10 @@ Partial Friend NotInheritable Class MainForm3
         Me._importMatrixButton = Place(Of Button)(Me._frame7Group, "_importMatrixButton", 16, 56, 160, 28)
         Me._label2 = Place(Of Label)(Me._frame7Group, "_label2", 16, 96, 400, 18)
         Me._hintToolTip = New System.Windows.Forms.ToolTip
+        ' The cells show once a size is set (FillVisibleCells); the reset (ResetBoard) hides them again.
+        For Each box As TextBox In GetFirstTextBoxes().Concat(GetSecondTextBoxes())
+            box.Visible = False
+        Next
         Me.ClientSize = New System.Drawing.Size(1002, 710)
         Me.Name = "MainForm3"
         Me.ResumeLayout(False)

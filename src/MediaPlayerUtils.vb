@@ -89,7 +89,7 @@ Module MediaPlayerUtils
             ' DriveCount must be set before fncgetdrives runs, because it sets that loop's upper
             ' bound.
             DriveCount = MainForm.DefInstance.AxWindowsMediaPlayer1.cdromCollection.count
-            MainForm.DefInstance.SetDrivesTreeView.ImageList = MainForm.DefInstance.SetIconImageList
+            MainForm.DefInstance.treeDrives.ImageList = MainForm.DefInstance.SetIconImageList
             MainForm.DefInstance.ButtonSlot03.ImageIndex = 10
             MainForm.DefInstance.ButtonSlot04.ImageIndex = 4
             MainForm.DefInstance.ButtonOne.ImageIndex = 7
@@ -105,10 +105,10 @@ Module MediaPlayerUtils
             MainForm.DefInstance.MediaTreeView.ImageList = MainForm.DefInstance.SetIconImageList
             MainForm.DefInstance.MediaTreeView.ImageIndex = 19
 
-            MainForm.DefInstance.SetFolderTree.ImageIndex = 16
+            MainForm.DefInstance.treeBurn.ImageIndex = 16
             MainForm.DefInstance.NavigationTree.ImageIndex = 21
             MainForm.DefInstance.TreeView5.ImageIndex = 14
-            MainForm.DefInstance.SetDrivesTreeView.ImageIndex = 15
+            MainForm.DefInstance.treeDrives.ImageIndex = 15
 
             MainForm.DefInstance.MediaTreeView.Dock = System.Windows.Forms.DockStyle.Fill
             MainForm.DefInstance.AxWindowsMediaPlayer1.Dock = System.Windows.Forms.DockStyle.Fill
@@ -119,7 +119,7 @@ Module MediaPlayerUtils
             MainForm.DefInstance.btnPrint.ImageIndex = 68
 
             MainForm.DefInstance.NavigationTree.ImageList = MainForm.DefInstance.SetIconImageList
-            MainForm.DefInstance.SetFolderTree.ImageList = MainForm.DefInstance.SetIconImageList
+            MainForm.DefInstance.treeBurn.ImageList = MainForm.DefInstance.SetIconImageList
             MainForm.DefInstance.ButtonSlot02.ImageIndex = 69
             MainForm.DefInstance.ToolStripavplay.ImageIndex = 49
             MainForm.DefInstance.pdf.ImageIndex = 53
@@ -158,7 +158,7 @@ Module MediaPlayerUtils
             DriveItems = load_cdrom_inform(False)
             My.Forms.frmdisprogress.mediaProgressBar1.Value = 20
             CdromDrives = load_cdrom_inform(True)
-            lbltag = MainForm.DefInstance.SetViewComboBox
+            lbltag = MainForm.DefInstance.toolStripCmdBurnCd
             ' The view combo starts with a fixed caption, so drive names begin at index 1 and
             ' index 0 selects the caption.
             lbltag.Items.Add(ResourceStrings.caq(634707959))
@@ -167,7 +167,7 @@ Module MediaPlayerUtils
             Next
             My.Forms.frmdisprogress.mediaProgressBar1.Value = 40
             lbltag.SelectedIndex = 0
-            lblrip = MainForm.DefInstance.SetToolStripSelector
+            lblrip = MainForm.DefInstance.toolStripCmdCdrom
             For Each drivename In CdromDrives
                 lblrip.Items.Add(drivename)
             Next
@@ -176,12 +176,12 @@ Module MediaPlayerUtils
             If lblrip.Items.Count > 0 Then lblrip.SelectedIndex = 0
             My.Forms.frmdisprogress.mediaProgressBar1.Value = 60
 
-            c = MainForm.DefInstance.TabControl1.TabPages("TabPage33").Controls.Find("myWebBrowser", True)
+            c = MainForm.DefInstance.tabmain.TabPages("TabPage33").Controls.Find("myWebBrowser", True)
             If c.Length > 0 Then
                 If c(0).Enabled = False Then
                     c(0).Enabled = True
                 End If
-                MainForm.DefInstance.setwebvalues(MainForm.DefInstance.TabControl1)
+                MainForm.DefInstance.setwebvalues(MainForm.DefInstance.tabmain)
             End If
 
             '____________________________________________________________________
@@ -390,10 +390,10 @@ Module MediaPlayerUtils
                         interloc = Nothing
                         .burnPlaylist = plt.Item(0)
                         If .burnPlaylist.count > 0 Then
-                            .label = MainForm.DefInstance.SetViewComboBox.Text
+                            .label = MainForm.DefInstance.toolStripCmdBurnCd.Text
                             ' The second radio button selects a data CD. Anything else burns an
                             ' audio CD.
-                            If MainForm.DefInstance.SetSecondRadioButton.Checked Then
+                            If MainForm.DefInstance.radData.Checked Then
                                 .burnFormat = WMPLib.WMPBurnFormat.wmpbfDataCD
                             Else
                                 .burnFormat = WMPLib.WMPBurnFormat.wmpbfAudioCD
@@ -410,9 +410,9 @@ Module MediaPlayerUtils
                                 ' combo is disabled while burning, the refresh timer polls
                                 ' progress, and the label turns green. Case 4 undoes these steps.
                                 If .burnState = WMPLib.WMPBurnState.wmpbsReady Or .burnState = WMPLib.WMPBurnState.wmpbsStopped Then
-                                    MainForm.DefInstance.SetViewComboBox.Enabled = False
+                                    MainForm.DefInstance.toolStripCmdBurnCd.Enabled = False
                                     .startBurn()
-                                    MainForm.DefInstance.SetRefreshTimer.Start()
+                                    MainForm.DefInstance.timBurning.Start()
                                     MainForm.DefInstance.NinthLabel.BackColor = Color.Green
                                 End If
                             Else
@@ -424,7 +424,7 @@ Module MediaPlayerUtils
                         ' colour are reset to match what case 3 set.
                         If .burnState = WMPLib.WMPBurnState.wmpbsBurning Then
                             .stopBurn()
-                            MainForm.DefInstance.SetRefreshTimer.Stop()
+                            MainForm.DefInstance.timBurning.Stop()
                             MainForm.DefInstance.NinthLabel.BackColor = Control.DefaultBackColor
                         End If
                     Case 5
@@ -479,8 +479,8 @@ Module MediaPlayerUtils
         ' Every call adds a new root to each of the three trees, so calling this twice duplicates
         ' the roots.
         Dim treeroot As TreeNode = MainForm.DefInstance.MediaTreeView.Nodes.Add(ResourceStrings.caq(634706181), "cdrom-hid")
-        Dim treeroot1 As TreeNode = MainForm.DefInstance.SetDrivesTreeView.Nodes.Add("Drives", "cdrom-hid")
-        Dim treeroot2 As TreeNode = MainForm.DefInstance.SetFolderTree.Nodes.Add("Drives", "cdrom-hid")
+        Dim treeroot1 As TreeNode = MainForm.DefInstance.treeDrives.Nodes.Add("Drives", "cdrom-hid")
+        Dim treeroot2 As TreeNode = MainForm.DefInstance.treeBurn.Nodes.Add("Drives", "cdrom-hid")
         Dim childtreeroot As TreeNode
         Dim childtreeroot1 As TreeNode
         Dim childtreeroot2 As TreeNode
@@ -1654,7 +1654,7 @@ Module MediaPlayerUtils
                     objFolder = objShell.[Namespace](System.IO.Path.GetDirectoryName(longpath))
                     For Each strFileNAme As Shell32.FolderItem2 In objFolder.Items()
                         If strFileNAme.Name.ToUpper = filename.ToUpper Then
-                            lstitmusic = MainForm.DefInstance.SetPlaylistView.Items.Add(objFolder.GetDetailsOf(strFileNAme, 0))
+                            lstitmusic = MainForm.DefInstance.lstvwBurn.Items.Add(objFolder.GetDetailsOf(strFileNAme, 0))
                             ' Rows are added already checked. Items whose file is not found in
                             ' their folder add no row.
                             lstitmusic.Checked = True
@@ -1710,7 +1710,7 @@ Module MediaPlayerUtils
                         If strFileNAme.Name.ToUpper = filename.ToUpper Then
                             ' This is the same search as getmediacamerext, but it fills the track
                             ' list with fewer columns.
-                            lstitmusic = MainForm.DefInstance.SetTrackListView.Items.Add(objFolder.GetDetailsOf(strFileNAme, 0))
+                            lstitmusic = MainForm.DefInstance.vwRipTracksList.Items.Add(objFolder.GetDetailsOf(strFileNAme, 0))
                             lstitmusic.Checked = True
                             lstitmusic.SubItems.Add(infomedia(1))
                             lstitmusic.SubItems.Add(objFolder.GetDetailsOf(strFileNAme, 2))
@@ -1897,7 +1897,7 @@ Module MediaPlayerUtils
             lstsizes = paseconversionvalues(BytesProcessed)
             MainForm.DefInstance.SetFirstStatusLabel.Text = CStr(ResourceStrings.caq(634709846) & lstsizes(0) & ResourceStrings.caq(634709818) & lstsizes(3) & ResourceStrings.caq(634709810))
             MainForm.DefInstance.btn_cmd_sequences.Text = MainForm.DefInstance.SetFirstStatusLabel.Text
-            MainForm.DefInstance.SetSecondProgressBar.Maximum = 100
+            MainForm.DefInstance.progressBarFilesPercentage.Maximum = 100
             If TotalBytes > 0 Then
                 ' Index 4 of the conversion list is the raw byte count. For example, 350,000,000
                 ' bytes on a TotalBytes of 700,000,000 gives 50%. Without a known capacity the
@@ -1910,15 +1910,15 @@ Module MediaPlayerUtils
             ' bar maximum is raised to the percentage (120% gives a maximum of 120) so that Value
             ' stays within range, the bar turns red and burning is disabled.
             If percent < 99.9999 Then
-                MainForm.DefInstance.SetSecondProgressBar.Value = CInt(Math.Floor(percent))
-                MainForm.DefInstance.SetSecondProgressBar.ForeColor = Color.Green
+                MainForm.DefInstance.progressBarFilesPercentage.Value = CInt(Math.Floor(percent))
+                MainForm.DefInstance.progressBarFilesPercentage.ForeColor = Color.Green
                 MainForm.DefInstance.btn_cmd_getall.Enabled = True
-                MainForm.DefInstance.FourteenthLabel.Text = String.Concat(ResourceStrings.caq(634709802), Math.Floor(percent).ToString, ResourceStrings.caq(634710008))
+                MainForm.DefInstance.lbFilesBurnPercentage.Text = String.Concat(ResourceStrings.caq(634709802), Math.Floor(percent).ToString, ResourceStrings.caq(634710008))
             Else
-                MainForm.DefInstance.SetSecondProgressBar.Maximum = CInt(percent)
-                MainForm.DefInstance.SetSecondProgressBar.Value = CInt(percent)
-                MainForm.DefInstance.SetSecondProgressBar.ForeColor = Color.Red
-                MainForm.DefInstance.FourteenthLabel.Text = ResourceStrings.caq(634709993)
+                MainForm.DefInstance.progressBarFilesPercentage.Maximum = CInt(percent)
+                MainForm.DefInstance.progressBarFilesPercentage.Value = CInt(percent)
+                MainForm.DefInstance.progressBarFilesPercentage.ForeColor = Color.Red
+                MainForm.DefInstance.lbFilesBurnPercentage.Text = ResourceStrings.caq(634709993)
                 MainForm.DefInstance.btn_cmd_getall.Enabled = False
             End If
             Return lstinformation
@@ -2007,7 +2007,7 @@ Module MediaPlayerUtils
                     ' Each entry needs at least five ";"-separated fields. A shorter entry raises
                     ' and stops the rest from being added.
                     lstsplit = lstinfor(p).Split(";")
-                    lisviewcmp = MainForm.DefInstance.SetPlaylistView.Items.Add(lstsplit(0))
+                    lisviewcmp = MainForm.DefInstance.lstvwBurn.Items.Add(lstsplit(0))
                     lisviewcmp.Checked = True
                     lisviewcmp.SubItems.Add(lstsplit(1))
                     lisviewcmp.SubItems.Add(lstsplit(2))
@@ -2024,13 +2024,13 @@ Module MediaPlayerUtils
         Try
             ' The same font from the settings is applied to eight views.
             MainForm.DefInstance.MusicListView.Font = SettingsModule.GetSettings().lbrip011
-            MainForm.DefInstance.SetTrackListView.Font = SettingsModule.GetSettings().lbrip011
+            MainForm.DefInstance.vwRipTracksList.Font = SettingsModule.GetSettings().lbrip011
             MainForm.DefInstance.MediaTreeView.Font = SettingsModule.GetSettings().lbrip011
-            MainForm.DefInstance.SetDrivesTreeView.Font = SettingsModule.GetSettings().lbrip011
-            MainForm.DefInstance.SetFolderTree.Font = SettingsModule.GetSettings().lbrip011
+            MainForm.DefInstance.treeDrives.Font = SettingsModule.GetSettings().lbrip011
+            MainForm.DefInstance.treeBurn.Font = SettingsModule.GetSettings().lbrip011
             MainForm.DefInstance.NavigationTree.Font = SettingsModule.GetSettings().lbrip011
             MainForm.DefInstance.treeView1.Font = SettingsModule.GetSettings().lbrip011
-            MainForm.DefInstance.SetPlaylistView.Font = SettingsModule.GetSettings().lbrip011
+            MainForm.DefInstance.lstvwBurn.Font = SettingsModule.GetSettings().lbrip011
         Catch ex As Exception
             ShowError(ex.Message.ToString, ResourceStrings.caq(634709559))
         End Try
@@ -2040,15 +2040,15 @@ Module MediaPlayerUtils
         Dim c As Integer = 0
         Try
             MainForm.DefInstance.MediaTreeView.BackColor = SettingsModule.GetSettings().treenetwork
-            MainForm.DefInstance.SetFolderTree.BackColor = SettingsModule.GetSettings().treenetwork
+            MainForm.DefInstance.treeBurn.BackColor = SettingsModule.GetSettings().treenetwork
             MainForm.DefInstance.mnuDiskFolder.BackColor = SettingsModule.GetSettings().mnuaudiovideoopts
             MainForm.DefInstance.ContMStripmusiclist.BackColor = SettingsModule.GetSettings().mnuaudiovideoopts
             MainForm.DefInstance.mnumediaplayer.BackColor = SettingsModule.GetSettings().mnuaudiovideoopts
             MainForm.DefInstance.mnuplaylistview.BackColor = SettingsModule.GetSettings().mnuaudiovideoopts
             MainForm.DefInstance.ToolsDropDownButton.BackColor = SettingsModule.GetSettings().mnuaudiovideoopts
             MainForm.DefInstance.MusicListView.BackColor = SettingsModule.GetSettings().lstmusicplay
-            MainForm.DefInstance.SetPlaylistView.BackColor = SettingsModule.GetSettings().lstmusicplay
-            MainForm.DefInstance.SetTrackListView.BackColor = SettingsModule.GetSettings().lstmusicplay
+            MainForm.DefInstance.lstvwBurn.BackColor = SettingsModule.GetSettings().lstmusicplay
+            MainForm.DefInstance.vwRipTracksList.BackColor = SettingsModule.GetSettings().lstmusicplay
             ' Every tab page of both tab controls gets the same colour from the settings.
             For c = 0 To MainForm.DefInstance.TabControl1.TabCount - 1
                 MainForm.DefInstance.TabControl1.TabPages(c).BackColor = SettingsModule.GetSettings().TabControl1

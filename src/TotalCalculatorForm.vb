@@ -34,9 +34,9 @@ Partial Friend Class TotalCalculatorForm
         If Val(FactorInput9.Text) > 0 Then x = x + CDbl(FactorInput9.Text) * 44.8
         If Val(FactorInput10.Text) > 0 Then x = x + CDbl(FactorInput10.Text) * 119.32
 
-        WindowsApplication4.MainForm.DefInstance.airmassTextBox.Text = x
+        WindowsApplication4.MainForm.DefInstance.LabelSlot17.Text = x
         GetDefaultInstance().Close()
 ' Success also falls through to this label; Err.Number is then 0, so the total stays.
-L0:     If Err.Number > 0 Then WindowsApplication4.MainForm.DefInstance.airmassTextBox.Text = ResourceStrings.caq(634909309)
+L0:     If Err.Number > 0 Then WindowsApplication4.MainForm.DefInstance.LabelSlot17.Text = ResourceStrings.caq(634909309)
     End Sub
 End Class

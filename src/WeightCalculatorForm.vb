@@ -43,7 +43,7 @@ Partial Friend NotInheritable Class WeightCalculatorForm
         If Val(_comp_con_31.Text) > 0 Then
             peso += (CDbl(_comp_con_31.Text) * 58.7)
         End If
-        WindowsApplication4.MainForm.DefInstance.comp_18.Text = CStr(peso)
+        WindowsApplication4.MainForm.DefInstance.LabelSlot18.Text = CStr(peso)
 
 
         DefInstance.Close()
@@ -53,7 +53,7 @@ Partial Friend NotInheritable Class WeightCalculatorForm
 MOOOOOOOOOOOOOOOOOOOOOOOOOOOOOOO:
 
         If Err.Number > 0 Then
-            WindowsApplication4.MainForm.DefInstance.comp_18.Text = ResourceStrings.caq(634908983)
+            WindowsApplication4.MainForm.DefInstance.LabelSlot18.Text = ResourceStrings.caq(634908983)
         Else
         End If
 

@@ -23,6 +23,7 @@ Partial Class frmDisplayhelp
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.rchSymboltxt = New System.Windows.Forms.RichTextBox()
+        Me.BtnClose = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'rchSymboltxt
@@ -37,12 +38,19 @@ Partial Class frmDisplayhelp
         Me.rchSymboltxt.TabIndex = 27
         Me.rchSymboltxt.Text = ""
         '
+        'BtnClose
+        '
+        Me.BtnClose.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.BtnClose.Name = "BtnClose"
+        Me.BtnClose.Text = "Close"
+        '
         'frmDisplayhelp
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(749, 444)
         Me.Controls.Add(Me.rchSymboltxt)
+        Me.Controls.Add(Me.BtnClose)
         Me.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -54,4 +62,5 @@ Partial Class frmDisplayhelp
 
     End Sub
     Friend WithEvents rchSymboltxt As System.Windows.Forms.RichTextBox
+    Friend WithEvents BtnClose As System.Windows.Forms.Button
 End Class

@@ -7,7 +7,7 @@ Public Class frmDisplayhelp
         rchSymboltxt.LoadFile(flpath)
     End Sub
 
-    Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
         Me.Close()
     End Sub
 End Class

@@ -430,6 +430,27 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Public ReadOnly Property Series As SeriesCollection
         Public ReadOnly Property Titles As TitleCollection
 
+        ''' <summary>
+        ''' Raised when the mouse comes over a data point; the text the handler sets is shown as
+        ''' the tooltip until the mouse leaves that point.
+        ''' </summary>
+        Public Event GetToolTipText As EventHandler(Of ToolTipEventArgs)
+        Private ReadOnly _toolTip As New ToolTip
+        Private _tipPoint As String = String.Empty
+
+        Protected Overrides Sub OnMouseMove(ByVal e As MouseEventArgs)
+            MyBase.OnMouseMove(e)
+            Dim result As HitTestResult = HitTest(e.X, e.Y)
+            Dim key As String = If(result.ChartElementType = ChartElementType.DataPoint, result.Series.Name & "|" & result.PointIndex, String.Empty)
+            If key = _tipPoint Then Return
+            _tipPoint = key
+            _toolTip.Hide(Me)
+            If key = String.Empty Then Return
+            Dim args As New ToolTipEventArgs(e.X, e.Y, String.Empty, result)
+            RaiseEvent GetToolTipText(Me, args)
+            If Not String.IsNullOrEmpty(args.Text) Then _toolTip.Show(args.Text, Me, e.X + 12, e.Y + 12)
+        End Sub
+
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)
             Draw(e.Graphics, ClientRectangle)

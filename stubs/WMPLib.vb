@@ -500,7 +500,9 @@ Namespace Global.AxWMPLib
                 Return False
             End Function
 
+            ''' <summary>With no disc the drive reads at speed "0"; nothing else is known.</summary>
             Public Function getItemInfo(ByVal bstrItem As String) As String Implements WMPLib.IWMPCdromBurn.getItemInfo
+                If String.Equals(bstrItem, "Cdrom Speed", StringComparison.OrdinalIgnoreCase) Then Return "0"
                 Return String.Empty
             End Function
 

@@ -1,130 +1,242 @@
+Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms.DataVisualization.Charting
 Imports WindowsApplication4
 
 ''' <summary>
-''' The graph page: its data window (frmGraphData, the default instance MainForm reaches), the
-''' series menu and the point window, all acting on MainForm.GraphChart.
+''' The graph page of the main window, driven through its own controls: the graph toolbar's
+''' buttons, the data window they open (frmGraphData, whose buttons, tabs and boxes act on the main
+''' chart), the series menu under the toolbar's tools button, and a click or hover on a chart point.
+''' Message boxes and file dialogs are answered as they come up.
 ''' </summary>
-<Xunit.Collection("MainForm")>
+<Collection("MainForm")>
 Public Class ChartsTests
     Implements IDisposable
 
+    Private ReadOnly main As MainForm = MainForm.DefInstance
     Private ReadOnly chart As Chart
-    Private ReadOnly data As frmGraphData
 
     Public Sub New()
-        chart = MainForm.DefInstance.GraphChart
-        MainForm.DefInstance.ToolStripButton2newgraph_Click(Nothing, EventArgs.Empty)
-        data = Global.WindowsApplication4.My.MyProject.Forms.frmGraphData
-        data.Show()
-        data.graphdataview.Columns.Clear()
-        data.graphdataview.Rows.Clear()
-        data.CheckBox1.Checked = True
-        data.ShowXValuesCheckBox.Checked = False
+        If Not main.Visible Then ModalDialogs.Closing(Sub() main.Show())
+        main.tabmain.SelectedTab = main.TabPgraphs
+        chart = main.GraphChart
+        SettingsModule.GetSettings().gphxvalues = False
+        main.ToolStripButton2newgraph.PerformClick()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Global.WindowsApplication4.My.MyProject.Forms.frmGraphData.Close()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If TypeOf f Is frmGraphData OrElse TypeOf f Is frmgraphdisplay Then f.Close()
+        Next
         SettingsModule.GetSettings().gphxvalues = False
     End Sub
 
-    Private Shared Sub CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object)
-        target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
+    Private Shared Sub Raise(ByVal target As Object, ByVal name As String, ByVal e As EventArgs)
+        Dim m As MethodInfo = Nothing
+        Dim t As Type = target.GetType()
+        Do While m Is Nothing
+            m = t.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
+            t = t.BaseType
+        Loop
+        m.Invoke(target, New Object() {e})
     End Sub
 
-    Private Sub FillGrid(ByVal ParamArray rows()() As String)
-        Dim c As Integer
-        For c = 1 To rows(0).Length
-            data.graphdataview.Columns.Add("Column_" & c, "Column_" & c)
+    ''' <summary>The graph toolbar's settings button, which opens (or brings up) the data window.</summary>
+    Private Function OpenData() As frmGraphData
+        main.ToolStripButton2Settingsgraph.PerformClick()
+        Return Application.OpenForms.OfType(Of frmGraphData)().Single()
+    End Function
+
+    ''' <summary>Opens the data window on an empty grid and types the rows in, row 0 the series names.</summary>
+    Private Function DataWith(ByVal ParamArray rows()() As String) As frmGraphData
+        Dim data As frmGraphData = OpenData()
+        data.graphdataview.Columns.Clear()
+        For c As Integer = 1 To rows(0).Length
+            data.ToolStripButton2insertcolumn.PerformClick()
         Next
         For Each r As String() In rows
             data.graphdataview.Rows.Add(r)
         Next
-    End Sub
-
-    Private Sub AddSeries(ByVal name As String, ByVal ParamArray ys() As Double)
-        Dim s As Series = chart.Series.Add(name)
-        For Each y As Double In ys
-            s.Points.AddY(y)
-        Next
-    End Sub
-
-    Private Function Cell(ByVal c As Integer, ByVal r As Integer) As String
-        Return CStr(data.graphdataview.Item(c, r).Value)
+        Return data
     End Function
 
+    Private Function Ys(ByVal name As String) As Double()
+        Return chart.Series(name).Points.Select(Function(p) p.YValues(0)).ToArray()
+    End Function
+
+    ''' <summary>The pixel of a point on the chart, found with the chart's own hit test.</summary>
+    Private Function PixelOf(ByVal series As String, ByVal index As Integer) As Point
+        chart.Refresh()
+        For y As Integer = 0 To chart.Height - 1 Step 2
+            For x As Integer = 0 To chart.Width - 1 Step 2
+                Dim r As HitTestResult = chart.HitTest(x, y)
+                If r.ChartElementType = ChartElementType.DataPoint AndAlso r.Series.Name = series AndAlso r.PointIndex = index Then Return New Point(x, y)
+            Next
+        Next
+        Throw New InvalidOperationException("point not on the chart")
+    End Function
+
+    ''' <summary>Answers the next file dialog with the given file, as typing its name and OK does.</summary>
+    Private Shared Function Answering(ByVal file As String, ByVal action As Action) As Boolean
+        Dim answered As Boolean = False
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.Modal AndAlso f.AcceptButton IsNot Nothing Then
+                                       Dim box As ComboBox = AllControls(f).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                                       box.Text = file
+                                       answered = True
+                                       f.AcceptButton.PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+        Return answered
+    End Function
+
+    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
+    End Function
+
+    ' ---- job 1: the settings button opens the data window, filled from the chart ----
+
     <Fact>
-    Public Sub SettingsButtonOpensDataWindowFilledFromTheChart()
-        AddSeries("A", 1, 2, 3)
-        AddSeries("B", 4, 5, 6)
-        data.Close()
-        MainForm.DefInstance.ToolStripButton2Settingsgraph_Click(Nothing, EventArgs.Empty)
-        Dim grid As DataGridView = Global.WindowsApplication4.My.MyProject.Forms.frmGraphData.graphdataview
-        ' The cells of a row are joined and split on a hidden separator, so only the columns
-        ' and the row count are checked here.
+    Public Sub SettingsButtonOpensOneDataWindowFilledFromTheChart()
+        chart.Series.Add("A").Points.AddY(1) : chart.Series("A").Points.AddY(2) : chart.Series("A").Points.AddY(3)
+        chart.Series.Add("B").Points.AddY(4) : chart.Series("B").Points.AddY(5) : chart.Series("B").Points.AddY(6)
+        Dim grid As DataGridView = OpenData().graphdataview
+        OpenData()
+        ' The cells of a row are joined and split on a hidden separator, so only the columns and
+        ' the row count are checked here.
         Assert.Equal({"A", "B"}, grid.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.HeaderText).ToArray())
         Assert.Equal(4, grid.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
     End Sub
 
+    ' ---- job 2: typed data is plotted; X values off and on; a text cell ----
+
     <Fact>
-    Public Sub PlotWithXValuesTakesColumnZeroAsX()
-        FillGrid({"x", "y"}, {"0", "0"}, {"1", "1"}, {"2", "4"})
+    Public Sub PlotButtonMakesEachColumnASeriesWithoutXValues()
+        DataWith({"A", "B"}, {"1", "4"}, {"2", "5"}, {"3", "6"}).ToolStripbtnplotdata.PerformClick()
+        Assert.Equal({1.0, 2.0, 3.0}, Ys("A"))
+        Assert.Equal({4.0, 5.0, 6.0}, Ys("B"))
+        Assert.True(chart.Series("A").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub XValuesBoxMakesColumnZeroTheX()
+        Dim data As frmGraphData = DataWith({"x", "y"}, {"0", "0"}, {"1", "1"}, {"2", "4"})
         data.ShowXValuesCheckBox.Checked = True
-        data.DrawPlotGraph()
-        Dim y As Series = chart.Series("y")
-        Assert.Equal(3, y.Points.Count)
-        Assert.Equal(2.0, y.Points(2).XValue)
-        Assert.Equal(4.0, y.Points(2).YValues(0))
+        data.ToolStripbtnplotdata.PerformClick()
+        Assert.Equal({0.0, 1.0, 4.0}, Ys("y"))
+        Assert.Equal({0.0, 1.0, 2.0}, chart.Series("y").Points.Select(Function(p) p.XValue).ToArray())
         Assert.False(chart.Series("x").Enabled)
     End Sub
 
     <Fact>
-    Public Sub PlotWithoutXValuesMakesEachColumnASeries()
-        FillGrid({"A", "B"}, {"1", "4"}, {"2", "5"})
-        data.DrawPlotGraph()
-        Assert.True(chart.Series("A").Enabled)
-        Assert.Equal(2, chart.Series("A").Points.Count)
-        Assert.Equal(5.0, chart.Series("B").Points(1).YValues(0))
+    Public Sub RowWithEmptyFirstCellIsSkippedWithoutXValues()
+        DataWith({"A", "B"}, {"1", "4"}, {Nothing, "5"}, {"3", "6"}).ToolStripbtnplotdata.PerformClick()
+        Assert.Equal({4.0, 6.0}, Ys("B"))
     End Sub
 
     <Fact>
-    Public Sub RowWithEmptyFirstCellIsSkippedWithoutXValues()
-        FillGrid({"A", "B"}, {"1", "4"}, {Nothing, "5"}, {"3", "6"})
-        data.DrawPlotGraph()
-        Assert.Equal({4.0, 6.0}, chart.Series("B").Points.Select(Function(p) p.YValues(0)).ToArray())
+    Public Sub TextWhereANumberBelongsStopsThePlotWithAMessage()
+        Dim data As frmGraphData = DataWith({"x", "y"}, {"0", "0"}, {"1", "one"}, {"2", "4"})
+        data.ShowXValuesCheckBox.Checked = True
+        Dim shown As List(Of Form) = ModalDialogs.Closing(Sub() data.ToolStripbtnplotdata.PerformClick())
+        Assert.Single(shown)
+        Assert.Equal({0.0}, Ys("y"))
+    End Sub
+
+    ' ---- job 3: editing the grid ----
+
+    <Fact>
+    Public Sub GridButtonsAddColumnsAndRowsAndTheMenuDeletesSelectedRows()
+        Dim data As frmGraphData = DataWith({"A"}, {"1"}, {"2"})
+        data.ToolStripButton2insertcolumn.PerformClick()
+        data.ToolStripButton1insertrow.PerformClick()
+        Assert.Equal("Column_2", data.graphdataview.Columns(1).Name)
+        Assert.Equal(5, data.graphdataview.Rows.Count)
+        data.graphdataview.ClearSelection()
+        data.graphdataview.Rows(1).Selected = True
+        data.ToolStripMenuItem1deleterow.PerformClick()
+        Assert.Equal("2", CStr(data.graphdataview.Item(0, 1).Value))
     End Sub
 
     <Fact>
     Public Sub DeleteColumnClearsTheSeriesNamedInRowZero()
-        FillGrid({"A", "B"}, {"1", "4"}, {"2", "5"})
-        data.DrawPlotGraph()
-        CallPrivate(data, "OnGraphCellMouseClick", data.graphdataview, New DataGridViewCellMouseEventArgs(1, 1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+        Dim data As frmGraphData = DataWith({"A", "B"}, {"1", "4"}, {"2", "5"})
+        data.ToolStripbtnplotdata.PerformClick()
+        Raise(data.graphdataview, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(1, 1, 0, 0, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)))
         data.ToolStripMenuItem1deletecolumn.PerformClick()
         Assert.Equal(1, data.graphdataview.Columns.Count)
-        Assert.Equal(0, chart.Series("B").Points.Count)
-        Assert.Equal(2, chart.Series("A").Points.Count)
+        Assert.Empty(Ys("B"))
+        Assert.Equal(2, Ys("A").Length)
     End Sub
 
     <Fact>
-    Public Sub DraggedTextFillsRowsAndCells()
-        MainForm.DefInstance.paste_data(1, "1" & vbTab & "4" & vbCrLf & "2" & vbTab & "5" & vbCrLf & "3" & vbTab & "6")
+    Public Sub ClearButtonEmptiesGridAndChart()
+        Dim data As frmGraphData = DataWith({"A"}, {"1"})
+        data.ToolStripbtnplotdata.PerformClick()
+        data.ToolStripcleardata.PerformClick()
+        Assert.Equal(0, data.graphdataview.Columns.Count)
+        Assert.Equal(0, chart.Series.Count)
+    End Sub
+
+    ' ---- job 4: pasted or dragged text ----
+
+    <Fact>
+    Public Sub ToolbarPasteButtonPutsClipboardRowsInTheGridAndPlotsThem()
+        Clipboard.SetText("A" & vbTab & "B" & vbCrLf & "1" & vbTab & "4" & vbCrLf & "2" & vbTab & "5")
+        main.ToolStripButton2pastegraph.PerformClick()
+        Dim grid As DataGridView = Application.OpenForms.OfType(Of frmGraphData)().Single().graphdataview
+        Assert.Equal("5", CStr(grid.Item(1, grid.Rows.Count - 2).Value))
+        Assert.Equal({4.0, 5.0}, Ys("B"))
+    End Sub
+
+    <Fact>
+    Public Sub TextDroppedOnTheGridFillsRowsAndCells()
+        Dim data As frmGraphData = OpenData()
+        data.graphdataview.Columns.Clear()
+        Dim drop As New DataObject(GetType(String).FullName, "1" & vbTab & "4" & vbCrLf & "2" & vbTab & "5")
+        Raise(data.graphdataview, "OnDragDrop", New DragEventArgs(drop, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
         Assert.Equal(2, data.graphdataview.Columns.Count)
-        Assert.Equal("5", Cell(1, 1))
-        Assert.Equal("3", Cell(0, 2))
+        Assert.Equal("5", CStr(data.graphdataview.Item(1, 1).Value))
     End Sub
 
+    ' ---- job 5: the series tab ----
+
     <Fact>
-    Public Sub SeriesBorderWidthFollowsTheSeriesTab()
-        AddSeries("A", 1, 2)
-        data.SeriesComboBox.Items.Add("A")
-        data.SeriesComboBox.SelectedIndex = 0
+    Public Sub SeriesTabBorderWidthReachesTheSeries()
+        Dim data As frmGraphData = DataWith({"A"}, {"1"}, {"2"})
+        data.ToolStripbtnplotdata.PerformClick()
+        data.GraphEditTabControl.SelectedTab = data.TabPagegraphsettings
+        data.SeriesComboBox.Text = "A"
         data.NumericUpDown3.Value = 3
         Assert.Equal(3, chart.Series("A").BorderWidth)
     End Sub
 
     <Fact>
+    Public Sub SeriesTabFlagsGiveOwnAreaAnd3DOnThePlot()
+        Dim data As frmGraphData = DataWith({"A", "B"}, {"1", "4"})
+        data.SeriesComboBox.Text = "B"
+        data.ExtraDataCheckBox.Checked = True
+        data.ShowGridCheckBox.Checked = True
+        data.ToolStripbtnplotdata.PerformClick()
+        Assert.NotEqual(chart.Series("A").ChartArea, chart.Series("B").ChartArea)
+        Assert.True(chart.ChartAreas(chart.Series("B").ChartArea).Area3DStyle.Enable3D)
+        Assert.False(chart.ChartAreas(chart.Series("A").ChartArea).Area3DStyle.Enable3D)
+    End Sub
+
+    ' ---- job 6: titles ----
+
+    <Fact>
     Public Sub TopTitleTextAndPickedColourReachTheChart()
+        Dim data As frmGraphData = OpenData()
         data.lnktitlefontcolor.LinkColor = Color.Red
         data.TextBox2.Text = "Top"
         Dim top As Title = chart.Titles(ResourceStrings.GetString(634696907))
@@ -132,9 +244,13 @@ Public Class ChartsTests
         Assert.Equal(Color.Red.ToArgb(), top.ForeColor.ToArgb())
     End Sub
 
+    ' ---- job 7: a built-in function ----
+
     <Fact>
     Public Sub LinearFunctionIsPlottedFromItsCoefficients()
+        Dim data As frmGraphData = OpenData()
         data.GraphEditTabControl.SelectedTab = data.OptionsTab
+        ' The stand-in's text for the function "y = mx + c" is its key.
         data.boxGraphOptions.Text = ResourceStrings.caq(634696346)
         data.AxisOffsetBox.Value = 2
         data.DecimalPlacesBox.Value = 1
@@ -142,53 +258,100 @@ Public Class ChartsTests
         data.StepSizeBox.Value = 3
         data.ScaleBox.Value = 1
         data.ApplyButton.PerformClick()
-        Dim s As Series = chart.Series("Column_2")
+        Dim s As Series = chart.Series(data.graphdataview.Columns(1).HeaderText)
         Assert.Equal({1.0, 3.0, 5.0, 7.0}, s.Points.Select(Function(p) p.YValues(0)).ToArray())
         Assert.Equal(3.0, s.Points(3).XValue)
     End Sub
 
+    ' ---- job 8: the series menu ----
+
+    ''' <summary>Rests the mouse on the tools menu's series item, then on the entry of series name.</summary>
+    Private Function SeriesEntry(ByVal name As String) As ToolStripMenuItem
+        Raise(main.HoverMenuItemD, "OnMouseHover", EventArgs.Empty)
+        Dim entry As ToolStripMenuItem = main.HoverMenuItemD.DropDownItems.OfType(Of ToolStripMenuItem)().First(Function(i) i.Text = name)
+        Raise(entry, "OnMouseHover", EventArgs.Empty)
+        Return entry
+    End Function
+
     <Fact>
     Public Sub SeriesMenuSetsChartTypeAndLegend()
-        AddSeries("A", 1, 2)
-        ChartMenuHandlers.BuildSeriesMenu()
-        Dim entry As ToolStripMenuItem = CType(MainForm.DefInstance.HoverMenuItemD.DropDownItems(0), ToolStripMenuItem)
-        ChartMenuHandlers.OnSeriesMenuHover(entry, EventArgs.Empty)
+        DataWith({"A", "B"}, {"1", "4"}, {"2", "5"}).ToolStripbtnplotdata.PerformClick()
+        Dim entry As ToolStripMenuItem = SeriesEntry("A")
         Dim types As ToolStripMenuItem = CType(entry.DropDownItems(0), ToolStripMenuItem)
-        ChartMenuHandlers.OnChartTypeMenuHover(types, EventArgs.Empty)
+        Raise(types, "OnMouseHover", EventArgs.Empty)
         types.DropDownItems.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Linha").PerformClick()
         entry.DropDownItems(2).PerformClick()
         Assert.Equal(SeriesChartType.Line, chart.Series("A").ChartType)
         Assert.False(chart.Series("A").IsVisibleInLegend)
+        Assert.Equal(SeriesChartType.Column, chart.Series("B").ChartType)
     End Sub
 
     <Fact>
-    Public Sub PointWindowWritesBackToTheClickedPoint()
-        AddSeries("A", 1, 2, 3)
-        AddSeries("B", 4, 5, 6)
-        ChartMenuHandlers.CurrentLabel = "A"
-        ChartMenuHandlers.ZeroValueText = "1"
-        ChartMenuHandlers.SecondDoubleValue = 2
-        Using f As New frmgraphdisplay
-            f.Show()
-            f.YValueTextBox.Text = "9"
-            f.ApplyGraphButton.PerformClick()
-        End Using
-        Assert.Equal(9.0, chart.Series("A").Points(1).YValues(0))
-        Assert.Equal(5.0, chart.Series("B").Points(1).YValues(0))
+    Public Sub SeriesBorderMenuSetsTheDashStyle()
+        DataWith({"A"}, {"1"}, {"2"}).ToolStripbtnplotdata.PerformClick()
+        Dim border As ToolStripMenuItem = CType(SeriesEntry("A").DropDownItems(3), ToolStripMenuItem)
+        Raise(border, "OnMouseHover", EventArgs.Empty)
+        border.DropDownItems(0).PerformClick()
+        Assert.Equal(ChartDashStyle.Dash, chart.Series("A").BorderDashStyle)
+    End Sub
+
+    ' ---- job 9: a clicked point ----
+
+    <Fact>
+    Public Sub ClickedPointOpensThePointWindowWhichWritesBackToThatPoint()
+        DataWith({"A", "B"}, {"1", "4"}, {"2", "5"}, {"3", "6"}).ToolStripbtnplotdata.PerformClick()
+        Dim p As Point = PixelOf("A", 1)
+        Raise(chart, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0))
+        Dim pointWindow As frmgraphdisplay = Application.OpenForms.OfType(Of frmgraphdisplay)().Single()
+        Assert.Equal("2", pointWindow.YValueTextBox.Text)
+        pointWindow.YValueTextBox.Text = "9"
+        pointWindow.ApplyGraphButton.PerformClick()
+        Assert.Equal({1.0, 9.0, 3.0}, Ys("A"))
+        Assert.Equal({4.0, 5.0, 6.0}, Ys("B"))
     End Sub
 
     <Fact>
-    Public Sub OpenReadsBackTheSaveFormat()
-        Dim file As String = IO.Path.GetTempFileName()
-        IO.File.WriteAllLines(file, {"Chart1.Series.Add(A", "Chart1.Series(i).BorderWidth = 3",
-            "Chart1.Series(i).IsX_value_Shown = True", "Chart1.Series(i).Points.AddXY(1, 2",
-            "Chart1.Series(i).Points.AddXY(2, 4", "Chart1.Series(i).ChartType = " & CInt(SeriesChartType.Line).ToString,
-            "Chart1.Series(i).ChartArea = ProSimGraphs", "Chart1.Series(i).Enabled = True"})
-        MainForm.DefInstance.LoadGraphFile(file)
-        Dim a As Series = chart.Series("A")
-        Assert.Equal(3, a.BorderWidth)
-        Assert.Equal(SeriesChartType.Line, a.ChartType)
-        Assert.Equal(2.0, a.Points(1).XValue)
-        Assert.Equal(4.0, a.Points(1).YValues(0))
+    Public Sub HoverOverAPointGivesItsTooltip()
+        DataWith({"A"}, {"1"}, {"2"}).ToolStripbtnplotdata.PerformClick()
+        Dim text As String = Nothing
+        Dim read As EventHandler(Of ToolTipEventArgs) = Sub(s, e) text = e.Text
+        AddHandler chart.GetToolTipText, read
+        Try
+            Dim p As Point = PixelOf("A", 1)
+            Raise(chart, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y, 0))
+        Finally
+            RemoveHandler chart.GetToolTipText, read
+        End Try
+        Assert.Contains("Sensor_1" & ResourceStrings.caq(634776606) & "A", text)
+        Assert.Contains(ResourceStrings.caq(634776813) & "2", text)
+    End Sub
+
+    ' ---- job 10: the toolbar and the tree's graph commands ----
+
+    <Fact>
+    Public Sub SavedChartComesBackAfterNewThroughOpen()
+        DataWith({"A", "B"}, {"1", "4"}, {"2", "5"}).ToolStripbtnplotdata.PerformClick()
+        chart.Series("A").BorderWidth = 3
+        Dim file As String = Path.Combine(Application.StartupPath, "proSimGraphs", "My Charts", "ChartsTests.txt")
+        IO.File.Delete(file)
+        Assert.True(Answering(file, Sub() main.ToolStripButton3savegraph.PerformClick()))
+        Assert.True(IO.File.Exists(file))
+        main.ToolStripButton2newgraph.PerformClick()
+        Assert.Equal(0, chart.Series.Count)
+        Assert.Empty(Application.OpenForms.OfType(Of frmGraphData)())
+        Assert.True(Answering(file, Sub() main.ToolStripButton2opengraph.PerformClick()))
+        Assert.Equal({1.0, 2.0}, Ys("A"))
+        Assert.Equal({4.0, 5.0}, Ys("B"))
+        Assert.Equal(3, chart.Series("A").BorderWidth)
+    End Sub
+
+    <Fact>
+    Public Sub TreeGraphCommandsReachTheToolbarHandlers()
+        FormulaSolver.DispatchGraphToolButton("Graph Settings", main.treeView1, EventArgs.Empty)
+        Assert.Single(Application.OpenForms.OfType(Of frmGraphData)())
+        chart.Series.Add("A")
+        FormulaSolver.DispatchGraphToolButton("Graph New", main.treeView1, EventArgs.Empty)
+        Assert.Equal(0, chart.Series.Count)
+        Assert.Empty(Application.OpenForms.OfType(Of frmGraphData)())
     End Sub
 End Class

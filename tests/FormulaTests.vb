@@ -16,38 +16,16 @@ Public Class FormulaTests
         target.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {GetType(EventArgs)}, Nothing).Invoke(target, New Object() {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Runs the action and returns the modal forms it showed, closing each.</summary>
-    Private Shared Function Modals(ByVal action As Action) As List(Of Form)
-        Dim seen As New List(Of Form)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If f.Modal Then
-                                       seen.Add(f)
-                                       f.Close()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        Return seen
-    End Function
-
     ''' <summary>Shows the window on the equations page, which builds the formula tree.</summary>
     Private Sub OpenEquations()
-        Modals(Sub() main.Show())
+        ModalDialogs.Closing(Sub() main.Show())
         main.tabmain.SelectedTab = main.Tabunits
         main.tabmain.SelectedTab = main.Tabequations
     End Sub
 
     ''' <summary>Picks item index of group parent in the formula tree, as a click does.</summary>
     Private Function Pick(ByVal parent As Integer, ByVal index As Integer) As List(Of Form)
-        Return Modals(Sub() main.treeView1.SelectedNode = main.treeView1.Nodes(parent).Nodes(index))
+        Return ModalDialogs.Closing(Sub() main.treeView1.SelectedNode = main.treeView1.Nodes(parent).Nodes(index))
     End Function
 
     Private Sub Unknown(ByVal first As Boolean, ByVal second As Boolean)
@@ -80,7 +58,7 @@ Public Class FormulaTests
             main.EquationInput1.Text = "0.001"
             main.EquationInput2.Text = "20"
             main.EquationInput3.Text = "120"
-            Modals(Sub() Click(main.CalculateButton))
+            ModalDialogs.Closing(Sub() Click(main.CalculateButton))
             ' 10 * (1 + 0.001 * (120 - 20)): the difference 100, then 11.
             Assert.Equal("100", frmsolutions.DefInstance.AnswerPrs7Label.Text)
             Assert.Equal(ResourceStrings.caq(634728288) & " + 100", main.lab_ans_11.Text)
@@ -104,11 +82,11 @@ Public Class FormulaTests
             main.EquationInput10.Text = String.Empty
             main.EquationInput1.Text = "3"
             main.EquationInput2.Text = "4"
-            Modals(Sub() Click(main.CalculateButton))
+            ModalDialogs.Closing(Sub() Click(main.CalculateButton))
             Assert.Equal("12", main.EquationInput10.Text)
             Unknown(False, True)
             main.EquationInput1.Text = String.Empty
-            Modals(Sub() Click(main.CalculateButton))
+            ModalDialogs.Closing(Sub() Click(main.CalculateButton))
             Assert.Equal("3", main.EquationInput1.Text)
         Finally
             Unknown(False, False)
@@ -124,7 +102,7 @@ Public Class FormulaTests
         main.EquationInput1.Text = "x"
         main.EquationInput2.Text = "20"
         main.EquationInput3.Text = "120"
-        Modals(Sub() Click(main.CalculateButton))
+        ModalDialogs.Closing(Sub() Click(main.CalculateButton))
         Assert.Equal(ResourceStrings.caq(634906204), main.lab_ans_11.Text)
     End Sub
 
@@ -139,7 +117,7 @@ Public Class FormulaTests
             main.EquationInput1.Text = "0.001"
             main.EquationInput2.Text = String.Empty
             main.EquationInput3.Text = "120"
-            Modals(Sub() Click(main.CalculateButton))
+            ModalDialogs.Closing(Sub() Click(main.CalculateButton))
             ' 10 * (1 + 0.001 * 120)
             Assert.Equal(ResourceStrings.caq(634728255) & " + 11.2", main.lab_ans_prs_81.Text)
         Finally
@@ -156,7 +134,7 @@ Public Class FormulaTests
         Try
             main.EquationInput10.Text = "unchanged"
             main.EquationInput1.Text = "1"
-            Modals(Sub() Click(main.CalculateButton))
+            ModalDialogs.Closing(Sub() Click(main.CalculateButton))
             Assert.Equal("unchanged", main.EquationInput10.Text)
         Finally
             Unknown(False, False)
@@ -165,7 +143,7 @@ Public Class FormulaTests
 
     <Fact>
     Public Sub CalculatorButtonsEvaluateAnExpression()
-        Modals(Sub() main.Show())
+        ModalDialogs.Closing(Sub() main.Show())
         main.tabmain.SelectedTab = main.TabPageContent
         Click(main.Button26)
         For Each b As Control In {main._Number_2, main.Button30, main._Number_3, main.Button29, main._Number_4}
@@ -184,7 +162,7 @@ Public Class FormulaTests
 
     <Fact>
     Public Sub CalculatorCopiesAndPastesItsDisplay()
-        Modals(Sub() main.Show())
+        ModalDialogs.Closing(Sub() main.Show())
         main.tabmain.SelectedTab = main.TabPageContent
         main.richcalcdisplay.Text = "2+3"
         main.ToolStripBtncopycalc.PerformClick()
@@ -220,7 +198,7 @@ Public Class FormulaTests
             main.EquationInput10.Text = String.Empty
             main.EquationInput1.Text = "3"
             main.EquationInput2.Text = "4"
-            Modals(Sub() Click(main.CalculateButton))
+            ModalDialogs.Closing(Sub() Click(main.CalculateButton))
             Assert.Equal("12.00", main.EquationInput10.Text)
         Finally
             Unknown(False, False)

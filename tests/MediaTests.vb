@@ -4,94 +4,142 @@ Imports WindowsApplication4
 
 ''' <summary>
 ''' The media page (MainForm's tabmedia, MediaPlayerUtils) on the player and shell stand-ins: no
-''' CD drive, playlists in memory. The program's messages (MsgBox) are closed as they come up and
-''' their captions kept, so no test waits on a dialog. Media paths are written with backslashes,
-''' as the program splits them, and so need MONO_IOMAP=all. The extension separator is a hidden
-''' string: its stand-in text is put into the file names, so the program's own split finds the
-''' extension after it.
+''' CD drive, playlists in memory. Each job runs from the window's own controls and menus; the
+''' program's messages (MsgBox) are closed as they come up (ModalDialogs) and read. Media paths are
+''' written with backslashes, as the program splits them (MONO_IOMAP=all). The extension separator
+''' is a hidden string: the program reads the extension from one character past where the
+''' separator starts (its real text is one character), so with the stand-in text the extension it
+''' reads is the separator's remaining characters followed by the file's own extension.
 ''' </summary>
 <Collection("MainForm")>
 Public Class MediaTests
 
-    Private Const Sep As String = "634706902"
-    Private Shared ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "hmedia-tests")
+    Private Shared ReadOnly Sep As String = ResourceStrings.caq(634706902)
+    Private Shared ReadOnly Ext As String = Sep.Substring(1)
+    Private Shared ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "wa4-media-tests")
     Private ReadOnly main As MainForm = MainForm.DefInstance
 
     Public Sub New()
         Directory.CreateDirectory(Folder)
         File.WriteAllText(Path.Combine(Folder, "one" & Sep & "mp3"), "1")
         File.WriteAllText(Path.Combine(Folder, "two" & Sep & "wav"), "2")
-        MediaPlayerUtils.SupportedExtensions = New String() {"MP31", "WAV0"}
+        ' What Main does before the window: the folders under the program's folder (lib\).
+        MediaPlayerUtils.Initialize_paths()
+        If Not main.Visible Then ModalDialogs.Closing(Sub() main.Show())
+        ModalDialogs.Closing(Sub() main.tabmain.SelectedTab = main.tabmedia)
+        ' mp3 enabled (flag 1), wav listed but disabled (flag 0).
+        MediaPlayerUtils.SupportedExtensions = New String() {Ext & "MP31", Ext & "WAV0"}
         MediaPlayerUtils.AlternateExtensions = New String() {"CDDA0"}
-        Messages(Sub() main.tabmain.SelectedTab = main.tabmedia)
-        Messages(Sub() CallPrivate(main, "ShowMediaPage", main.tabmain, EventArgs.Empty))
         main.MusicListView.Items.Clear()
+        main.lstvwBurn.Items.Clear()
     End Sub
 
     Private Shared Function Win(ByVal name As String) As String
         Return Path.Combine(Folder, name).Replace("/", "\")
     End Function
 
-    Private Shared Sub CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object)
-        target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
-    End Sub
+    Private Shared Function Texts(ByVal dialogs As List(Of Form)) As String()
+        Return dialogs.Select(Function(f) ModalDialogs.Message(f)).ToArray()
+    End Function
 
-    ''' <summary>Runs the action and returns the captions of the dialogs it showed, closing each.</summary>
-    Private Shared Function Messages(ByVal action As Action) As List(Of String)
-        Dim seen As New List(Of String)
+    ''' <summary>
+    ''' Chooses the two files in the open dialog of the media toolbar's open button (their names typed
+    ''' into its file name box, its Open button pressed) and selects both rows of the music list.
+    ''' </summary>
+    Private Sub ListTwoFiles()
+        Dim names As String = """" & Path.Combine(Folder, "one" & Sep & "mp3") & """ """ & Path.Combine(Folder, "two" & Sep & "wav") & """"
+        Dim others As New List(Of Form)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If f.Modal Then
-                                       seen.Add(f.Text)
+                                   If Not f.Modal Then Continue For
+                                   Dim open As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Open")
+                                   If open IsNot Nothing Then
+                                       f.Controls.OfType(Of ComboBox)().First(Function(c) Not c.Text.Contains("(*.")).Text = names
+                                       open.PerformClick()
+                                   Else
+                                       others.Add(f)
                                        f.Close()
                                    End If
                                Next
                            End Sub
         t.Start()
         Try
-            action()
+            main.ToolStripbtnopen.PerformClick()
         Finally
             t.Stop()
             t.Dispose()
         End Try
-        Return seen
-    End Function
-
-    Private Sub ListTwoFiles()
-        Messages(Sub() MediaPlayerUtils.getmusiccdromformatselected(New ArrayList From {Win("one" & Sep & "mp3"), Win("two" & Sep & "wav")}))
+        Assert.Empty(others)
         For Each it As ListViewItem In main.MusicListView.Items
             it.Selected = True
         Next
     End Sub
 
-    Private Function CreateFromDialog(ByVal name As String) As List(Of String)
+    ''' <summary>Names a playlist in frmplaylistname, ticks "add the selected files" and presses Create.</summary>
+    Private Shared Function CreateFromDialog(ByVal name As String) As List(Of Form)
         Dim dlg As New frmplaylistname
+        dlg.Show()
         dlg.NameTextBox.Text = name
         dlg.chkaddfiles.Checked = True
-        Dim seen As List(Of String) = Messages(Sub() CallPrivate(dlg, "createml", dlg.CreateButton, EventArgs.Empty))
+        Dim seen As List(Of Form) = ModalDialogs.Closing(Sub() dlg.CreateButton.PerformClick())
         dlg.Dispose()
         Return seen
     End Function
 
+    ''' <summary>
+    ''' Runs the page's first-showing set-up again on emptied controls, without the drive tree's
+    ''' file, and returns the messages it showed.
+    ''' </summary>
+    Private Function SetUpAgain() As String()
+        main.cmdmlists.Items.Clear()
+        main.toolStripCmdBurnCd.Items.Clear()
+        For Each tv As TreeView In {main.MediaTreeView, main.treeDrives, main.treeBurn, main.NavigationTree}
+            tv.Nodes.Clear()
+        Next
+        File.Delete(Path.Combine(Application.StartupPath, "lib", "cdrom.ipm"))
+        GetType(MainForm).GetField("_mediaPageReady", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(main, False)
+        main.tabmain.SelectedTab = main.Tabunits
+        Return Texts(ModalDialogs.Closing(Sub() main.tabmain.SelectedTab = main.tabmedia))
+    End Function
+
     <Fact>
     Public Sub MediaPageSetUpFinishesWithoutACdDrive()
-        Assert.Equal(0, main.SetToolStripSelector.Items.Count)
-        Assert.Contains("noplaylistfound!!!", main.cmdmlists.Items.Cast(Of Object).Select(Function(o) CStr(o)))
-        Assert.Equal("Drives", main.SetDrivesTreeView.Nodes(0).Text)
-        Assert.Equal(DriveInfo.GetDrives().Count(Function(d) d.IsReady), main.SetDrivesTreeView.Nodes(0).Nodes.Count)
+        Assert.Empty(SetUpAgain())
+        Assert.Equal(0, main.toolStripCmdCdrom.Items.Count)
+        Assert.Equal(1, main.toolStripCmdBurnCd.Items.Count)
+        Assert.Equal("noplaylistfound!!!", main.cmdmlists.Text)
+        Assert.Equal("Mini", main.AxWindowsMediaPlayer1.uiMode)
+        Assert.Equal(main.AxWindowsMediaPlayer1.settings.volume, main.SetPositionTrackBar.Value)
+        Assert.True(main.timmusic.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub DriveTreesListTheReadyDrivesAndKeepTheirFileUnderLib()
+        SetUpAgain()
+        Dim ready As Integer = DriveInfo.GetDrives().Count(Function(d) d.IsReady)
+        For Each tv As TreeView In {main.MediaTreeView, main.treeDrives, main.treeBurn}
+            Assert.Equal(ready, tv.Nodes(0).Nodes.Count)
+        Next
+        Assert.Equal("rootname;volumelabel", File.ReadAllLines(Path.Combine(Application.StartupPath, "lib", "cdrom.ipm"))(0))
+    End Sub
+
+    <Fact>
+    Public Sub AppearanceComesFromTheSettings()
+        Assert.Equal(SettingsModule.GetSettings().lbrip011, main.MusicListView.Font)
+        Assert.Equal(SettingsModule.GetSettings().lstmusicplay, main.lstvwBurn.BackColor)
+        Assert.Equal(SettingsModule.GetSettings().TabControl1, main.tabBurn.BackColor)
     End Sub
 
     <Fact>
     Public Sub PlaylistCreatedFromTwoChosenFilesIsListedAndShown()
         ListTwoFiles()
-        Assert.Equal(2, main.MusicListView.SelectedItems.Count)
-        CreateFromDialog("hmedia list")
-        Assert.Contains("hmedia list", main.cmdmlists.Items.Cast(Of Object).Select(Function(o) CStr(o)))
-        Assert.Equal(2, main.AxWindowsMediaPlayer1.playlistCollection.getByName("hmedia list").Item(0).count)
+        Assert.Equal(New String() {"playlist/musiclibrary media list created"}, Texts(CreateFromDialog("media list")))
+        Assert.Contains("media list", main.cmdmlists.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+        Assert.Equal(2, main.AxWindowsMediaPlayer1.playlistCollection.getByName("media list").Item(0).count)
 
         main.MusicListView.Items.Clear()
-        main.cmdmlists.SelectedItem = "hmedia list"
+        main.cmdmlists.SelectedItem = "media list"
         Assert.Equal(2, main.MusicListView.Items.Count)
     End Sub
 
@@ -106,15 +154,15 @@ Public Class MediaTests
     <Fact>
     Public Sub PlayingTheSelectedRowsPlaysTheSupportedFileAndFillsNowPlaying()
         ListTwoFiles()
-        CallPrivate(main, "playSelectedMenuItem_Click", Nothing, EventArgs.Empty)
-        Dim played As WMPLib.IWMPPlaylist = main.AxWindowsMediaPlayer1.playlistCollection.getByName(MediaPlayerUtils.WorkingPlaylistName).Item(0)
-        Assert.Equal(1, played.count)
+        main.PlaySelectedToolStripMenuItem.PerformClick()
+        Assert.Equal(1, main.AxWindowsMediaPlayer1.playlistCollection.getByName(MediaPlayerUtils.WorkingPlaylistName).Item(0).count)
         Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, main.AxWindowsMediaPlayer1.playState)
 
         main.ResultTextBox.Text = String.Empty
-        Messages(Sub() CallPrivate(main, "timmusic_Tick", Nothing, EventArgs.Empty))
+        Dim tick As MethodInfo = GetType(MainForm).GetMethod("timmusic_Tick", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Assert.Empty(ModalDialogs.Closing(Sub() tick.Invoke(main, New Object() {main.timmusic, EventArgs.Empty})))
         Assert.Equal("one" & Sep & "mp3", main.ResultTextBox.Text)
-        Assert.Equal("00:00", main.SetMainToolStripLabel.Text)
+        Assert.Equal("00:00", main.ToolStripstatuslb.Text)
     End Sub
 
     <Fact>
@@ -128,8 +176,9 @@ Public Class MediaTests
     Public Sub FileDetailsWindowListsTheSelectedFilesWithTheirTotalTime()
         ListTwoFiles()
         Dim info As New frminfo
-        Assert.Empty(Messages(Sub() info.Show()))
+        Assert.Empty(ModalDialogs.Closing(Sub() info.Show()))
         Assert.Equal(2, info.infoListView.Items.Count)
+        ' The shell stand-in knows no lengths, so the total stays at zero time.
         Assert.Equal("size(00:00:00", info.LabTotalTimeLabel.Text)
         info.Close()
     End Sub
@@ -137,38 +186,55 @@ Public Class MediaTests
     <Fact>
     Public Sub CdImportWithoutADriveEndsInTheProgramsMessage()
         Assert.Equal(-1, main.rtncdromdriveinteger("D"))
-        Dim seen As List(Of String) = Messages(Sub() main.ToolStripBtnimportcdrom_Click(Nothing, EventArgs.Empty))
-        Assert.Equal(New String() {"MUS Module"}, seen.ToArray())
+        Dim seen As List(Of Form) = ModalDialogs.Closing(Sub() main.ToolStripBtnimportcdrom.PerformClick())
+        Assert.Equal(New String() {"MUS Module"}, seen.Select(Function(f) f.Text).ToArray())
+        Assert.Empty(main.MusicListView.Items)
     End Sub
 
     <Fact>
     Public Sub BurningWithoutABurnerEndsInTheProgramsMessage()
-        main.SetPlaylistView.Items.Clear()
-        Messages(Sub() MediaPlayerUtils.getmediacamerext(New ArrayList From {Win("one" & Sep & "mp3")}))
-        Dim seen As List(Of String) = Messages(Sub() CallPrivate(main, "toolStripBtnBurnSelectedBurn_Click", Nothing, EventArgs.Empty))
-        Assert.Equal(1, seen.Count)
-        Assert.Equal(1, main.AxWindowsMediaPlayer1.playlistCollection.getByName(MediaPlayerUtils.BurnPlaylistName).Item(0).count)
+        ListTwoFiles()
+        ModalDialogs.Closing(Sub() main.MoveToBurnViewToolStripMenuItem.PerformClick())
+        Assert.Equal(2, main.lstvwBurn.CheckedItems.Count)
+        Dim seen As String() = Texts(ModalDialogs.Closing(Sub() main.toolStripBtnBurnSelectedBurn.PerformClick()))
+        Assert.Equal("cant burn playlist", seen.Last())
+        Assert.Equal(2, main.AxWindowsMediaPlayer1.playlistCollection.getByName(MediaPlayerUtils.BurnPlaylistName).Item(0).count)
     End Sub
 
     <Fact>
     Public Sub FavouriteIsSavedUnderTheGivenName()
+        Assert.Contains(ModalDialogs.Closing(Sub() FormulaSolver.DispatchMenuItem("Web Bookmark", Nothing, EventArgs.Empty)), Function(f) TypeOf f Is frmiedialogfavs)
         main.tstxt.Text = "http://example.org/"
         Dim dlg As New frmiedialogfavs
-        dlg.DisplayNameTextBox.Text = "hmedia-fav"
-        Assert.Empty(Messages(Sub() dlg.frmiefavoritesdisplaysave(dlg.SaveButton, EventArgs.Empty)))
+        dlg.Show()
+        dlg.DisplayNameTextBox.Text = "wa4-media-fav"
+        Assert.Empty(ModalDialogs.Closing(Sub() dlg.SaveButton.PerformClick()))
+        Assert.True(dlg.IsDisposed)
         Dim folder As String = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
         If folder = String.Empty Then folder = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
-        Dim file As String = Path.Combine(folder, "hmedia-fav.url")
+        Dim file As String = Path.Combine(folder, "wa4-media-fav.url")
         Assert.Contains("URL=http://example.org/", IO.File.ReadAllText(file))
         IO.File.Delete(file)
     End Sub
 
     <Fact>
-    Public Sub HelpWindowShowsTheShortcutKeyFile()
-        Dim help As New frmDisplayhelp
-        Assert.Empty(Messages(Sub() help.Show()))
+    Public Sub HomeButtonOpensTheHomeAddressInTheBrowserPage()
+        main.tstxt.Text = String.Empty
+        Assert.Empty(ModalDialogs.Closing(Sub() main.ToolStripMenuhome.PerformClick()))
+        Assert.Equal(MediaPlayerUtils.StatusText, main.tstxt.Text)
+        Assert.Same(main.TabWebPage, main.tabmain.SelectedTab)
+    End Sub
+
+    <Fact>
+    Public Sub HelpWindowShowsTheShortcutKeysAndCloses()
+        ' The build ships the help file beside the program; the test host's folder is the start path.
+        Dim shipped As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Galberia_shortcutkeys..txt")
+        File.Copy(shipped, Path.Combine(Application.StartupPath, "Galberia_shortcutkeys..txt"), True)
+        Assert.Empty(ModalDialogs.Closing(Sub() main.HelpFilesToolStripMenuItem.PerformClick()))
+        Dim help As frmDisplayhelp = DialogFactory.Forms.HelpForm
         Assert.Contains("Shortcut", help.rchSymboltxt.Text)
-        help.Close()
+        help.BtnClose.PerformClick()
+        Assert.True(help.IsDisposed)
     End Sub
 
 End Class

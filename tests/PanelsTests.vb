@@ -19,31 +19,9 @@ Public Class PanelsTests
         target.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {GetType(EventArgs)}, Nothing).Invoke(target, New Object() {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Runs the action and returns the modal forms it showed, closing each.</summary>
-    Private Shared Function Modals(ByVal action As Action) As List(Of Form)
-        Dim seen As New List(Of Form)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If f.Modal Then
-                                       seen.Add(f)
-                                       f.Close()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        Return seen
-    End Function
-
     ''' <summary>Shows the main window and every container around the control.</summary>
     Private Sub ShowAround(ByVal c As Control)
-        Modals(Sub() main.Show())
+        ModalDialogs.Closing(Sub() main.Show())
         Dim p As Control = c
         Do While p IsNot Nothing AndAlso p IsNot main
             If TypeOf p Is TabPage AndAlso TypeOf p.Parent Is TabControl Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
@@ -237,7 +215,7 @@ Public Class PanelsTests
 
     <Fact>
     Public Sub AboutMenuShowsTheProductText()
-        Dim seen As List(Of Form) = Modals(Sub() Click(main.AboutToolStripMenuItem))
+        Dim seen As List(Of Form) = ModalDialogs.Closing(Sub() Click(main.AboutToolStripMenuItem))
         Assert.IsType(Of DisclaimerForm)(Assert.Single(seen))
     End Sub
 End Class

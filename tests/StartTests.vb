@@ -13,6 +13,7 @@ Public Class StartTests
 
     Private Const KeyName As String = "634708784"
     Private Const CounterName As String = "634708669"
+    Private Const NumberFormatName As String = "634701952"
 
     Private Shared Function MakeStore(ByVal counter As Integer) As String
         Dim store As String = Path.Combine(Path.GetTempPath(), "wa4-registry-" & Guid.NewGuid().ToString("N"))
@@ -36,22 +37,23 @@ Public Class StartTests
     End Function
 
     ''' <summary>
-    ''' Runs a copy whose counter stands at the given number for up to the given time, or until the
-    ''' counter changes, and returns the counter then and whether the copy was still running.
+    ''' Runs a copy whose counter stands at the given number until Main has read the key (it then
+    ''' stores the number format it seeds, before the trial decision), gives a counted run's write
+    ''' time to land (Mono saves a changed key within 3 s), and returns the counter then and
+    ''' whether the copy was still running.
     ''' </summary>
-    Private Shared Function Run(ByVal start As Integer, ByVal seconds As Integer, ByRef running As Boolean) As String
+    Private Shared Function Run(ByVal start As Integer, ByRef running As Boolean) As String
         Dim store As String = MakeStore(start)
         Dim copy As Process = StartCopy(store)
-        Dim found As String = CStr(start)
+        Dim values As String = Path.Combine(store, "LocalMachine", KeyName, "values.xml")
         Try
-            Dim until As Date = Now.AddSeconds(seconds)
-            Do While Now < until And Not copy.HasExited
-                found = Counter(store)
-                If found <> CStr(start) Then Exit Do
-                Threading.Thread.Sleep(250)
+            Dim until As Date = Now.AddSeconds(60)
+            Do While Now < until And Not copy.HasExited And Not File.ReadAllText(values).Contains(NumberFormatName)
+                Threading.Thread.Sleep(100)
             Loop
+            Threading.Thread.Sleep(3500)
             running = Not copy.HasExited
-            Return found
+            Return Counter(store)
         Finally
             If Not copy.HasExited Then copy.Kill()
             copy.WaitForExit()
@@ -62,44 +64,35 @@ Public Class StartTests
     <Fact>
     Public Sub RunBelowTwentyGoesOnAndIsCounted()
         Dim running As Boolean
-        Assert.Equal("6", Run(5, 90, running))
+        Assert.Equal("6", Run(5, running))
         Assert.True(running)
     End Sub
 
+    ''' <summary>Held at the password check: still running, and the run is not counted.</summary>
     <Fact>
     Public Sub RunAtTwentyGoesToThePasswordCheckUncounted()
         Dim running As Boolean
-        Assert.Equal("20", Run(20, 30, running))
+        Assert.Equal("20", Run(20, running))
         Assert.True(running)
     End Sub
 
     <Fact>
     Public Sub PasswordCheckRefusesAWrongPassword()
         Dim pw As PasswordForm = PasswordForm.GetInstance()
-        Dim messages As Integer = 0
-        Dim closer As New Timer With {.Interval = 200}
-        AddHandler closer.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms
-                                        If f.GetType().Name = "MessageBoxForm" Then messages += 1 : f.Close() : Exit For
-                                    Next
-                                End Sub
         Dim mode As String = FormulaSolver.ProjectMode
+        Dim password As String = FormulaSolver._labelTextThree
         FormulaSolver.ProjectMode = "0"
         FormulaSolver._labelTextThree = ResourceStrings.GetString(634708532)
-        FormulaSolver._stringValueSeven = KeyName
         Try
             pw.Show()
             pw.txtpass.Text = "wrong"
-            closer.Start()
-            pw.btnpass.PerformClick()
-            closer.Stop()
-            Assert.Equal(1, messages)
+            Assert.Equal(1, ModalDialogs.Closing(Sub() pw.btnpass.PerformClick()).Count)
             Assert.False(pw.IsDisposed)
             Assert.Equal(String.Empty, pw.txtpass.Text)
         Finally
-            closer.Dispose()
             pw.Dispose()
             FormulaSolver.ProjectMode = mode
+            FormulaSolver._labelTextThree = password
         End Try
     End Sub
 

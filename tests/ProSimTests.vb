@@ -1,0 +1,284 @@
+Imports System.IO
+Imports System.Drawing
+Imports System.Reflection
+Imports WindowsApplication4
+
+''' <summary>
+''' The process designer (the design grid and its drawing panel), its simulation run, the
+''' chemistry canvas and the periodic table, driven through the main window's own controls: menu
+''' items and tool buttons are clicked, grid edits end with the grid's CellEndEdit, mouse gestures
+''' are raised on the control they land on. The program's file dialogs are answered with a path
+''' and its other modal windows closed (ModalDialogs). Lines are drawn straight onto the screen
+''' (CreateGraphics), so they are read back from the screen.
+''' </summary>
+<Collection("MainForm")>
+Public Class ProSimTests
+
+    Private ReadOnly main As MainForm = MainForm.DefInstance
+
+    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
+        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {args.GetType()}, Nothing).Invoke(target, New Object() {args})
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action; a file dialog that comes up gets the path typed into its file name box and
+    ''' its Save/Open button pressed, any other modal window is closed.
+    ''' </summary>
+    Private Shared Sub AnsweringFileDialogs(ByVal path As String, ByVal action As Action)
+        Dim t As New Timer With {.Interval = 40}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If Not f.Modal Then Continue For
+                                   Dim go As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Save" Or b.Text = "Open")
+                                   If go IsNot Nothing Then
+                                       f.Controls.OfType(Of ComboBox)().First(Function(c) Not c.Text.Contains("(*.")).Text = path
+                                       go.PerformClick()
+                                   Else
+                                       f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows the page. On the design page the splitter is dragged to give the grid 230 pixels:
+    ''' setlayout (run when the media page is set up) puts it at 65% of the window's width, which
+    ''' leaves the drawing panel a few pixels wide in a window of this size.
+    ''' </summary>
+    Private Sub ShowPage(ByVal page As TabPage)
+        ModalDialogs.Closing(Sub() main.Show())
+        main.tabmain.SelectedTab = page
+        If page Is main.tabprosim Then main.Splitprosim.SplitterDistance = 230
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Picks an item kind in the name cell of a new grid row, as a user does.</summary>
+    Private Function AddComponent(ByVal kind As String) As Integer
+        Dim r As Integer = main.grddata.Rows.Add()
+        main.grddata.CurrentCell = main.grddata.Rows(r).Cells(0)
+        main.grddata.Rows(r).Cells(0).Value = kind
+        Raise(main.grddata, "OnCellEndEdit", New DataGridViewCellEventArgs(0, r))
+        Return r
+    End Function
+
+    ''' <summary>
+    ''' A new design of two items (a valve and a control item unless other kinds are given).
+    ''' Their centres (100,50) and (400,200) lie on one line through the panel's corner: a line
+    ''' starts at the centre of the item named by the row's name and number joined by a hidden
+    ''' separator, which the stand-in's text does not match, so there it starts at the corner.
+    ''' The point checked lies between the two items on either line.
+    ''' </summary>
+    Private Sub NewDesign(Optional ByVal first As String = "valve", Optional ByVal second As String = "control")
+        ShowPage(main.tabprosim)
+        ModalDialogs.Closing(Sub()
+                                 main.toolStripButton2ClearEverything.PerformClick()
+                                 AddComponent(first)
+                                 AddComponent(second)
+                             End Sub)
+        main.Splitprosim.Panel2.Controls(main.grddata.Rows(0).Cells(0).Value & "_" & main.grddata.Rows(0).Cells(1).Value).Location = New Point(50, 25)
+        main.Splitprosim.Panel2.Controls(main.grddata.Rows(1).Cells(0).Value & "_" & main.grddata.Rows(1).Cells(1).Value).Location = New Point(350, 175)
+    End Sub
+
+    ''' <summary>Repaints the design panel and reads the screen between the two items.</summary>
+    Private Function ColourBetweenTheItems() As Color
+        ModalDialogs.Closing(Sub()
+                                 main.Splitprosim.Panel2.Refresh()
+                                 Application.DoEvents()
+                             End Sub)
+        Dim bmp As New Bitmap(1, 1)
+        Dim pt As Point = main.Splitprosim.Panel2.PointToScreen(New Point(250, 125))
+        Using g As Graphics = Graphics.FromImage(bmp)
+            g.CopyFromScreen(pt.X, pt.Y, 0, 0, New Size(1, 1))
+        End Using
+        Return bmp.GetPixel(0, 0)
+    End Function
+
+    <Theory>
+    <InlineData("5", 0, 128, 0)>
+    <InlineData("0", 0, 0, 0)>
+    Public Sub LinkedItemsAreJoinedByALineGreenWhileItsFlowIsAboveZero(ByVal flow As String, ByVal r As Integer, ByVal g As Integer, ByVal b As Integer)
+        NewDesign()
+        Assert.Equal("valve_0", main.grddata.Rows(0).Cells(0).Value & "_" & main.grddata.Rows(0).Cells(1).Value)
+        Assert.Equal("control_0", main.grddata.Rows(1).Cells(0).Value & "_" & main.grddata.Rows(1).Cells(1).Value)
+        ' The valve's input link list offers the control item; picking it ends the cell's edit.
+        Dim link As DataGridViewComboBoxCell = CType(main.grddata.Rows(0).Cells(main.colItemInput.Index), DataGridViewComboBoxCell)
+        Assert.True(link.Items.Contains("control_0"))
+        main.grddata.CurrentCell = link
+        link.Value = "control_0"
+        ModalDialogs.Closing(Sub() Raise(main.grddata, "OnCellEndEdit", New DataGridViewCellEventArgs(link.ColumnIndex, 0)))
+        main.grddata.Rows(0).Cells(main.colFlowIn.Index).Value = flow
+        Assert.Equal(Color.FromArgb(r, g, b).ToArgb(), ColourBetweenTheItems().ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyLinkCellDrawsNoLine()
+        NewDesign()
+        main.grddata.Rows(0).Cells(main.colItemInput.Index).Value = Nothing
+        main.grddata.Rows(0).Cells(main.colFlowIn.Index).Value = "5"
+        Assert.Equal(Color.White.ToArgb(), ColourBetweenTheItems().ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub LabelIsAddedFromTheMenuAndDraggedWithinThePanel()
+        ShowPage(main.tabprosim)
+        Dim before As Integer = main.Splitprosim.Panel2.Controls.Count
+        main.AddTextToolStripMenuItem.PerformClick()
+        Assert.Equal(before + 1, main.Splitprosim.Panel2.Controls.Count)
+        Dim lbl As Label = main.Splitprosim.Panel2.Controls.OfType(Of Label)().Last()
+        Assert.StartsWith("LABEL_", lbl.Name)
+        Assert.Equal(New Point(100, 200), lbl.Location)
+        Raise(lbl, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 20, 10, 0))
+        Raise(lbl, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 60, 40, 0))
+        Raise(lbl, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 60, 40, 0))
+        Assert.Equal(New Point(140, 230), lbl.Location)
+        ' Dragged far past the corner it stops at the panel's edge.
+        Raise(lbl, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 20, 10, 0))
+        Raise(lbl, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, -500, -500, 0))
+        Raise(lbl, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, -500, -500, 0))
+        Assert.Equal(New Point(0, 0), lbl.Location)
+        ' A double click puts its text in the typing box; Enter writes the box back to it.
+        Raise(lbl, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 20, 10, 0))
+        Assert.True(main.txttyping.Visible)
+        Assert.Equal("LABEL", main.txttyping.Text)
+        main.txttyping.Text = "feed"
+        Raise(main.txttyping, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+        Assert.Equal("feed", lbl.Text)
+        Assert.False(main.txttyping.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub SavedDesignOpensAgainWithItsItemsLinksAndLabel()
+        NewDesign()
+        main.grddata.Rows(0).Cells(main.colItemInput.Index).Value = "control_0"
+        main.grddata.Rows(0).Cells(main.colFlowIn.Index).Value = "5"
+        main.AddTextToolStripMenuItem.PerformClick()
+        Dim label As Label = main.Splitprosim.Panel2.Controls.OfType(Of Label)().Last()
+        label.Text = "feed"
+        label.Location = New Point(30, 450)
+        Dim file As String = Path.Combine(Path.GetTempPath(), "prosim-" & Guid.NewGuid().ToString("N") & ".cvs")
+        AnsweringFileDialogs(file, Sub() main.toolStripButton1SaveDesign.PerformClick())
+        Assert.True(IO.File.Exists(file))
+
+        ModalDialogs.Closing(Sub() main.toolStripButton2ClearEverything.PerformClick())
+        Assert.Empty(main.Splitprosim.Panel2.Controls.OfType(Of PictureBox)())
+        AnsweringFileDialogs(file, Sub() main.toolStripButton2OpenDesign.PerformClick())
+
+        Dim items As New Dictionary(Of String, DataGridViewRow)
+        For Each row As DataGridViewRow In main.grddata.Rows
+            If row.Cells(0).Value IsNot Nothing Then items(row.Cells(0).Value & "_" & row.Cells(1).Value) = row
+        Next
+        Assert.Equal({"control_0", "valve_0"}, items.Keys.OrderBy(Function(k) k).ToArray())
+        Assert.Equal("control_0", items("valve_0").Cells(main.colItemInput.Index).Value)
+        Assert.Equal("5", items("valve_0").Cells(main.colFlowIn.Index).Value)
+        Assert.Equal(New Point(50, 25), main.Splitprosim.Panel2.Controls("valve_0").Location)
+        Assert.Equal(New Point(350, 175), main.Splitprosim.Panel2.Controls("control_0").Location)
+        Dim reopened As Label = CType(main.Splitprosim.Panel2.Controls(label.Name), Label)
+        Assert.Equal("feed", reopened.Text)
+        Assert.Equal(New Point(30, 450), reopened.Location)
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub SimulationRunWritesTheGridToTheChosenFileUntilStopped()
+        ' The control item follows the per cent volume of the item its input link names.
+        NewDesign("ejector", "control")
+        main.grddata.Rows(0).Cells(main.colPerVolume.Index).Value = "40"
+        main.grddata.Rows(1).Cells(main.colItemInput.Index).Value = "ejector_0"
+        main.grddata.Rows(1).Cells(main.colOpenPercent.Index).Value = "10"
+        main.grddata.Rows(1).Cells(main.colHighPercentage.Index).Value = "20"
+        Dim file As String = Path.Combine(Path.GetTempPath(), "prosim-run-" & Guid.NewGuid().ToString("N") & ".cvs")
+        ' The settings form is where the user picks the file and switches the recording on.
+        Dim t As New Timer With {.Interval = 40}
+        AddHandler t.Tick, Sub()
+                               For Each f As processsettings In Application.OpenForms.OfType(Of processsettings)().ToList()
+                                   t.Stop()
+                                   f.DataFileLabel.Text = file
+                                   f.SaveCheckBox.Checked = True
+                                   f.ApplyButton.PerformClick()
+                                   f.CloseButton.PerformClick()
+                               Next
+                           End Sub
+        t.Start()
+        main.btnSettingsGo.PerformClick()
+        t.Dispose()
+
+        main.toolStripTextBox1ProcessTime.Text = "1"
+        ModalDialogs.Closing(Sub()
+                                 main.btnStartGo.PerformClick()
+                                 Dim until As Date = Now.AddSeconds(3.5)
+                                 Do While Now < until
+                                     Application.DoEvents()
+                                     Threading.Thread.Sleep(20)
+                                 Loop
+                                 main.toolStripButton1Stop.PerformClick()
+                             End Sub)
+        Dim lines() As String = IO.File.ReadAllLines(file)
+        ' A header line, then every grid row (the two items and the empty new row) each second.
+        Assert.StartsWith(main.grddata.Columns(0).HeaderText.PadRight(20) & " |", lines(0))
+        Assert.True(lines.Length >= 1 + 2 * 3, lines.Length.ToString)
+        Assert.StartsWith("ejector".PadRight(20) & " |", lines(1))
+        Assert.StartsWith("control".PadRight(20) & " |", lines(2))
+        ' Each step opens the control by 40 - 20 points: 30, 50, 70 ...
+        Assert.Contains("30.00000".PadRight(20) & " |", lines(2))
+        Assert.True(CDbl(main.grddata.Rows(1).Cells(main.colOpenPercent.Index).Value) >= 50)
+        Threading.Thread.Sleep(1500)
+        Application.DoEvents()
+        Assert.Equal(lines.Length, IO.File.ReadAllLines(file).Length)
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub DesignPrintPreviewShowsTheWindowInAPreview()
+        NewDesign()
+        Dim shown = ModalDialogs.Closing(Sub() main.toolStripButton1PrintPreview.PerformClick())
+        Assert.NotNull(shown.OfType(Of PrintPreviewDialog)().Single().Document)
+    End Sub
+
+    <Fact>
+    Public Sub LineDrawnOnTheChemistryCanvasIsSaved()
+        ShowPage(main.tabchemdesigner)
+        main.toolStripButton2ChemNew.PerformClick()
+        main.LineToolStripMenuItem1.PerformClick()
+        Raise(main.tabchemdesigner, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 10, 20, 0))
+        Raise(main.tabchemdesigner, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 200, 120, 0))
+        Dim file As String = Path.Combine(Path.GetTempPath(), "chem-" & Guid.NewGuid().ToString("N") & ".frndraw")
+        AnsweringFileDialogs(file, Sub() main.SaveToolStripMenuItem.PerformClick())
+        Dim saved As String = IO.File.ReadAllText(file)
+        Assert.Matches("MENUDISPLAY\|line\w*;10,20,200,120,", saved)
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub ChemistryLabelTakesTheTextTypedOverIt()
+        ShowPage(main.tabchemdesigner)
+        main.toolStripButton2ChemNew.PerformClick()
+        main.AddTextToolStripMenuItem1.PerformClick()
+        Dim lbl As Label = main.tabchemdesigner.Controls.OfType(Of Label)().Last()
+        Assert.Equal(New Point(100, 200), lbl.Location)
+        Raise(lbl, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+        Assert.True(main.txchemtyping.Visible)
+        main.txchemtyping.Text = "H2O"
+        Raise(main.txchemtyping, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+        Assert.Equal("H2O", lbl.Text)
+        Assert.False(main.txchemtyping.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ClickedElementFillsItsPanel()
+        ShowPage(main.tabperiodic)
+        main.btn_apply.Enabled = False
+        Dim shown = ModalDialogs.Closing(Sub() Raise(main.li, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)))
+        Assert.Equal(ResourceStrings.caq(634665983), main.tbox_id.Text)
+        Assert.Equal(main.li.Text, main.tbox_sd.Text)
+        Assert.True(main.btn_apply.Enabled)
+        Assert.True(main.btn_chem_8.Enabled)
+    End Sub
+
+End Class
