@@ -433,10 +433,9 @@ Module GridDrawingModule
     Public Function FindControlsInTab(ByVal nombre As String, ByVal contenedor As String) As Control()
         Dim resultado() As Control = New Control() {}
         ' The argument is lowered before matching, so a case matches only if its resource string
-        ' is already lower case. Any other container returns an empty array. The design panel's
-        ' callers name it "designpanel".
+        ' is already lower case. Any other container returns an empty array.
         Select Case contenedor.ToLower
-            Case ResourceStrings.GetString(634675672), "designpanel"
+            Case ResourceStrings.GetString(634675672)
                 ' searchAllChildren is False, so only direct children of the panel or tab page are
                 ' found.
                 resultado = WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.Controls.Find(nombre, False)

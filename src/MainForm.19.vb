@@ -404,10 +404,11 @@ Partial Public Class MainForm
 
     Private Sub CommitTypingOnEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txttyping.KeyPress
         Dim currentcontrol As Control()
-        ' Enter and Escape both commit the typed text. A label with the stored name must exist
-        ' on the design panel, where createlabel puts it, or currentcontrol(0) fails.
+        ' Enter and Escape both commit the typed text. When no label with the stored name is
+        ' found on the design panel, the key is ignored and the text box remains open.
         If e.KeyChar = Convert.ToChar(13) Or e.KeyChar = Convert.ToChar(27) Then
             currentcontrol = GridDrawingModule.FindControlsInTab(GridDrawingModule.CurrentPageName, "designpanel")
+            If currentcontrol.Length > 0 Then
             Dim currentlabel As Label = CType(currentcontrol(0), Label)
             ' Each commit re-applies the configured prosim font and colour to the label.
             currentlabel.Font = SettingsModule.GetSettings().fontprosim
@@ -415,6 +416,7 @@ Partial Public Class MainForm
             currentcontrol(0).Text = txttyping.Text
             txttyping.Visible = False
             txttyping.ReadOnly = True
+            End If
         End If
     End Sub
 

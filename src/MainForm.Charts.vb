@@ -74,6 +74,8 @@ Partial Public Class MainForm
         Dim xshown As Boolean = False
 
         ToolStripButton2newgraph_Click(Me, EventArgs.Empty)
+        ' The saved chart's areas come back with the series lines that name them.
+        GraphChart.ChartAreas.Clear()
         For Each line In File.ReadAllLines(fileName)
             If line.StartsWith("Chart1.Series.Add(") Then
                 s = GraphChart.Series.Add(line.Substring("Chart1.Series.Add(".Length))
@@ -94,7 +96,7 @@ Partial Public Class MainForm
                     t = GraphChart.Titles(tname)
                     Select Case key.Substring(key.IndexOf(").") + 2)
                         Case "Text" : t.Text = v
-                        Case "ForeColor" : t.ForeColor = Color.FromArgb(CInt(v))
+                        Case "ForeColor" : t.ForeColor = SavedColor(v)
                         Case "Font" : t.Font = CType(converter.ConvertFromString(v), Font)
                     End Select
                 Else
@@ -103,12 +105,12 @@ Partial Public Class MainForm
                         Case "Chart1.Series(i).BorderWidth" : s.BorderWidth = CInt(v)
                         Case "Chart1.Series(i).MarkerStep" : s.MarkerStep = CInt(v)
                         Case "Chart1.Series(i).MarkerStyle" : s.MarkerStyle = CType(CInt(v), MarkerStyle)
-                        Case "Chart1.Series(i).Color" : s.Color = Color.FromArgb(CInt(v))
-                        Case "Chart1.Series(i).BorderColor" : s.BorderColor = Color.FromArgb(CInt(v))
+                        Case "Chart1.Series(i).Color" : s.Color = SavedColor(v)
+                        Case "Chart1.Series(i).BorderColor" : s.BorderColor = SavedColor(v)
                         Case "Chart1.Series(i).Font" : s.Font = CType(converter.ConvertFromString(v), Font)
-                        Case "Chart1.Series(i).MarkerBorderColor" : s.MarkerBorderColor = Color.FromArgb(CInt(v))
+                        Case "Chart1.Series(i).MarkerBorderColor" : s.MarkerBorderColor = SavedColor(v)
                         Case "Chart1.Series(i).MarkerSize" : s.MarkerSize = CInt(v)
-                        Case "Chart1.Series(i).MarkerColor" : s.MarkerColor = Color.FromArgb(CInt(v))
+                        Case "Chart1.Series(i).MarkerColor" : s.MarkerColor = SavedColor(v)
                         Case "Chart1.Series(i).IsX_value_Shown"
                             xshown = CBool(v)
                             GetSettings().gphxvalues = xshown
@@ -128,6 +130,15 @@ Partial Public Class MainForm
             End If
         Next
     End Sub
+
+    ''' <summary>
+    ''' Save writes a colour never set (Color.Empty) as its ToArgb, 0; it is read back as Empty, so the
+    ''' chart's own colours apply again rather than transparent black.
+    ''' </summary>
+    Private Shared Function SavedColor(ByVal v As String) As Color
+        If CInt(v) = 0 Then Return Color.Empty
+        Return Color.FromArgb(CInt(v))
+    End Function
 
     ''' <summary>
     ''' Pastes the clipboard's rows into the graph data window and plots them.
@@ -202,6 +213,18 @@ Partial Public Class MainForm
 
     Private Sub HoverMenuItemD_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles HoverMenuItemD.MouseHover
         ChartMenuHandlers.BuildSeriesMenu()
+    End Sub
+
+    ''' <summary>
+    ''' The chart's context menu, whose items gphmenucnt_Click tells apart by Name (Form Load).
+    ''' </summary>
+    Private Sub creategraphmenu(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        Dim mnugraph As New ContextMenuStrip
+        Dim sname As String
+        For Each sname In New String() {"opengraph", "savegraph", "copygraph", "pastegraph", "settingsgraph", "printgraph", "graphprintpreview", "graphprintpage"}
+            mnugraph.Items.Add(sname, Nothing, AddressOf gphmenucnt_Click).Name = sname
+        Next
+        GraphChart.ContextMenuStrip = mnugraph
     End Sub
 
 End Class

@@ -222,23 +222,6 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Writes the text typed in txchemtyping back to the canvas label that ShowChemTypingBox
-    ''' opened it over (its name is in CurrentPageName), as CommitTypingOnEnter does for the
-    ''' design panel's labels with the chemistry font and colour.
-    ''' </summary>
-    Private Sub CommitChemTypingOnEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txchemtyping.KeyPress
-        Dim currentcontrol As Control()
-        If e.KeyChar = Convert.ToChar(13) Or e.KeyChar = Convert.ToChar(27) Then
-            currentcontrol = tabmain.TabPages("tabspace").Controls.Find(GridDrawingModule.CurrentPageName, False)
-            currentcontrol(0).Font = SettingsModule.GetSettings().fontchemdes
-            currentcontrol(0).ForeColor = SettingsModule.GetSettings().colourchemdestext
-            currentcontrol(0).Text = txchemtyping.Text
-            txchemtyping.Visible = False
-            txchemtyping.ReadOnly = True
-        End If
-    End Sub
-
-    ''' <summary>
     ''' Builds the context menus of the design panel, the design grid and the chemistry canvas
     ''' (promenu_Click, gphmenupros_Click and chemenucnt_Click tell their items apart by Name) and
     ''' joins the design panel, the chemistry canvas and their tool menus to their handlers (Form

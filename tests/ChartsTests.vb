@@ -60,6 +60,15 @@ Public Class ChartsTests
         Return data
     End Function
 
+    ''' <summary>Runs a click or edit, closing any message it shows (a broken join shows one).</summary>
+    Private Shared Function Run(ByVal action As Action) As List(Of Form)
+        Return ModalDialogs.Closing(action)
+    End Function
+
+    Private Shared Sub Plot(ByVal data As frmGraphData)
+        Run(Sub() data.ToolStripbtnplotdata.PerformClick())
+    End Sub
+
     Private Function Ys(ByVal name As String) As Double()
         Return chart.Series(name).Points.Select(Function(p) p.YValues(0)).ToArray()
     End Function
@@ -76,14 +85,20 @@ Public Class ChartsTests
         Throw New InvalidOperationException("point not on the chart")
     End Function
 
-    ''' <summary>Answers the next file dialog with the given file, as typing its name and OK does.</summary>
+    ''' <summary>
+    ''' Answers the file dialog the action shows with the given file, as typing its name and OK does;
+    ''' closes any other modal form (a message).
+    ''' </summary>
     Private Shared Function Answering(ByVal file As String, ByVal action As Action) As Boolean
         Dim answered As Boolean = False
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If f.Modal AndAlso f.AcceptButton IsNot Nothing Then
-                                       Dim box As ComboBox = AllControls(f).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                                   If Not f.Modal Then Continue For
+                                   Dim box As ComboBox = AllControls(f).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                                   If box Is Nothing OrElse f.AcceptButton Is Nothing Then
+                                       f.Close()
+                                   Else
                                        box.Text = file
                                        answered = True
                                        f.AcceptButton.PerformClick()
@@ -121,7 +136,7 @@ Public Class ChartsTests
 
     <Fact>
     Public Sub PlotButtonMakesEachColumnASeriesWithoutXValues()
-        DataWith({"A", "B"}, {"1", "4"}, {"2", "5"}, {"3", "6"}).ToolStripbtnplotdata.PerformClick()
+        Plot(DataWith({"A", "B"}, {"1", "4"}, {"2", "5"}, {"3", "6"}))
         Assert.Equal({1.0, 2.0, 3.0}, Ys("A"))
         Assert.Equal({4.0, 5.0, 6.0}, Ys("B"))
         Assert.True(chart.Series("A").Enabled)
@@ -131,7 +146,7 @@ Public Class ChartsTests
     Public Sub XValuesBoxMakesColumnZeroTheX()
         Dim data As frmGraphData = DataWith({"x", "y"}, {"0", "0"}, {"1", "1"}, {"2", "4"})
         data.ShowXValuesCheckBox.Checked = True
-        data.ToolStripbtnplotdata.PerformClick()
+        Plot(data)
         Assert.Equal({0.0, 1.0, 4.0}, Ys("y"))
         Assert.Equal({0.0, 1.0, 2.0}, chart.Series("y").Points.Select(Function(p) p.XValue).ToArray())
         Assert.False(chart.Series("x").Enabled)
@@ -139,7 +154,7 @@ Public Class ChartsTests
 
     <Fact>
     Public Sub RowWithEmptyFirstCellIsSkippedWithoutXValues()
-        DataWith({"A", "B"}, {"1", "4"}, {Nothing, "5"}, {"3", "6"}).ToolStripbtnplotdata.PerformClick()
+        Plot(DataWith({"A", "B"}, {"1", "4"}, {Nothing, "5"}, {"3", "6"}))
         Assert.Equal({4.0, 6.0}, Ys("B"))
     End Sub
 
@@ -163,16 +178,16 @@ Public Class ChartsTests
         Assert.Equal(5, data.graphdataview.Rows.Count)
         data.graphdataview.ClearSelection()
         data.graphdataview.Rows(1).Selected = True
-        data.ToolStripMenuItem1deleterow.PerformClick()
+        Run(Sub() data.ToolStripMenuItem1deleterow.PerformClick())
         Assert.Equal("2", CStr(data.graphdataview.Item(0, 1).Value))
     End Sub
 
     <Fact>
     Public Sub DeleteColumnClearsTheSeriesNamedInRowZero()
         Dim data As frmGraphData = DataWith({"A", "B"}, {"1", "4"}, {"2", "5"})
-        data.ToolStripbtnplotdata.PerformClick()
+        Plot(data)
         Raise(data.graphdataview, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(1, 1, 0, 0, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)))
-        data.ToolStripMenuItem1deletecolumn.PerformClick()
+        Run(Sub() data.ToolStripMenuItem1deletecolumn.PerformClick())
         Assert.Equal(1, data.graphdataview.Columns.Count)
         Assert.Empty(Ys("B"))
         Assert.Equal(2, Ys("A").Length)
@@ -181,8 +196,8 @@ Public Class ChartsTests
     <Fact>
     Public Sub ClearButtonEmptiesGridAndChart()
         Dim data As frmGraphData = DataWith({"A"}, {"1"})
-        data.ToolStripbtnplotdata.PerformClick()
-        data.ToolStripcleardata.PerformClick()
+        Plot(data)
+        Run(Sub() data.ToolStripcleardata.PerformClick())
         Assert.Equal(0, data.graphdataview.Columns.Count)
         Assert.Equal(0, chart.Series.Count)
     End Sub
@@ -192,7 +207,7 @@ Public Class ChartsTests
     <Fact>
     Public Sub ToolbarPasteButtonPutsClipboardRowsInTheGridAndPlotsThem()
         Clipboard.SetText("A" & vbTab & "B" & vbCrLf & "1" & vbTab & "4" & vbCrLf & "2" & vbTab & "5")
-        main.ToolStripButton2pastegraph.PerformClick()
+        Run(Sub() main.ToolStripButton2pastegraph.PerformClick())
         Dim grid As DataGridView = Application.OpenForms.OfType(Of frmGraphData)().Single().graphdataview
         Assert.Equal("5", CStr(grid.Item(1, grid.Rows.Count - 2).Value))
         Assert.Equal({4.0, 5.0}, Ys("B"))
@@ -213,10 +228,10 @@ Public Class ChartsTests
     <Fact>
     Public Sub SeriesTabBorderWidthReachesTheSeries()
         Dim data As frmGraphData = DataWith({"A"}, {"1"}, {"2"})
-        data.ToolStripbtnplotdata.PerformClick()
+        Plot(data)
         data.GraphEditTabControl.SelectedTab = data.TabPagegraphsettings
         data.SeriesComboBox.Text = "A"
-        data.NumericUpDown3.Value = 3
+        Run(Sub() data.NumericUpDown3.Value = 3)
         Assert.Equal(3, chart.Series("A").BorderWidth)
     End Sub
 
@@ -226,7 +241,7 @@ Public Class ChartsTests
         data.SeriesComboBox.Text = "B"
         data.ExtraDataCheckBox.Checked = True
         data.ShowGridCheckBox.Checked = True
-        data.ToolStripbtnplotdata.PerformClick()
+        Plot(data)
         Assert.NotEqual(chart.Series("A").ChartArea, chart.Series("B").ChartArea)
         Assert.True(chart.ChartAreas(chart.Series("B").ChartArea).Area3DStyle.Enable3D)
         Assert.False(chart.ChartAreas(chart.Series("A").ChartArea).Area3DStyle.Enable3D)
@@ -257,7 +272,7 @@ Public Class ChartsTests
         data.ExtraValueBox.Value = 0
         data.StepSizeBox.Value = 3
         data.ScaleBox.Value = 1
-        data.ApplyButton.PerformClick()
+        Run(Sub() data.ApplyButton.PerformClick())
         Dim s As Series = chart.Series(data.graphdataview.Columns(1).HeaderText)
         Assert.Equal({1.0, 3.0, 5.0, 7.0}, s.Points.Select(Function(p) p.YValues(0)).ToArray())
         Assert.Equal(3.0, s.Points(3).XValue)
@@ -275,12 +290,12 @@ Public Class ChartsTests
 
     <Fact>
     Public Sub SeriesMenuSetsChartTypeAndLegend()
-        DataWith({"A", "B"}, {"1", "4"}, {"2", "5"}).ToolStripbtnplotdata.PerformClick()
+        Plot(DataWith({"A", "B"}, {"1", "4"}, {"2", "5"}))
         Dim entry As ToolStripMenuItem = SeriesEntry("A")
         Dim types As ToolStripMenuItem = CType(entry.DropDownItems(0), ToolStripMenuItem)
         Raise(types, "OnMouseHover", EventArgs.Empty)
-        types.DropDownItems.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Linha").PerformClick()
-        entry.DropDownItems(2).PerformClick()
+        Run(Sub() types.DropDownItems.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Linha").PerformClick())
+        Run(Sub() entry.DropDownItems(2).PerformClick())
         Assert.Equal(SeriesChartType.Line, chart.Series("A").ChartType)
         Assert.False(chart.Series("A").IsVisibleInLegend)
         Assert.Equal(SeriesChartType.Column, chart.Series("B").ChartType)
@@ -288,10 +303,10 @@ Public Class ChartsTests
 
     <Fact>
     Public Sub SeriesBorderMenuSetsTheDashStyle()
-        DataWith({"A"}, {"1"}, {"2"}).ToolStripbtnplotdata.PerformClick()
+        Plot(DataWith({"A"}, {"1"}, {"2"}))
         Dim border As ToolStripMenuItem = CType(SeriesEntry("A").DropDownItems(3), ToolStripMenuItem)
         Raise(border, "OnMouseHover", EventArgs.Empty)
-        border.DropDownItems(0).PerformClick()
+        Run(Sub() border.DropDownItems(0).PerformClick())
         Assert.Equal(ChartDashStyle.Dash, chart.Series("A").BorderDashStyle)
     End Sub
 
@@ -299,20 +314,20 @@ Public Class ChartsTests
 
     <Fact>
     Public Sub ClickedPointOpensThePointWindowWhichWritesBackToThatPoint()
-        DataWith({"A", "B"}, {"1", "4"}, {"2", "5"}, {"3", "6"}).ToolStripbtnplotdata.PerformClick()
+        Plot(DataWith({"A", "B"}, {"1", "4"}, {"2", "5"}, {"3", "6"}))
         Dim p As Point = PixelOf("A", 1)
         Raise(chart, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0))
         Dim pointWindow As frmgraphdisplay = Application.OpenForms.OfType(Of frmgraphdisplay)().Single()
         Assert.Equal("2", pointWindow.YValueTextBox.Text)
         pointWindow.YValueTextBox.Text = "9"
-        pointWindow.ApplyGraphButton.PerformClick()
+        Run(Sub() pointWindow.ApplyGraphButton.PerformClick())
         Assert.Equal({1.0, 9.0, 3.0}, Ys("A"))
         Assert.Equal({4.0, 5.0, 6.0}, Ys("B"))
     End Sub
 
     <Fact>
     Public Sub HoverOverAPointGivesItsTooltip()
-        DataWith({"A"}, {"1"}, {"2"}).ToolStripbtnplotdata.PerformClick()
+        Plot(DataWith({"A"}, {"1"}, {"2"}))
         Dim text As String = Nothing
         Dim read As EventHandler(Of ToolTipEventArgs) = Sub(s, e) text = e.Text
         AddHandler chart.GetToolTipText, read
@@ -330,19 +345,48 @@ Public Class ChartsTests
 
     <Fact>
     Public Sub SavedChartComesBackAfterNewThroughOpen()
-        DataWith({"A", "B"}, {"1", "4"}, {"2", "5"}).ToolStripbtnplotdata.PerformClick()
+        Plot(DataWith({"A", "B"}, {"1", "4"}, {"2", "5"}))
         chart.Series("A").BorderWidth = 3
         Dim file As String = Path.Combine(Application.StartupPath, "proSimGraphs", "My Charts", "ChartsTests.txt")
         IO.File.Delete(file)
-        Assert.True(Answering(file, Sub() main.ToolStripButton3savegraph.PerformClick()))
-        Assert.True(IO.File.Exists(file))
+        Assert.True(Answering(file, Sub() main.ToolStripButton3savegraph.PerformClick()), "save dialog answered")
+        Assert.True(IO.File.Exists(file), "file written")
+        Application.DoEvents()
         main.ToolStripButton2newgraph.PerformClick()
         Assert.Equal(0, chart.Series.Count)
         Assert.Empty(Application.OpenForms.OfType(Of frmGraphData)())
-        Assert.True(Answering(file, Sub() main.ToolStripButton2opengraph.PerformClick()))
+        Assert.True(Answering(file, Sub() main.ToolStripButton2opengraph.PerformClick()), "open dialog answered")
         Assert.Equal({1.0, 2.0}, Ys("A"))
         Assert.Equal({4.0, 5.0}, Ys("B"))
         Assert.Equal(3, chart.Series("A").BorderWidth)
+        Assert.True(chart.Series("B").Color.IsEmpty)
+        Assert.Equal(1, chart.ChartAreas.Count)
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub CopyButtonSavesTheChartAsTheImageTypeNamed()
+        Plot(DataWith({"A"}, {"1"}, {"2"}))
+        Dim file As String = Path.Combine(Path.GetTempPath(), "ChartsTests-" & Guid.NewGuid().ToString("N") & ".png")
+        Assert.True(Answering(file, Sub() main.ToolStripButton2copygraph.PerformClick()))
+        Using picture As Image = Image.FromFile(file)
+            Assert.Equal(Imaging.ImageFormat.Png.Guid, picture.RawFormat.Guid)
+            Assert.Equal(chart.Width, picture.Width)
+        End Using
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub ChartContextMenuReachesTheToolbarHandlers()
+        main.GraphChart.ContextMenuStrip.Items("settingsgraph").PerformClick()
+        Assert.Single(Application.OpenForms.OfType(Of frmGraphData)())
+    End Sub
+
+    <Fact>
+    Public Sub PrintPreviewButtonPreviewsTheChart()
+        Dim shown As List(Of Form) = Run(Sub() main.ToolStripButton1graphprintpreview.PerformClick())
+        ' Without an installed printer the preview is followed by the handler's "Error" message.
+        Assert.IsAssignableFrom(Of PrintPreviewDialog)(shown.First())
     End Sub
 
     <Fact>

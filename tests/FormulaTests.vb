@@ -95,6 +95,27 @@ Public Class FormulaTests
     End Sub
 
     <Fact>
+    Public Sub TypingInABoxSolvesTheOtherPoints()
+        Dim format As String = FormulaSolver.NumberFormat
+        FormulaSolver.NumberFormat = "0.###"
+        Try
+            OpenEquations()
+            Pick(12, 7)
+            main.EquationInput10.Text = String.Empty
+            main.EquationInput1.Text = "3"
+            main.EquationInput2.Text = "4"
+            ' Point 3 (start_point_num_3) was typed in: the other points are solved from the rest.
+            ModalDialogs.Closing(Sub() FormulaSolver.HandleDigitInput(3))
+            Assert.Equal("12", main.EquationInput10.Text)
+            Assert.Equal("3", main.EquationInput1.Text)
+            Assert.Equal("4", main.EquationInput2.Text)
+        Finally
+            Unknown(False, False)
+            FormulaSolver.NumberFormat = format
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ALetterInABoxShowsTheErrorInTheAnswers()
         OpenEquations()
         Pick(32, 11)

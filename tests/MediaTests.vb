@@ -49,13 +49,15 @@ Public Class MediaTests
     Private Sub ListTwoFiles()
         Dim names As String = """" & Path.Combine(Folder, "one" & Sep & "mp3") & """ """ & Path.Combine(Folder, "two" & Sep & "wav") & """"
         Dim others As New List(Of Form)
+        Dim answered As Boolean = False
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                    If Not f.Modal Then Continue For
                                    Dim open As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Open")
-                                   If open IsNot Nothing Then
-                                       f.Controls.OfType(Of ComboBox)().First(Function(c) Not c.Text.Contains("(*.")).Text = names
+                                   If open IsNot Nothing AndAlso Not answered Then
+                                       answered = True
+                                       f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = names
                                        open.PerformClick()
                                    Else
                                        others.Add(f)

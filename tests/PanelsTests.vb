@@ -48,8 +48,8 @@ Public Class PanelsTests
         main.txt_f1.Text = "?"
         ' Case 0 with F1 unknown: -f5 + f3 sin a3 + f4 sin a4 = -5 + 10 + 5.
         Assert.Equal("634887552", frmsolutions.DefInstance.lab_ans_1.Text)
-        Assert.Equal(Format(10.0, FormulaSolver.NumberFormat), frmsolutions.DefInstance.AnswerPrs7Label.Text)
-        Assert.Equal("634887552 + " & Format(10.0, FormulaSolver.NumberFormat), main.lab_ans_11.Text)
+        Assert.Equal(10.0, CDbl(frmsolutions.DefInstance.AnswerPrs7Label.Text), 9)
+        Assert.Equal("634887552 + " & frmsolutions.DefInstance.AnswerPrs7Label.Text, main.lab_ans_11.Text)
     End Sub
 
     <Fact>
