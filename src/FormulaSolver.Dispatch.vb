@@ -62,23 +62,29 @@ Partial Module FormulaSolver
         ReadInputValues()
         Result = 0
         ' The solver codes follow their layout cases: SetStepLabels 1 to 17 lay out RecalculateValue
-        ' 37 to 53 and 23 to 55 lay out 242 to 274, ShowKeyLayout 1 to 25 lays out SolveFormula 76
-        ' to 100, and the thirteen SetControlTexts cases ComputeValue 160 to 172 (same number of
-        ' boxes and unknowns in each pair). Items with no such pair solve nothing.
+        ' 37 to 53, 18 to 22 lay out 36 down to 32 and 23 to 55 lay out 242 to 274, ShowKeyLayout 1
+        ' to 25 lays out SolveFormula 76 to 100 and 26 to 47 lay out 75 down to 54 (both tables list
+        ' these in the same order), and the thirteen SetControlTexts cases ComputeValue 160 to 172
+        ' (same number of boxes and unknowns in each pair).
         Select Case parentIndex
             Case 12
                 If index < 17 Then
                     RecalculateValue(message, index + 37, FirstTerm, InnerDimension, InputZ, Depth, FifthTerm, SideB)
-                ElseIf index >= 22 Then
+                ElseIf index < 22 Then
+                    RecalculateValue(message, 53 - index, FirstTerm, InnerDimension, InputZ, Depth, FifthTerm, SideB)
+                Else
                     RecalculateValue(message, index + 220, FirstTerm, InnerDimension, InputZ, Depth, FifthTerm, SideB)
                 End If
             Case 13
-                If index < 25 Then SolveFormula(message, index + 76, FirstTerm, InnerDimension, InputZ, Depth, FifthTerm)
+                SolveFormula(message, CInt(IIf(index < 25, index + 76, 100 - index)), FirstTerm, InnerDimension, InputZ, Depth, FifthTerm)
             Case 15
                 ComputeValue(message, CByte(160 + index), FirstTerm, InnerDimension, InputZ, Depth, FifthTerm)
             Case 31 To 36
                 ' ShowCalculation fills the steps and shows them itself (UpdateSolutionLabels).
                 ShowCalculation(nodeText, source)
+                Exit Sub
+            Case Else
+                ' No solver is joined to this group, so no box is given an answer.
                 Exit Sub
         End Select
         If message <> String.Empty Then MsgBox(message, MsgBoxStyle.Information)

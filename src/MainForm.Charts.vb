@@ -155,31 +155,36 @@ Partial Public Class MainForm
 
     Public Sub ToolStripButton2printgraph_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2printgraph.Click
         Dim pd As New PrintDialog
-        Try
-            pd.Document = GraphPrintDocument
-            If pd.ShowDialog() = DialogResult.OK Then
-                GraphPrintDocument.Print()
-            End If
-        Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error")
-        End Try
+        RunGraphPrintJob(Sub()
+                             pd.Document = GraphPrintDocument
+                             If pd.ShowDialog() = DialogResult.OK Then
+                                 GraphPrintDocument.Print()
+                             End If
+                         End Sub)
     End Sub
 
     Public Sub ToolStripButton1graphprintpreview_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton1graphprintpreview.Click
         Dim pv As New PrintPreviewDialog
-        Try
-            pv.Document = GraphPrintDocument
-            pv.ShowDialog()
-        Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error")
-        End Try
+        RunGraphPrintJob(Sub()
+                             pv.Document = GraphPrintDocument
+                             pv.ShowDialog()
+                         End Sub)
     End Sub
 
     Public Sub ToolStripButton2graphprintpage_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2graphprintpage.Click
         Dim ps As New PageSetupDialog
+        RunGraphPrintJob(Sub()
+                             ps.Document = GraphPrintDocument
+                             ps.ShowDialog()
+                         End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Runs one of the chart's print jobs (print, preview, page setup); an error is shown in a message.
+    ''' </summary>
+    Private Sub RunGraphPrintJob(ByVal job As Action)
         Try
-            ps.Document = GraphPrintDocument
-            ps.ShowDialog()
+            job()
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error")
         End Try

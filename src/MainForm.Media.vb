@@ -104,13 +104,20 @@ Partial Public Class MainForm
         MediaPlayerUtils.removeplaylistitems(SelectedMusicFiles())
     End Sub
 
+    ''' <summary>
+    ''' adds the selected rows of the music list to the playlist being played
+    ''' </summary>
+    Private Sub ToolStripBtnAddtoPlayNow_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripBtnAddtoPlayNow.Click
+        MediaPlayerUtils.appendplaylistmedia(MediaPlayerUtils.WorkingPlaylistName, SelectedMusicFiles())
+    End Sub
+
     Private Sub fromMusicListMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles fromMusicListMenuItem.Click, FromMusicListToolStripMenuItem.Click
         For Each ml As ListViewItem In MusicListView.SelectedItems
             ml.Remove()
         Next
     End Sub
 
-    Private Sub yesClearMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles yesClearMenuItem.Click, YesClearToolStripMenuItem.Click
+    Private Sub yesClearMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles yesClearMenuItem.Click, YesClearToolStripMenuItem.Click, ToolStripbtnclearmusiclist.Click
         MusicListView.Items.Clear()
     End Sub
 
@@ -130,6 +137,13 @@ Partial Public Class MainForm
 
     Private Sub playMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles playMenuItem1.Click, PlayToolStripMenuItem1.Click
         AxWindowsMediaPlayer1.Ctlcontrols.play()
+    End Sub
+
+    ''' <summary>
+    ''' moves the playing item to the percentage the position bar is set to
+    ''' </summary>
+    Private Sub SetPositionTrackBar_Scroll(ByVal sender As Object, ByVal e As EventArgs) Handles SetPositionTrackBar.Scroll
+        MediaPlayerUtils.valuemusicposition(SetPositionTrackBar.Value)
     End Sub
 
     Private Sub timmusic_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles timmusic.Tick

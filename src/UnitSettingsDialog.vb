@@ -61,7 +61,7 @@ Friend NotInheritable Class UnitSettingsDialog
             If IsNothing(lcregk) = False Then
                 lcregk.Close()
             End If
-            FormulaSolver._captionText2 = FormulaSolver.NumberFormat
+            FormulaSolver._captionText2 = CStr(cmbunitset.SelectedIndex)
             ' This closes the default instance. When that is Nothing or disposed, GetInstance
             ' creates a new one first and closes that instead.
             GetInstance().Close()

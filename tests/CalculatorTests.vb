@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports WindowsApplication4
 
 ''' <summary>
@@ -13,56 +12,36 @@ Public Class CalculatorTests
 
     Private ReadOnly main As MainForm = MainForm.DefInstance
 
-    Private Shared Sub Click(ByVal target As Object)
-        target.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {GetType(EventArgs)}, Nothing).Invoke(target, New Object() {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Shows the main window with the mode screens' panel in view.</summary>
-    Private Sub ShowModePanel()
-        If Not main.Visible Then ModalDialogs.Closing(Sub() main.Show())
-        Dim p As Control = main.SetOptionsPanel
-        Do While p IsNot Nothing AndAlso p IsNot main
-            If TypeOf p Is TabPage AndAlso TypeOf p.Parent Is TabControl Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
-            p.Visible = True
-            p = p.Parent
-        Loop
-    End Sub
-
     ''' <summary>
     ''' Shows the mode screen, checks that the slot is in view, clicks it and, when a dialog of type
     ''' T comes up, runs use on it. Returns the dialog, or Nothing if none of that type came up.
     ''' </summary>
     Private Function FromSlot(Of T As Form)(ByVal mode As Byte, ByVal slot As Control, ByVal use As Action(Of T)) As T
-        ShowModePanel()
+        ShowAround(main.SetOptionsPanel)
         FormulaSolver.ShowModeScreen(mode)
         Assert.True(slot.Visible)
         Dim found As T = Nothing
-        Dim tick As New Timer With {.Interval = 100}
-        AddHandler tick.Tick, Sub()
-                                  For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                      If Not f.Modal Then Continue For
-                                      If TypeOf f Is T AndAlso found Is Nothing Then
-                                          found = CType(f, T)
-                                          use(found)
-                                      Else
-                                          f.Close()
-                                      End If
-                                  Next
-                              End Sub
-        tick.Start()
-        Try
-            Click(slot)
-        Finally
-            tick.Stop()
-            tick.Dispose()
-        End Try
+        ModalDialogs.Handling(Sub() Click(slot), Sub(f)
+                                                     If TypeOf f Is T AndAlso found Is Nothing Then
+                                                         found = CType(f, T)
+                                                         use(found)
+                                                     Else
+                                                         f.Close()
+                                                     End If
+                                                 End Sub, 100)
         Return found
     End Function
 
-    ''' <summary>Shows the form modelessly, runs the action and returns the MsgBoxes it raised.</summary>
-    Private Shared Function OnShownForm(ByVal f As Form, ByVal action As Action) As Integer
+    ''' <summary>
+    ''' Shows the form modelessly, types a letter ("1a") into the box, presses the form's button and
+    ''' returns the MsgBoxes it raised.
+    ''' </summary>
+    Private Shared Function OnLetter(ByVal f As Form, ByVal box As Control, ByVal button As IButtonControl) As Integer
         f.Show()
-        Return ModalDialogs.Closing(action).Count
+        Return ModalDialogs.Closing(Sub()
+                                        box.Text = "1a"
+                                        button.PerformClick()
+                                    End Sub).Count
     End Function
 
     <Fact>
@@ -80,10 +59,7 @@ Public Class CalculatorTests
     <Fact>
     Public Sub BilanKeepsItsFormOpenOnALetter()
         Dim f = MainForm2.GetDefaultInstance()
-        OnShownForm(f, Sub()
-                           f.GetInput0.Text = "1a"
-                           f.Command1.PerformClick()
-                       End Sub)
+        OnLetter(f, f.GetInput0, f.Command1)
         Assert.Equal("Erreur de saisie.", main.FifteenthMenuItem.Text)
         Assert.True(f.Visible)
         f.Close()
@@ -104,10 +80,7 @@ Public Class CalculatorTests
     <Fact>
     Public Sub MainForm4MarksItsTotalsOnALetter()
         Dim f = MainForm4.GetDefInstance()
-        OnShownForm(f, Sub()
-                           f._nit_0.Text = "1a"
-                           f.CalculateButton.PerformClick()
-                       End Sub)
+        OnLetter(f, f._nit_0, f.CalculateButton)
         Assert.Equal("_ _", main.LabelSlot18.Text)
         Assert.True(f.Visible)
         f.Close()
@@ -126,10 +99,7 @@ Public Class CalculatorTests
     <Fact>
     Public Sub FurfuralWritesNullOnALetter()
         Dim f = CalculatorForm.GetInstance()
-        OnShownForm(f, Sub()
-                           f._comp_con_9.Text = "1a"
-                           f.Command1.PerformClick()
-                       End Sub)
+        OnLetter(f, f._comp_con_9, f.Command1)
         Assert.Equal("NULL", main.FourteenthMenuItem.Text)
         Assert.True(f.Visible)
         f.Close()
@@ -154,10 +124,7 @@ Public Class CalculatorTests
     <Fact>
     Public Sub CalculatorForm2WritesItsErrorTextOnALetter()
         Dim f = CalculatorForm2.GetInstance()
-        OnShownForm(f, Sub()
-                           f.QuantityTextBox.Text = "1a"
-                           f.CalculateButton.PerformClick()
-                       End Sub)
+        OnLetter(f, f.QuantityTextBox, f.CalculateButton)
         Assert.Equal("634722853", main.TenthMenuItem.Text)
         Assert.True(f.Visible)
         f.Close()
@@ -178,10 +145,7 @@ Public Class CalculatorTests
     <Fact>
     Public Sub CalculatorForm3WritesErrorOnALetter()
         Dim f = CalculatorForm3.GetInstance()
-        OnShownForm(f, Sub()
-                           f._n_r_0.Text = "1a"
-                           f.Command1.PerformClick()
-                       End Sub)
+        OnLetter(f, f._n_r_0, f.Command1)
         Assert.Equal("error", main.SixteenthMenuItem.Text)
         Assert.True(f.Visible)
         f.Close()
@@ -202,10 +166,7 @@ Public Class CalculatorTests
     <Fact>
     Public Sub CalculatorForm4MarksItsTotalsOnALetter()
         Dim f = CalculatorForm4.Instance()
-        OnShownForm(f, Sub()
-                           f.AmountInput0.Text = "1a"
-                           f.CalculateButton.PerformClick()
-                       End Sub)
+        OnLetter(f, f.AmountInput0, f.CalculateButton)
         Assert.Equal("####", main.EighthMenuItem.Text)
         Assert.True(f.Visible)
         f.Close()
@@ -226,10 +187,7 @@ Public Class CalculatorTests
     <Fact>
     Public Sub CalculatorForm5ReportsALetterInAMessage()
         Dim f = CalculatorForm5.GetInstance()
-        Dim messages = OnShownForm(f, Sub()
-                                          f.AmountBox1.Text = "1a"
-                                          f.CalcButton.PerformClick()
-                                      End Sub)
+        Dim messages = OnLetter(f, f.AmountBox1, f.CalcButton)
         Assert.Equal(1, messages)
         Assert.True(f.Visible)
         f.Close()
@@ -250,10 +208,7 @@ Public Class CalculatorTests
     <Fact>
     Public Sub CalculatorForm6ReportsALetterInAMessage()
         Dim f = CalculatorForm6.GetDefaultInstance()
-        Dim messages = OnShownForm(f, Sub()
-                                          f.TierOneInput.Text = "1a"
-                                          f.CalculateButton.PerformClick()
-                                      End Sub)
+        Dim messages = OnLetter(f, f.TierOneInput, f.CalculateButton)
         Assert.Equal(1, messages)
         Assert.True(f.Visible)
         f.Close()
@@ -272,10 +227,7 @@ Public Class CalculatorTests
     <Fact>
     Public Sub CalculatorForm7ReportsALetterInAMessage()
         Dim f = CalculatorForm7.GetInstance()
-        Dim messages = OnShownForm(f, Sub()
-                                          f.FirstInputBox.Text = "1a"
-                                          f.CalculateButton.PerformClick()
-                                      End Sub)
+        Dim messages = OnLetter(f, f.FirstInputBox, f.CalculateButton)
         Assert.Equal(1, messages)
         Assert.True(f.Visible)
         f.Close()
@@ -315,10 +267,7 @@ Public Class CalculatorTests
     <Fact>
     Public Sub CalculatorForm9WritesZeroOnALetter()
         Dim f = CalculatorForm9.GetDefaultInstance()
-        OnShownForm(f, Sub()
-                           f.GetInput1.Text = "1a"
-                           f.GetCalculateButton.PerformClick()
-                       End Sub)
+        OnLetter(f, f.GetInput1, f.GetCalculateButton)
         Assert.Equal("0", main.FourteenthMenuItem.Text)
         Assert.True(f.Visible)
         f.Close()
@@ -337,10 +286,7 @@ Public Class CalculatorTests
     <Fact>
     Public Sub TotalCalculatorWritesItsErrorTextOnALetter()
         Dim f = TotalCalculatorForm.GetDefaultInstance()
-        OnShownForm(f, Sub()
-                           f.FactorInput1.Text = "1a"
-                           f.CalculateButton.PerformClick()
-                       End Sub)
+        OnLetter(f, f.FactorInput1, f.CalculateButton)
         Assert.Equal("634909309", main.LabelSlot17.Text)
         Assert.True(f.Visible)
         f.Close()
@@ -360,10 +306,7 @@ Public Class CalculatorTests
     <Fact>
     Public Sub TimersCostWritesItsErrorTextOnALetter()
         Dim f = TotalsForm.GetDefaultInstance()
-        OnShownForm(f, Sub()
-                           f._comp_con_24.Text = "1a"
-                           f.Command1.PerformClick()
-                       End Sub)
+        OnLetter(f, f._comp_con_24, f.Command1)
         Assert.Equal("Error in DoEvents!", main.EighthMenuItem.Text)
         Assert.True(f.Visible)
         f.Close()
@@ -382,10 +325,7 @@ Public Class CalculatorTests
     <Fact>
     Public Sub WeightWritesItsErrorTextOnALetter()
         Dim f = WeightCalculatorForm.DefInstance
-        OnShownForm(f, Sub()
-                           f._comp_con_35.Text = "1a"
-                           f.Command1.PerformClick()
-                       End Sub)
+        OnLetter(f, f._comp_con_35, f.Command1)
         Assert.Equal("634908983", main.LabelSlot18.Text)
         Assert.True(f.Visible)
         f.Close()

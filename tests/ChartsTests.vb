@@ -91,26 +91,16 @@ Public Class ChartsTests
     ''' </summary>
     Private Shared Function Answering(ByVal file As String, ByVal action As Action) As Boolean
         Dim answered As Boolean = False
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If Not f.Modal Then Continue For
-                                   Dim box As ComboBox = AllControls(f).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
-                                   If box Is Nothing OrElse f.AcceptButton Is Nothing Then
-                                       f.Close()
-                                   Else
-                                       box.Text = file
-                                       answered = True
-                                       f.AcceptButton.PerformClick()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Dispose()
-        End Try
+        ModalDialogs.Handling(action, Sub(f)
+                                          Dim box As ComboBox = AllControls(f).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                                          If box Is Nothing OrElse f.AcceptButton Is Nothing Then
+                                              f.Close()
+                                          Else
+                                              box.Text = file
+                                              answered = True
+                                              f.AcceptButton.PerformClick()
+                                          End If
+                                      End Sub)
         Return answered
     End Function
 

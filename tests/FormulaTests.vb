@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports WindowsApplication4
 
 ''' <summary>
@@ -11,10 +10,6 @@ Imports WindowsApplication4
 Public Class FormulaTests
 
     Private ReadOnly main As MainForm = MainForm.DefInstance
-
-    Private Shared Sub Click(ByVal target As Object)
-        target.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {GetType(EventArgs)}, Nothing).Invoke(target, New Object() {EventArgs.Empty})
-    End Sub
 
     ''' <summary>Shows the window on the equations page, which builds the formula tree.</summary>
     Private Sub OpenEquations()
@@ -33,6 +28,34 @@ Public Class FormulaTests
         FormulaSolver.SolveForThird = False : FormulaSolver.SolveForFourth = False : FormulaSolver.SolveForFifth = False
     End Sub
 
+    ''' <summary>Types the values into the formula's boxes: the first term's box, then boxes 1, 2 and 3.</summary>
+    Private Sub TypeIn(ByVal ParamArray values() As String)
+        Dim boxes() As TextBox = {main.EquationInput10, main.EquationInput1, main.EquationInput2, main.EquationInput3}
+        For i As Integer = 0 To values.Length - 1
+            boxes(i).Text = values(i)
+        Next
+    End Sub
+
+    ''' <summary>Presses the calculate button, closing any message it raises.</summary>
+    Private Sub Calculate()
+        ModalDialogs.Closing(Sub() Click(main.CalculateButton))
+    End Sub
+
+    ''' <summary>
+    ''' Runs the test's steps with the number format "0.###", then puts the format back and clears
+    ''' the chosen unknown.
+    ''' </summary>
+    Private Sub InFormat(ByVal steps As Action)
+        Dim format As String = FormulaSolver.NumberFormat
+        FormulaSolver.NumberFormat = "0.###"
+        Try
+            steps()
+        Finally
+            Unknown(False, False)
+            FormulaSolver.NumberFormat = format
+        End Try
+    End Sub
+
     <Fact>
     Public Sub EquationsPageShowsTheFormulaTree()
         OpenEquations()
@@ -45,118 +68,86 @@ Public Class FormulaTests
 
     <Fact>
     Public Sub FirstFormulaShowsItsBoxesAndSolvesWithSteps()
-        Dim format As String = FormulaSolver.NumberFormat
-        FormulaSolver.NumberFormat = "0.###"
-        Try
-            OpenEquations()
-            Pick(32, 11)
-            ' Four captioned boxes: the first term, the coefficient, and the two points.
-            Assert.Equal(ResourceStrings.caq(634727687), main.EquationLabel2.Text)
-            Assert.Equal(ResourceStrings.caq(634727811), main.LabelTen.Text)
-            Assert.True(main.EquationInput3.Visible)
-            main.EquationInput10.Text = "10"
-            main.EquationInput1.Text = "0.001"
-            main.EquationInput2.Text = "20"
-            main.EquationInput3.Text = "120"
-            ModalDialogs.Closing(Sub() Click(main.CalculateButton))
-            ' 10 * (1 + 0.001 * (120 - 20)): the difference 100, then 11.
-            Assert.Equal("100", frmsolutions.DefInstance.AnswerPrs7Label.Text)
-            Assert.Equal(ResourceStrings.caq(634728288) & " + 100", main.lab_ans_11.Text)
-            Assert.Equal(ResourceStrings.caq(634728255) & " + 11", main.lab_ans_prs_81.Text)
-        Finally
-            FormulaSolver.NumberFormat = format
-        End Try
+        InFormat(Sub()
+                     OpenEquations()
+                     Pick(32, 11)
+                     ' Four captioned boxes: the first term, the coefficient, and the two points.
+                     Assert.Equal(ResourceStrings.caq(634727687), main.EquationLabel2.Text)
+                     Assert.Equal(ResourceStrings.caq(634727811), main.LabelTen.Text)
+                     Assert.True(main.EquationInput3.Visible)
+                     TypeIn("10", "0.001", "20", "120")
+                     Calculate()
+                     ' 10 * (1 + 0.001 * (120 - 20)): the difference 100, then 11.
+                     Assert.Equal("100", frmsolutions.DefInstance.AnswerPrs7Label.Text)
+                     Assert.Equal(ResourceStrings.caq(634728288) & " + 100", main.lab_ans_11.Text)
+                     Assert.Equal(ResourceStrings.caq(634728255) & " + 11", main.lab_ans_prs_81.Text)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub NumericFormulaSolvesForTheChosenUnknown()
-        Dim format As String = FormulaSolver.NumberFormat
-        FormulaSolver.NumberFormat = "0.###"
-        Try
-            OpenEquations()
-            ' Group 12, eighth item: SetStepLabels 8 and RecalculateValue 44, three boxes.
-            Pick(12, 7)
-            Assert.True(main.EquationInput2.Visible)
-            Assert.Equal(ResourceStrings.GetString(634882439), main.EquationLabel2.Text)
-            Unknown(True, False)
-            main.EquationInput10.Text = String.Empty
-            main.EquationInput1.Text = "3"
-            main.EquationInput2.Text = "4"
-            ModalDialogs.Closing(Sub() Click(main.CalculateButton))
-            Assert.Equal("12", main.EquationInput10.Text)
-            Unknown(False, True)
-            main.EquationInput1.Text = String.Empty
-            ModalDialogs.Closing(Sub() Click(main.CalculateButton))
-            Assert.Equal("3", main.EquationInput1.Text)
-        Finally
-            Unknown(False, False)
-            FormulaSolver.NumberFormat = format
-        End Try
+        InFormat(Sub()
+                     OpenEquations()
+                     ' Group 12, eighth item: SetStepLabels 8 and RecalculateValue 44, three boxes.
+                     Pick(12, 7)
+                     Assert.True(main.EquationInput2.Visible)
+                     Assert.Equal(ResourceStrings.GetString(634882439), main.EquationLabel2.Text)
+                     Unknown(True, False)
+                     TypeIn(String.Empty, "3", "4")
+                     Calculate()
+                     Assert.Equal("12", main.EquationInput10.Text)
+                     Unknown(False, True)
+                     main.EquationInput1.Text = String.Empty
+                     Calculate()
+                     Assert.Equal("3", main.EquationInput1.Text)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub TypingInABoxSolvesTheOtherPoints()
-        Dim format As String = FormulaSolver.NumberFormat
-        FormulaSolver.NumberFormat = "0.###"
-        Try
-            OpenEquations()
-            Pick(12, 7)
-            main.EquationInput10.Text = String.Empty
-            main.EquationInput1.Text = "3"
-            main.EquationInput2.Text = "4"
-            ' Point 3 (start_point_num_3) was typed in: the other points are solved from the rest.
-            ModalDialogs.Closing(Sub() FormulaSolver.HandleDigitInput(3))
-            Assert.Equal("12", main.EquationInput10.Text)
-            Assert.Equal("3", main.EquationInput1.Text)
-            Assert.Equal("4", main.EquationInput2.Text)
-        Finally
-            Unknown(False, False)
-            FormulaSolver.NumberFormat = format
-        End Try
+        InFormat(Sub()
+                     OpenEquations()
+                     Pick(12, 7)
+                     TypeIn(String.Empty, "3", "4")
+                     ' Point 3 (start_point_num_3) was typed in: the other points are solved from the rest.
+                     ModalDialogs.Closing(Sub() FormulaSolver.HandleDigitInput(3))
+                     Assert.Equal("12", main.EquationInput10.Text)
+                     Assert.Equal("3", main.EquationInput1.Text)
+                     Assert.Equal("4", main.EquationInput2.Text)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub ALetterInABoxShowsTheErrorInTheAnswers()
         OpenEquations()
         Pick(32, 11)
-        main.EquationInput10.Text = "10"
-        main.EquationInput1.Text = "x"
-        main.EquationInput2.Text = "20"
-        main.EquationInput3.Text = "120"
-        ModalDialogs.Closing(Sub() Click(main.CalculateButton))
+        TypeIn("10", "x", "20", "120")
+        Calculate()
         Assert.Equal(ResourceStrings.caq(634906204), main.lab_ans_11.Text)
     End Sub
 
     <Fact>
     Public Sub AnEmptyBoxCountsAsZero()
-        Dim format As String = FormulaSolver.NumberFormat
-        FormulaSolver.NumberFormat = "0.###"
-        Try
-            OpenEquations()
-            Pick(32, 11)
-            main.EquationInput10.Text = "10"
-            main.EquationInput1.Text = "0.001"
-            main.EquationInput2.Text = String.Empty
-            main.EquationInput3.Text = "120"
-            ModalDialogs.Closing(Sub() Click(main.CalculateButton))
-            ' 10 * (1 + 0.001 * 120)
-            Assert.Equal(ResourceStrings.caq(634728255) & " + 11.2", main.lab_ans_prs_81.Text)
-        Finally
-            FormulaSolver.NumberFormat = format
-        End Try
+        InFormat(Sub()
+                     OpenEquations()
+                     Pick(32, 11)
+                     TypeIn("10", "0.001", String.Empty, "120")
+                     Calculate()
+                     ' 10 * (1 + 0.001 * 120)
+                     Assert.Equal(ResourceStrings.caq(634728255) & " + 11.2", main.lab_ans_prs_81.Text)
+                 End Sub)
     End Sub
 
     <Fact>
     Public Sub ItemsWithoutASolverChangeNoBox()
         OpenEquations()
-        ' Group 12, items 18 to 22 have a layout but no solver of the same shape.
-        Pick(12, 18)
+        ' Group 14 is not routed to a solver.
+        Pick(14, 0)
         Unknown(True, False)
         Try
-            main.EquationInput10.Text = "unchanged"
-            main.EquationInput1.Text = "1"
-            ModalDialogs.Closing(Sub() Click(main.CalculateButton))
-            Assert.Equal("unchanged", main.EquationInput10.Text)
+            TypeIn("5", "1")
+            Calculate()
+            Assert.Equal("5", main.EquationInput10.Text)
         Finally
             Unknown(False, False)
         End Try
@@ -216,10 +207,8 @@ Public Class FormulaTests
             OpenEquations()
             Pick(12, 7)
             Unknown(True, False)
-            main.EquationInput10.Text = String.Empty
-            main.EquationInput1.Text = "3"
-            main.EquationInput2.Text = "4"
-            ModalDialogs.Closing(Sub() Click(main.CalculateButton))
+            TypeIn(String.Empty, "3", "4")
+            Calculate()
             Assert.Equal("12.00", main.EquationInput10.Text)
         Finally
             Unknown(False, False)

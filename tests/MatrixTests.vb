@@ -23,10 +23,6 @@ Public Class MatrixTests
         tool.Dispose()
     End Sub
 
-    Private Shared Sub Click(ByVal target As Object)
-        target.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {GetType(EventArgs)}, Nothing).Invoke(target, New Object() {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Clicks the button and returns how many messages came up.</summary>
     Private Shared Function Press(ByVal button As Button) As Integer
         Return ModalDialogs.Closing(Sub() Click(button)).Count
@@ -50,6 +46,21 @@ Public Class MatrixTests
         Return tool.GetSixthLabels()(10 * c + r).Text
     End Function
 
+    ''' <summary>Sets the size 2 and types A = {{1, 2}, {3, 4}} and B = {{5, 6}, {7, 8}} into the grids.</summary>
+    Private Sub EnterTwoGrids()
+        Enter({{1, 2}, {3, 4}}, {{5, 6}, {7, 8}})
+    End Sub
+
+    ''' <summary>The 2 x 2 result grid's cells (0, 0), (0, 1), (1, 0) and (1, 1).</summary>
+    Private Function Results() As String()
+        Return {Result(0, 0), Result(0, 1), Result(1, 0), Result(1, 1)}
+    End Function
+
+    ''' <summary>The second grid's cells 100, 110, 101 and 111.</summary>
+    Private Function SecondGrid() As String()
+        Return {tool.GetFirstTextBoxes()(100).Text, tool.GetFirstTextBoxes()(110).Text, tool.GetFirstTextBoxes()(101).Text, tool.GetFirstTextBoxes()(111).Text}
+    End Function
+
     Private Function Field(ByVal name As String) As Object
         Return GetType(MainForm3).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tool)
     End Function
@@ -69,28 +80,28 @@ Public Class MatrixTests
 
     <Fact>
     Public Sub AddsTheTwoGrids()
-        Enter({{1, 2}, {3, 4}}, {{5, 6}, {7, 8}})
+        EnterTwoGrids()
         Assert.Equal(0, Press(tool._addMatrixButton))
-        Assert.Equal({"6", "8", "10", "12"}, {Result(0, 0), Result(0, 1), Result(1, 0), Result(1, 1)})
+        Assert.Equal({"6", "8", "10", "12"}, Results())
     End Sub
 
     <Fact>
     Public Sub SubtractsTheSecondGridFromTheFirst()
-        Enter({{1, 2}, {3, 4}}, {{5, 6}, {7, 8}})
+        EnterTwoGrids()
         Assert.Equal(0, Press(tool._subtractMatrixButton))
-        Assert.Equal({"-4", "-4", "-4", "-4"}, {Result(0, 0), Result(0, 1), Result(1, 0), Result(1, 1)})
+        Assert.Equal({"-4", "-4", "-4", "-4"}, Results())
     End Sub
 
     <Fact>
     Public Sub MultipliesTheFirstGridByTheSecond()
-        Enter({{1, 2}, {3, 4}}, {{5, 6}, {7, 8}})
+        EnterTwoGrids()
         Assert.Equal(0, Press(tool._multiplyMatrixButton))
-        Assert.Equal({"19", "22", "43", "50"}, {Result(0, 0), Result(0, 1), Result(1, 0), Result(1, 1)})
+        Assert.Equal({"19", "22", "43", "50"}, Results())
     End Sub
 
     <Fact>
     Public Sub ALetterInACellIsReportedInAMessage()
-        Enter({{1, 2}, {3, 4}}, {{5, 6}, {7, 8}})
+        EnterTwoGrids()
         tool.GetFirstTextBoxes()(0).Text = "x"
         Assert.Equal(1, Press(tool._subtractMatrixButton))
     End Sub
@@ -149,14 +160,14 @@ Public Class MatrixTests
 
     <Fact>
     Public Sub TransposesTheSecondGrid()
-        Enter({{1, 2}, {3, 4}}, {{5, 6}, {7, 8}})
+        EnterTwoGrids()
         Assert.Equal(0, Press(tool._t2Button))
-        Assert.Equal({"5", "7", "6", "8"}, {Result(0, 0), Result(0, 1), Result(1, 0), Result(1, 1)})
+        Assert.Equal({"5", "7", "6", "8"}, Results())
     End Sub
 
     <Fact>
     Public Sub ShowsTheChosenSectionOfTheResult()
-        Enter({{1, 2}, {3, 4}}, {{5, 6}, {7, 8}})
+        EnterTwoGrids()
         Assert.Equal(0, Press(tool._addMatrixButton))
         tool.GetSectionCombo().Text = "2"
         Assert.Equal(0, Press(tool._applyButton))
@@ -165,18 +176,18 @@ Public Class MatrixTests
 
     <Fact>
     Public Sub ScalarFillsTheSecondGridsDiagonal()
-        Enter({{1, 2}, {3, 4}}, {{5, 6}, {7, 8}})
+        EnterTwoGrids()
         tool.GetInputBox23().Text = "5"
         Assert.Equal(0, Press(tool._importMatrixButton))
-        Assert.Equal({"5", "0", "0", "5"}, {tool.GetFirstTextBoxes()(100).Text, tool.GetFirstTextBoxes()(110).Text, tool.GetFirstTextBoxes()(101).Text, tool.GetFirstTextBoxes()(111).Text})
+        Assert.Equal({"5", "0", "0", "5"}, SecondGrid())
     End Sub
 
     ''' <summary>The second grid's cells 100, 110, 101 and 111 after the button, for angle 1.</summary>
     Private Function Transform(ByVal button As Button) As String()
-        Enter({{1, 2}, {3, 4}}, {{5, 6}, {7, 8}})
+        EnterTwoGrids()
         tool.GetInputBox24().Text = "1"
         Assert.Equal(0, Press(button))
-        Return {tool.GetFirstTextBoxes()(100).Text, tool.GetFirstTextBoxes()(110).Text, tool.GetFirstTextBoxes()(101).Text, tool.GetFirstTextBoxes()(111).Text}
+        Return SecondGrid()
     End Function
 
     <Fact>
@@ -196,7 +207,7 @@ Public Class MatrixTests
 
     <Fact>
     Public Sub ResetEmptiesAndHidesTheGrids()
-        Enter({{1, 2}, {3, 4}}, {{5, 6}, {7, 8}})
+        EnterTwoGrids()
         Assert.Equal(0, Press(tool._addMatrixButton))
         Assert.Equal(0, Press(tool._matResetButton))
         Assert.Equal("", tool.GetFirstTextBoxes()(11).Text)

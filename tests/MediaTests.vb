@@ -50,28 +50,18 @@ Public Class MediaTests
         Dim names As String = """" & Path.Combine(Folder, "one" & Sep & "mp3") & """ """ & Path.Combine(Folder, "two" & Sep & "wav") & """"
         Dim others As New List(Of Form)
         Dim answered As Boolean = False
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If Not f.Modal Then Continue For
-                                   Dim open As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Open")
-                                   If open IsNot Nothing AndAlso Not answered Then
-                                       answered = True
-                                       f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = names
-                                       open.PerformClick()
-                                   Else
-                                       others.Add(f)
-                                       f.Close()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            main.ToolStripbtnopen.PerformClick()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
+        ModalDialogs.Handling(Sub() main.ToolStripbtnopen.PerformClick(),
+                              Sub(f)
+                                  Dim open As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Open")
+                                  If open IsNot Nothing AndAlso Not answered Then
+                                      answered = True
+                                      f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = names
+                                      open.PerformClick()
+                                  Else
+                                      others.Add(f)
+                                      f.Close()
+                                  End If
+                              End Sub)
         Assert.Empty(others)
         For Each it As ListViewItem In main.MusicListView.Items
             it.Selected = True
@@ -237,6 +227,34 @@ Public Class MediaTests
         Assert.Contains("Shortcut", help.rchSymboltxt.Text)
         help.BtnClose.PerformClick()
         Assert.True(help.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub ClearButtonEmptiesTheMusicList()
+        ListTwoFiles()
+        main.ToolStripbtnclearmusiclist.PerformClick()
+        Assert.Empty(main.MusicListView.Items)
+    End Sub
+
+    <Fact>
+    Public Sub AddToPlayNowAppendsTheSelectedRowsToThePlayingList()
+        ListTwoFiles()
+        MediaPlayerUtils.remove_playlist(MediaPlayerUtils.WorkingPlaylistName, False)
+        Assert.Empty(ModalDialogs.Closing(Sub() main.ToolStripBtnAddtoPlayNow.PerformClick()))
+        Assert.Equal(2, main.AxWindowsMediaPlayer1.playlistCollection.getByName(MediaPlayerUtils.WorkingPlaylistName).Item(0).count)
+    End Sub
+
+    <Fact>
+    Public Sub PositionBarMovesThePlayingItemToItsPercentage()
+        ListTwoFiles()
+        main.PlaySelectedToolStripMenuItem.PerformClick()
+        Dim controls As WMPLib.IWMPControls3 = CType(main.AxWindowsMediaPlayer1.Ctlcontrols, WMPLib.IWMPControls3)
+        controls.currentPosition = 30
+        main.SetPositionTrackBar.Value = 50
+        Dim scroll As MethodInfo = GetType(TrackBar).GetMethod("OnScroll", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Assert.Empty(ModalDialogs.Closing(Sub() scroll.Invoke(main.SetPositionTrackBar, New Object() {EventArgs.Empty})))
+        ' The player stand-in's media have no length, so half-way is the start.
+        Assert.Equal(0.0, controls.currentPosition)
     End Sub
 
 End Class

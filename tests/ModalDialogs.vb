@@ -14,13 +14,22 @@ Public NotInheritable Class ModalDialogs
     ''' <summary>Runs the action and returns the modal dialogs it showed, each closed.</summary>
     Public Shared Function Closing(ByVal action As Action) As List(Of Form)
         Dim seen As New List(Of Form)
-        Dim t As New Timer With {.Interval = 50}
+        Handling(action, Sub(f)
+                             If Not seen.Contains(f) Then seen.Add(f)
+                             f.Close()
+                         End Sub)
+        Return seen
+    End Function
+
+    ''' <summary>
+    ''' Runs the action while a timer hands every modal form that is open, each interval ms, to
+    ''' handle (which answers or closes it).
+    ''' </summary>
+    Public Shared Sub Handling(ByVal action As Action, ByVal handle As Action(Of Form), Optional ByVal interval As Integer = 50)
+        Dim t As New Timer With {.Interval = interval}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If f.Modal Then
-                                       If Not seen.Contains(f) Then seen.Add(f)
-                                       f.Close()
-                                   End If
+                                   If f.Modal Then handle(f)
                                Next
                            End Sub
         t.Start()
@@ -30,8 +39,7 @@ Public NotInheritable Class ModalDialogs
             t.Stop()
             t.Dispose()
         End Try
-        Return seen
-    End Function
+    End Sub
 
     ''' <summary>
     ''' The message a MsgBox window showed (Mono draws it from the form's msgbox_text field), or the

@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Drawing
-Imports System.Reflection
 Imports WindowsApplication4
 
 ''' <summary>
@@ -14,21 +13,6 @@ Imports WindowsApplication4
 Public Class PanelsTests
 
     Private ReadOnly main As MainForm = MainForm.DefInstance
-
-    Private Shared Sub Click(ByVal target As Object)
-        target.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {GetType(EventArgs)}, Nothing).Invoke(target, New Object() {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Shows the main window and every container around the control.</summary>
-    Private Sub ShowAround(ByVal c As Control)
-        ModalDialogs.Closing(Sub() main.Show())
-        Dim p As Control = c
-        Do While p IsNot Nothing AndAlso p IsNot main
-            If TypeOf p Is TabPage AndAlso TypeOf p.Parent Is TabControl Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
-            p.Visible = True
-            p = p.Parent
-        Loop
-    End Sub
 
     <Fact>
     Public Sub TrussSolvesTheBoxMarkedWithAQuestionMark()

@@ -25,26 +25,15 @@ Public Class ProSimTests
     ''' its Save/Open button pressed, any other modal window is closed.
     ''' </summary>
     Private Shared Sub AnsweringFileDialogs(ByVal path As String, ByVal action As Action)
-        Dim t As New Timer With {.Interval = 40}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If Not f.Modal Then Continue For
-                                   Dim go As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Save" Or b.Text = "Open")
-                                   If go IsNot Nothing Then
-                                       f.Controls.OfType(Of ComboBox)().First(Function(c) Not c.Text.Contains("(*.")).Text = path
-                                       go.PerformClick()
-                                   Else
-                                       f.Close()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
+        ModalDialogs.Handling(action, Sub(f)
+                                          Dim go As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Save" Or b.Text = "Open")
+                                          If go IsNot Nothing Then
+                                              f.Controls.OfType(Of ComboBox)().First(Function(c) Not c.Text.Contains("(*.")).Text = path
+                                              go.PerformClick()
+                                          Else
+                                              f.Close()
+                                          End If
+                                      End Sub, 40)
     End Sub
 
     ''' <summary>

@@ -1,0 +1,27 @@
+Imports System.Reflection
+Imports WindowsApplication4
+
+''' <summary>Drives the main window's controls as the user does.</summary>
+Friend Module TestControls
+
+    ''' <summary>
+    ''' Raises a control's (or a menu item's) Click event as a click does, through its protected
+    ''' OnClick, for controls that have no PerformClick.
+    ''' </summary>
+    Public Sub Click(ByVal target As Object)
+        target.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {GetType(EventArgs)}, Nothing).Invoke(target, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Shows the main window and every container around the control.</summary>
+    Public Sub ShowAround(ByVal c As Control)
+        Dim main As MainForm = MainForm.DefInstance
+        ModalDialogs.Closing(Sub() main.Show())
+        Dim p As Control = c
+        Do While p IsNot Nothing AndAlso p IsNot main
+            If TypeOf p Is TabPage AndAlso TypeOf p.Parent Is TabControl Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
+            p.Visible = True
+            p = p.Parent
+        Loop
+    End Sub
+
+End Module
