@@ -13,13 +13,14 @@ Partial Module FormulaSolver
 
     ''' <summary>
     ''' Reads the visible input boxes into the values the solvers read, in box order. An empty box
-    ''' (the unknown) gives 0; text that is not a number throws to the caller's error handler.
+    ''' (the unknown) and the ticked point's box (ResetOtherCheckBoxes disables it and shows "X")
+    ''' give 0; text that is not a number throws to the caller's error handler.
     ''' </summary>
     Public Sub ReadInputValues()
         Dim boxes() As Control = InputBoxes()
         Dim v(9) As Double
         For i As Integer = 0 To 9
-            If boxes(i).Visible And boxes(i).Text <> String.Empty Then v(i) = CDbl(boxes(i).Text)
+            If boxes(i).Visible And boxes(i).Text <> String.Empty And boxes(i).Enabled Then v(i) = CDbl(boxes(i).Text)
         Next
         FirstTerm = v(0) : InnerDimension = v(1) : InputZ = v(2) : Depth = v(3) : FifthTerm = v(4)
         SideB = v(5) : _equationValueSeven = v(6) : _equationValueEight = v(7) : _equationValueNine = v(8) : _equationValueTen = v(9)

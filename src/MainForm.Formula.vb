@@ -51,4 +51,20 @@ Partial Public Class MainForm
         UnitSettingsDialog.GetInstance().ShowDialog()
     End Sub
 
+    ''' <summary>
+    ''' A point's check box: ticking it makes that point the unknown. ResetOtherCheckBoxes clears
+    ''' the other ticks and marks the point's box "X" (disabled, so ReadInputValues skips it), and
+    ''' the point's solve-for flag is set, paired with start_point_num_k as in HandleDigitInput.
+    ''' </summary>
+    Private Sub SelectPointCheckBox(ByVal sender As Object, ByVal e As EventArgs) Handles chk_POIs_1.CheckedChanged, _
+        chk_POIs_2.CheckedChanged, chk_POIs_3.CheckedChanged, chk_POIs_4.CheckedChanged, chk_POIs_5.CheckedChanged, _
+        chk_POIs_6.CheckedChanged, chk_POIs_7.CheckedChanged, chk_POIs_8.CheckedChanged, chk_POIs_9.CheckedChanged, _
+        chk_POIs_10.CheckedChanged
+        FormulaSolver.ResetOtherCheckBoxes(sender)
+        If Not CType(sender, CheckBox).Checked Then Exit Sub
+        Dim k As Integer = CInt(CType(sender, CheckBox).Name.Substring(9))
+        FormulaSolver.SolveForFirst = (k = 1) : FormulaSolver.SolveForSecond = (k = 2) : FormulaSolver.SolveForThird = (k = 3) : FormulaSolver.SolveForFourth = (k = 4) : FormulaSolver.SolveForFifth = (k = 5)
+        FormulaSolver.Op6Flag = (k = 6) : FormulaSolver.Op7Flag = (k = 7) : FormulaSolver.Op8Flag = (k = 8) : FormulaSolver.Op9Flag = (k = 9) : FormulaSolver.Op10Flag = (k = 10)
+    End Sub
+
 End Class

@@ -104,6 +104,25 @@ Public Class FormulaTests
     End Sub
 
     <Fact>
+    Public Sub TickingAPointChoosesTheUnknown()
+        InFormat(Sub()
+                     OpenEquations()
+                     ' RecalculateValue 44 (S = R * Q); ticking point 2 makes R the unknown.
+                     Pick(12, 7)
+                     main.chk_POIs_2.Checked = True
+                     Try
+                         Assert.Equal("X", main.EquationInput1.Text)
+                         main.EquationInput10.Text = "12" : main.EquationInput2.Text = "4"
+                         Calculate()
+                         Assert.Equal("3", main.EquationInput1.Text)
+                     Finally
+                         main.chk_POIs_2.Checked = False
+                         main.EquationInput1.Enabled = True
+                     End Try
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TypingInABoxSolvesTheOtherPoints()
         InFormat(Sub()
                      OpenEquations()
