@@ -4693,6 +4693,7 @@ Partial Public Class MainForm
         Me.StreamGrid.SetBounds(6, 414, 420, 200)
         Me.DataGridHeat.SetBounds(6, 38, 420, 200)
         Me.cis.SetBounds(6, 196, 420, 200)
+        Me.cis.AllowUserToAddRows = False
         Me.PBHBal1.SetBounds(6, 244, 420, 200)
         Me.pbStreams.SetBounds(6, 620, 420, 200)
         Me.SplitContainermain.Dock = System.Windows.Forms.DockStyle.Fill
