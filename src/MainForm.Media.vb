@@ -162,12 +162,19 @@ Partial Public Class MainForm
     ''' Opens files into the music list.
     ''' </summary>
     Public Sub ToolStripButton1_Click_1(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripbtnopen.Click
-        OpenFileDialog1.Multiselect = True
-        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            ' The media routines split paths at "\".
-            MediaPlayerUtils.getmusiccdromformatselected(New ArrayList(OpenFileDialog1.FileNames.Select(Function(f) f.Replace("/", "\")).ToArray()))
-        End If
+        Dim files As ArrayList = ChooseMediaFiles()
+        If files IsNot Nothing Then MediaPlayerUtils.getmusiccdromformatselected(files)
     End Sub
+
+    ''' <summary>
+    ''' The files picked in the open dialog, with "\" as separator since the media routines split
+    ''' paths at "\"; Nothing when the dialog is cancelled.
+    ''' </summary>
+    Private Function ChooseMediaFiles() As ArrayList
+        OpenFileDialog1.Multiselect = True
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Return Nothing
+        Return New ArrayList(OpenFileDialog1.FileNames.Select(Function(f) f.Replace("/", "\")).ToArray())
+    End Function
 
     Public Sub ToolStripavplay_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripavplay.Click
         MediaPlayerUtils.cdrompalyit(String.Empty)
@@ -206,9 +213,9 @@ Partial Public Class MainForm
     ''' Chooses files for the burn view.
     ''' </summary>
     Public Sub ToolStripBtnfileexplorer_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripbtnexplorer.Click
-        OpenFileDialog1.Multiselect = True
-        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            MediaPlayerUtils.getmediacamerext(New ArrayList(OpenFileDialog1.FileNames.Select(Function(f) f.Replace("/", "\")).ToArray()))
+        Dim files As ArrayList = ChooseMediaFiles()
+        If files IsNot Nothing Then
+            MediaPlayerUtils.getmediacamerext(files)
             burnfilesamountdisplay()
         End If
     End Sub

@@ -296,7 +296,7 @@ err_:
     Public Sub cmdpopulatesel(ByVal strcmdbox As String)
         cmdpopulateadd(strcmdbox)
         lab_disuntconv.Text = txt_unitvalue.Text
-        If txtconvert.Text <> String.Empty And lab_disuntconv.Text <> String.Empty Then calcresult()
+        ConvertTypedValue(Me, EventArgs.Empty)
     End Sub
 #End Region
 
