@@ -266,8 +266,9 @@ Partial Module FormulaSolver
 
 
     ''' <summary>
-    ''' Maps an upper-cased text-document command to DataLoader.ApplyImageCommand. The first
-    ''' argument is a mode from 1 to 8. The first match wins, and unmatched commands do nothing.
+    ''' Maps an upper-cased text-document command to DataLoader.ApplyImageCommand (the three matrix
+    ''' items to the matrix tool). The first argument is a mode from 1 to 8. The first match wins,
+    ''' and unmatched commands do nothing.
     ''' </summary>
     Public Sub DispatchUnitCommand(ByVal c As String)
 
@@ -435,6 +436,10 @@ Partial Module FormulaSolver
             ShowRegistrationIfNeeded()
         ElseIf textdoc = ResourceStrings.GetString(634758033) Then
             DataLoader.ApplyImageCommand(1, ResourceStrings.GetString(634757713))
+        ElseIf textdoc = ResourceStrings.GetString(634722986) Or textdoc = ResourceStrings.GetString(634722962) _
+           Or textdoc = ResourceStrings.GetString(634722950) Then
+            ' The three matrix items of the group open the matrix tool on the panel its Load shows.
+            MainForm3.GetInstance().Show()
         End If
     End Sub
 

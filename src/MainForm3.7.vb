@@ -226,7 +226,7 @@ L0:
             GetSecondTextBoxes()(i).Text = String.Empty
             GetSecondTextBoxes()(i).Visible = False
         Next i
-        For i = 1 To 99
+        For i = 0 To 99
             GetSixthLabels()(i).Text = String.Empty
         Next i
 L0:

@@ -216,6 +216,24 @@ Public Class MatrixTests
     End Sub
 
     <Fact>
+    Public Sub EachMatrixItemOfTheUnitTreeOpensTheToolWhoseResetEmptiesEveryResultCell()
+        Dim main As MainForm = MainForm.DefInstance
+        ModalDialogs.Closing(Sub() main.Show())
+        main.tabmain.SelectedTab = main.Tabequations
+        main.tabmain.SelectedTab = main.Tabunits
+        For index As Integer = 7 To 9
+            tool.Hide()
+            ModalDialogs.Closing(Sub() main.treeView1.SelectedNode = main.treeView1.Nodes(3).Nodes(index))
+            Assert.True(tool.Visible)
+        Next
+        EnterTwoGrids()
+        Assert.Equal(0, Press(tool._addMatrixButton))
+        Assert.Equal({"6", "8", "10", "12"}, Results())
+        Assert.Equal(0, Press(tool._matResetButton))
+        Assert.All(tool.GetSixthLabels(), Sub(l) Assert.Equal("", l.Text))
+    End Sub
+
+    <Fact>
     Public Sub EachPanelButtonShowsItsOwnPanel()
         Dim panels As Control() = {tool.GetSectionBox01(), tool.GetSectionGroup1(), tool.GetSectionGroup2(), tool.GetGroupBox1()}
         Dim shown = Function(b As Button) As Integer()
