@@ -43,10 +43,10 @@ Module DrawingModule
     Public Sub ClearDrawing()
         Dim key As String = String.Empty
         For Each key In _activeControlKeys
-            WindowsApplication4.MainForm.DefInstance.tabmain.TabPages("tabspace").Controls.RemoveByKey(key)
+            WindowsApplication4.MainForm.DefInstance.tabmain.TabPages(ResourceStrings.GetString(634680979)).Controls.RemoveByKey(key)
         Next
         For Each key In _pageControlNames
-            WindowsApplication4.MainForm.DefInstance.tabmain.TabPages("tabspace").Controls.RemoveByKey(key)
+            WindowsApplication4.MainForm.DefInstance.tabmain.TabPages(ResourceStrings.GetString(634680979)).Controls.RemoveByKey(key)
         Next
         _activeControlKeys.Clear()
         _activeShapeData.Clear()
@@ -54,7 +54,7 @@ Module DrawingModule
         _itemCounter = 0
         _pageCounter = 0
         WindowsApplication4.MainForm.DefInstance.tabchemdesigner.CreateGraphics.Clear(Color.White)
-        GridDrawingModule.DrawStoredShapes("tabspace")
+        GridDrawingModule.DrawStoredShapes(ResourceStrings.GetString(634680979))
         GridDrawingModule.IsRedrawNeeded = False
     End Sub
 
@@ -180,7 +180,7 @@ Module DrawingModule
         Txtnewlabel.Location = LabelLocation
         Txtnewlabel.Text = Labeltext
         Txtnewlabel.Font = LabelFont
-        WindowsApplication4.MainForm.DefInstance.tabmain.TabPages("tabspace").Controls.Add(Txtnewlabel)
+        WindowsApplication4.MainForm.DefInstance.tabmain.TabPages(ResourceStrings.GetString(634680979)).Controls.Add(Txtnewlabel)
         AddHandler Txtnewlabel.MouseDoubleClick, AddressOf LabelEventHandlers.ShowChemTypingBox
         AddHandler Txtnewlabel.MouseDown, AddressOf LabelEventHandlers.BeginLabelDrag
         AddHandler Txtnewlabel.DragEnter, AddressOf LabelEventHandlers.SetDragEffect
@@ -227,14 +227,14 @@ Module DrawingModule
             selWidth = CInt(selection(6))
             selHeight = CInt(selection(7))
             For Each key In _activeControlKeys
-                foundControls = GridDrawingModule.FindControlsInTab(key, "tabspace")
+                foundControls = GridDrawingModule.FindControlsInTab(key, ResourceStrings.GetString(634680979))
                 itemTop = foundControls(0).Top
                 itemLeft = foundControls(0).Left
                 ' Only the top-left corner is tested, with inclusive bounds: for a box at 10,10
                 ' sized 100 by 50, an item at left 110, top 60 is removed.
                 If itemLeft >= selX And itemLeft <= selX + selWidth And itemTop >= selY And itemTop <= selY + selHeight Then
                     _removedKeys.Add(key)
-                    WindowsApplication4.MainForm.DefInstance.tabmain.TabPages("tabspace").Controls.RemoveByKey(key)
+                    WindowsApplication4.MainForm.DefInstance.tabmain.TabPages(ResourceStrings.GetString(634680979)).Controls.RemoveByKey(key)
                 End If
             Next
             ' Keys are removed here, after the loop above, because changing an ArrayList inside a
@@ -244,12 +244,12 @@ Module DrawingModule
             Next
             _removedKeys.Clear()
             For Each key In _pageControlNames
-                foundControls = GridDrawingModule.FindControlsInTab(key, "tabspace")
+                foundControls = GridDrawingModule.FindControlsInTab(key, ResourceStrings.GetString(634680979))
                 itemTop = foundControls(0).Top
                 itemLeft = foundControls(0).Left
                 If itemLeft >= selX And itemLeft <= selX + selWidth And itemTop >= selY And itemTop <= selY + selHeight Then
                     removedLabels.Add(key)
-                    WindowsApplication4.MainForm.DefInstance.tabmain.TabPages("tabspace").Controls.RemoveByKey(key)
+                    WindowsApplication4.MainForm.DefInstance.tabmain.TabPages(ResourceStrings.GetString(634680979)).Controls.RemoveByKey(key)
                 End If
             Next
             For Each key In removedLabels

@@ -259,9 +259,8 @@ Partial Public Class MainForm
         Dim row As Integer
         DragStartPoint = e.Location
         PicMouseMovepoint = sender.PointToScreen(DragStartPoint)
-        Dim ccc As Control = CType(CallByName(sender, ResourceStrings.caq(634773130), CallType.Get), Control)
-        row = ccc.ClientRectangle.Height
-        Dim coloumn As Integer = ccc.ClientRectangle.Width
+        Dim ccc As Control
+        Dim coloumn As Integer
 
         ' Moves of 3 pixels or less from the press point do not count, so a plain click is not
         ' marked as a drag.
@@ -572,7 +571,6 @@ Partial Public Class MainForm
         Dim X As Single
         Dim Y As Single
         Try
-            picname = CStr(CallByName(sender, ResourceStrings.caq(634757849), CallType.Get))
             _isDragging = False
             pic = CType(sender, PictureBox)
             ' All handle flags are cleared so the next press hit-tests again.

@@ -407,7 +407,7 @@ Partial Public Class MainForm
         ' Enter and Escape both commit the typed text. When no label with the stored name is
         ' found on the design panel, the key is ignored and the text box remains open.
         If e.KeyChar = Convert.ToChar(13) Or e.KeyChar = Convert.ToChar(27) Then
-            currentcontrol = GridDrawingModule.FindControlsInTab(GridDrawingModule.CurrentPageName, "designpanel")
+            currentcontrol = GridDrawingModule.FindControlsInTab(GridDrawingModule.CurrentPageName, ResourceStrings.GetString(634675672))
             If currentcontrol.Length > 0 Then
             Dim currentlabel As Label = CType(currentcontrol(0), Label)
             ' Each commit re-applies the configured prosim font and colour to the label.

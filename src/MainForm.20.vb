@@ -334,7 +334,7 @@ Partial Public Class MainForm
             newpc.Name = substrarr1(0) & "n" & CStr(DrawingModule._activeControlKeys.Count + 1)
             newpc.Location = New Point(100, 200)
         End If
-        tabmain.TabPages("tabspace").Controls.Add(newpc)
+        tabmain.TabPages(ResourceStrings.GetString(634680979)).Controls.Add(newpc)
         ' When locked, "(drawimage)" is removed and the path is resolved under the startup
         ' folder's Prosimequipimages.
         If FormulaSolver._isLockedFlag Then

@@ -53,7 +53,7 @@ Partial Public Class MainForm
                             GridDrawingModule.CurrentPageName = .Rows(j).Cells(strGraphAxes).Value.ToString & "_" & .Rows(j).Cells(strGraphColumnName).Value.ToString
                             ' A panel item is named by its axes and column values joined with "_", as createpiccontrol names it.
                             ' Only the first match is saved.
-                            striface = GridDrawingModule.FindControlsInTab(GridDrawingModule.CurrentPageName, "designpanel")
+                            striface = GridDrawingModule.FindControlsInTab(GridDrawingModule.CurrentPageName, ResourceStrings.GetString(634675672))
                             If striface.Length > 0 Then
 
                                 ilocy = striface(0).Top
@@ -91,7 +91,7 @@ Partial Public Class MainForm
                     ' deleted ones, are skipped by the length check.
                     For i = 0 To GridDrawingModule.ShapeCounter
 
-                        striface = GridDrawingModule.FindControlsInTab("LABEL_" & i.ToString, "designpanel")
+                        striface = GridDrawingModule.FindControlsInTab("LABEL_" & i.ToString, ResourceStrings.GetString(634675672))
 
 
                         If striface.Length > 0 Then
@@ -270,7 +270,7 @@ Partial Public Class MainForm
                     End If
                 Next
 
-                findcontrol = GridDrawingModule.FindControlsInTab(strcontrol, "designpanel")
+                findcontrol = GridDrawingModule.FindControlsInTab(strcontrol, ResourceStrings.GetString(634675672))
                 ' The string is converted implicitly to Integer. A non-numeric value throws, and
                 ' the open handler's Catch then stops the load.
                 findcontrol(0).Top = arrdata(34)
@@ -554,7 +554,7 @@ Partial Public Class MainForm
                     ibby = istrnamesearch(7)
 
                     For Each strdecpgroup In GridDrawingModule.ChoiceValues
-                        findcontrol = GridDrawingModule.FindControlsInTab(strdecpgroup, "designpanel")
+                        findcontrol = GridDrawingModule.FindControlsInTab(strdecpgroup, ResourceStrings.GetString(634675672))
                         ig = findcontrol(0).Top
                         ig1 = findcontrol(0).Left
 
@@ -574,7 +574,7 @@ Partial Public Class MainForm
                     arrdeleteitem.Clear()
 
                     For Each strpdgroup In GridDrawingModule.LabelRecords
-                        findcontrol = GridDrawingModule.FindControlsInTab(strpdgroup, "designpanel")
+                        findcontrol = GridDrawingModule.FindControlsInTab(strpdgroup, ResourceStrings.GetString(634675672))
                         ig = findcontrol(0).Top
                         ig1 = findcontrol(0).Left
 

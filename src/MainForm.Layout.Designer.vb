@@ -2102,7 +2102,7 @@ Partial Public Class MainForm
         Me.chk_POIs_10 = New System.Windows.Forms.CheckBox()
         Me.SuspendLayout()
         ' Each control is named after its field, except where the code finds it by another name:
-        ' the chemistry designer's page is "tabspace" to the drawing code, and the formula inputs
+        ' the chemistry designer's page is named by the key the drawing code uses, and the formula inputs
         ' are start_point_num_1 to _10 to HandleDigitInput, in the order of the solve-for flags.
         Me.btnChem3.Name = "btnChem3"
         Me.btnChem2.Name = "btnChem2"
@@ -3318,7 +3318,7 @@ Partial Public Class MainForm
         Me.lbdiscspacewarning.Name = "lbdiscspacewarning"
         Me.SplitContainer11.Name = "SplitContainer11"
         Me.tabprosim.Name = "tabprosim"
-        Me.tabchemdesigner.Name = "tabspace"
+        Me.tabchemdesigner.Name = ResourceStrings.GetString(634680979)
         Me.colitemoutput1.Name = "colitemoutput1"
         Me.collevel.Name = "collevel"
         Me.collowlevel.Name = "collowlevel"

@@ -39,8 +39,7 @@ Public Class ProSimTests
     ''' <summary>
     ''' Shows the page, with the main window raised above any window shown since (lines are read
     ''' back from the screen). On the design page the splitter is dragged to give the grid 230
-    ''' pixels: setlayout (run when the media page is set up) puts it at 65% of the window's width,
-    ''' which leaves the drawing panel a few pixels wide in a window of this size.
+    ''' pixels, so the drawing panel holds the items NewDesign places.
     ''' </summary>
     Private Sub ShowPage(ByVal page As TabPage)
         ModalDialogs.Closing(Sub()
@@ -142,27 +141,68 @@ Public Class ProSimTests
         Assert.Equal("LABEL", main.txttyping.Text)
     End Sub
 
+    ''' <summary>Raises a key press on the box, as typing that key does.</summary>
+    Private Shared Sub PressKey(ByVal box As TextBox, ByVal key As Char)
+        Raise(box, "OnKeyPress", New KeyPressEventArgs(key))
+    End Sub
+
     ''' <summary>
-    ''' Save writes an item or label only when FindControlsInTab finds it in the container named
-    ''' "designpanel"; its case is a hidden string, so here save writes the drawn shapes alone.
+    ''' A linked design with a typed label, a moved item and a drawn line is saved, cleared and
+    ''' opened: the items come back where they were, with their grid rows, and so do the label
+    ''' and the line.
     ''' </summary>
     <Fact>
-    Public Sub SavedDesignOpensAgainWithItsDrawnLine()
+    Public Sub SavedDesignOpensAgainWithItsItemsLinkLabelAndLine()
         NewDesign()
+        main.grddata.Rows(0).Cells(main.colItemInput.Index).Value = "control_0"
+        main.grddata.Rows(0).Cells(main.colFlowIn.Index).Value = "5"
+        ModalDialogs.Closing(Sub() main.AddTextToolStripMenuItem.PerformClick())
+        Dim lbl As Label = main.Splitprosim.Panel2.Controls.OfType(Of Label)().Last()
+        Raise(lbl, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 20, 10, 0))
+        main.txttyping.Text = "Feed pump"
+        PressKey(main.txttyping, ChrW(13))
+        Assert.Equal("Feed pump", lbl.Text)
+        Assert.False(main.txttyping.Visible)
+        main.Splitprosim.Panel2.Controls("valve_0").Location = New Point(60, 30)
         main.LineToolStripMenuItem.PerformClick()
         ModalDialogs.Closing(Sub()
                                  Raise(main.Splitprosim.Panel2, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 300, 0))
                                  Raise(main.Splitprosim.Panel2, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 200, 320, 0))
                              End Sub)
         Dim drawn() As String = GridDrawingModule.LineRecords.Cast(Of String)().ToArray()
-        Assert.Contains(drawn, Function(l) l.StartsWith("Line,") And l.Contains(",10,300,200,320,"))
         Dim file As String = Path.Combine(Path.GetTempPath(), "prosim-" & Guid.NewGuid().ToString("N") & ".cvs")
         AnsweringFileDialogs(file, Sub() main.toolStripButton1SaveDesign.PerformClick())
         ModalDialogs.Closing(Sub() main.toolStripButton2ClearEverything.PerformClick())
+        Assert.False(main.Splitprosim.Panel2.Controls.ContainsKey("valve_0"))
         Assert.Empty(GridDrawingModule.LineRecords)
         AnsweringFileDialogs(file, Sub() main.toolStripButton2OpenDesign.PerformClick())
+        Assert.Equal(New Point(60, 30), main.Splitprosim.Panel2.Controls("valve_0").Location)
+        Assert.Equal(New Point(350, 175), main.Splitprosim.Panel2.Controls("control_0").Location)
+        Assert.Equal("control_0", main.grddata.Rows(0).Cells(main.colItemInput.Index).Value)
+        Assert.Equal("5", main.grddata.Rows(0).Cells(main.colFlowIn.Index).Value)
+        Dim back As Label = CType(main.Splitprosim.Panel2.Controls(lbl.Name), Label)
+        Assert.Equal("Feed pump", back.Text)
+        Assert.Equal(lbl.Location, back.Location)
         Assert.Equal(drawn, GridDrawingModule.LineRecords.Cast(Of String)().ToArray())
         IO.File.Delete(file)
+    End Sub
+
+    ''' <summary>
+    ''' A placed item follows a drag with the left button and stays put once the button is up; no
+    ''' message comes up.
+    ''' </summary>
+    <Fact>
+    Public Sub PlacedItemIsDraggedAndLetGo()
+        NewDesign()
+        Dim pic As Control = main.Splitprosim.Panel2.Controls("valve_0")
+        Dim shown = ModalDialogs.Closing(Sub()
+                                             Raise(pic, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 50, 25, 0))
+                                             Raise(pic, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 90, 45, 0))
+                                             Raise(pic, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 90, 45, 0))
+                                             Raise(pic, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 20, 20, 0))
+                                         End Sub)
+        Assert.Empty(shown)
+        Assert.Equal(New Point(90, 45), pic.Location)
     End Sub
 
     <Fact>
@@ -235,6 +275,19 @@ Public Class ProSimTests
         Dim saved As String = IO.File.ReadAllText(file)
         Assert.Matches("MENUDISPLAY\|line\w*;10,20,200,120,", saved)
         IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub TextTypedIntoAChemistryLabelStays()
+        ShowPage(main.tabchemdesigner)
+        ModalDialogs.Closing(Sub() main.AddTextToolStripMenuItem1.PerformClick())
+        Dim lbl As Label = main.tabchemdesigner.Controls.OfType(Of Label)().Last()
+        Raise(lbl, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+        Assert.True(main.txchemtyping.Visible)
+        main.txchemtyping.Text = "Feed pump"
+        Assert.Empty(ModalDialogs.Closing(Sub() PressKey(main.txchemtyping, ChrW(13))))
+        Assert.Equal("Feed pump", lbl.Text)
+        Assert.False(main.txchemtyping.Visible)
     End Sub
 
     <Fact>
