@@ -189,7 +189,7 @@ Public Class ProSimTests
 
     ''' <summary>
     ''' A placed item follows a drag with the left button and stays put once the button is up; no
-    ''' message comes up.
+    ''' message comes up. The splitter where the window's set-up puts it shows the canvas.
     ''' </summary>
     <Fact>
     Public Sub PlacedItemIsDraggedAndLetGo()
@@ -203,6 +203,8 @@ Public Class ProSimTests
                                          End Sub)
         Assert.Empty(shown)
         Assert.Equal(New Point(90, 45), pic.Location)
+        main.setlayout(0)
+        Assert.True(main.Splitprosim.Panel2.Width >= 300, main.Splitprosim.Panel2.Width.ToString)
     End Sub
 
     <Fact>
@@ -295,6 +297,8 @@ Public Class ProSimTests
         ShowPage(main.tabperiodic)
         main.btn_apply.Enabled = False
         Dim shown = ModalDialogs.Closing(Sub() Raise(main.li, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)))
+        Assert.Contains("getperiodic_data", ModalDialogs.Message(shown.Single()))
+        Assert.True(main.tbox_id.Visible)
         Assert.Equal(ResourceStrings.caq(634665983), main.tbox_id.Text)
         Assert.Equal(main.li.Text, main.tbox_sd.Text)
         Assert.True(main.btn_apply.Enabled)
