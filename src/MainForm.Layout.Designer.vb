@@ -2102,7 +2102,7 @@ Partial Public Class MainForm
         Me.chk_POIs_10 = New System.Windows.Forms.CheckBox()
         Me.SuspendLayout()
         ' Each control is named after its field, except where the code finds it by another name:
-        ' the chemistry designer's page is "tabspace" to the drawing code, and the formula inputs
+        ' the chemistry designer's page is named by the key the drawing code uses, and the formula inputs
         ' are start_point_num_1 to _10 to HandleDigitInput, in the order of the solve-for flags.
         Me.btnChem3.Name = "btnChem3"
         Me.btnChem2.Name = "btnChem2"
@@ -3318,7 +3318,7 @@ Partial Public Class MainForm
         Me.lbdiscspacewarning.Name = "lbdiscspacewarning"
         Me.SplitContainer11.Name = "SplitContainer11"
         Me.tabprosim.Name = "tabprosim"
-        Me.tabchemdesigner.Name = "tabspace"
+        Me.tabchemdesigner.Name = ResourceStrings.GetString(634680979)
         Me.colitemoutput1.Name = "colitemoutput1"
         Me.collevel.Name = "collevel"
         Me.collowlevel.Name = "collowlevel"
@@ -4350,6 +4350,7 @@ Partial Public Class MainForm
         Me.lbtitleresults.SetBounds(266, 6, 120, 22)
         Me.fileExplorerMenuItem.SetBounds(396, 6, 120, 22)
         Me.resultLabel.SetBounds(526, 6, 120, 22)
+        Me.Splitprosim.Panel2MinSize = 300
         Me.Splitprosim.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ConvertPanel.SetBounds(6, 1148, 792, 188)
         Me.btncancel.SetBounds(266, 6, 120, 24)
@@ -4786,7 +4787,7 @@ Partial Public Class MainForm
         Me.be.SetBounds(136, 734, 120, 22)
         Me.panel_unit.SetBounds(6, 4632, 200, 60)
         Me.cmb_covertlist.SetBounds(6, 6, 120, 22)
-        Me.GroupBox3.SetBounds(6, 4698, 792, 318)
+        Me.GroupBox3.SetBounds(786, 6, 792, 318)
         Me.lbcc4.SetBounds(6, 20, 120, 22)
         Me.lbcc3.SetBounds(136, 20, 120, 22)
         Me.lbcc2.SetBounds(266, 20, 120, 22)
@@ -5227,7 +5228,7 @@ Partial Public Class MainForm
         Me.grpboxChemical.Controls.AddRange(New System.Windows.Forms.Control() {Me.chemLab9, Me.chemLab10, Me.chemLab11, Me.chemLab12, Me.chemLab13, Me.chemLab14, Me.chemLab15, Me.chemLab5, Me.chemLab6, Me.chemLab7, Me.chemLab8, Me.chemLab3})
         Me.grpboxChemical.Controls.AddRange(New System.Windows.Forms.Control() {Me.chemLab4, Me.chemLab2, Me.chemLab1, Me.chemLabName, Me.chemLab16})
         Me.PanelOne.Controls.AddRange(New System.Windows.Forms.Control() {Me.grpboxChemical, Me.panHeat, Me.Frame8, Me.Frame9, Me.Frame10, Me.Frame2_truss, Me.ConvertPanel, Me.impan, Me.panDataFiles, Me.panel1Grpbx2, Me.Frame2, Me.Frammol})
-        Me.PanelOne.Controls.AddRange(New System.Windows.Forms.Control() {Me.Frame3, Me.Frame1, Me.pan_heat, Me.panel_unit, Me.GroupBox3, Me.GroupBox2, Me.Panel1_grpbx2, Me.grpbox_chemical, Me.pan_datafiles, Me.SetOptionsPanel, Me.SetPanelSlot01, Me.PictureBoxOne})
+        Me.PanelOne.Controls.AddRange(New System.Windows.Forms.Control() {Me.Frame3, Me.Frame1, Me.pan_heat, Me.panel_unit, Me.GroupBox2, Me.Panel1_grpbx2, Me.grpbox_chemical, Me.pan_datafiles, Me.SetOptionsPanel, Me.SetPanelSlot01, Me.PictureBoxOne})
         Me.SetPanelSlot01.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label9, Me.Label8, Me.Label7, Me.Label23, Me.Label24, Me.Label25, Me.Label26, Me.Label27, Me.Label28, Me.Label29, Me.Label30, Me.Label31})
         Me.SetPanelSlot01.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label32, Me.Label33, Me.Label34, Me.Label35, Me.Label36, Me.Label37, Me.Combox_dataload, Me.GetFirstStatusLabel, Me.LabelSlot23, Me.LabelSlot24, Me.LabelSlot25, Me.LabelSlot26})
         Me.SetPanelSlot01.Controls.AddRange(New System.Windows.Forms.Control() {Me.LabelSlot27, Me.LabelSlot28, Me.LabelSlot29, Me.LabelSlot30, Me.LabelSlot31, Me.LabelSlot32, Me.LabelSlot33, Me.LabelSlot34, Me.LabelSlot35, Me.TextBoxSlot05, Me.TextBoxSlot06})
@@ -5304,7 +5305,7 @@ Partial Public Class MainForm
         Me.tabperiodic.Controls.AddRange(New System.Windows.Forms.Control() {Me.unh, Me.pt, Me.ir, Me.pd, Me.rh, Me.ni, Me.co, Me.unp, Me.os, Me.re, Me.ru, Me.tc})
         Me.tabperiodic.Controls.AddRange(New System.Windows.Forms.Control() {Me.fe, Me.mn, Me.ta, Me.mo, Me.nb, Me.cr, Me.v, Me.unq, Me.act, Me.hf, Me.lan, Me.zr})
         Me.tabperiodic.Controls.AddRange(New System.Windows.Forms.Control() {Me.y, Me.ti1, Me.sc, Me.ra, Me.lbb, Me.ba, Me.cs, Me.sr, Me.rb, Me.ca, Me.lbk, Me.mg})
-        Me.tabperiodic.Controls.AddRange(New System.Windows.Forms.Control() {Me.na, Me.be})
+        Me.tabperiodic.Controls.AddRange(New System.Windows.Forms.Control() {Me.na, Me.be, Me.GroupBox3})
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.lab_solution1, Me.lab_ans_11, Me.lbtitleresults, Me.fileExplorerMenuItem, Me.resultLabel, Me.InfoLabel01, Me.InfoLabel02, Me.InfoLabel03, Me.InfoLabel04, Me.InfoLabel05, Me.InfoLabel06, Me.InfoLabel07})
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.InfoLabel08, Me.InfoLabel09, Me.InfoLabel10, Me.InfoLabel11, Me.InfoLabel12, Me.InfoLabel13, Me.InfoLabel14, Me.InfoLabel15, Me.InfoLabel16, Me.InfoLabel17, Me.InfoLabel18, Me.InfoLabel19})
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.InfoLabel20, Me.InfoLabel21, Me.InfoLabel22, Me.InfoLabel23, Me.InfoLabel24, Me.InfoLabel25, Me.InfoLabel26, Me.InfoLabel27, Me.InfoLabel28, Me.InfoLabel29})
