@@ -35,6 +35,17 @@ Partial Public Class MainForm
             MediaPlayerUtils.ShowError(ex.Message.ToString, "web values")
         End Try
     End Sub
+
+    ''' <summary>
+    ''' searches the drives again: the three drive trees are emptied first, since each fill adds
+    ''' another root
+    ''' </summary>
+    Private Sub ToolStripbtnsearchdrives_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripbtnsearchdrives.Click, ToolStripBtnrefreshview.Click, refreshViewMenuItem.Click
+        MediaTreeView.Nodes.Clear()
+        treeDrives.Nodes.Clear()
+        treeBurn.Nodes.Clear()
+        MediaPlayerUtils.treecdromddriveconf()
+    End Sub
 #End Region
 
 #Region "CD-ROM drive of the player (IWMPCdrom)"
@@ -78,6 +89,21 @@ Partial Public Class MainForm
 #End Region
 
 #Region "playlists and now playing"
+    ''' <summary>
+    ''' names a new playlist of the library for the selected rows of the music list
+    ''' </summary>
+    Private Sub ToolStripBtnadditem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripBtnadditem.Click
+        My.Forms.frmplaylistname.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' deletes the playlist chosen in the combo from the library and rebuilds the combo
+    ''' </summary>
+    Private Sub ToolStripBtnremoveitem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripBtnremoveitem.Click
+        MediaPlayerUtils.remove_playlist(cmdmlists.Text, True)
+        MediaPlayerUtils.cleanallplalists()
+    End Sub
+
     Private Sub cmdmlists_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmdmlists.SelectedIndexChanged
         If cmdmlists.SelectedIndex >= 0 AndAlso cmdmlists.Text.ToUpper <> "NOPLAYLISTFOUND!!!" Then
             MusicListView.Items.Clear()
@@ -224,7 +250,7 @@ Partial Public Class MainForm
     ''' Disk Info: takes the size of the disc in the burn drive as the capacity the burn usage
     ''' percentage is worked out on.
     ''' </summary>
-    Public Sub ToolStripavstop_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ToolStripavstop_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripavstop.Click
         Try
             MediaPlayerUtils.TotalBytes = CLng(MediaPlayerUtils.getdriveinformation(toolStripCmdBurnCd.Text)(3))
         Catch ex As Exception

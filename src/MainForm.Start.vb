@@ -17,9 +17,10 @@ Partial Public Class MainForm
     ''' Gives the media page's lists and folder tree their context menus (Form Load).
     ''' </summary>
     Private Sub createcontectmnu()
-        lstvwBurn.ContextMenuStrip = mnuplaylistview
-        MusicListView.ContextMenuStrip = ContMStripmusiclist
+        MusicListView.ContextMenuStrip = mnuplaylistview
+        lstvwBurn.ContextMenuStrip = ContextMenuStripburn
         treeBurn.ContextMenuStrip = mnuDiskFolder
+        PreviewBrowser.ContextMenuStrip = webBrowserContMenu
     End Sub
 
 End Class

@@ -26,6 +26,9 @@ Public Class MediaTests
         ' What Main does before the window: the folders under the program's folder (lib\).
         MediaPlayerUtils.Initialize_paths()
         If Not main.Visible Then ModalDialogs.Closing(Sub() main.Show())
+        ' Form Load gives the lists their menus after reading the program's key, which Main names;
+        ' no Main runs here, so Load stops before that step: it is run as Load runs it.
+        GetType(MainForm).GetMethod("createcontectmnu", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, Nothing)
         ModalDialogs.Closing(Sub() main.tabmain.SelectedTab = main.tabmedia)
         ' mp3 enabled (flag 1), wav listed but disabled (flag 0).
         MediaPlayerUtils.SupportedExtensions = New String() {Ext & "MP31", Ext & "WAV0"}
@@ -68,15 +71,34 @@ Public Class MediaTests
         Next
     End Sub
 
-    ''' <summary>Names a playlist in frmplaylistname, ticks "add the selected files" and presses Create.</summary>
-    Private Shared Function CreateFromDialog(ByVal name As String) As List(Of Form)
-        Dim dlg As New frmplaylistname
-        dlg.Show()
-        dlg.NameTextBox.Text = name
-        dlg.chkaddfiles.Checked = True
-        Dim seen As List(Of Form) = ModalDialogs.Closing(Sub() dlg.CreateButton.PerformClick())
-        dlg.Dispose()
-        Return seen
+    ''' <summary>
+    ''' Presses the media toolbar's add button and, in the frmplaylistname it opens, names the
+    ''' playlist, ticks "add the selected files" and presses Create; returns the other dialogs.
+    ''' </summary>
+    Private Function CreateFromToolbar(ByVal name As String) As List(Of Form)
+        Dim others As New List(Of Form)
+        Dim answered As Boolean = False
+        ModalDialogs.Handling(Sub() main.ToolStripBtnadditem.PerformClick(),
+                              Sub(f)
+                                  Dim dlg As frmplaylistname = TryCast(f, frmplaylistname)
+                                  If dlg Is Nothing Then
+                                      If Not others.Contains(f) Then others.Add(f)
+                                      f.Close()
+                                  ElseIf Not answered Then
+                                      answered = True
+                                      dlg.NameTextBox.Text = name
+                                      dlg.chkaddfiles.Checked = True
+                                      ' Pressed after this tick, so the timer closes the message it shows.
+                                      dlg.BeginInvoke(New Action(Sub() dlg.CreateButton.PerformClick()))
+                                  End If
+                              End Sub)
+        Assert.True(answered)
+        Return others
+    End Function
+
+    ''' <summary>The item of the control's context menu named name.</summary>
+    Private Shared Function MenuItemOf(ByVal c As Control, ByVal name As String) As ToolStripItem
+        Return c.ContextMenuStrip.Items(name)
     End Function
 
     ''' <summary>
@@ -126,7 +148,7 @@ Public Class MediaTests
     <Fact>
     Public Sub PlaylistCreatedFromTwoChosenFilesIsListedAndShown()
         ListTwoFiles()
-        Assert.Equal(New String() {"playlist/musiclibrary media list created"}, Texts(CreateFromDialog("media list")))
+        Assert.Equal(New String() {"playlist/musiclibrary media list created"}, Texts(CreateFromToolbar("media list")))
         Assert.Contains("media list", main.cmdmlists.Items.Cast(Of Object).Select(Function(o) CStr(o)))
         Assert.Equal(2, main.AxWindowsMediaPlayer1.playlistCollection.getByName("media list").Item(0).count)
 
@@ -139,8 +161,30 @@ Public Class MediaTests
     Public Sub EmptyPlaylistNameCreatesNothing()
         ListTwoFiles()
         Dim before As Integer = main.AxWindowsMediaPlayer1.playlistCollection.getAll().count
-        Assert.Empty(CreateFromDialog("   "))
+        Assert.Empty(CreateFromToolbar("   "))
         Assert.Equal(before, main.AxWindowsMediaPlayer1.playlistCollection.getAll().count)
+    End Sub
+
+    <Fact>
+    Public Sub PlaylistChosenInTheComboIsDeletedByTheRemoveButton()
+        ListTwoFiles()
+        CreateFromToolbar("road mix")
+        main.cmdmlists.SelectedItem = "road mix"
+        Assert.Empty(ModalDialogs.Closing(Sub() main.ToolStripBtnremoveitem.PerformClick()))
+        Assert.DoesNotContain("road mix", main.cmdmlists.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+        Assert.Equal(0, main.AxWindowsMediaPlayer1.playlistCollection.getByName("road mix").count)
+    End Sub
+
+    <Fact>
+    Public Sub SearchingTheDrivesAgainLeavesOneRootPerTree()
+        SetUpAgain()
+        Dim ready As Integer = DriveInfo.GetDrives().Count(Function(d) d.IsReady)
+        Assert.Empty(ModalDialogs.Closing(Sub() main.ToolStripbtnsearchdrives.PerformClick()))
+        Assert.Empty(ModalDialogs.Closing(Sub() MenuItemOf(main.treeBurn, "refreshViewMenuItem").PerformClick()))
+        For Each tv As TreeView In {main.MediaTreeView, main.treeDrives, main.treeBurn}
+            Assert.Equal(1, tv.Nodes.Count)
+            Assert.Equal(ready, tv.Nodes(0).Nodes.Count)
+        Next
     End Sub
 
     <Fact>
@@ -165,14 +209,17 @@ Public Class MediaTests
     End Sub
 
     <Fact>
-    Public Sub FileDetailsWindowListsTheSelectedFilesWithTheirTotalTime()
+    Public Sub FileDetailsOpenFromTheMusicListsAndTheBurnListsMenus()
         ListTwoFiles()
-        Dim info As New frminfo
-        Assert.Empty(ModalDialogs.Closing(Sub() info.Show()))
+        Dim info As frminfo = ModalDialogs.Closing(Sub() MenuItemOf(main.MusicListView, "statsStripMenuItem11").PerformClick()).OfType(Of frminfo)().Single()
         Assert.Equal(2, info.infoListView.Items.Count)
         ' The shell stand-in knows no lengths, so the total stays at zero time.
         Assert.Equal("size(00:00:00", info.LabTotalTimeLabel.Text)
-        info.Close()
+
+        ModalDialogs.Closing(Sub() MenuItemOf(main.lstvwBurn, "MoveToBurnViewToolStripMenuItem").PerformClick())
+        Dim burn As frminfoplaylist = ModalDialogs.Closing(Sub() MenuItemOf(main.lstvwBurn, "FilesizeToolStripMenuItem").PerformClick()).OfType(Of frminfoplaylist)().Single()
+        Assert.Equal("No of Records", burn.playlistinfoListView.Columns.Cast(Of ColumnHeader)().Last().Text)
+        Assert.Equal(2, main.AxWindowsMediaPlayer1.playlistCollection.getByName(MediaPlayerUtils.BurnPlaylistName).Item(0).count)
     End Sub
 
     <Fact>
@@ -191,6 +238,19 @@ Public Class MediaTests
         Dim seen As String() = Texts(ModalDialogs.Closing(Sub() main.toolStripBtnBurnSelectedBurn.PerformClick()))
         Assert.Equal("cant burn playlist", seen.Last())
         Assert.Equal(2, main.AxWindowsMediaPlayer1.playlistCollection.getByName(MediaPlayerUtils.BurnPlaylistName).Item(0).count)
+    End Sub
+
+    <Fact>
+    Public Sub StopTakesTheSizeOfTheDriveInTheBurnBoxAsTheDiscCapacity()
+        Dim drive As DriveInfo = DriveInfo.GetDrives().First(Function(d) d.IsReady)
+        main.toolStripCmdBurnCd.Text = drive.Name
+        Assert.Empty(ModalDialogs.Closing(Sub() main.ToolStripavstop.PerformClick()))
+        Assert.Equal(drive.TotalSize, MediaPlayerUtils.TotalBytes)
+        ' The box's caption names no drive: the program's message, the capacity kept.
+        main.toolStripCmdBurnCd.SelectedIndex = 0
+        Assert.Equal(New String() {"MUS Module"}, ModalDialogs.Closing(Sub() main.ToolStripavstop.PerformClick()).Select(Function(f) f.Text).ToArray())
+        Assert.Equal(drive.TotalSize, MediaPlayerUtils.TotalBytes)
+        MediaPlayerUtils.TotalBytes = 0
     End Sub
 
     <Fact>
