@@ -12,9 +12,10 @@ Partial Module FormulaSolver
     End Function
 
     ''' <summary>
-    ''' Reads the visible input boxes into the values the solvers read, in box order. An empty box
-    ''' (the unknown) and the ticked point's box (ResetOtherCheckBoxes disables it and shows "X")
-    ''' give 0; text that is not a number throws to the caller's error handler.
+    ''' Reads the visible input boxes into the values the solvers read, in box order. The ticked
+    ''' point's box (ResetOtherCheckBoxes disables it and shows "X") and hidden boxes give 0; text
+    ''' that is not a number throws to the caller's error handler. ShowStreamCalculation reads no
+    ''' box while a shown one is empty (CaptureVisibleInput).
     ''' </summary>
     Public Sub ReadInputValues()
         Dim boxes() As Control = InputBoxes()
@@ -30,10 +31,17 @@ Partial Module FormulaSolver
     ''' A formula was picked in the formula tree: lays out its input screen. The group picks the
     ''' layout table and the item its case: group 12 SetStepLabels, 13 ShowKeyLayout, 15
     ''' SetControlTexts (which has no case 7, so items from the seventh on take the next case), and
-    ''' groups 31 to 36 ShowCalculation by the formula's name.
+    ''' groups 31 to 36 ShowCalculation by the formula's name. Each pick starts from a clean page:
+    ''' the last layout hidden, no point ticked (SelectPointCheckBox frees its box), the boxes
+    ''' empty and no unknown chosen.
     ''' </summary>
     Public Sub ShowUnitCalculation(ByVal nodeText As String, ByVal parentIndex As Integer, ByVal index As Integer, ByVal source As Control)
         Try
+            HideAllPanels()
+            For k As Integer = 1 To 10
+                CType(MainForm.DefInstance.Controls.Find("chk_POIs_" & k, True)(0), CheckBox).Checked = False : InputBoxes()(k - 1).Text = String.Empty
+            Next
+            SolveForFirst = False : SolveForSecond = False : SolveForThird = False : SolveForFourth = False : SolveForFifth = False : Op6Flag = False : Op7Flag = False : Op8Flag = False : Op9Flag = False : Op10Flag = False
             Select Case parentIndex
                 Case 12
                     SetStepLabels(index + 1)
@@ -54,12 +62,16 @@ Partial Module FormulaSolver
     ''' Calculate was pressed: reads the boxes, runs the solver of the picked formula for the
     ''' unknown that the SolveFor flags mark, and shows the answer in that unknown's box. Groups
     ''' 31 to 36 show their steps through frmsolutions. A box that is not a number goes to
-    ''' ErrorHandler, which shows its message in the answer rows.
+    ''' ErrorHandler, which shows its message in the answer rows. While a shown box is empty nothing
+    ''' is solved: HasPendingInput tells the caller.
     ''' </summary>
     Public Sub ShowStreamCalculation(ByVal nodeText As String, ByVal parentIndex As Integer, ByVal index As Integer, ByVal source As Control)
         Dim message As String = String.Empty
         Dim flags() As Boolean = {SolveForFirst, SolveForSecond, SolveForThird, SolveForFourth, SolveForFifth, Op6Flag, Op7Flag, Op8Flag, Op9Flag, Op10Flag}
         On Error GoTo L0
+        HasPendingInput = False
+        CaptureVisibleInput(0)
+        If HasPendingInput Then Exit Sub
         ReadInputValues()
         Result = 0
         ' The solver codes follow their layout cases: SetStepLabels 1 to 17 lay out RecalculateValue

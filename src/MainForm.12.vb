@@ -560,7 +560,7 @@ Partial Public Class MainForm
 		End If
     End Sub
 
-	Private Sub ProcessMenuKeyChoice(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EquationInput10.KeyPress, EquationInput1.KeyPress, EquationInput2.KeyPress, EquationInput4.KeyPress, EquationInput5.KeyPress, EquationInput6.KeyPress, EquationInput7.KeyPress, EquationInput8.KeyPress, EquationInput9.KeyPress
+	Private Sub ProcessMenuKeyChoice(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EquationInput10.KeyPress, EquationInput1.KeyPress, EquationInput2.KeyPress, EquationInput3.KeyPress, EquationInput4.KeyPress, EquationInput5.KeyPress, EquationInput6.KeyPress, EquationInput7.KeyPress, EquationInput8.KeyPress, EquationInput9.KeyPress
 
 		Dim availableentrys As Short = CShort(Asc(e.KeyChar))
 		Dim stcmb As Control() = Nothing

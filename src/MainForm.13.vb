@@ -61,6 +61,8 @@ Partial Public Class MainForm
                 If Not IsNothing(a_st) Then
                     FormulaSolver.OperationCode = treeView1.SelectedNode.Parent.Index
                     FormulaSolver.ShowStreamCalculation(treeView1.SelectedNode.Text, treeView1.SelectedNode.Parent.Index, treeView1.SelectedNode.Index, CType(sender, Control))
+                    ' A shown box left empty: its message goes to the answer rows, as a box that is not a number's does.
+                    If FormulaSolver.HasPendingInput Then FormulaSolver.UpdateSolutionLabels(ResourceStrings.caq(634906204))
                 Else
                     MsgBox("Hey move to the node", MsgBoxStyle.Information)
                 End If

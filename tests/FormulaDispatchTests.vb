@@ -11,10 +11,12 @@ Public Class FormulaDispatchTests
     Private ReadOnly main As MainForm = MainForm.DefInstance
 
     ''' <summary>
-    ''' Picks item index of group parent on the equations page, types the values into the boxes
-    ''' after the first, solves for the first and returns its box's text.
+    ''' Picks item index of group parent on the equations page and checks it shows one box per
+    ''' value; types the values into the boxes (Nothing ticks that point as the unknown), presses
+    ''' calculate and returns the unknown's box text, or for a formula with no unknown the first
+    ''' answer row (lab_ans_prs_71) and the second (lab_ans_prs_81).
     ''' </summary>
-    Private Function SolveFirst(ByVal parent As Integer, ByVal index As Integer, ByVal ParamArray values() As String) As String
+    Private Function Solve(ByVal parent As Integer, ByVal index As Integer, ByVal ParamArray values() As String) As String
         Dim format As String = FormulaSolver.NumberFormat
         FormulaSolver.NumberFormat = "0.###"
         Try
@@ -22,18 +24,19 @@ Public Class FormulaDispatchTests
             main.tabmain.SelectedTab = main.Tabunits
             main.tabmain.SelectedTab = main.Tabequations
             ModalDialogs.Closing(Sub() main.treeView1.SelectedNode = main.treeView1.Nodes(parent).Nodes(index))
-            Dim boxes() As TextBox = {main.EquationInput10, main.EquationInput1, main.EquationInput2, main.EquationInput3}
-            Assert.True(boxes(values.Length).Visible)
-            boxes(0).Text = String.Empty
+            Dim boxes() As TextBox = {main.EquationInput10, main.EquationInput1, main.EquationInput2, main.EquationInput3, main.EquationInput4, main.EquationInput5}
+            Dim ticks() As CheckBox = {main.chk_POIs_1, main.chk_POIs_2, main.chk_POIs_3, main.chk_POIs_4, main.chk_POIs_5, main.chk_POIs_6}
+            Assert.True(boxes(values.Length - 1).Visible)
+            Assert.False(boxes(values.Length).Visible)
+            Dim unknown As Integer = Array.IndexOf(values, Nothing)
+            If unknown >= 0 Then ticks(unknown).Checked = True
             For i As Integer = 0 To values.Length - 1
-                boxes(i + 1).Text = values(i)
+                If i <> unknown Then boxes(i).Text = values(i)
             Next
-            FormulaSolver.SolveForFirst = True : FormulaSolver.SolveForSecond = False
-            FormulaSolver.SolveForThird = False : FormulaSolver.SolveForFourth = False : FormulaSolver.SolveForFifth = False
             ModalDialogs.Closing(Sub() Click(main.CalculateButton))
-            Return boxes(0).Text
+            If unknown >= 0 Then Return boxes(unknown).Text
+            Return main.lab_ans_prs_71.Text & " | " & main.lab_ans_prs_81.Text
         Finally
-            FormulaSolver.SolveForFirst = False
             FormulaSolver.NumberFormat = format
         End Try
     End Function
@@ -41,13 +44,13 @@ Public Class FormulaDispatchTests
     <Fact>
     Public Sub StepLabelsItemsEighteenToTwentyTwoSolveRecalculateValueDownward()
         ' Group 12, item 17: SetStepLabels 18, four boxes, RecalculateValue 36 (product of three).
-        Assert.Equal("24", SolveFirst(12, 17, "2", "3", "4"))
+        Assert.Equal("24", Solve(12, 17, Nothing, "2", "3", "4"))
     End Sub
 
     <Fact>
     Public Sub KeyLayoutItemsFromTwentySixSolveSolveFormulaDownward()
         ' Group 13, last item: ShowKeyLayout 47, three boxes, SolveFormula 54: 1 / (1 - 1 / 4).
-        Assert.Equal("1.333", SolveFirst(13, 46, "1", "4"))
+        Assert.Equal("1.333", Solve(13, 46, Nothing, "1", "4"))
     End Sub
 
     <Fact>

@@ -23,35 +23,35 @@ Public Class FormulaTests
         Return ModalDialogs.Closing(Sub() main.treeView1.SelectedNode = main.treeView1.Nodes(parent).Nodes(index))
     End Function
 
-    Private Sub Unknown(ByVal first As Boolean, ByVal second As Boolean)
-        FormulaSolver.SolveForFirst = first : FormulaSolver.SolveForSecond = second
-        FormulaSolver.SolveForThird = False : FormulaSolver.SolveForFourth = False : FormulaSolver.SolveForFifth = False
-    End Sub
+    ''' <summary>The formula's ten boxes in point order (start_point_num_1 to _10).</summary>
+    Private Function Boxes() As TextBox()
+        Return {main.EquationInput10, main.EquationInput1, main.EquationInput2, main.EquationInput3, main.EquationInput4, main.EquationInput5, main.EquationInput6, main.EquationInput7, main.EquationInput8, main.EquationInput9}
+    End Function
 
-    ''' <summary>Types the values into the formula's boxes: the first term's box, then boxes 1, 2 and 3.</summary>
+    ''' <summary>Types the values into the formula's boxes from the first on; Nothing skips a box.</summary>
     Private Sub TypeIn(ByVal ParamArray values() As String)
-        Dim boxes() As TextBox = {main.EquationInput10, main.EquationInput1, main.EquationInput2, main.EquationInput3}
         For i As Integer = 0 To values.Length - 1
-            boxes(i).Text = values(i)
+            If values(i) IsNot Nothing Then Boxes()(i).Text = values(i)
         Next
     End Sub
+
+    ''' <summary>The points whose boxes are shown, as "1110000000".</summary>
+    Private Function Shown() As String
+        Return String.Concat(Boxes().Select(Function(b) If(b.Visible, "1", "0")))
+    End Function
 
     ''' <summary>Presses the calculate button, closing any message it raises.</summary>
     Private Sub Calculate()
         ModalDialogs.Closing(Sub() Click(main.CalculateButton))
     End Sub
 
-    ''' <summary>
-    ''' Runs the test's steps with the number format "0.###", then puts the format back and clears
-    ''' the chosen unknown.
-    ''' </summary>
+    ''' <summary>Runs the test's steps with the number format "0.###", then puts the format back.</summary>
     Private Sub InFormat(ByVal steps As Action)
         Dim format As String = FormulaSolver.NumberFormat
         FormulaSolver.NumberFormat = "0.###"
         Try
             steps()
         Finally
-            Unknown(False, False)
             FormulaSolver.NumberFormat = format
         End Try
     End Sub
@@ -85,21 +85,31 @@ Public Class FormulaTests
     End Sub
 
     <Fact>
-    Public Sub NumericFormulaSolvesForTheChosenUnknown()
+    Public Sub EachPickShowsOnlyItsBoxesAndStartsWithNoUnknown()
         InFormat(Sub()
                      OpenEquations()
-                     ' Group 12, eighth item: SetStepLabels 8 and RecalculateValue 44, three boxes.
-                     Pick(12, 7)
-                     Assert.True(main.EquationInput2.Visible)
-                     Assert.Equal(ResourceStrings.GetString(634882439), main.EquationLabel2.Text)
-                     Unknown(True, False)
-                     TypeIn(String.Empty, "3", "4")
+                     ' Group 12, first item: SetStepLabels 1, RecalculateValue 37 (S = R * Q / (R + Q)).
+                     Pick(12, 0)
+                     Assert.Equal("1110000000", Shown())
+                     Assert.True(main.chk_POIs_3.Visible)
+                     Assert.False(main.chk_POIs_4.Visible)
+                     Assert.All(Boxes(), Sub(b) Assert.Equal(String.Empty, b.Text))
+                     main.chk_POIs_1.Checked = True
+                     TypeIn(Nothing, "6", "3")
                      Calculate()
-                     Assert.Equal("12", main.EquationInput10.Text)
-                     Unknown(False, True)
-                     main.EquationInput1.Text = String.Empty
+                     Assert.Equal("2", main.EquationInput10.Text)
+                     ' Group 15, first item: SetControlTexts 1, ComputeValue 160 (S = R * Q); the tick,
+                     ' the disabled box and the old values are gone.
+                     Pick(15, 0)
+                     Assert.Equal("1110000000", Shown())
+                     Assert.False(main.chk_POIs_1.Checked)
+                     Assert.True(main.EquationInput10.Enabled)
+                     Assert.All(Boxes(), Sub(b) Assert.Equal(String.Empty, b.Text))
+                     Assert.False(FormulaSolver.SolveForFirst)
+                     main.chk_POIs_1.Checked = True
+                     TypeIn(Nothing, "2", "3")
                      Calculate()
-                     Assert.Equal("3", main.EquationInput1.Text)
+                     Assert.Equal("6", main.EquationInput10.Text)
                  End Sub)
     End Sub
 
@@ -107,18 +117,21 @@ Public Class FormulaTests
     Public Sub TickingAPointChoosesTheUnknown()
         InFormat(Sub()
                      OpenEquations()
-                     ' RecalculateValue 44 (S = R * Q); ticking point 2 makes R the unknown.
+                     ' RecalculateValue 44 (S = R * Q): point 1 ticked, then point 2.
                      Pick(12, 7)
+                     main.chk_POIs_1.Checked = True
+                     TypeIn(Nothing, "3", "4")
+                     Calculate()
+                     Assert.Equal("12", main.EquationInput10.Text)
                      main.chk_POIs_2.Checked = True
-                     Try
-                         Assert.Equal("X", main.EquationInput1.Text)
-                         main.EquationInput10.Text = "12" : main.EquationInput2.Text = "4"
-                         Calculate()
-                         Assert.Equal("3", main.EquationInput1.Text)
-                     Finally
-                         main.chk_POIs_2.Checked = False
-                         main.EquationInput1.Enabled = True
-                     End Try
+                     Assert.Equal("X", main.EquationInput1.Text)
+                     Assert.True(main.EquationInput10.Enabled)
+                     Calculate()
+                     Assert.Equal("3", main.EquationInput1.Text)
+                     ' Unticked, the point's box is an input again.
+                     main.chk_POIs_2.Checked = False
+                     Assert.True(main.EquationInput1.Enabled)
+                     Assert.Equal(Color.White, main.EquationInput1.BackColor)
                  End Sub)
     End Sub
 
@@ -127,7 +140,7 @@ Public Class FormulaTests
         InFormat(Sub()
                      OpenEquations()
                      Pick(12, 7)
-                     TypeIn(String.Empty, "3", "4")
+                     TypeIn("1", "3", "4")
                      ' Point 3 (start_point_num_3) was typed in: the other points are solved from the rest.
                      ModalDialogs.Closing(Sub() FormulaSolver.HandleDigitInput(3))
                      Assert.Equal("12", main.EquationInput10.Text)
@@ -146,29 +159,27 @@ Public Class FormulaTests
     End Sub
 
     <Fact>
-    Public Sub AnEmptyBoxCountsAsZero()
-        InFormat(Sub()
-                     OpenEquations()
-                     Pick(32, 11)
-                     TypeIn("10", "0.001", String.Empty, "120")
-                     Calculate()
-                     ' 10 * (1 + 0.001 * 120)
-                     Assert.Equal(ResourceStrings.caq(634728255) & " + 11.2", main.lab_ans_prs_81.Text)
-                 End Sub)
+    Public Sub AnEmptyBoxGivesItsMessageInTheAnswers()
+        OpenEquations()
+        Pick(32, 11)
+        TypeIn("10", "0.001", String.Empty, "120")
+        Calculate()
+        Assert.Equal(ResourceStrings.caq(634906204), main.lab_ans_prs_71.Text)
+        Assert.Equal(ResourceStrings.caq(634906204), main.lab_ans_prs_81.Text)
     End Sub
 
     <Fact>
     Public Sub ItemsWithoutASolverChangeNoBox()
         OpenEquations()
-        ' Group 14 is not routed to a solver.
-        Pick(14, 0)
-        Unknown(True, False)
+        ' Group 16 is not routed to a solver.
+        Pick(16, 0)
+        FormulaSolver.SolveForFirst = True
         Try
             TypeIn("5", "1")
             Calculate()
             Assert.Equal("5", main.EquationInput10.Text)
         Finally
-            Unknown(False, False)
+            FormulaSolver.SolveForFirst = False
         End Try
     End Sub
 
@@ -225,12 +236,11 @@ Public Class FormulaTests
             Assert.Equal("0.00", CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(FormulaSolver._stringValueSeven).GetValue("Unitset")))
             OpenEquations()
             Pick(12, 7)
-            Unknown(True, False)
-            TypeIn(String.Empty, "3", "4")
+            main.chk_POIs_1.Checked = True
+            TypeIn(Nothing, "3", "4")
             Calculate()
             Assert.Equal("12.00", main.EquationInput10.Text)
         Finally
-            Unknown(False, False)
             Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree(FormulaSolver._stringValueSeven)
             FormulaSolver._stringValueSeven = key
             FormulaSolver.NumberFormat = format
