@@ -248,9 +248,9 @@ Partial Module FormulaSolver
 
         Dim mainf = MainForm.DefInstance
 
-        ' Only the slots UpdateSolutionLabels writes to are cleared here. lab_ans_11,
-        ' GetOpenButton, GetConvertMenuItem, GetExtractMenuItem, lab_ans_51, SolutionRow6Label
-        ' and lab_ans_71 keep their text; ClearMainFormLabels empties those.
+        ' Only the slots UpdateSolutionLabels writes to are cleared here, among them the seven
+        ' step rows of the formula page. lab_ans_11, GetOpenButton, GetConvertMenuItem,
+        ' GetExtractMenuItem and lab_ans_51 keep their text; ClearMainFormLabels empties those.
         mainf.lbc1.Text = String.Empty
         mainf.lab_ans_prs_71.Text = String.Empty
         mainf.LabelSlot06.Text = String.Empty
@@ -260,6 +260,8 @@ Partial Module FormulaSolver
         mainf.EighteenthMenuItem.Text = String.Empty
         mainf.lab_ans_prs_101.Text = String.Empty
         mainf.SolutionRow5CopyLabel.Text = String.Empty
+        mainf.SolutionRow6Label.Text = String.Empty
+        mainf.lab_ans_71.Text = String.Empty
         mainf = Nothing
 
     End Sub
