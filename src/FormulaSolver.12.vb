@@ -291,7 +291,7 @@ errtrap:
                     .LabelEleven.Text = ResourceStrings.GetString(634814127)
                     .LabelTen.Text = ResourceStrings.GetString(634812794)
                     .LabelNine.Text = ResourceStrings.GetString(634812767)
-                    SetVisibleControls(4)
+                    SetVisibleControls(5)
 
                 Case 9
                     .EquationLabel2.Text = ResourceStrings.GetString(634812733)

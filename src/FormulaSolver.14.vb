@@ -150,8 +150,9 @@ Partial Module FormulaSolver
                     .EquationLabel1.Text = ResourceStrings.GetString(634880697)
                     .LabelEleven.Text = ResourceStrings.GetString(634880517)
                     .LabelTen.Text = ResourceStrings.GetString(634883414)
-                ' There is no Case 35, so that value leaves the form as it was.
-                Case 34
+                ' Items 33 and 34 of the tree's group share one key (and RecalculateValue 253 and 254 one
+                ' branch), so 35 takes the layout of 34.
+                Case 34, 35
                     SetVisibleControls(3)
                     .EquationLabel2.Text = ResourceStrings.GetString(634880678)
                     .EquationLabel1.Text = ResourceStrings.GetString(634883365)

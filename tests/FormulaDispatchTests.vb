@@ -54,6 +54,43 @@ Public Class FormulaDispatchTests
     End Sub
 
     <Fact>
+    Public Sub StepLabelsItemThirtyFiveIsLaidOutAsItsTwin()
+        ' Group 12, items 33 and 34 (one tree key): SetStepLabels 34, RecalculateValue 253 and 254 (S = R * Q).
+        Assert.Equal("12", Solve(12, 34, Nothing, "3", "4"))
+        Assert.Equal(ResourceStrings.GetString(634883365), main.EquationLabel1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub KeyLayoutItemEightShowsFiveBoxes()
+        ' Group 13, item 7: ShowKeyLayout 8, SolveFormula 83: 2 * 3 * (15 - 10).
+        Assert.Equal("30", Solve(13, 7, Nothing, "2", "3", "10", "15"))
+    End Sub
+
+    <Fact>
+    Public Sub PresetItemsSolveSolveForUnknown()
+        ' Group 14, item 0: ApplyPreset 1, SolveForUnknown 114 (v = v0 + a t): 2 + 3 * 4; the
+        ' first point from the rest, then the third (a = (v - v0) / t).
+        Assert.Equal("14", Solve(14, 0, Nothing, "2", "3", "4"))
+        Assert.Equal("3", Solve(14, 0, "14", "2", Nothing, "4"))
+        ' Item 45: ApplyPreset 53, SolveForUnknown 113 (2 * 3 * Cos(0)); item 56: ApplyPreset 66, 276.
+        Assert.Equal("6", Solve(14, 45, Nothing, "2", "3", "0"))
+        Assert.Equal("6", Solve(14, 56, Nothing, "2", "3"))
+        ' Item 55 (ApplyPreset 65) has no solver: the unknown's box keeps its mark.
+        Assert.Equal("X", Solve(14, 55, Nothing, "2", "3"))
+    End Sub
+
+    <Fact>
+    Public Sub GroupsWithoutALayoutShowTheBoxesTheirSolverReads()
+        ' Group 25, item 5: SolveUnknown 5, the mean of two values: (4 + 10) / 2.
+        Assert.Equal("7", Solve(25, 5, Nothing, "4", "10"))
+        ' Group 27, item 9: ComputeSectionProperties 9, 0.5 * 3^2 * 2 and 2 * (3 * 3^2 + 3^2) / 12.
+        Assert.Equal(main.treeView1.Nodes(27).Nodes(9).Text & " + 9 | " & main.treeView1.Nodes(27).Nodes(9).Text & " + 6", Solve(27, 9, "2", "3"))
+        ' Group 28, item 0: ComputeShapeGeometry 0, the ring pi * (3^2 - 2^2); one answer.
+        Assert.StartsWith(ResourceStrings.caq(634889310) & " + 15.708 |", Solve(28, 0, "3", "2"))
+        Assert.False(main.lab_ans_prs_101.Visible)
+    End Sub
+
+    <Fact>
     Public Sub SettingsOpenAgainAfterScientificNotation()
         Dim format As String = FormulaSolver.NumberFormat
         Dim key As String = FormulaSolver._stringValueSeven
