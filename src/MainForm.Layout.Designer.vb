@@ -4127,6 +4127,7 @@ Partial Public Class MainForm
         Me.lstvwBurn.SetBounds(6, 90, 420, 200)
         Me.treeView1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.tabmain.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tabmain.ItemSize = New System.Drawing.Size(42, 22)
         Me.panHeat.SetBounds(6, 226, 200, 60)
         Me.Frame8.SetBounds(6, 292, 792, 266)
         Me.f_text.SetBounds(6, 20, 120, 22)

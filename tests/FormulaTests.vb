@@ -192,6 +192,16 @@ Public Class FormulaTests
     End Sub
 
     <Fact>
+    Public Sub ClickOnATabHeaderOpensItsPage()
+        ModalDialogs.Closing(Sub() main.Show())
+        main.tabmain.SelectedTab = main.Tabunits
+        Dim header As Rectangle = main.tabmain.GetTabRect(9)
+        Assert.InRange(header.Height, 16, 40)
+        ClickAt(main.tabmain, New Point(header.X + header.Width \ 2, header.Y + header.Height \ 2))
+        Assert.Same(main.TabPageContent, main.tabmain.SelectedTab)
+    End Sub
+
+    <Fact>
     Public Sub CalculatorCopiesAndPastesItsDisplay()
         ModalDialogs.Closing(Sub() main.Show())
         main.tabmain.SelectedTab = main.TabPageContent

@@ -12,6 +12,14 @@ Friend Module TestControls
         target.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {GetType(EventArgs)}, Nothing).Invoke(target, New Object() {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Presses and lets go the left mouse button at a point of the control, as a click there does.</summary>
+    Public Sub ClickAt(ByVal target As Control, ByVal at As Point)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0)
+        For Each name As String In {"OnMouseDown", "OnMouseUp"}
+            target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, New Type() {GetType(MouseEventArgs)}, Nothing).Invoke(target, New Object() {e})
+        Next
+    End Sub
+
     ''' <summary>Shows the main window and every container around the control.</summary>
     Public Sub ShowAround(ByVal c As Control)
         Dim main As MainForm = MainForm.DefInstance
