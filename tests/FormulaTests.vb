@@ -202,6 +202,18 @@ Public Class FormulaTests
     End Sub
 
     <Fact>
+    Public Sub CalculatorKeysAreInFrontOfThePage()
+        ModalDialogs.Closing(Sub() main.Show())
+        main.tabmain.SelectedTab = main.TabPageContent
+        Click(main.Button26)
+        For Each key As Control In {main._Number_2, main.Button30, main._Number_3, main.calc_Operator_4}
+            Assert.Same(key, main.TabPageContent.GetChildAtPoint(New Point(key.Left + key.Width \ 2, key.Top + key.Height \ 2)))
+            Click(key)
+        Next
+        Assert.Equal("5", main.richcalcdisplay.Text)
+    End Sub
+
+    <Fact>
     Public Sub CalculatorCopiesAndPastesItsDisplay()
         ModalDialogs.Closing(Sub() main.Show())
         main.tabmain.SelectedTab = main.TabPageContent
