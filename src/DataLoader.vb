@@ -20,6 +20,7 @@ Module DataLoader
         Cursor.Current = Cursors.WaitCursor
         On Error GoTo IesireEroare
         MainForm.DefInstance.GetFirstStatusLabel.Visible = True
+        MainForm.DefInstance.SetPanelSlot01.BringToFront()
         ' The list is cleared first so names from a log loaded earlier never remain.
         MainForm.DefInstance.Combox_dataload.Items.Clear()
         FormulaSolver.HideResultControls()
@@ -985,13 +986,15 @@ IesireEroare:
     Public Sub ApplyImageCommand(ByVal command As Integer, ByVal imageName As String)
         Dim acestFisier As String
         With MainForm.DefInstance
+            .PictureBoxOne.BringToFront()
             Select Case command
                 Case 1
                     Try
-                        ' Image.FromFile keeps the file open while the Image is in use. If loading
-                        ' fails, the error is only written to the console and the previous picture
-                        ' stays shown.
-                        .PictureBoxOne.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\..\Images\" & imageName)
+                        ' The file is read through a managed stream (the backslashes are mapped as
+                        ' for the other file calls), which stays open while the Image is in use. If
+                        ' loading fails, the error is only written to the console and the previous
+                        ' picture stays shown.
+                        .PictureBoxOne.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Application.StartupPath & "\..\Images\" & imageName))
                     Catch exp As Exception
                         Console.WriteLine(exp.StackTrace)
                     End Try

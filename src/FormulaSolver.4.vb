@@ -358,6 +358,7 @@ Partial Module FormulaSolver
                 'convert unit funtion
                 Case 2
                     .ConvertPanel.Visible = True
+                    .ConvertPanel.BringToFront()
                     .lab_title.Text = BIT(634747217)
                     .lab_title.Visible = True
                     .cmd_unitsgroupadd.Visible = True
@@ -383,6 +384,7 @@ Partial Module FormulaSolver
 
                 Case 3
                     .ConvertPanel.Visible = True
+                    .ConvertPanel.BringToFront()
                     .lab_title.Text = BIT(634747300)
                     .btnrestore.Visible = True
                     With toolTip22

@@ -24,6 +24,7 @@ Module FormulaSolver
             .ActionButton.Visible = False
             .ComboBoxSelection.Visible = True
             .ConvertPanel.Visible = False
+            .SetOptionsPanel.BringToFront()
             .GetFirstStatusLabel.Visible = False
             ' These four captions are the same for every mode. Whether each one is visible is
             ' decided inside the cases.
@@ -301,6 +302,7 @@ Module FormulaSolver
             ' ConvertPanel is shown here and hidden again by ShowModeScreen, so only one of the
             ' two screens is visible at a time.
             .ConvertPanel.Visible = True
+            .ConvertPanel.BringToFront()
             ShowControls()
         End With
     End Sub

@@ -5013,7 +5013,20 @@ Partial Public Class MainForm
         Me.PanelOne.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SetOptionsPanel.SetBounds(6, 5796, 792, 642)
         Me.SetPanelSlot01.SetBounds(6, 6444, 792, 174)
-        Me.PictureBoxOne.SetBounds(6, 6624, 420, 200)
+        Me.PictureBoxOne.SetBounds(6, 6, 420, 200)
+        ' Nothing in the code shows these panels of the units page, so they start hidden and what
+        ' the code shows (ConvertPanel, SetOptionsPanel, SetPanelSlot01, PictureBoxOne) is in front.
+        Me.grpboxChemical.Visible = False
+        Me.panHeat.Visible = False
+        Me.impan.Visible = False
+        Me.panDataFiles.Visible = False
+        Me.panel1Grpbx2.Visible = False
+        Me.pan_heat.Visible = False
+        Me.panel_unit.Visible = False
+        Me.GroupBox2.Visible = False
+        Me.Panel1_grpbx2.Visible = False
+        Me.grpbox_chemical.Visible = False
+        Me.pan_datafiles.Visible = False
         Me.ButtonSlot02.SetBounds(656, 188, 120, 24)
         Me.ButtonSlot03.SetBounds(6, 214, 120, 24)
         Me.ButtonSlot04.SetBounds(136, 214, 120, 24)

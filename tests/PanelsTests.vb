@@ -167,8 +167,10 @@ Public Class PanelsTests
     <Fact>
     Public Sub PlantLogListsRecordsAndWorksOutLabel28()
         Dim log As String = WriteLog()
+        OpenUnits()
         main.TextBoxSlot06.Text = String.Empty
         DataLoader.LoadDataFile(log)
+        Assert.Same(main.SetPanelSlot01, PanelHit(main.Combox_dataload))
         Assert.Equal(New String() {"R1", "R2"}, main.Combox_dataload.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray())
         DataLoader.LookupRecord(log, "R2")
         Assert.Equal("second", main.LabelSlot18.Text)
@@ -184,6 +186,46 @@ Public Class PanelsTests
         DataLoader.LookupRecord(log, "R9")
         Assert.Equal("kept", main.Label28.Text)
         Assert.Equal("kept", main.LabelSlot18.Text)
+    End Sub
+
+    ''' <summary>Lays the window out as Main does at start and shows it on the units page, with the unit tree.</summary>
+    Private Sub OpenUnits()
+        FormulaSolver.LayoutMainForm()
+        ModalDialogs.Closing(Sub() main.Show())
+        main.tabmain.SelectedTab = main.Tabequations
+        main.tabmain.SelectedTab = main.Tabunits
+    End Sub
+
+    ''' <summary>The shown panel of the units page (a child of PanelOne) that a click on the control's centre lands on.</summary>
+    Private Function PanelHit(ByVal c As Control) As Control
+        Dim centre As Point = main.PanelOne.PointToClient(c.PointToScreen(New Point(c.Width \ 2, c.Height \ 2)))
+        Return main.PanelOne.GetChildAtPoint(centre, GetChildAtPointSkip.Invisible)
+    End Function
+
+    <Fact>
+    Public Sub PictureItemOfTheUnitTreeShowsThePictureInFront()
+        Dim folder As String = Path.Combine(Application.StartupPath, "..", "Images")
+        Directory.CreateDirectory(folder)
+        Using picture As New Bitmap(30, 20)
+            picture.Save(Path.Combine(folder, ResourceStrings.GetString(634756239)), Imaging.ImageFormat.Png)
+        End Using
+        OpenUnits()
+        main.PictureBoxOne.Image = Nothing
+        ' Group 3's sixteenth item: DispatchUnitCommand loads the picture named by key 634756239.
+        ModalDialogs.Closing(Sub() main.treeView1.SelectedNode = main.treeView1.Nodes(3).Nodes(15))
+        Assert.Equal(New Size(30, 20), main.PictureBoxOne.Image.Size)
+        Assert.Same(main.PictureBoxOne, PanelHit(main.PictureBoxOne))
+    End Sub
+
+    <Fact>
+    Public Sub ModeScreenSlotButtonOpensItsDialogAndTheMenuPanelComesBack()
+        OpenUnits()
+        ' As the unit tree's first mode item does (its key is hidden here, see README).
+        FormulaSolver.ShowModeScreen(1)
+        Assert.Same(main.SetOptionsPanel, PanelHit(main.ButtonSlot03))
+        Assert.IsType(Of CalculatorForm3)(Assert.Single(ModalDialogs.Closing(Sub() Click(main.ButtonSlot03))))
+        FormulaSolver.ShowMenuPanel()
+        Assert.Same(main.ConvertPanel, PanelHit(main.ConvertPanel))
     End Sub
 
     <Fact>
