@@ -29,8 +29,9 @@ Partial Module FormulaSolver
     ''' <summary>
     ''' A formula was picked in the formula tree: lays out its input screen. The group picks the
     ''' layout table and the item its case: group 12 SetStepLabels, 13 ShowKeyLayout, 15
-    ''' SetControlTexts (which has no case 7, so items from the seventh on take the next case), and
-    ''' groups 31 to 36 ShowCalculation by the formula's name.
+    ''' SetControlTexts (which has no case 7, so items from the seventh on take the next case),
+    ''' groups 31 to 36 ShowCalculation by the formula's name; groups 19 and 29 show an engineering
+    ''' frame instead of the formula panel.
     ''' </summary>
     Public Sub ShowUnitCalculation(ByVal nodeText As String, ByVal parentIndex As Integer, ByVal index As Integer, ByVal source As Control)
         Try
@@ -43,11 +44,35 @@ Partial Module FormulaSolver
                     SetControlTexts(CByte(IIf(index < 6, index + 1, index + 2)))
                 Case 31 To 36
                     ShowCalculation(nodeText, source)
+                Case 19
+                    ' Items 0 to 4: the five frames LayoutMainForm docks after the truss, in its order.
+                    ShowEquationsFrame(index + 1)
+                    Exit Sub
+                Case 29
+                    ' The truss frame's eight problem types, which SolveSection numbers as the items.
+                    ShowEquationsFrame(0)
+                    ApplyModeVisibility(index)
+                    Exit Sub
             End Select
             MainForm.DefInstance.panel_equations.Visible = True
         Catch ex As Exception
             MediaPlayerUtils.ShowError(ex.Message.ToString(), nodeText)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows engineering frame k, in LayoutMainForm's order (the truss, Frame1, Frame3, Frame8,
+    ''' Frame9, Frame2), on the equations page in place of the formula panel, the other frames
+    ''' hidden. A formula pick shows the formula panel again, in front of the frames.
+    ''' </summary>
+    Private Sub ShowEquationsFrame(ByVal k As Integer)
+        With MainForm.DefInstance
+            Dim frames() As Control = {.Frame2_truss, .Frame1, .Frame3, .Frame8, .Frame9, .Frame2}
+            For i As Integer = 0 To 5
+                frames(i).Visible = (i = k)
+            Next
+            .panel_equations.Visible = False
+        End With
     End Sub
 
     ''' <summary>

@@ -3969,7 +3969,8 @@ Partial Public Class MainForm
         Me.lbc2b.SetBounds(136, 46, 120, 22)
         Me.labChemAns18.SetBounds(266, 46, 120, 22)
         Me.labChemAns16.SetBounds(396, 46, 120, 22)
-        Me.lbc1.SetBounds(526, 46, 120, 22)
+        Me.lbc1.SetBounds(266, 228, 120, 22)
+        Me.lbc1.AutoSize = True
         Me.labChemAns15.SetBounds(656, 46, 120, 22)
         Me.labChemAns14.SetBounds(6, 72, 120, 22)
         Me.labChemName4.SetBounds(136, 72, 120, 22)
@@ -4165,7 +4166,7 @@ Partial Public Class MainForm
         Me.Label67.SetBounds(266, 150, 120, 22)
         Me.Frame9.SetBounds(6, 564, 200, 60)
         Me.Label42.SetBounds(6, 20, 120, 22)
-        Me.Frame10.SetBounds(6, 630, 792, 240)
+        Me.Frame10.SetBounds(6, 46, 792, 240)
         Me.Option1.SetBounds(6, 20, 120, 22)
         Me.Option2.SetBounds(136, 20, 120, 22)
         Me.Option3.SetBounds(266, 20, 120, 22)
@@ -4577,7 +4578,7 @@ Partial Public Class MainForm
         Me.volume.SetBounds(136, 20, 120, 22)
         Me.massv.SetBounds(266, 20, 120, 22)
         Me.massmol.SetBounds(396, 20, 120, 22)
-        Me.Frammol.SetBounds(6, 2316, 792, 408)
+        Me.Frammol.SetBounds(6, 46, 792, 408)
         Me.compn.SetBounds(136, 20, 120, 22)
         Me.mol_okay.SetBounds(266, 20, 120, 24)
         Me.Command4.SetBounds(396, 20, 120, 24)
@@ -5270,6 +5271,21 @@ Partial Public Class MainForm
         Me.Frame2_truss.Controls.AddRange(New System.Windows.Forms.Control() {Me.txt_x1, Me.txt_a1, Me.txt_f1, Me._dis_x_5, Me._dis_x_4, Me._dis_x_3, Me.Label12, Me.Label13, Me.Label14, Me.Label15, Me.Label17, Me.Label18})
         Me.Frame2_truss.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label19, Me.EquationLabel18})
         Me.Tabequations.Controls.AddRange(New System.Windows.Forms.Control() {Me.panel_equations})
+        ' The engineering frames (declared after Tabequations) show on the equations page in place
+        ' of the formula panel, hidden until a formula-tree pick shows one (ShowUnitCalculation);
+        ' each holds the frame declared after it and the truss frame its answer row lbc1. The page
+        ' scrolls to the largest frame (Frame3's width, Frame1's height).
+        Me.Tabequations.Controls.AddRange(New System.Windows.Forms.Control() {Me.Frame2_truss, Me.Frame1, Me.Frame3, Me.Frame8, Me.Frame9, Me.Frame2})
+        Me.Frame9.Controls.Add(Me.Frame10)
+        Me.Frame2.Controls.Add(Me.Frammol)
+        Me.Frame2_truss.Controls.Add(Me.lbc1)
+        Me.Tabequations.AutoScrollMinSize = New System.Drawing.Size(810, 840)
+        Me.Frame2_truss.Visible = False
+        Me.Frame1.Visible = False
+        Me.Frame3.Visible = False
+        Me.Frame8.Visible = False
+        Me.Frame9.Visible = False
+        Me.Frame2.Visible = False
         Me.Frame3.Controls.AddRange(New System.Windows.Forms.Control() {Me._stream_info_1, Me._stream_info_5, Me._stream_info_0, Me._stream_info_4, Me._stream_info_2, Me._stream_info_3, Me.ActionButton, Me.cdilution, Me.redilutionf, Me.Frame7, Me.massoutf, Me.Frame6})
         Me.Frame3.Controls.AddRange(New System.Windows.Forms.Control() {Me.Frame5, Me.Frame4})
         Me.Frame4.Controls.AddRange(New System.Windows.Forms.Control() {Me.per_sub_2_str1, Me.per_sub2_str2, Me.per_sub2_str3, Me.Check1, Me.Label47, Me.Label48, Me.Label49, Me.Label51, Me.Label52, Me.Label53, Me.Label54, Me.Label55})

@@ -158,6 +158,47 @@ Public Class FormulaTests
     End Sub
 
     <Fact>
+    Public Sub TrussGroupShowsItsFrameAndSolvesTheQuestionMark()
+        InFormat(Sub()
+                     FormulaSolver.LayoutMainForm()
+                     OpenEquations()
+                     ' Group 29, seventh item: problem type 6 of the truss frame.
+                     Pick(29, 6)
+                     Assert.Same(main.Frame2_truss, PageHit(main.txt_f3))
+                     main.txt_f1.Text = "10" : main.txt_f2.Text = "20" : main.txt_a1.Text = "30" : main.txt_a2.Text = "90"
+                     main.txt_f3.Text = "?"
+                     ' F3 = f1 sin a2 + f2 sin a1 = 10 + 10, the whole answer in view.
+                     Assert.Equal(ResourceStrings.caq(634888105) & " + 20", main.lbc1.Text)
+                     Assert.True(main.lbc1.Visible And main.lbc1.Width >= main.lbc1.PreferredWidth)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Group19ShowsTheEngineeringFramesAndAFormulaPickTheFormulaPanel()
+        FormulaSolver.LayoutMainForm()
+        OpenEquations()
+        Dim frames() As Control = {main.Frame1, main.Frame3, main.Frame8, main.Frame9, main.Frame2}
+        Dim held() As Control = {main.en_okay, main.dresults, main.Command5, main.calch, main.Command4}
+        For i As Integer = 0 To 4
+            Pick(19, i)
+            Assert.Same(frames(i), PageHit(held(i)))
+        Next
+        Pick(19, 2)
+        main.f_text.Text = "50" : main.tops_text.Text = "95" : main.bots_text.Text = "5"
+        main.R_flux.Text = "2" : main.Rel_vol.Text = "2.5" : main.rel_strip.Text = "2.5"
+        Click(main.Command5)
+        Assert.Equal("11", main.txtsmoker.Text)
+        Pick(32, 11)
+        Assert.Same(main.panel_equations, PageHit(main.Command5))
+    End Sub
+
+    ''' <summary>The shown child of the equations page that a click at the control's place lands on.</summary>
+    Private Function PageHit(ByVal c As Control) As Control
+        Dim centre As Point = main.Tabequations.PointToClient(c.PointToScreen(New Point(c.Width \ 2, c.Height \ 2)))
+        Return main.Tabequations.GetChildAtPoint(centre, GetChildAtPointSkip.Invisible)
+    End Function
+
+    <Fact>
     Public Sub ItemsWithoutASolverChangeNoBox()
         OpenEquations()
         ' Group 14 is not routed to a solver.
