@@ -142,6 +142,7 @@ err_:
         ' Any error ends the loop and leaves the remaining rows unchanged. HandleError(99) also
         ' runs after a normal finish.
         On Error GoTo err_
+        SumRatio = 0 : SumAmount = 0 : SumBase = 0
         With MainForm.DefInstance.cis
             Dim g As Double, f As Double
             Dim F_col As Double, E_col As Double
@@ -190,6 +191,7 @@ err_:
 
     Sub RecalculateDerivedColumns()
         On Error GoTo err_
+        SumFour = 0 : SumWeight = 0 : TotalEight = 0 : SumFive = 0 : SumShareB = 0 : SumColumnTwo = 0 : SumColumnThree = 0
         With MainForm.DefInstance.cis
             Dim x_ As Integer, y_ As Integer, j As Integer
             For j = 1 To MainForm.DefInstance.compn.Text
@@ -274,6 +276,7 @@ err_:
 
     Sub RecalculateWithTotals()
         On Error GoTo err_
+        SumFour = 0 : SumFive = 0 : SumColumnTwo = 0 : SumColumnThree = 0
         With MainForm.DefInstance.cis
             Dim x_ As Integer, y_ As Integer, j As Integer
             For j = 1 To MainForm.DefInstance.compn.Text
@@ -339,6 +342,7 @@ err_:
 
     Sub RecalculateTotalsAlternate()
         On Error GoTo err_
+        SumFour = 0 : SumWeight = 0 : SumFive = 0 : SumShareB = 0 : SumColumnTwo = 0 : SumColumnThree = 0
         With MainForm.DefInstance.cis
             Dim x_ As Integer, y_ As Integer, j As Integer
             For j = 1 To MainForm.DefInstance.compn.Text

@@ -68,7 +68,7 @@ Partial Module FormulaSolver
     Public _isVisibleFlag As Boolean
     Public HasPendingInput As Boolean = False
     Public CurrentRowIndex As Short
-    Public RecordIndex As Short
+    Public RecordIndex As Short = 1
     Public StartPage, ContentText, _labelTextThree As String
     Private LastEnteredText As String = "display"
     Private PrimaryLabel, SecondaryLabel, TertiaryLabel As String

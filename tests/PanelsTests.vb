@@ -95,12 +95,14 @@ Public Class PanelsTests
         Assert.True(main.Command4.Enabled)
         AddComponent("A", "2", "30")
         AddComponent("B", "3", "30")
-        Click(main.Command4)
-        ' Moles 15 and 10 of 25 in all.
-        Assert.Equal(15.0, CDbl(main.cis.Item(4, 1).Value), 6)
-        Assert.Equal(60.0, CDbl(main.cis.Item(5, 1).Value), 6)
-        Assert.Equal(40.0, CDbl(main.cis.Item(5, 2).Value), 6)
-        Assert.Equal(25.0, CDbl(main.cis.Item(4, 4).Value), 6)
+        ' Moles 15 and 10 of 25 in all, the same on a second press.
+        For press As Integer = 1 To 2
+            Click(main.Command4)
+            Assert.Equal(15.0, CDbl(main.cis.Item(4, 1).Value), 6)
+            Assert.Equal(60.0, CDbl(main.cis.Item(5, 1).Value), 6)
+            Assert.Equal(40.0, CDbl(main.cis.Item(5, 2).Value), 6)
+            Assert.Equal(25.0, CDbl(main.cis.Item(4, 4).Value), 6)
+        Next
     End Sub
 
     <Fact>
