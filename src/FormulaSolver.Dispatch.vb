@@ -33,7 +33,8 @@ Partial Module FormulaSolver
     ''' ApplyPreset (its cases that show boxes, in ascending order), 15 SetControlTexts (which has
     ''' no case 7, so items from the seventh on take the next case), and groups 31 to 36
     ''' ShowCalculation by the formula's name. Groups 25, 27 and 28 have no layout table: they show
-    ''' as many uncaptioned boxes as their solver's case reads. Each pick starts from a clean page:
+    ''' as many uncaptioned boxes as their solver's case reads. Groups 19 and 29 show an
+    ''' engineering frame instead of the formula panel. Each pick starts from a clean page:
     ''' the last layout hidden, no point ticked (SelectPointCheckBox frees its box), the boxes
     ''' empty and no unknown chosen.
     ''' </summary>
@@ -66,11 +67,35 @@ Partial Module FormulaSolver
                     SetControlTexts(CByte(IIf(index < 6, index + 1, index + 2)))
                 Case 31 To 36
                     ShowCalculation(nodeText, source)
+                Case 19
+                    ' Items 0 to 4: the five frames LayoutMainForm docks after the truss, in its order.
+                    ShowEquationsFrame(index + 1)
+                    Exit Sub
+                Case 29
+                    ' The truss frame's eight problem types, which SolveSection numbers as the items.
+                    ShowEquationsFrame(0)
+                    ApplyModeVisibility(index)
+                    Exit Sub
             End Select
             MainForm.DefInstance.panel_equations.Visible = True
         Catch ex As Exception
             MediaPlayerUtils.ShowError(ex.Message.ToString(), nodeText)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows engineering frame k, in LayoutMainForm's order (the truss, Frame1, Frame3, Frame8,
+    ''' Frame9, Frame2), on the equations page in place of the formula panel, the other frames
+    ''' hidden. A formula pick shows the formula panel again, in front of the frames.
+    ''' </summary>
+    Private Sub ShowEquationsFrame(ByVal k As Integer)
+        With MainForm.DefInstance
+            Dim frames() As Control = {.Frame2_truss, .Frame1, .Frame3, .Frame8, .Frame9, .Frame2}
+            For i As Integer = 0 To 5
+                frames(i).Visible = (i = k)
+            Next
+            .panel_equations.Visible = False
+        End With
     End Sub
 
     ''' <summary>

@@ -3969,7 +3969,8 @@ Partial Public Class MainForm
         Me.lbc2b.SetBounds(136, 46, 120, 22)
         Me.labChemAns18.SetBounds(266, 46, 120, 22)
         Me.labChemAns16.SetBounds(396, 46, 120, 22)
-        Me.lbc1.SetBounds(526, 46, 120, 22)
+        Me.lbc1.SetBounds(266, 228, 120, 22)
+        Me.lbc1.AutoSize = True
         Me.labChemAns15.SetBounds(656, 46, 120, 22)
         Me.labChemAns14.SetBounds(6, 72, 120, 22)
         Me.labChemName4.SetBounds(136, 72, 120, 22)
@@ -4127,6 +4128,7 @@ Partial Public Class MainForm
         Me.lstvwBurn.SetBounds(6, 90, 420, 200)
         Me.treeView1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.tabmain.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tabmain.ItemSize = New System.Drawing.Size(42, 22)
         Me.panHeat.SetBounds(6, 226, 200, 60)
         Me.Frame8.SetBounds(6, 292, 792, 266)
         Me.f_text.SetBounds(6, 20, 120, 22)
@@ -4164,7 +4166,7 @@ Partial Public Class MainForm
         Me.Label67.SetBounds(266, 150, 120, 22)
         Me.Frame9.SetBounds(6, 564, 200, 60)
         Me.Label42.SetBounds(6, 20, 120, 22)
-        Me.Frame10.SetBounds(6, 630, 792, 240)
+        Me.Frame10.SetBounds(6, 46, 792, 240)
         Me.Option1.SetBounds(6, 20, 120, 22)
         Me.Option2.SetBounds(136, 20, 120, 22)
         Me.Option3.SetBounds(266, 20, 120, 22)
@@ -4577,7 +4579,7 @@ Partial Public Class MainForm
         Me.volume.SetBounds(136, 20, 120, 22)
         Me.massv.SetBounds(266, 20, 120, 22)
         Me.massmol.SetBounds(396, 20, 120, 22)
-        Me.Frammol.SetBounds(6, 2316, 792, 408)
+        Me.Frammol.SetBounds(6, 46, 792, 408)
         Me.compn.SetBounds(136, 20, 120, 22)
         Me.mol_okay.SetBounds(266, 20, 120, 24)
         Me.Command4.SetBounds(396, 20, 120, 24)
@@ -5013,7 +5015,20 @@ Partial Public Class MainForm
         Me.PanelOne.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SetOptionsPanel.SetBounds(6, 5796, 792, 642)
         Me.SetPanelSlot01.SetBounds(6, 6444, 792, 174)
-        Me.PictureBoxOne.SetBounds(6, 6624, 420, 200)
+        Me.PictureBoxOne.SetBounds(6, 6, 420, 200)
+        ' Nothing in the code shows these panels of the units page, so they start hidden and what
+        ' the code shows (ConvertPanel, SetOptionsPanel, SetPanelSlot01, PictureBoxOne) is in front.
+        Me.grpboxChemical.Visible = False
+        Me.panHeat.Visible = False
+        Me.impan.Visible = False
+        Me.panDataFiles.Visible = False
+        Me.panel1Grpbx2.Visible = False
+        Me.pan_heat.Visible = False
+        Me.panel_unit.Visible = False
+        Me.GroupBox2.Visible = False
+        Me.Panel1_grpbx2.Visible = False
+        Me.grpbox_chemical.Visible = False
+        Me.pan_datafiles.Visible = False
         Me.ButtonSlot02.SetBounds(656, 188, 120, 24)
         Me.ButtonSlot03.SetBounds(6, 214, 120, 24)
         Me.ButtonSlot04.SetBounds(136, 214, 120, 24)
@@ -5235,7 +5250,7 @@ Partial Public Class MainForm
         Me.ConvertPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.lb_rev_rslt, Me.lb_reverse, Me.btncancel, Me.btnrefresh_unitc, Me.btnrefresh_unitg, Me.lab_unitgroup, Me.lab_unitsconvert, Me.lab_entconvert, Me.labunitconvert, Me.btn_calcresults, Me.lab_valueconvert, Me.btndelete1})
         Me.ConvertPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.btndelete, Me.lab_resultsln, Me.lab_resulttxt, Me.txtconvert, Me.lab_disuntconv, Me.cmb_unitslist1, Me.cmd_unitsgroupadd, Me.lab_title, Me.txt_unitvalue, Me.UnitsComboBox, Me.btnbackuppath, Me.btnimportexport})
         Me.ConvertPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.UnitsGroupBox})
-        Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.SplitContainer11, Me.InverseLabel, Me.HyperbolicLabel, Me.shlight, Me.RadianLabel, Me.DegreeLabel, Me.lmem, Me._Number_7, Me._Number_8, Me._Number_9, Me.Button26, Me.CancelEntry})
+        Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.InverseLabel, Me.HyperbolicLabel, Me.shlight, Me.RadianLabel, Me.DegreeLabel, Me.lmem, Me._Number_7, Me._Number_8, Me._Number_9, Me.Button26, Me.CancelEntry})
         Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me._Number_4, Me._Number_5, Me._Number_6, Me.Button27, Me.Button28, Me._Number_1, Me.MouseLabel01, Me.MouseLabel02, Me.MouseLabel03, Me.Label66, Me.Label75, Me.Label76})
         Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label82, Me.Label83, Me.Label84, Me.Line15, Me.Label85, Me.Label87, Me.Label88, Me.Label89, Me.Label90, Me.Label91, Me.Label92, Me.Label93})
         Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.Line13, Me.Line12, Me.Line11, Me.Line10, Me.Line9, Me.Line8, Me.Line7, Me.Line6, Me.Line5, Me.Line4, Me.Line3, Me.Label94})
@@ -5245,7 +5260,7 @@ Partial Public Class MainForm
         Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.Decimal_Renamed, Me.calc_Operator_4, Me.Button13, Me.CcpiButton, Me.Button14, Me.Button15, Me.Button16, Me.btninv, Me.Button18, Me.Button19, Me.TanButton, Me.dalton})
         Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.curie_const, Me.btnratio, Me.bohrcon, Me.rybergcon, Me.volmcon, Me.boltcon, Me.pmeacon, Me.mprocon, Me.remecon, Me.facon, Me.mve, Me.gav})
         Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.kn, Me.rgas, Me.planke, Me.epson, Me.cme, Me.btnce, Me.cav, Me.lght, Me.Button22, Me.Button23, Me.grav, Me.CosButton})
-        Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.SinButton, Me.Label108, Me.Line2, Me.Line1, Me.ToolStripcalculator, Me.MainToolStrip})
+        Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.SinButton, Me.Label108, Me.Line2, Me.Line1, Me.SplitContainer11, Me.ToolStripcalculator, Me.MainToolStrip})
         Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.EquationLabel1, Me.EquationLabel2, Me.LogoPictureBox, Me.EquationInput1, Me.EquationInput2, Me.EquationInput3, Me.EquationInput4, Me.EquationInput5, Me.EquationInput6, Me.EquationInput7, Me.EquationInput8, Me.EquationInput9})
         Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.CalculateButton, Me.EquationInput10, Me.ResultRichTextBox, Me.ResultComboBox, Me.ComboBoxSelection, Me.LabelEleven, Me.LabelTen, Me.LabelNine, Me.LabelEight, Me.LabelSeven, Me.LabelSix})
         Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.LabelFive, Me.ClickMenuItemL, Me.TextBoxSlot01, Me.TextBoxSlot04, Me.txt_ans_61, Me.ToggleOutputButton, Me.chk_POIs_1, Me.chk_POIs_2, Me.chk_POIs_3, Me.chk_POIs_4, Me.chk_POIs_5, Me.chk_POIs_6})
@@ -5260,6 +5275,21 @@ Partial Public Class MainForm
         Me.Frame2_truss.Controls.AddRange(New System.Windows.Forms.Control() {Me.txt_x1, Me.txt_a1, Me.txt_f1, Me._dis_x_5, Me._dis_x_4, Me._dis_x_3, Me.Label12, Me.Label13, Me.Label14, Me.Label15, Me.Label17, Me.Label18})
         Me.Frame2_truss.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label19, Me.EquationLabel18})
         Me.Tabequations.Controls.AddRange(New System.Windows.Forms.Control() {Me.panel_equations})
+        ' The engineering frames (declared after Tabequations) show on the equations page in place
+        ' of the formula panel, hidden until a formula-tree pick shows one (ShowUnitCalculation);
+        ' each holds the frame declared after it and the truss frame its answer row lbc1. The page
+        ' scrolls to the largest frame (Frame3's width, Frame1's height).
+        Me.Tabequations.Controls.AddRange(New System.Windows.Forms.Control() {Me.Frame2_truss, Me.Frame1, Me.Frame3, Me.Frame8, Me.Frame9, Me.Frame2})
+        Me.Frame9.Controls.Add(Me.Frame10)
+        Me.Frame2.Controls.Add(Me.Frammol)
+        Me.Frame2_truss.Controls.Add(Me.lbc1)
+        Me.Tabequations.AutoScrollMinSize = New System.Drawing.Size(810, 840)
+        Me.Frame2_truss.Visible = False
+        Me.Frame1.Visible = False
+        Me.Frame3.Visible = False
+        Me.Frame8.Visible = False
+        Me.Frame9.Visible = False
+        Me.Frame2.Visible = False
         Me.Frame3.Controls.AddRange(New System.Windows.Forms.Control() {Me._stream_info_1, Me._stream_info_5, Me._stream_info_0, Me._stream_info_4, Me._stream_info_2, Me._stream_info_3, Me.ActionButton, Me.cdilution, Me.redilutionf, Me.Frame7, Me.massoutf, Me.Frame6})
         Me.Frame3.Controls.AddRange(New System.Windows.Forms.Control() {Me.Frame5, Me.Frame4})
         Me.Frame4.Controls.AddRange(New System.Windows.Forms.Control() {Me.per_sub_2_str1, Me.per_sub2_str2, Me.per_sub2_str3, Me.Check1, Me.Label47, Me.Label48, Me.Label49, Me.Label51, Me.Label52, Me.Label53, Me.Label54, Me.Label55})
