@@ -193,7 +193,7 @@ Public Class FormulaTests
                      OpenEquations()
                      ' Group 29, seventh item: problem type 6 of the truss frame.
                      Pick(29, 6)
-                     Assert.Same(main.Frame2_truss, PageHit(main.txt_f3))
+                     Assert.Same(main.Frame2_truss, HitIn(main.Tabequations, main.txt_f3))
                      main.txt_f1.Text = "10" : main.txt_f2.Text = "20" : main.txt_a1.Text = "30" : main.txt_a2.Text = "90"
                      main.txt_f3.Text = "?"
                      ' F3 = f1 sin a2 + f2 sin a1 = 10 + 10, the whole answer in view.
@@ -210,7 +210,7 @@ Public Class FormulaTests
         Dim held() As Control = {main.en_okay, main.dresults, main.Command5, main.calch, main.Command4}
         For i As Integer = 0 To 4
             Pick(19, i)
-            Assert.Same(frames(i), PageHit(held(i)))
+            Assert.Same(frames(i), HitIn(main.Tabequations, held(i)))
         Next
         Pick(19, 2)
         main.f_text.Text = "50" : main.tops_text.Text = "95" : main.bots_text.Text = "5"
@@ -218,14 +218,8 @@ Public Class FormulaTests
         Click(main.Command5)
         Assert.Equal("11", main.txtsmoker.Text)
         Pick(32, 11)
-        Assert.Same(main.panel_equations, PageHit(main.Command5))
+        Assert.Same(main.panel_equations, HitIn(main.Tabequations, main.Command5))
     End Sub
-
-    ''' <summary>The shown child of the equations page that a click at the control's place lands on.</summary>
-    Private Function PageHit(ByVal c As Control) As Control
-        Dim centre As Point = main.Tabequations.PointToClient(c.PointToScreen(New Point(c.Width \ 2, c.Height \ 2)))
-        Return main.Tabequations.GetChildAtPoint(centre, GetChildAtPointSkip.Invisible)
-    End Function
 
     <Fact>
     Public Sub ItemsWithoutASolverChangeNoBox()

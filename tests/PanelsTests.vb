@@ -172,7 +172,7 @@ Public Class PanelsTests
         OpenUnits()
         main.TextBoxSlot06.Text = String.Empty
         DataLoader.LoadDataFile(log)
-        Assert.Same(main.SetPanelSlot01, PanelHit(main.Combox_dataload))
+        Assert.Same(main.SetPanelSlot01, HitIn(main.PanelOne, main.Combox_dataload))
         Assert.Equal(New String() {"R1", "R2"}, main.Combox_dataload.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray())
         DataLoader.LookupRecord(log, "R2")
         Assert.Equal("second", main.LabelSlot18.Text)
@@ -198,12 +198,6 @@ Public Class PanelsTests
         main.tabmain.SelectedTab = main.Tabunits
     End Sub
 
-    ''' <summary>The shown panel of the units page (a child of PanelOne) that a click on the control's centre lands on.</summary>
-    Private Function PanelHit(ByVal c As Control) As Control
-        Dim centre As Point = main.PanelOne.PointToClient(c.PointToScreen(New Point(c.Width \ 2, c.Height \ 2)))
-        Return main.PanelOne.GetChildAtPoint(centre, GetChildAtPointSkip.Invisible)
-    End Function
-
     <Fact>
     Public Sub PictureItemOfTheUnitTreeShowsThePictureInFront()
         Dim folder As String = Path.Combine(Application.StartupPath, "..", "Images")
@@ -216,7 +210,7 @@ Public Class PanelsTests
         ' Group 3's sixteenth item: DispatchUnitCommand loads the picture named by key 634756239.
         ModalDialogs.Closing(Sub() main.treeView1.SelectedNode = main.treeView1.Nodes(3).Nodes(15))
         Assert.Equal(New Size(30, 20), main.PictureBoxOne.Image.Size)
-        Assert.Same(main.PictureBoxOne, PanelHit(main.PictureBoxOne))
+        Assert.Same(main.PictureBoxOne, HitIn(main.PanelOne, main.PictureBoxOne))
     End Sub
 
     <Fact>
@@ -224,10 +218,10 @@ Public Class PanelsTests
         OpenUnits()
         ' As the unit tree's first mode item does (its key is hidden here, see README).
         FormulaSolver.ShowModeScreen(1)
-        Assert.Same(main.SetOptionsPanel, PanelHit(main.ButtonSlot03))
+        Assert.Same(main.SetOptionsPanel, HitIn(main.PanelOne, main.ButtonSlot03))
         Assert.IsType(Of CalculatorForm3)(Assert.Single(ModalDialogs.Closing(Sub() Click(main.ButtonSlot03))))
         FormulaSolver.ShowMenuPanel()
-        Assert.Same(main.ConvertPanel, PanelHit(main.ConvertPanel))
+        Assert.Same(main.ConvertPanel, HitIn(main.PanelOne, main.ConvertPanel))
     End Sub
 
     <Fact>

@@ -20,6 +20,12 @@ Friend Module TestControls
         Next
     End Sub
 
+    ''' <summary>The shown child of the container that a click on the control's centre lands on.</summary>
+    Public Function HitIn(ByVal container As Control, ByVal c As Control) As Control
+        Dim centre As Point = container.PointToClient(c.PointToScreen(New Point(c.Width \ 2, c.Height \ 2)))
+        Return container.GetChildAtPoint(centre, GetChildAtPointSkip.Invisible)
+    End Function
+
     ''' <summary>Shows the main window and every container around the control.</summary>
     Public Sub ShowAround(ByVal c As Control)
         Dim main As MainForm = MainForm.DefInstance
