@@ -4922,6 +4922,11 @@ Partial Public Class MainForm
         Me.chem_lab_name.SetBounds(266, 98, 120, 22)
         Me.chem_lab_16.SetBounds(396, 98, 120, 22)
         Me.richcalcdisplay.SetBounds(6, 558, 420, 200)
+        ' The calculator page's two tool strips stand right of the display, in front of the split container.
+        Me.ToolStripcalculator.Dock = System.Windows.Forms.DockStyle.None
+        Me.ToolStripcalculator.SetBounds(436, 558, 340, 25)
+        Me.MainToolStrip.Dock = System.Windows.Forms.DockStyle.None
+        Me.MainToolStrip.SetBounds(436, 588, 340, 25)
         Me.pan_datafiles.SetBounds(6, 5436, 792, 354)
         Me.Lab_equs10.SetBounds(6, 6, 120, 22)
         Me.Lab_equs9.SetBounds(136, 6, 120, 22)
@@ -5260,7 +5265,7 @@ Partial Public Class MainForm
         Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.Decimal_Renamed, Me.calc_Operator_4, Me.Button13, Me.CcpiButton, Me.Button14, Me.Button15, Me.Button16, Me.btninv, Me.Button18, Me.Button19, Me.TanButton, Me.dalton})
         Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.curie_const, Me.btnratio, Me.bohrcon, Me.rybergcon, Me.volmcon, Me.boltcon, Me.pmeacon, Me.mprocon, Me.remecon, Me.facon, Me.mve, Me.gav})
         Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.kn, Me.rgas, Me.planke, Me.epson, Me.cme, Me.btnce, Me.cav, Me.lght, Me.Button22, Me.Button23, Me.grav, Me.CosButton})
-        Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.SinButton, Me.Label108, Me.Line2, Me.Line1, Me.SplitContainer11, Me.ToolStripcalculator, Me.MainToolStrip})
+        Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.SinButton, Me.Label108, Me.Line2, Me.Line1, Me.ToolStripcalculator, Me.MainToolStrip, Me.SplitContainer11})
         Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.EquationLabel1, Me.EquationLabel2, Me.LogoPictureBox, Me.EquationInput1, Me.EquationInput2, Me.EquationInput3, Me.EquationInput4, Me.EquationInput5, Me.EquationInput6, Me.EquationInput7, Me.EquationInput8, Me.EquationInput9})
         Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.CalculateButton, Me.EquationInput10, Me.ResultRichTextBox, Me.ResultComboBox, Me.ComboBoxSelection, Me.LabelEleven, Me.LabelTen, Me.LabelNine, Me.LabelEight, Me.LabelSeven, Me.LabelSix})
         Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.LabelFive, Me.ClickMenuItemL, Me.TextBoxSlot01, Me.TextBoxSlot04, Me.txt_ans_61, Me.ToggleOutputButton, Me.chk_POIs_1, Me.chk_POIs_2, Me.chk_POIs_3, Me.chk_POIs_4, Me.chk_POIs_5, Me.chk_POIs_6})

@@ -266,7 +266,7 @@ Public Class FormulaTests
     End Sub
 
     <Fact>
-    Public Sub CalculatorKeysAreInFrontOfThePage()
+    Public Sub CalculatorKeysAndToolStripsAreInFrontOfThePage()
         ModalDialogs.Closing(Sub() main.Show())
         main.tabmain.SelectedTab = main.TabPageContent
         Click(main.Button26)
@@ -275,6 +275,11 @@ Public Class FormulaTests
             Click(key)
         Next
         Assert.Equal("5", main.richcalcdisplay.Text)
+        ' The split buttons of the copy and paste strip and of the settings strip are in front too.
+        For Each item As ToolStripItem In {main.ToolStripSplitbtnops, main.ToolStripSplitButton1}
+            Dim at As Point = main.TabPageContent.PointToClient(item.Owner.PointToScreen(New Point(item.Bounds.X + item.Width \ 2, item.Bounds.Y + item.Height \ 2)))
+            Assert.Same(item.Owner, main.TabPageContent.GetChildAtPoint(at, GetChildAtPointSkip.Invisible))
+        Next
     End Sub
 
     <Fact>
