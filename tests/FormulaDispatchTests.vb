@@ -92,12 +92,8 @@ Public Class FormulaDispatchTests
 
     <Fact>
     Public Sub SettingsOpenAgainAfterScientificNotation()
-        Dim format As String = FormulaSolver.NumberFormat
-        Dim key As String = FormulaSolver._stringValueSeven
         Dim messages As New List(Of String)
-        FormulaSolver._stringValueSeven = "wa4-dispatch-tests"
-        Microsoft.Win32.Registry.LocalMachine.CreateSubKey(FormulaSolver._stringValueSeven).Close()
-        Try
+        WithOwnSettingsKey("wa4-dispatch-tests", Sub()
             ' Opened twice: each time two places in scientific notation, then OK.
             For i As Integer = 1 To 2
                 ModalDialogs.Handling(Sub() main.ToolStripMenuItem9.PerformClick(),
@@ -113,11 +109,7 @@ Public Class FormulaDispatchTests
             Next
             Assert.Empty(messages)
             Assert.Equal("0.00[e-5]", FormulaSolver.NumberFormat)
-        Finally
-            Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree(FormulaSolver._stringValueSeven)
-            FormulaSolver._stringValueSeven = key
-            FormulaSolver.NumberFormat = format
-        End Try
+        End Sub)
     End Sub
 
 End Class

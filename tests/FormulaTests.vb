@@ -294,11 +294,7 @@ Public Class FormulaTests
 
     <Fact>
     Public Sub SettingsMenuSetsTwoDecimalPlaces()
-        Dim format As String = FormulaSolver.NumberFormat
-        Dim key As String = FormulaSolver._stringValueSeven
-        FormulaSolver._stringValueSeven = "wa4-formula-tests"
-        Microsoft.Win32.Registry.LocalMachine.CreateSubKey(FormulaSolver._stringValueSeven).Close()
-        Try
+        WithOwnSettingsKey("wa4-formula-tests", Sub()
             Dim dialog As UnitSettingsDialog = UnitSettingsDialog.GetInstance()
             Dim t As New Timer With {.Interval = 100}
             AddHandler t.Tick, Sub()
@@ -320,11 +316,7 @@ Public Class FormulaTests
             TypeIn(Nothing, "3", "4")
             Calculate()
             Assert.Equal("12.00", main.EquationInput10.Text)
-        Finally
-            Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree(FormulaSolver._stringValueSeven)
-            FormulaSolver._stringValueSeven = key
-            FormulaSolver.NumberFormat = format
-        End Try
+        End Sub)
     End Sub
 
 End Class

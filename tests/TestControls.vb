@@ -26,6 +26,24 @@ Friend Module TestControls
         Return container.GetChildAtPoint(centre, GetChildAtPointSkip.Invisible)
     End Function
 
+    ''' <summary>
+    ''' Runs the steps with the program's settings kept under a registry key of their own (name),
+    ''' then removes that key and puts the program's key and number format back.
+    ''' </summary>
+    Public Sub WithOwnSettingsKey(ByVal name As String, ByVal steps As Action)
+        Dim format As String = FormulaSolver.NumberFormat
+        Dim key As String = FormulaSolver._stringValueSeven
+        FormulaSolver._stringValueSeven = name
+        Microsoft.Win32.Registry.LocalMachine.CreateSubKey(name).Close()
+        Try
+            steps()
+        Finally
+            Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree(name)
+            FormulaSolver._stringValueSeven = key
+            FormulaSolver.NumberFormat = format
+        End Try
+    End Sub
+
     ''' <summary>Shows the main window and every container around the control.</summary>
     Public Sub ShowAround(ByVal c As Control)
         Dim main As MainForm = MainForm.DefInstance
