@@ -249,7 +249,7 @@ Partial Public Class MainForm
         Dim tempText As String = String.Empty : Dim indexrow As Integer = 0
 
         Try
-            thisacontrol = GridDrawingModule.FindControlsInTab(e.Name, "System.Windows.Forms.DataGridView")
+            thisacontrol = GridDrawingModule.FindControlsInTab(e.Name, ResourceStrings.GetString(634675672))
             With grddata
                 ' The sender's name must have the form "name_unit". Without an underscore,
                 ' blsSplit(1) throws and the error is shown through the Catch.
@@ -261,23 +261,23 @@ Partial Public Class MainForm
                         If .Rows(looptp).Cells(colname).Value.ToString.ToLower = blsSplit(0).ToLower _
                         And .Rows(looptp).Cells(colunit).Value.ToString.ToLower = blsSplit(1).ToLower Then
 
-                            strtext = "Name _" + .Rows(looptp).Cells(colupslimit).Value.ToString & vbNewLine
+                            strtext = "Name _" & .Rows(looptp).Cells(colupslimit).Value & vbNewLine
 
-                            strtext += "Over Horizon _" + .Rows(looptp).Cells(coldownslimit).Value.ToString & vbNewLine
+                            strtext += "Over Horizon _" & .Rows(looptp).Cells(coldownslimit).Value & vbNewLine
 
-                            ' Limit is the sum of the two cells, for example 80 and 15 give 95. A
-                            ' non-numeric cell makes CDbl throw.
+                            ' Limit is the sum of the two cells, for example 80 and 15 give 95. An
+                            ' empty cell shows as empty text and counts 0; a non-numeric one makes CDbl throw.
                             strtext += "Limit _" + CStr(CDbl(.Rows(looptp).Cells(colupslimit).Value) + CDbl(.Rows(looptp).Cells(coldownslimit).Value)) & vbNewLine
 
-                            strtext += "IP _" + .Rows(looptp).Cells(coldontfind).Value.ToString & vbNewLine
+                            strtext += "IP _" & .Rows(looptp).Cells(coldontfind).Value & vbNewLine
 
-                            strtext += "Under Horizon _" + .Rows(looptp).Cells(colstarvation).Value.ToString & vbNewLine
+                            strtext += "Under Horizon _" & .Rows(looptp).Cells(colstarvation).Value & vbNewLine
 
                             strtext += "Limit _" + CStr(CDbl(.Rows(looptp).Cells(coldontfind).Value) + CDbl(.Rows(looptp).Cells(colstarvation).Value)) & vbNewLine
 
-                            strtext += "Value _" + .Rows(looptp).Cells(colchlrec).Value.ToString & vbNewLine
+                            strtext += "Value _" & .Rows(looptp).Cells(colchlrec).Value & vbNewLine
 
-                            strtext += "IC _" + .Rows(looptp).Cells(coltimeblock).Value.ToString
+                            strtext += "IC _" & .Rows(looptp).Cells(coltimeblock).Value
 
                         End If
                     End If

@@ -2515,6 +2515,8 @@ Partial Public Class MainForm
         Me.selectToolMenuItem.Name = "selectToolMenuItem"
         Me.toolStripLabel1.Name = "toolStripLabel1"
         Me.toolStripTextBox1ProcessTime.Name = "toolStripTextBox1ProcessTime"
+        ' Mono sizes the box by its text box's preferred width (0 when empty); the minimum holds a number.
+        Me.toolStripTextBox1ProcessTime.TextBox.MinimumSize = New System.Drawing.Size(60, 0)
         Me.toolStripButton1Print.Name = "toolStripButton1Print"
         Me.toolStripButton1PrintPreview.Name = "toolStripButton1PrintPreview"
         Me.toolStripButton2ClearEverything.Name = "toolStripButton2ClearEverything"
@@ -4412,6 +4414,7 @@ Partial Public Class MainForm
         Me.txttyping.SetBounds(6, 6, 120, 22)
         Me.GraphChart.Dock = System.Windows.Forms.DockStyle.Fill
         Me.txchemtyping.SetBounds(6, 6, 120, 22)
+        Me.txchemtyping.Visible = False
         Me.ComboBoxSelection.SetBounds(396, 276, 120, 22)
         Me.MouseLabel01.SetBounds(656, 58, 120, 22)
         Me.MouseLabel02.SetBounds(6, 84, 120, 22)

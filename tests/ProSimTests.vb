@@ -207,6 +207,56 @@ Public Class ProSimTests
         Assert.True(main.Splitprosim.Panel2.Width >= 300, main.Splitprosim.Panel2.Width.ToString)
     End Sub
 
+    ''' <summary>The tooltip a hover or click made for the control (the last one hooked to its MouseEnter).</summary>
+    Private Shared Function TipOn(ByVal c As Control) As ToolTip
+        Dim events = CType(GetType(ComponentModel.Component).GetProperty("Events", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(c), ComponentModel.EventHandlerList)
+        Dim key As Object = GetType(Control).GetField("MouseEnterEvent", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Return events(key).GetInvocationList().Select(Function(d) d.Target).OfType(Of ToolTip)().Last()
+    End Function
+
+    ''' <summary>
+    ''' Hovering or clicking a placed item, with its limits typed or not, shows its row in a
+    ''' tooltip and no message; its empty cells (value, volume) show as empty text.
+    ''' </summary>
+    <Fact>
+    Public Sub HoveredOrClickedItemShowsItsRowInATooltip()
+        NewDesign()
+        main.grddata.Rows(1).Cells(main.colHighPercentage.Index).Value = "80"
+        main.grddata.Rows(1).Cells(main.colOutHighPercent.Index).Value = "15"
+        For Each name As String In {"valve_0", "control_0"}
+            Dim pic As Control = HitIn(main.Splitprosim.Panel2, main.Splitprosim.Panel2.Controls(name))
+            Assert.Equal(name, pic.Name)
+            Assert.Empty(ModalDialogs.Closing(Sub()
+                                                  Raise(pic, "OnMouseHover", EventArgs.Empty)
+                                                  Raise(pic, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, pic.Width \ 2, pic.Height \ 2, 0))
+                                              End Sub))
+            Assert.Equal("Variable : " & name, TipOn(pic).ToolTipTitle)
+        Next
+        Dim tip = Function(name As String) TipOn(main.Splitprosim.Panel2.Controls(name)).GetToolTip(main.Splitprosim.Panel2.Controls(name)).Replace(vbNewLine, "|")
+        Assert.Equal("Name _80|Over Horizon _15|Limit _95|IP _-1|Under Horizon _-1|Limit _-2|Value _|IC _", tip("control_0"))
+        Assert.Equal("Name _-1|Over Horizon _-1|Limit _-2|IP _-1|Under Horizon _-1|Limit _-2|Value _|IC _", tip("valve_0"))
+    End Sub
+
+    ''' <summary>The process-time box on the design toolbar holds a number and a click at its centre lands in it.</summary>
+    <Fact>
+    Public Sub ProcessTimeBoxHoldsANumberAndTakesAClick()
+        ShowPage(main.tabprosim)
+        Dim box As TextBox = main.toolStripTextBox1ProcessTime.TextBox
+        Assert.True(box.Width >= 40, box.Width.ToString)
+        Assert.Same(box, HitIn(main.toolStrip1, box))
+    End Sub
+
+    ''' <summary>On the chemistry page a click at the centre of New or Insert lands on the toolbar, not on the typing box.</summary>
+    <Fact>
+    Public Sub ChemistryToolbarButtonsAreClickable()
+        ShowPage(main.tabchemdesigner)
+        For Each item As ToolStripItem In New ToolStripItem() {main.toolStripButton2ChemNew, main.toolStripSplitButton3ChemInsert}
+            Dim centre As Point = main.toolStrip2.PointToScreen(New Point(item.Bounds.X + item.Width \ 2, item.Bounds.Y + item.Height \ 2))
+            Assert.Same(main.toolStrip2, main.tabchemdesigner.GetChildAtPoint(main.tabchemdesigner.PointToClient(centre), GetChildAtPointSkip.Invisible))
+            Assert.Same(item, main.toolStrip2.GetItemAt(main.toolStrip2.PointToClient(centre)))
+        Next
+    End Sub
+
     <Fact>
     Public Sub SimulationRunWritesTheGridToTheChosenFileUntilStopped()
         ' The control item follows the per cent volume of the item its input link names.
