@@ -3,8 +3,13 @@
 ' form into a bitmap (Control.DrawToBitmap), keeps the whole window or only its client area, and
 ' hands the picture to a System.Drawing.Printing.PrintDocument, which prints it, previews it or
 ' prints it to a file as PrintAction says.
+' On a machine with no printer (Mono's PrintDocument then throws "No printers are installed") a
+' plain stand-in printer takes the page instead: it is drawn on a Letter sheet (100 dots per inch,
+' inch margins, lying when the picture is wider than tall) and saved as a PNG image in the
+' "printed" folder beside the program (PrintedPagesFolder).
 Imports System.ComponentModel
 Imports System.Drawing.Printing
+Imports System.IO
 
 Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
 
@@ -26,12 +31,13 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
                 Using document As New PrintDocument
                     document.PrinterSettings = PrinterSettings
                     document.DefaultPageSettings = CType(PrinterSettings.DefaultPageSettings.Clone(), PageSettings)
-                    AddHandler document.PrintPage, Sub(sender As Object, e As PrintPageEventArgs)
-                                                       ' The picture is shrunk to fit inside the margins, never enlarged.
-                                                       Dim area As Rectangle = e.MarginBounds
-                                                       Dim scale As Double = Math.Min(1.0, Math.Min(area.Width / picture.Width, area.Height / picture.Height))
-                                                       e.Graphics.DrawImage(picture, area.X, area.Y, CInt(picture.Width * scale), CInt(picture.Height * scale))
-                                                   End Sub
+                    Dim drawPage As PrintPageEventHandler = Sub(sender As Object, e As PrintPageEventArgs)
+                                                                ' The picture is shrunk to fit inside the margins, never enlarged.
+                                                                Dim area As Rectangle = e.MarginBounds
+                                                                Dim scale As Double = Math.Min(1.0, Math.Min(area.Width / picture.Width, area.Height / picture.Height))
+                                                                e.Graphics.DrawImage(picture, area.X, area.Y, CInt(picture.Width * scale), CInt(picture.Height * scale))
+                                                            End Sub
+                    AddHandler document.PrintPage, drawPage
                     Select Case PrintAction
                         Case PrintAction.PrintToPreview
                             Using preview As New PrintPreviewDialog
@@ -42,9 +48,30 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
                             document.PrinterSettings.PrintToFile = True
                             document.Print()
                         Case Else
-                            document.Print()
+                            If PrinterSettings.InstalledPrinters.Count > 0 Then document.Print() Else PrintToFolder(document, drawPage, picture)
                     End Select
                 End Using
+            End Using
+        End Sub
+
+        ''' <summary>Where the stand-in printer of a machine with no printer puts the printed pages.</summary>
+        Public Shared ReadOnly Property PrintedPagesFolder As String
+            Get
+                Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "printed")
+            End Get
+        End Property
+
+        ''' <summary>The stand-in printer: draws the page on a sheet and saves it as page-(time).png.</summary>
+        Private Shared Sub PrintToFolder(ByVal document As PrintDocument, ByVal drawPage As PrintPageEventHandler, ByVal picture As Bitmap)
+            Dim sheet As New Rectangle(0, 0, 850, 1100)
+            If picture.Width > picture.Height Then sheet.Size = New Size(1100, 850)
+            Using page As New Bitmap(sheet.Width, sheet.Height)
+                Using g As Graphics = Graphics.FromImage(page)
+                    g.Clear(Color.White)
+                    drawPage(document, New PrintPageEventArgs(g, Rectangle.Inflate(sheet, -100, -100), sheet, document.DefaultPageSettings))
+                End Using
+                Directory.CreateDirectory(PrintedPagesFolder)
+                page.Save(Path.Combine(PrintedPagesFolder, "page-" & DateTime.Now.ToString("yyyyMMdd-HHmmss-fff") & ".png"), Imaging.ImageFormat.Png)
             End Using
         End Sub
 

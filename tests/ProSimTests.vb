@@ -257,6 +257,20 @@ Public Class ProSimTests
         Next
     End Sub
 
+    ''' <summary>Print on the design page, on this machine with no printer, puts the page in the printed-pages folder.</summary>
+    <Fact>
+    Public Sub DesignPrintWithNoPrinterSavesThePage()
+        NewDesign()
+        Dim folder As String = Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintedPagesFolder
+        Dim before As Integer = If(Directory.Exists(folder), Directory.GetFiles(folder, "page-*.png").Length, 0)
+        Assert.Empty(ModalDialogs.Closing(Sub() main.toolStripButton1Print.PerformClick()))
+        Dim pages() As String = Directory.GetFiles(folder, "page-*.png")
+        Assert.Equal(before + 1, pages.Length)
+        Using page As New Bitmap(pages.Max())
+            Assert.Equal(New Size(1100, 850), page.Size)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub SimulationRunWritesTheGridToTheChosenFileUntilStopped()
         ' The control item follows the per cent volume of the item its input link names.
