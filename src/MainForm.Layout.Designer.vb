@@ -4412,6 +4412,7 @@ Partial Public Class MainForm
         Me.InfoLabel28.SetBounds(266, 136, 120, 22)
         Me.InfoLabel29.SetBounds(396, 136, 120, 22)
         Me.txttyping.SetBounds(6, 6, 120, 22)
+        Me.txttyping.Visible = False
         Me.GraphChart.Dock = System.Windows.Forms.DockStyle.Fill
         Me.txchemtyping.SetBounds(6, 6, 120, 22)
         Me.txchemtyping.Visible = False
