@@ -4709,6 +4709,9 @@ Partial Public Class MainForm
         Me.MusicListView.Dock = System.Windows.Forms.DockStyle.Fill
         Me.WebBrowser2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.panvidcontrols.Dock = System.Windows.Forms.DockStyle.Bottom
+        ' The player bar goes under the labels and position bar it shares its panel with.
+        Me.panvidcontrols.Height = 106
+        Me.toolstripav.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.labtracktotaltime.SetBounds(136, 6, 120, 22)
         Me.balupdown.SetBounds(266, 6, 120, 22)
         Me.labtimeprogress.SetBounds(396, 6, 120, 22)

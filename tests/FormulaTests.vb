@@ -277,8 +277,7 @@ Public Class FormulaTests
         Assert.Equal("5", main.richcalcdisplay.Text)
         ' The split buttons of the copy and paste strip and of the settings strip are in front too.
         For Each item As ToolStripItem In {main.ToolStripSplitbtnops, main.ToolStripSplitButton1}
-            Dim at As Point = main.TabPageContent.PointToClient(item.Owner.PointToScreen(New Point(item.Bounds.X + item.Width \ 2, item.Bounds.Y + item.Height \ 2)))
-            Assert.Same(item.Owner, main.TabPageContent.GetChildAtPoint(at, GetChildAtPointSkip.Invisible))
+            Assert.Same(item.Owner, HitItemIn(main.TabPageContent, item))
         Next
     End Sub
 

@@ -317,4 +317,14 @@ Public Class MediaTests
         Assert.Equal(0.0, controls.currentPosition)
     End Sub
 
+    <Fact>
+    Public Sub PlayerBarAndTheControlsBesideItTakeAClickAtTheirCentre()
+        For Each item As ToolStripItem In {main.ToolStripavplay, main.ToolStripavstop}
+            Assert.Same(main.toolstripav, HitItemIn(main.panvidcontrols, item))
+        Next
+        For Each c As Control In {main.labTrackInfo, main.balupdown, main.SetPositionTrackBar}
+            Assert.Same(c, HitIn(main.panvidcontrols, c))
+        Next
+    End Sub
+
 End Class

@@ -26,6 +26,12 @@ Friend Module TestControls
         Return container.GetChildAtPoint(centre, GetChildAtPointSkip.Invisible)
     End Function
 
+    ''' <summary>The shown child of the container that a click on the tool strip item's centre lands on.</summary>
+    Public Function HitItemIn(ByVal container As Control, ByVal item As ToolStripItem) As Control
+        Dim centre As Point = container.PointToClient(item.Owner.PointToScreen(New Point(item.Bounds.X + item.Width \ 2, item.Bounds.Y + item.Height \ 2)))
+        Return container.GetChildAtPoint(centre, GetChildAtPointSkip.Invisible)
+    End Function
+
     ''' <summary>
     ''' Runs the steps with the program's settings kept under a registry key of their own (name),
     ''' then removes that key and puts the program's key and number format back.
