@@ -4088,12 +4088,12 @@ Partial Public Class MainForm
         Me._Text5_6.SetBounds(526, 20, 120, 22)
         Me._Text5_7.SetBounds(656, 20, 120, 22)
         Me.AxWindowsMediaPlayer1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.lbOverallProg.SetBounds(6, 6, 120, 22)
-        Me.txtRipProgress.SetBounds(136, 6, 120, 22)
-        Me.chkVbr.SetBounds(266, 6, 120, 22)
-        Me.tbQuality.SetBounds(396, 6, 120, 22)
-        Me.tbBitrate.SetBounds(526, 6, 120, 22)
-        Me.gpbxEncoder.SetBounds(6, 38, 792, 574)
+        Me.lbOverallProg.SetBounds(6, 32, 120, 22)
+        Me.txtRipProgress.SetBounds(136, 32, 120, 22)
+        Me.chkVbr.SetBounds(266, 32, 120, 22)
+        Me.tbQuality.SetBounds(396, 32, 120, 22)
+        Me.tbBitrate.SetBounds(526, 32, 120, 22)
+        Me.gpbxEncoder.SetBounds(6, 64, 792, 574)
         Me.radOptMed.SetBounds(6, 20, 120, 22)
         Me.radOptWav.SetBounds(136, 20, 120, 22)
         Me.radOptLame.SetBounds(266, 20, 120, 22)
@@ -4217,7 +4217,8 @@ Partial Public Class MainForm
         Me.treeBurn.SetBounds(6, 296, 420, 200)
         Me.lbTotalSpace.SetBounds(6, 32, 120, 22)
         Me.lbFreeSpace.SetBounds(136, 32, 120, 22)
-        Me.grpCdTypeBurn.SetBounds(6, 502, 792, 84)
+        Me.grpCdTypeBurn.SetBounds(6, 502, 792, 100)
+        Me.toolStripBurn.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.radAudio.SetBounds(6, 20, 120, 22)
         Me.radData.SetBounds(136, 20, 120, 22)
         Me.lbCdromName.SetBounds(266, 20, 120, 22)
@@ -4702,6 +4703,7 @@ Partial Public Class MainForm
         Me.SplitContainermain.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SplitContainertreeviewinstru.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabControl1.ItemSize = New System.Drawing.Size(42, 22)
         Me.SplitContainer1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SplitContainer2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SplitContainer4.Dock = System.Windows.Forms.DockStyle.Fill
@@ -5144,7 +5146,7 @@ Partial Public Class MainForm
         Me.TextBoxSlot05.SetBounds(396, 136, 120, 22)
         Me.TextBoxSlot06.SetBounds(526, 136, 120, 22)
         Me.MediaTreeView.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SetRipProgressBar.SetBounds(656, 6, 120, 22)
+        Me.SetRipProgressBar.SetBounds(656, 32, 120, 22)
         Me.SetSecondRadioOption.SetBounds(6, 124, 120, 22)
         Me.SetThirdRadioOption.SetBounds(136, 124, 120, 22)
         Me.SetFirstStatusLabel.SetBounds(656, 32, 120, 22)

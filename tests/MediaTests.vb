@@ -327,4 +327,17 @@ Public Class MediaTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub RipAndBurnHeadersOpenTheirTabsWhoseToolbarsAreInFront()
+        For Each bar As ToolStrip In {main.toolStripBurn, main.toolStripRip}
+            Dim header As Rectangle = main.TabControl1.GetTabRect(If(bar Is main.toolStripRip, 0, 1))
+            Assert.InRange(header.Height, 16, 40)
+            ClickAt(main.TabControl1, New Point(header.X + header.Width \ 2, header.Y + header.Height \ 2))
+            Assert.True(bar.Visible)
+            For Each item As ToolStripItem In bar.Items
+                If Not item.IsOnOverflow Then Assert.Same(bar, HitItemIn(bar.Parent, item))
+            Next
+        Next
+    End Sub
+
 End Class
