@@ -3165,6 +3165,8 @@ Partial Public Class MainForm
         Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
         Me.webmenugoforward.Name = "webmenugoforward"
         Me.tstxt.Name = "tstxt"
+        ' A tool strip text box takes its box's preferred width, 0 under Mono: the minimum gives an address room.
+        Me.tstxt.TextBox.MinimumSize = New System.Drawing.Size(200, 0)
         Me.menuwebgo.Name = "menuwebgo"
         Me.menuwebrefresh.Name = "menuwebrefresh"
         Me.ToolStripMenuhome.Name = "ToolStripMenuhome"

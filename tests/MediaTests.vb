@@ -340,4 +340,14 @@ Public Class MediaTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub AddressTypedIntoTheWebBoxIsOpenedByGo()
+        Dim box As TextBox = main.tstxt.TextBox
+        Assert.Same(box, HitItemIn(main.MenuStrip1, main.tstxt))
+        Assert.True(box.Width > TextRenderer.MeasureText("http://example.org/", box.Font).Width)
+        box.Text = "http://example.org/"
+        Assert.Empty(ModalDialogs.Closing(Sub() main.menuwebgo.PerformClick()))
+        Assert.Same(main.TabWebPage, main.tabmain.SelectedTab)
+    End Sub
+
 End Class
