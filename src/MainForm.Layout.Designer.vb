@@ -5169,6 +5169,7 @@ Partial Public Class MainForm
         Me.chk_POIs_10.SetBounds(396, 240, 20, 20)
         Me.tabRip.AutoScroll = True
         Me.tabBurn.AutoScroll = True
+        Me.SetOptionsPanel.AutoScroll = True
         Me.Tabunits.AutoScroll = True
         Me.Tabequations.AutoScroll = True
         Me.TabPgraphs.AutoScroll = True

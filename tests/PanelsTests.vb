@@ -225,6 +225,20 @@ Public Class PanelsTests
     End Sub
 
     <Fact>
+    Public Sub ModeScreenScrollsToSlotTwoWholeAndItOpensItsDialog()
+        OpenUnits()
+        FormulaSolver.ShowModeScreen(1)
+        ' As the panel's scroll bar does.
+        main.SetOptionsPanel.ScrollControlIntoView(main.ButtonSlot02)
+        For Each c As Control In {main.ButtonSlot02, main.SixteenthMenuItem}
+            Assert.True(main.SetOptionsPanel.ClientRectangle.Contains(c.Bounds))
+        Next
+        Assert.Same(main.SetOptionsPanel, HitIn(main.PanelOne, main.ButtonSlot02))
+        Assert.IsType(Of CalculatorForm5)(Assert.Single(ModalDialogs.Closing(Sub() Click(main.ButtonSlot02))))
+        main.SetOptionsPanel.AutoScrollPosition = Point.Empty
+    End Sub
+
+    <Fact>
     Public Sub PictureZoomsAndRotates()
         main.PictureBoxOne.SizeMode = PictureBoxSizeMode.Normal
         main.PictureBoxOne.Image = New Bitmap(40, 20)
