@@ -27,10 +27,10 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Runs on Command1.Click. It clears the solver arrays, counters, controls and grid before a
-    ''' new flowsheet is entered.
+    ''' Runs when the form loads and on Command1.Click. It clears the solver arrays, counters,
+    ''' controls and grid before a new flowsheet is entered.
     ''' </summary>
-    Private Sub OnFormLoad(e As Object, z As EventArgs) Handles Command1.Click
+    Private Sub OnFormLoad(e As Object, z As EventArgs) Handles MyBase.Load, Command1.Click
 
         ' The prob label also runs when nothing failed. Err.Number is then 0, no case matches, and
         ' the Sub ends.

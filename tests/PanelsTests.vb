@@ -37,8 +37,11 @@ Public Class PanelsTests
     End Sub
 
     <Fact>
-    Public Sub FlowsheetFillsTheGridAndWritesTheBalance()
-        Click(main.Command1)
+    Public Sub FlowsheetFromAFreshStartFillsTheGridAndWritesTheBalance()
+        ' No Command1 press: the window's Load has set the flowsheet up.
+        OpenUnits()
+        main.tabmain.SelectedTab = main.Tabequations
+        ModalDialogs.Closing(Sub() main.treeView1.SelectedNode = main.treeView1.Nodes(19).Nodes(0))
         main.fstreams.Text = "1"
         main.pstreams.Text = "1"
         main.pchange.Text = "1"
@@ -49,7 +52,7 @@ Public Class PanelsTests
         main._Text5_2.Text = "4.18"
         main.Temp_change.Text = "10"
         main.nstream.Text = "1"
-        Click(main.next_comp)
+        Assert.Empty(ModalDialogs.Closing(Sub() Click(main.next_comp)))
         Click(main.prod_comp)
         Click(main.h_change)
         Assert.Equal(83.6, CDbl(main.StreamGrid(1, 1).Value), 6)
