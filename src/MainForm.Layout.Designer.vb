@@ -3167,6 +3167,8 @@ Partial Public Class MainForm
         Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
         Me.webmenugoforward.Name = "webmenugoforward"
         Me.tstxt.Name = "tstxt"
+        ' A tool strip text box takes its box's preferred width, 0 under Mono: the minimum gives an address room.
+        Me.tstxt.TextBox.MinimumSize = New System.Drawing.Size(200, 0)
         Me.menuwebgo.Name = "menuwebgo"
         Me.menuwebrefresh.Name = "menuwebrefresh"
         Me.ToolStripMenuhome.Name = "ToolStripMenuhome"
@@ -4090,12 +4092,12 @@ Partial Public Class MainForm
         Me._Text5_6.SetBounds(526, 20, 120, 22)
         Me._Text5_7.SetBounds(656, 20, 120, 22)
         Me.AxWindowsMediaPlayer1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.lbOverallProg.SetBounds(6, 6, 120, 22)
-        Me.txtRipProgress.SetBounds(136, 6, 120, 22)
-        Me.chkVbr.SetBounds(266, 6, 120, 22)
-        Me.tbQuality.SetBounds(396, 6, 120, 22)
-        Me.tbBitrate.SetBounds(526, 6, 120, 22)
-        Me.gpbxEncoder.SetBounds(6, 38, 792, 574)
+        Me.lbOverallProg.SetBounds(6, 32, 120, 22)
+        Me.txtRipProgress.SetBounds(136, 32, 120, 22)
+        Me.chkVbr.SetBounds(266, 32, 120, 22)
+        Me.tbQuality.SetBounds(396, 32, 120, 22)
+        Me.tbBitrate.SetBounds(526, 32, 120, 22)
+        Me.gpbxEncoder.SetBounds(6, 64, 792, 574)
         Me.radOptMed.SetBounds(6, 20, 120, 22)
         Me.radOptWav.SetBounds(136, 20, 120, 22)
         Me.radOptLame.SetBounds(266, 20, 120, 22)
@@ -4219,7 +4221,8 @@ Partial Public Class MainForm
         Me.treeBurn.SetBounds(6, 296, 420, 200)
         Me.lbTotalSpace.SetBounds(6, 32, 120, 22)
         Me.lbFreeSpace.SetBounds(136, 32, 120, 22)
-        Me.grpCdTypeBurn.SetBounds(6, 502, 792, 84)
+        Me.grpCdTypeBurn.SetBounds(6, 502, 792, 100)
+        Me.toolStripBurn.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.radAudio.SetBounds(6, 20, 120, 22)
         Me.radData.SetBounds(136, 20, 120, 22)
         Me.lbCdromName.SetBounds(266, 20, 120, 22)
@@ -4706,6 +4709,7 @@ Partial Public Class MainForm
         Me.SplitContainermain.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SplitContainertreeviewinstru.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabControl1.ItemSize = New System.Drawing.Size(42, 22)
         Me.SplitContainer1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SplitContainer2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SplitContainer4.Dock = System.Windows.Forms.DockStyle.Fill
@@ -4713,6 +4717,9 @@ Partial Public Class MainForm
         Me.MusicListView.Dock = System.Windows.Forms.DockStyle.Fill
         Me.WebBrowser2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.panvidcontrols.Dock = System.Windows.Forms.DockStyle.Bottom
+        ' The player bar goes under the labels and position bar it shares its panel with.
+        Me.panvidcontrols.Height = 106
+        Me.toolstripav.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.labtracktotaltime.SetBounds(136, 6, 120, 22)
         Me.balupdown.SetBounds(266, 6, 120, 22)
         Me.labtimeprogress.SetBounds(396, 6, 120, 22)
@@ -5145,7 +5152,7 @@ Partial Public Class MainForm
         Me.TextBoxSlot05.SetBounds(396, 136, 120, 22)
         Me.TextBoxSlot06.SetBounds(526, 136, 120, 22)
         Me.MediaTreeView.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SetRipProgressBar.SetBounds(656, 6, 120, 22)
+        Me.SetRipProgressBar.SetBounds(656, 32, 120, 22)
         Me.SetSecondRadioOption.SetBounds(6, 124, 120, 22)
         Me.SetThirdRadioOption.SetBounds(136, 124, 120, 22)
         Me.SetFirstStatusLabel.SetBounds(656, 32, 120, 22)
@@ -5166,6 +5173,7 @@ Partial Public Class MainForm
         Me.chk_POIs_10.SetBounds(396, 240, 20, 20)
         Me.tabRip.AutoScroll = True
         Me.tabBurn.AutoScroll = True
+        Me.SetOptionsPanel.AutoScroll = True
         Me.Tabunits.AutoScroll = True
         Me.Tabequations.AutoScroll = True
         Me.TabPgraphs.AutoScroll = True

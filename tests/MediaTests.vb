@@ -317,4 +317,37 @@ Public Class MediaTests
         Assert.Equal(0.0, controls.currentPosition)
     End Sub
 
+    <Fact>
+    Public Sub PlayerBarAndTheControlsBesideItTakeAClickAtTheirCentre()
+        For Each item As ToolStripItem In {main.ToolStripavplay, main.ToolStripavstop}
+            Assert.Same(main.toolstripav, HitItemIn(main.panvidcontrols, item))
+        Next
+        For Each c As Control In {main.labTrackInfo, main.balupdown, main.SetPositionTrackBar}
+            Assert.Same(c, HitIn(main.panvidcontrols, c))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub RipAndBurnHeadersOpenTheirTabsWhoseToolbarsAreInFront()
+        For Each bar As ToolStrip In {main.toolStripBurn, main.toolStripRip}
+            Dim header As Rectangle = main.TabControl1.GetTabRect(If(bar Is main.toolStripRip, 0, 1))
+            Assert.InRange(header.Height, 16, 40)
+            ClickAt(main.TabControl1, New Point(header.X + header.Width \ 2, header.Y + header.Height \ 2))
+            Assert.True(bar.Visible)
+            For Each item As ToolStripItem In bar.Items
+                If Not item.IsOnOverflow Then Assert.Same(bar, HitItemIn(bar.Parent, item))
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AddressTypedIntoTheWebBoxIsOpenedByGo()
+        Dim box As TextBox = main.tstxt.TextBox
+        Assert.Same(box, HitItemIn(main.MenuStrip1, main.tstxt))
+        Assert.True(box.Width > TextRenderer.MeasureText("http://example.org/", box.Font).Width)
+        box.Text = "http://example.org/"
+        Assert.Empty(ModalDialogs.Closing(Sub() main.menuwebgo.PerformClick()))
+        Assert.Same(main.TabWebPage, main.tabmain.SelectedTab)
+    End Sub
+
 End Class
