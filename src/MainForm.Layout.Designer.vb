@@ -4717,14 +4717,14 @@ Partial Public Class MainForm
         Me.MusicListView.Dock = System.Windows.Forms.DockStyle.Fill
         Me.WebBrowser2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.panvidcontrols.Dock = System.Windows.Forms.DockStyle.Bottom
-        ' The player bar goes under the labels and position bar it shares its panel with.
+        ' The player bar goes under the labels and position bar it shares its panel with; they stand in three columns.
         Me.panvidcontrols.Height = 106
         Me.toolstripav.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.labtracktotaltime.SetBounds(136, 6, 120, 22)
         Me.balupdown.SetBounds(266, 6, 120, 22)
-        Me.labtimeprogress.SetBounds(396, 6, 120, 22)
-        Me.labtrack.SetBounds(526, 6, 120, 22)
-        Me.Lbbalance.SetBounds(656, 6, 120, 22)
+        Me.labtimeprogress.SetBounds(136, 32, 120, 22)
+        Me.labtrack.SetBounds(136, 58, 120, 22)
+        Me.Lbbalance.SetBounds(266, 32, 120, 22)
         Me.SplitContainer5.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Treewebview.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PreviewBrowser.Dock = System.Windows.Forms.DockStyle.Fill

@@ -322,7 +322,8 @@ Public Class MediaTests
         For Each item As ToolStripItem In {main.ToolStripavplay, main.ToolStripavstop}
             Assert.Same(main.toolstripav, HitItemIn(main.panvidcontrols, item))
         Next
-        For Each c As Control In {main.labTrackInfo, main.balupdown, main.SetPositionTrackBar}
+        For Each c As Control In {main.labTrackInfo, main.labtracktotaltime, main.balupdown, main.labtimeprogress, main.labtrack, main.Lbbalance, main.SetPositionTrackBar}
+            Assert.True(main.panvidcontrols.ClientRectangle.Contains(c.Bounds), c.Name)
             Assert.Same(c, HitIn(main.panvidcontrols, c))
         Next
     End Sub
