@@ -251,9 +251,8 @@ Public Class ProSimTests
     Public Sub ChemistryToolbarButtonsAreClickable()
         ShowPage(main.tabchemdesigner)
         For Each item As ToolStripItem In New ToolStripItem() {main.toolStripButton2ChemNew, main.toolStripSplitButton3ChemInsert}
-            Dim centre As Point = main.toolStrip2.PointToScreen(New Point(item.Bounds.X + item.Width \ 2, item.Bounds.Y + item.Height \ 2))
-            Assert.Same(main.toolStrip2, main.tabchemdesigner.GetChildAtPoint(main.tabchemdesigner.PointToClient(centre), GetChildAtPointSkip.Invisible))
-            Assert.Same(item, main.toolStrip2.GetItemAt(main.toolStrip2.PointToClient(centre)))
+            Assert.Same(main.toolStrip2, HitItemIn(main.tabchemdesigner, item))
+            Assert.Same(item, main.toolStrip2.GetItemAt(item.Bounds.X + item.Width \ 2, item.Bounds.Y + item.Height \ 2))
         Next
     End Sub
 
