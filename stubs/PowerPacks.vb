@@ -6,7 +6,8 @@
 ' On a machine with no printer (Mono's PrintDocument then throws "No printers are installed") a
 ' plain stand-in printer takes the page instead: it is drawn on a Letter sheet (100 dots per inch,
 ' inch margins, lying when the picture is wider than tall) and saved as a PNG image in the
-' "printed" folder beside the program (PrintedPagesFolder).
+' "printed" folder beside the program (PrintedPagesFolder). Its preview shows that same sheet in a
+' plain window that its Close button or Escape closes.
 Imports System.ComponentModel
 Imports System.Drawing.Printing
 Imports System.IO
@@ -40,10 +41,14 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
                     AddHandler document.PrintPage, drawPage
                     Select Case PrintAction
                         Case PrintAction.PrintToPreview
-                            Using preview As New PrintPreviewDialog
-                                preview.Document = document
-                                preview.ShowDialog()
-                            End Using
+                            If PrinterSettings.InstalledPrinters.Count = 0 Then
+                                PreviewSheet(document, drawPage, picture)
+                            Else
+                                Using preview As New PrintPreviewDialog
+                                    preview.Document = document
+                                    preview.ShowDialog()
+                                End Using
+                            End If
                         Case PrintAction.PrintToFile
                             document.PrinterSettings.PrintToFile = True
                             document.Print()
@@ -61,19 +66,42 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
             End Get
         End Property
 
-        ''' <summary>The stand-in printer: draws the page on a sheet and saves it as page-(time).png.</summary>
+        ''' <summary>The stand-in printer: saves the sheet as page-(time).png.</summary>
         Private Shared Sub PrintToFolder(ByVal document As PrintDocument, ByVal drawPage As PrintPageEventHandler, ByVal picture As Bitmap)
-            Dim sheet As New Rectangle(0, 0, 850, 1100)
-            If picture.Width > picture.Height Then sheet.Size = New Size(1100, 850)
-            Using page As New Bitmap(sheet.Width, sheet.Height)
-                Using g As Graphics = Graphics.FromImage(page)
-                    g.Clear(Color.White)
-                    drawPage(document, New PrintPageEventArgs(g, Rectangle.Inflate(sheet, -100, -100), sheet, document.DefaultPageSettings))
-                End Using
+            Using page As Bitmap = Sheet(document, drawPage, picture)
                 Directory.CreateDirectory(PrintedPagesFolder)
                 page.Save(Path.Combine(PrintedPagesFolder, "page-" & DateTime.Now.ToString("yyyyMMdd-HHmmss-fff") & ".png"), Imaging.ImageFormat.Png)
             End Using
         End Sub
+
+        ''' <summary>The stand-in printer's preview: the sheet at half size in a window that Close or Escape closes.</summary>
+        Private Shared Sub PreviewSheet(ByVal document As PrintDocument, ByVal drawPage As PrintPageEventHandler, ByVal picture As Bitmap)
+            Using page As Bitmap = Sheet(document, drawPage, picture), preview As New Form, view As New PictureBox, closeButton As New Button
+                closeButton.Text = "Close"
+                closeButton.Dock = DockStyle.Top
+                view.Image = page
+                view.SizeMode = PictureBoxSizeMode.Zoom
+                view.Dock = DockStyle.Fill
+                preview.Text = "Print preview"
+                preview.Controls.AddRange(New Control() {view, closeButton})
+                preview.CancelButton = closeButton
+                preview.StartPosition = FormStartPosition.CenterScreen
+                preview.ClientSize = New Size(page.Width \ 2, page.Height \ 2 + closeButton.Height)
+                preview.ShowDialog()
+            End Using
+        End Sub
+
+        ''' <summary>The page on a Letter sheet at 100 dots per inch, with inch margins, lying when the picture is wider than tall.</summary>
+        Private Shared Function Sheet(ByVal document As PrintDocument, ByVal drawPage As PrintPageEventHandler, ByVal picture As Bitmap) As Bitmap
+            Dim area As New Rectangle(0, 0, 850, 1100)
+            If picture.Width > picture.Height Then area.Size = New Size(1100, 850)
+            Dim page As New Bitmap(area.Width, area.Height)
+            Using g As Graphics = Graphics.FromImage(page)
+                g.Clear(Color.White)
+                drawPage(document, New PrintPageEventArgs(g, Rectangle.Inflate(area, -100, -100), area, document.DefaultPageSettings))
+            End Using
+            Return page
+        End Function
 
         Private Shared Function Capture(ByVal f As Form, ByVal what As PrintOption) As Bitmap
             Dim whole As New Bitmap(Math.Max(1, f.Width), Math.Max(1, f.Height))

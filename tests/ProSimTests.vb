@@ -319,11 +319,24 @@ Public Class ProSimTests
         IO.File.Delete(file)
     End Sub
 
+    ''' <summary>Preview on the design page, on this machine with no printer, shows the sheet the stand-in printer would save, and its Close button ends it.</summary>
     <Fact>
-    Public Sub DesignPrintPreviewShowsTheWindowInAPreview()
+    Public Sub DesignPrintPreviewShowsTheSheetUntilClosed()
         NewDesign()
-        Dim shown = ModalDialogs.Closing(Sub() main.toolStripButton1PrintPreview.PerformClick())
-        Assert.NotNull(shown.OfType(Of PrintPreviewDialog)().Single().Document)
+        Dim shown As New List(Of Form)
+        Dim sheet As Bitmap = Nothing
+        ModalDialogs.Handling(Sub() main.toolStripButton1PrintPreview.PerformClick(),
+                              Sub(f)
+                                  shown.Add(f)
+                                  sheet = New Bitmap(f.Controls.OfType(Of PictureBox)().Single().Image)
+                                  f.Controls.OfType(Of Button)().Single().PerformClick()
+                              End Sub)
+        Assert.Single(shown)
+        Assert.False(shown(0).Visible)
+        Assert.Equal(New Size(1100, 850), sheet.Size)
+        ' The window's picture starts at the inch margin: white outside it, drawn inside it.
+        Assert.Equal(Color.White.ToArgb(), sheet.GetPixel(50, 50).ToArgb())
+        Assert.NotEqual(Color.White.ToArgb(), sheet.GetPixel(105, 105).ToArgb())
     End Sub
 
     <Fact>
