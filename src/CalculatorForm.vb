@@ -48,21 +48,21 @@ Friend NotInheritable Class CalculatorForm
         ' 22.19 + 25.96 = 78.71.
         TotMoles = 0
 
-        If Val(_comp_con_9.Text) > 0 Then
-            ' Val reads only the leading number, but the product converts the whole text, so "2x"
-            ' passes this check, then fails and writes "NULL".
+        If AmountOf(_comp_con_9.Text) > 0 Then
+            ' AmountOf reads the leading number of text such as "2x", but the product converts the
+            ' whole text, so "2x" passes this check, then fails and writes "NULL".
             TotMoles = TotMoles + (_comp_con_9.Text * 18.42)
         End If
 
-        If Val(_comp_con_10.Text) > 0 Then
+        If AmountOf(_comp_con_10.Text) > 0 Then
             TotMoles = TotMoles + (_comp_con_10.Text * 12.14)
         End If
 
-        If Val(_comp_con_11.Text) > 0 Then
+        If AmountOf(_comp_con_11.Text) > 0 Then
             TotMoles = TotMoles + (_comp_con_11.Text * 22.19)
         End If
 
-        If Val(_comp_con_12.Text) > 0 Then
+        If AmountOf(_comp_con_12.Text) > 0 Then
             TotMoles = TotMoles + (_comp_con_12.Text * 25.96)
         End If
 

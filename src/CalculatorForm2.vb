@@ -46,16 +46,16 @@ Partial Friend NotInheritable Class CalculatorForm2
         Item2 = 0
         Item3 = 0
 
-        ' Val yields 0 for non-numeric text, skipping the block; text like "5x" passes Val but
-        ' CDbl raises, which shows the placeholder.
-        If Val(QuantityTextBox.Text) > 0 Then
+        ' AmountOf yields 0 for non-numeric text, skipping the block; text like "5x" passes
+        ' AmountOf but CDbl raises, which shows the placeholder.
+        If AmountOf(QuantityTextBox.Text) > 0 Then
             Item1 = (CDbl(QuantityTextBox.Text) * 0.03) + Item1
             Item2 = (CDbl(QuantityTextBox.Text) * 0.54) + Item2
             Item3 = 0
         End If
         ' A positive value adds 3% to Item1 and resets Item2, so quantity 100 with value 200 gives
         ' 9 and 0.
-        If Val(ValueTextBox.Text) > 0 Then
+        If AmountOf(ValueTextBox.Text) > 0 Then
             Item1 = (CDbl(ValueTextBox.Text) * 0.03) + Item1
             Item2 = 0
             Item3 = 0

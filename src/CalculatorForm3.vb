@@ -46,63 +46,63 @@ Friend Class CalculatorForm3
         i_b = 0
         i_zh = 0
         i_j = 0
-        ' Val reads a leading number, so empty boxes and values of zero or less are skipped. Text
-        ' that passes Val but does not convert fully, such as "5a", fails in the multiplication
-        ' and jumps to ErrorHandler.
-        If Val(_n_r_0.Text) > 0 Then
+        ' AmountOf gives 0 for an empty box, so empty boxes and values of zero or less are skipped.
+        ' Text that passes AmountOf but does not convert fully, such as "5a", fails in the
+        ' multiplication and jumps to ErrorHandler.
+        If AmountOf(_n_r_0.Text) > 0 Then
             ' Example: _n_r_0 = "10" with every other box empty gives i_b 0.2, i_zh 2.27 and i_j
             ' 0.55.
             i_b = _n_r_0.Text * 0.02 + i_b
             i_zh = _n_r_0.Text * 0.227 + i_zh
             i_j = _n_r_0.Text * 0.055 + i_j
         End If
-        If Val(_n_r_1.Text) > 0 Then
+        If AmountOf(_n_r_1.Text) > 0 Then
             i_b = _n_r_1.Text * 0.02 + i_b
             i_zh = _n_r_1.Text * 0.227 + i_zh
             i_j = _n_r_1.Text * 0.055 + i_j
         End If
-        If Val(_n_r_2.Text) > 0 Then
+        If AmountOf(_n_r_2.Text) > 0 Then
             i_b = _n_r_2.Text * 0.012 + i_b
             i_zh = _n_r_2.Text * 0.21 + i_zh
             i_j = _n_r_2.Text * 0.051 + i_j
         End If
-        If Val(_n_r_3.Text) > 0 Then
+        If AmountOf(_n_r_3.Text) > 0 Then
             i_b = _n_r_3.Text * 0 + i_b
             i_zh = _n_r_3.Text * 0.21 + i_zh
             i_j = _n_r_3.Text * 0.041 + i_j
         End If
-        If Val(_n_r_4.Text) > 0 Then
+        If AmountOf(_n_r_4.Text) > 0 Then
             i_b = _n_r_4.Text * 0.018 + i_b
             i_zh = _n_r_4.Text * 0.198 + i_zh
             i_j = _n_r_4.Text * 0.045 + i_j
         End If
-        If Val(_n_r_5.Text) > 0 Then
+        If AmountOf(_n_r_5.Text) > 0 Then
             i_b = _n_r_5.Text * 0.018 + i_b
             i_zh = _n_r_5.Text * 0.198 + i_zh
             i_j = _n_r_5.Text * 0.045 + i_j
         End If
-        If Val(_n_r_6.Text) > 0 Then
+        If AmountOf(_n_r_6.Text) > 0 Then
             i_b = _n_r_6.Text * 0 + i_b
             i_zh = _n_r_6.Text * 0.198 + i_zh
             i_j = _n_r_6.Text * 0.036 + i_j
         End If
-        If Val(_n_r_7.Text) > 0 Then
+        If AmountOf(_n_r_7.Text) > 0 Then
             i_b = _n_r_7.Text * 0 + i_b
             i_zh = _n_r_7.Text * 0.198 + i_zh
             i_j = _n_r_7.Text * 0.036 + i_j
         End If
-        If Val(_n_r_8.Text) > 0 Then
+        If AmountOf(_n_r_8.Text) > 0 Then
             i_b = _n_r_8.Text * 0.005 + i_b
             i_zh = _n_r_8.Text * 0.153 + i_zh
             i_j = _n_r_8.Text * 0.036 + i_j
         End If
-        If Val(_n_r_9.Text) > 0 Then
+        If AmountOf(_n_r_9.Text) > 0 Then
             ' This box adds zero to every total, but bad text in it still leads to the error path.
             i_b = _n_r_9.Text * 0 + i_b
             i_zh = _n_r_9.Text * 0 + i_zh
             i_j = _n_r_9.Text * 0 + i_j
         End If
-        If Val(_n_r_10.Text) > 0 Then
+        If AmountOf(_n_r_10.Text) > 0 Then
             i_b = _n_r_10.Text * 0.005 + i_b
             i_zh = _n_r_10.Text * 0.153 + i_zh
             i_j = _n_r_10.Text * 0.036 + i_j

@@ -47,58 +47,58 @@ Partial Friend NotInheritable Class CalculatorForm4
         K = 0
         O = 0
         KK = 0
-        ' Val treats empty or non-numeric text as 0, so blank fields and values of zero or below
-        ' skip the row. The products below convert the whole text, so text like "12a" passes this
+        ' AmountOf treats empty or non-numeric text as 0, so blank fields and values of zero or
+        ' below skip the row. The products below convert the whole text, so text like "12a" passes this
         ' test, raises an error and jumps to Hata.
-        If Val(AmountInput0.Text) > 0 Then
+        If AmountOf(AmountInput0.Text) > 0 Then
             ' Each filled field adds its own three coefficients, so an input of 10 here gives K
             ' 0.82, O 0.6 and KK 0.18.
             K = AmountInput0.Text * 0.082 + K
             O = AmountInput0.Text * 0.06 + O
             KK = AmountInput0.Text * 0.018 + KK
         End If
-        If Val(AmountInput1.Text) > 0 Then
+        If AmountOf(AmountInput1.Text) > 0 Then
             K = AmountInput1.Text * 0.031 + K
             ' This coefficient is negative, so this field lowers O.
             O = AmountInput1.Text * -0.02 + O
             KK = AmountInput1.Text * 0.03 + KK
         End If
-        If Val(AmountInput2.Text) > 0 Then
+        If AmountOf(AmountInput2.Text) > 0 Then
             K = AmountInput2.Text * 0.021 + K
             O = AmountInput2.Text * 0.16 + O
             KK = AmountInput2.Text * 0.02 + KK
         End If
-        If Val(AmountInput3.Text) > 0 Then
+        If AmountOf(AmountInput3.Text) > 0 Then
             K = AmountInput3.Text * 0.014 + K
             O = AmountInput3.Text * 0.12 + O
             KK = AmountInput3.Text * 0.08 + KK
         End If
-        If Val(AmountInput4.Text) > 0 Then
+        If AmountOf(AmountInput4.Text) > 0 Then
             K = AmountInput4.Text * 0.04 + K
             O = AmountInput4.Text * 0.29 + O
             KK = AmountInput4.Text * 0.06 + KK
         End If
-        If Val(AmountInput5.Text) > 0 Then
+        If AmountOf(AmountInput5.Text) > 0 Then
             K = AmountInput5.Text * 0.033 + K
             O = AmountInput5.Text * 0.2 + O
             KK = AmountInput5.Text * 0.05 + KK
         End If
-        If Val(AmountInput6.Text) > 0 Then
+        If AmountOf(AmountInput6.Text) > 0 Then
             K = AmountInput6.Text * 0.048 + K
             O = AmountInput6.Text * 0.33 + O
             KK = AmountInput6.Text * 0.073 + KK
         End If
-        If Val(AmountInput7.Text) > 0 Then
+        If AmountOf(AmountInput7.Text) > 0 Then
             K = AmountInput7.Text * 0.085 + K
             O = AmountInput7.Text * 0.4 + O
             KK = AmountInput7.Text * 0.08 + KK
         End If
-        If Val(AmountInput8.Text) > 0 Then
+        If AmountOf(AmountInput8.Text) > 0 Then
             K = AmountInput8.Text * 0.047 + K
             O = AmountInput8.Text * 0.47 + O
             KK = AmountInput8.Text * 0.08 + KK
         End If
-        If Val(AmountInput9.Text) > 0 Then
+        If AmountOf(AmountInput9.Text) > 0 Then
             K = AmountInput9.Text * 0.02 + K
             O = AmountInput9.Text * 0.12 + O
             KK = AmountInput9.Text * 0.011 + KK

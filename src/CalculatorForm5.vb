@@ -45,10 +45,10 @@ Partial Class CalculatorForm5
         Dim Vegen As Double
         Dim Avgift As Double
 
-        ' Val returns 0 for a blank box, so empty, zero and negative amounts are skipped. Val
-        ' reads only the leading number while CDbl needs the whole text, so "5x" passes here but
+        ' AmountOf returns 0 for a blank box, so empty, zero and negative amounts are skipped. It
+        ' reads the leading number of "5x" while CDbl needs the whole text, so "5x" passes here but
         ' fails below and jumps to ErrHandler, skipping the main window update and the Close.
-        If Val(AmountBox1.Text) > 0 Then
+        If AmountOf(AmountBox1.Text) > 0 Then
             ' Each box adds its amount times its own three rates, e.g. 100 in box 1 adds 1.3, 18.4
             ' and 4.45.
             Vegen = CDbl(AmountBox1.Text) * 0.013 + Vegen
@@ -56,31 +56,31 @@ Partial Class CalculatorForm5
             Avgift = CDbl(AmountBox1.Text) * 0.0445 + Avgift
         End If
 
-        If Val(AmountBox2.Text) > 0 Then
+        If AmountOf(AmountBox2.Text) > 0 Then
             Vegen = CDbl(AmountBox2.Text) * 0.012 + Vegen
             Netto = CDbl(AmountBox2.Text) * 0.192 + Netto
             Avgift = CDbl(AmountBox2.Text) * 0.046 + Avgift
         End If
 
-        If Val(AmountBox3.Text) > 0 Then
+        If AmountOf(AmountBox3.Text) > 0 Then
             Vegen = CDbl(AmountBox3.Text) * 0.007 + Vegen
             Netto = CDbl(AmountBox3.Text) * 0.154 + Netto
             Avgift = CDbl(AmountBox3.Text) * 0.031 + Avgift
         End If
 
-        If Val(AmountBox4.Text) > 0 Then
+        If AmountOf(AmountBox4.Text) > 0 Then
             Vegen = CDbl(AmountBox4.Text) * 0.011 + Vegen
             Netto = CDbl(AmountBox4.Text) * 0.154 + Netto
             Avgift = CDbl(AmountBox4.Text) * 0.037 + Avgift
         End If
 
-        If Val(AmountBox5.Text) > 0 Then
+        If AmountOf(AmountBox5.Text) > 0 Then
             Vegen = CDbl(AmountBox5.Text) * 0.011 + Vegen
             Netto = CDbl(AmountBox5.Text) * 0.154 + Netto
             Avgift = CDbl(AmountBox5.Text) * 0.036 + Avgift
         End If
 
-        If Val(AmountBox6.Text) > 0 Then
+        If AmountOf(AmountBox6.Text) > 0 Then
             Vegen = CDbl(AmountBox6.Text) * 0.011 + Vegen
             Netto = CDbl(AmountBox6.Text) * 0.154 + Netto
             Avgift = CDbl(AmountBox6.Text) * 0.036 + Avgift

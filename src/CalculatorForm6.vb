@@ -48,13 +48,13 @@ Friend NotInheritable Class CalculatorForm6
         On Error GoTo L0
         Dim v1, v2, v3 As Double
         v1 = 0 : v2 = 0 : v3 = 0
-        ' Val reads only the leading number, so empty, zero or negative text adds nothing, while
+        ' AmountOf gives 0 for empty text, so empty, zero or negative text adds nothing, while
         ' text such as "5x" passes the check and then fails in CDbl, jumping to L0 with no totals
         ' written. Tier one of 100 adds 1.5, 27 and 5.5.
-        If Val(TierOneInput.Text) > 0 Then v1 = v1 + CDbl(TierOneInput.Text) * 0.015 : v2 = v2 + CDbl(TierOneInput.Text) * 0.27 : v3 = v3 + CDbl(TierOneInput.Text) * 0.055
-        If Val(TierTwoInput.Text) > 0 Then v1 = v1 + CDbl(TierTwoInput.Text) * 0.015 : v2 = v2 + CDbl(TierTwoInput.Text) * 0.27 : v3 = v3 + CDbl(TierTwoInput.Text) * 0.055
-        If Val(TierThreeInput.Text) > 0 Then v1 = v1 + CDbl(TierThreeInput.Text) * 0.008 : v2 = v2 + CDbl(TierThreeInput.Text) * 0.24 : v3 = v3 + CDbl(TierThreeInput.Text) * 0.045
-        If Val(TierFourInput.Text) > 0 Then v1 = v1 + CDbl(TierFourInput.Text) * 0.003 : v2 = v2 + CDbl(TierFourInput.Text) * 0.24 : v3 = v3 + CDbl(TierFourInput.Text) * 0.047
+        If AmountOf(TierOneInput.Text) > 0 Then v1 = v1 + CDbl(TierOneInput.Text) * 0.015 : v2 = v2 + CDbl(TierOneInput.Text) * 0.27 : v3 = v3 + CDbl(TierOneInput.Text) * 0.055
+        If AmountOf(TierTwoInput.Text) > 0 Then v1 = v1 + CDbl(TierTwoInput.Text) * 0.015 : v2 = v2 + CDbl(TierTwoInput.Text) * 0.27 : v3 = v3 + CDbl(TierTwoInput.Text) * 0.055
+        If AmountOf(TierThreeInput.Text) > 0 Then v1 = v1 + CDbl(TierThreeInput.Text) * 0.008 : v2 = v2 + CDbl(TierThreeInput.Text) * 0.24 : v3 = v3 + CDbl(TierThreeInput.Text) * 0.045
+        If AmountOf(TierFourInput.Text) > 0 Then v1 = v1 + CDbl(TierFourInput.Text) * 0.003 : v2 = v2 + CDbl(TierFourInput.Text) * 0.24 : v3 = v3 + CDbl(TierFourInput.Text) * 0.047
 
         WindowsApplication4.MainForm.DefInstance.FifthMenuItem.Text = CStr(v1)
         WindowsApplication4.MainForm.DefInstance.NinthMenuItem.Text = CStr(v2)

@@ -43,15 +43,15 @@ Partial Friend NotInheritable Class CalculatorForm7
         Dim sum As Double
         On Error GoTo errlable
 
-        ' Empty or non-numeric text has Val 0, so that term is skipped; the product then converts
-        ' the text itself.
-        If Val(FirstInputBox.Text) > 0 Then
+        ' Empty or non-numeric text has AmountOf 0, so that term is skipped; the product then
+        ' converts the text itself.
+        If AmountOf(FirstInputBox.Text) > 0 Then
             sum = sum + FirstInputBox.Text * 44.8
         End If
-        If Val(SecondInputBox.Text) > 0 Then
+        If AmountOf(SecondInputBox.Text) > 0 Then
             sum = sum + SecondInputBox.Text * 33.49
         End If
-        If Val(ThirdInputBox.Text) > 0 Then
+        If AmountOf(ThirdInputBox.Text) > 0 Then
             sum = sum + ThirdInputBox.Text * 14.65
         End If
 

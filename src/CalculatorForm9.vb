@@ -44,109 +44,109 @@ Friend NotInheritable Class CalculatorForm9
         ' 3*1.98 = 5.94.
         Dim Expr_C As Double = 0
 
-        ' Val reads only the leading number, but the product converts the whole text, so text such
-        ' as "3x" passes this test and then raises an error.
-        If Val(GetInput0.Text) > 0 Then
+        ' AmountOf reads the leading number of text such as "3x", but the product converts the
+        ' whole text, so "3x" passes this test and then raises an error.
+        If AmountOf(GetInput0.Text) > 0 Then
             Expr_C = Expr_C + GetInput0.Text * 16.5
         End If
 
-        If Val(GetInput1.Text) > 0 Then
+        If AmountOf(GetInput1.Text) > 0 Then
             Expr_C = Expr_C + GetInput1.Text * 1.98
         End If
 
-        If Val(GetInput2.Text) > 0 Then
+        If AmountOf(GetInput2.Text) > 0 Then
             Expr_C = Expr_C + GetInput2.Text * 5.48
         End If
 
-        If Val(GetInput3.Text) > 0 Then
+        If AmountOf(GetInput3.Text) > 0 Then
             Expr_C = Expr_C + GetInput3.Text * 5.69
         End If
 
-        If Val(GetInput4.Text) > 0 Then
+        If AmountOf(GetInput4.Text) > 0 Then
             Expr_C = Expr_C + GetInput4.Text * 19.5
         End If
 
-        If Val(GetInput5.Text) > 0 Then
+        If AmountOf(GetInput5.Text) > 0 Then
             Expr_C = Expr_C + GetInput5.Text * (17.0)
         End If
 
-        If Val(GetInput6.Text) > 0 Then
+        If AmountOf(GetInput6.Text) > 0 Then
             Expr_C = Expr_C + GetInput6.Text * 7.07
         End If
 
-        If Val(GetInput7.Text) > 0 Then
+        If AmountOf(GetInput7.Text) > 0 Then
             Expr_C = Expr_C + GetInput7.Text * 6.7
         End If
 
-        If Val(GetInput8.Text) > 0 Then
+        If AmountOf(GetInput8.Text) > 0 Then
             Expr_C = Expr_C + GetInput8.Text * 2.88
         End If
 
-        If Val(GetInput9.Text) > 0 Then
+        If AmountOf(GetInput9.Text) > 0 Then
             Expr_C = Expr_C + GetInput9.Text * 17.9
         End If
 
-        If Val(GetInput10.Text) > 0 Then
+        If AmountOf(GetInput10.Text) > 0 Then
             Expr_C = Expr_C + GetInput10.Text * 16.6
         End If
 
-        If Val(GetInput11.Text) > 0 Then
+        If AmountOf(GetInput11.Text) > 0 Then
             Expr_C = Expr_C + GetInput11.Text * 20.1
         End If
 
-        If Val(GetInput12.Text) > 0 Then
+        If AmountOf(GetInput12.Text) > 0 Then
             Expr_C = Expr_C + GetInput12.Text * 5.59
         End If
 
-        If Val(GetInput13.Text) > 0 Then
+        If AmountOf(GetInput13.Text) > 0 Then
             Expr_C = Expr_C + GetInput13.Text * 22.8
         End If
 
-        If Val(GetInput14.Text) > 0 Then
+        If AmountOf(GetInput14.Text) > 0 Then
             Expr_C = Expr_C + GetInput14.Text * 37.9
         End If
 
-        If Val(GetInput15.Text) > 0 Then
+        If AmountOf(GetInput15.Text) > 0 Then
             Expr_C = Expr_C + GetInput15.Text * 18.9
         End If
 
-        If Val(GetInput16.Text) > 0 Then
+        If AmountOf(GetInput16.Text) > 0 Then
             Expr_C = Expr_C + GetInput16.Text * 26.9
         End If
 
-        If Val(GetInput17.Text) > 0 Then
+        If AmountOf(GetInput17.Text) > 0 Then
             Expr_C = Expr_C + GetInput17.Text * 35.9
         End If
 
-        If Val(GetInput18.Text) > 0 Then
+        If AmountOf(GetInput18.Text) > 0 Then
             Expr_C = Expr_C + GetInput18.Text * 14.9
         End If
 
-        If Val(GetInput19.Text) > 0 Then
+        If AmountOf(GetInput19.Text) > 0 Then
             Expr_C = Expr_C + GetInput19.Text * 12.7
         End If
 
-        If Val(GetInput20.Text) > 0 Then
+        If AmountOf(GetInput20.Text) > 0 Then
             Expr_C = Expr_C + GetInput20.Text * 114.8
         End If
 
-        If Val(GetInput21.Text) > 0 Then
+        If AmountOf(GetInput21.Text) > 0 Then
             Expr_C = Expr_C + GetInput21.Text * 69.7
         End If
 
-        If Val(GetInput22.Text) > 0 Then
+        If AmountOf(GetInput22.Text) > 0 Then
             Expr_C = Expr_C + GetInput22.Text * 37.7
         End If
 
-        If Val(GetInput23.Text) > 0 Then
+        If AmountOf(GetInput23.Text) > 0 Then
             Expr_C = Expr_C + GetInput23.Text * 67.2
         End If
 
-        If Val(GetInput24.Text) > 0 Then
+        If AmountOf(GetInput24.Text) > 0 Then
             Expr_C = Expr_C + GetInput24.Text * 41.1
         End If
 
-        If Val(GetInput25.Text) > 0 Then
+        If AmountOf(GetInput25.Text) > 0 Then
             ' This weight is negative, so the total can fall below zero. For example, 2 in the
             ' first box and 1 here give 2*16.5 - 20 = 13.
             Expr_C = Expr_C + GetInput25.Text * (-20)

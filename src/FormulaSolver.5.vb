@@ -467,6 +467,17 @@ Partial Module FormulaSolver
         SendKeys.Send(ResourceStrings.GetString(634780095))
 
     End Sub
+
+    ''' <summary>
+    ''' The calculator dialogs' test for a filled box: the whole text read in the current culture,
+    ''' as their products read it (so "0,5" under a decimal comma is 0.5, where Val stops at the
+    ''' comma); other text gives Val's leading number, 0 when blank.
+    ''' </summary>
+    Public Function AmountOf(ByVal s As String) As Double
+        Dim d As Double
+        If Double.TryParse(s, d) Then Return d
+        Return Val(s)
+    End Function
     Private Sub ReleaseMainForm()
 
         Dim Form1a = MainForm.DefInstance

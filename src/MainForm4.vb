@@ -45,46 +45,46 @@ Friend NotInheritable Class MainForm4
 		temp2 = 0
 		temp3 = 0
 
-		' Val gives 0 for empty text, so empty boxes are skipped; text like "3a" passes Val but
-		' fails the multiplication and jumps to the handler.
-		If Val(_nit_0.Text) > 0 Then
+		' AmountOf gives 0 for empty text, so empty boxes are skipped; text like "3a" passes
+		' AmountOf but fails the multiplication and jumps to the handler.
+		If AmountOf(_nit_0.Text) > 0 Then
 		' Example: 10 pupils add 0.31, 0.95 and 0.28 to the three totals.
 		temp1 = _nit_0.Text * 0.031 + temp1
 		temp2 = _nit_0.Text * 0.095 + temp2
 		temp3 = _nit_0.Text * 0.028 + temp3
 		End If
 
-		If Val(ValueInput1.Text) > 0 Then
+		If AmountOf(ValueInput1.Text) > 0 Then
 		temp1 = ValueInput1.Text * 0.031 + temp1
 		temp2 = ValueInput1.Text * - 0.135 + temp2
 		temp3 = ValueInput1.Text * 0.037 + temp3
 		End If
 
-		If Val(ValueInput2.Text) > 0 Then
+		If AmountOf(ValueInput2.Text) > 0 Then
 		temp1 = ValueInput2.Text * 0.024 + temp1
 		temp2 = ValueInput2.Text * 0.09 + temp2
 		temp3 = ValueInput2.Text * 0.027 + temp3
 		End If
 
-		If Val(ValueInput3.Text) > 0 Then
+		If AmountOf(ValueInput3.Text) > 0 Then
 		temp1 = ValueInput3.Text * 0.014 + temp1
 		temp2 = ValueInput3.Text * 0.17 + temp2
 		temp3 = ValueInput3.Text * 0.042 + temp3
 		End If
 
-		If Val(ValueInput4.Text) > 0 Then
+		If AmountOf(ValueInput4.Text) > 0 Then
 		temp1 = ValueInput4.Text * 0.007 + temp1
 		temp2 = ValueInput4.Text * 0.013 + temp2
 		temp3 = ValueInput4.Text * 0.032 + temp3
 		End If
 
-		If Val(ValueInput5.Text) > 0 Then
+		If AmountOf(ValueInput5.Text) > 0 Then
 		temp1 = ValueInput5.Text * 0.06 + temp1
 		temp2 = ValueInput5.Text * 0.36 + temp2
 		temp3 = ValueInput5.Text * 0.08 + temp3
 		End If
 
-		If Val(ValueInput6.Text) > 0 Then
+		If AmountOf(ValueInput6.Text) > 0 Then
 		temp1 = ValueInput6.Text * 0.055 + temp1
 		temp2 = ValueInput6.Text * 0.42 + temp2
 		temp3 = ValueInput6.Text * 0.078 + temp3
