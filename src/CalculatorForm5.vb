@@ -91,8 +91,7 @@ Partial Class CalculatorForm5
         WindowsApplication4.MainForm.DefInstance.LabelSlot08.Text = CStr(Avgift)
 
         GetInstance().Close()
-' There is no Exit Sub above this label, so HandleError(99) runs after every calculation,
-' including ones that succeed.
+        Exit Sub
 ErrHandler:
         ErrorHandler.HandleError(99)
     End Sub

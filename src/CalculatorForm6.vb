@@ -62,6 +62,7 @@ Friend NotInheritable Class CalculatorForm6
         ' This closes the default instance, which is this form only when it was opened through
         ' GetDefaultInstance.
         GetDefaultInstance().Close()
+        Exit Sub
 L0:
         Call ErrorHandler.HandleError(99)
     End Sub
