@@ -58,6 +58,7 @@ Partial Friend NotInheritable Class CalculatorForm7
         ' With all three boxes at 1 the sum is 44.8 + 33.49 + 14.65 = 92.94.
         WindowsApplication4.MainForm.DefInstance.FifthMenuItem.Text = CStr(sum)
         GetInstance().Close()
+        Exit Sub
 
 errlable:
         ErrorHandler.HandleError(99)
