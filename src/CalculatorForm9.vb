@@ -162,10 +162,14 @@ Friend NotInheritable Class CalculatorForm9
 ' The normal path also falls through to this label; Err.Number is then 0 and nothing more happens.
 Err_Command1_Click:
 
-        ' After an error the dialog stays open and the result always goes to FourteenthMenuItem,
-        ' whatever the mode flag says.
+        ' After an error the dialog stays open and the result goes to the field the mode flag
+        ' selects.
         If Err.Number > 0 Then
-            WindowsApplication4.MainForm.DefInstance.FourteenthMenuItem.Text = "0"
+            If FormulaSolver._pendingChangeFlag Then
+                WindowsApplication4.MainForm.DefInstance.SixteenthMenuItem.Text = "0"
+            Else
+                WindowsApplication4.MainForm.DefInstance.FourteenthMenuItem.Text = "0"
+            End If
         Else
         End If
     End Sub
