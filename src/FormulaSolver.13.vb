@@ -482,11 +482,11 @@ Partial Module FormulaSolver
                         ' (value2 ^ value5). A negative base with a fractional exponent gives NaN.
                         Result = CDbl(CStr(value3 * value4 ^ value5 / value2 ^ value5))
                     ElseIf SolveForSecond Then
-                        Result = CDbl(CStr(value3 * value4 ^ value5 / value1 ^ value5))
+                        Result = CDbl(CStr(value4 * (value3 / value1) ^ (1 / value5)))
                     ElseIf SolveForThird Then
                         Result = CDbl(CStr(value1 * value2 ^ value5 / value4 ^ value5))
                     ElseIf SolveForFourth Then
-                        Result = CDbl(CStr(value1 * value2 ^ value5 / value3 ^ value5))
+                        Result = CDbl(CStr(value2 * (value1 / value3) ^ (1 / value5)))
                     End If
                 Case 90
                     If SolveForFirst Then
