@@ -346,6 +346,7 @@ Partial Module FormulaSolver
                     .LabelTen.Text = ResourceStrings.GetString(634882572)
             End Select
         End With
+        Exit Sub
 ' This is the error path reached from the On Error jump. The same code, 99, is passed for a
 ' failure in any case, so the handler cannot tell which formula was being set up.
 get_under:      ErrorHandler.HandleError(99)
