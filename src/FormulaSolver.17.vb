@@ -222,10 +222,10 @@ Partial Module FormulaSolver
 
                 Case 397
                     If SolveForFirst = True Then
-                        ' The numerator and the Log argument are the same difference x, so the
-                        ' result is x / Log(x). x = 1 gives Infinity, and x of zero or less gives
-                        ' NaN.
-                        Result = CStr(((InnerDimension - InputZ) - (Depth - FifthTerm)) / Log((InnerDimension - InputZ) - (Depth - FifthTerm)))
+                        ' The numerator is the difference of the two differences and the Log takes
+                        ' their ratio. Equal differences give 0 / Log(1), which is NaN, as does a
+                        ' negative ratio.
+                        Result = CStr(((InnerDimension - InputZ) - (Depth - FifthTerm)) / Log((InnerDimension - InputZ) / (Depth - FifthTerm)))
                     Else
                         message = ResourceStrings.caq(634886087)
                         Result = CStr(0)
@@ -306,7 +306,7 @@ Partial Module FormulaSolver
 
                 Case 357
                     If SolveForFirst = True Then
-                        Result = CStr(Pi / (64 * ((InnerDimension ^ 4) - (InputZ ^ 4))))
+                        Result = CStr(Pi * ((InnerDimension ^ 4) - (InputZ ^ 4)) / 64)
                     Else
                         message = ResourceStrings.caq(634884962)
                         Result = CStr(0)
@@ -457,9 +457,7 @@ Partial Module FormulaSolver
                     ElseIf SolveForFourth = True Then
                         Result = CStr(InnerDimension * InputZ / (FirstTerm * Cos(FifthTerm)))
                     ElseIf SolveForFifth = True Then
-                        ' This direction yields the value of Cos(FifthTerm) rather than the angle,
-                        ' because no inverse cosine is applied.
-                        Result = CStr(InnerDimension * InputZ / (FirstTerm * Depth))
+                        Result = CStr(Acos(InnerDimension * InputZ / (FirstTerm * Depth)))
                     End If
 
                 Case 375
@@ -472,7 +470,7 @@ Partial Module FormulaSolver
                     ElseIf SolveForFourth = True Then
                         Result = CStr(InnerDimension * InputZ / (2 * FirstTerm * Cos(FifthTerm)))
                     ElseIf SolveForFifth = True Then
-                        Result = CStr(InnerDimension * InputZ / (2 * FirstTerm * Depth))
+                        Result = CStr(Acos(InnerDimension * InputZ / (2 * FirstTerm * Depth)))
                     End If
 
                 Case 378
