@@ -202,13 +202,12 @@ Partial Module FormulaSolver
                     If SolveForFirst Then
                         Result = (CStr((FifthTerm * Depth * InnerDimension - InnerDimension * InputZ) / Depth))
                     ElseIf SolveForSecond Then
-                        ' This evaluates left to right as ((1 / FifthTerm) * FirstTerm * InputZ -
-                        ' FirstTerm * Depth) / InputZ.
-                        Result = (CStr((1 / FifthTerm * FirstTerm * InputZ - FirstTerm * Depth) / InputZ))
+                        ' This evaluates as FirstTerm * Depth / (FifthTerm * Depth - InputZ).
+                        Result = (CStr(FirstTerm * Depth / (FifthTerm * Depth - InputZ)))
                     ElseIf SolveForThird Then
                         Result = (CStr((FifthTerm * Depth * InnerDimension - FirstTerm * Depth) / InnerDimension))
                     ElseIf SolveForFourth Then
-                        Result = (CStr((1 / FifthTerm * FirstTerm * InputZ - InputZ * InnerDimension) / FirstTerm))
+                        Result = (CStr(InputZ * InnerDimension / (FifthTerm * InnerDimension - FirstTerm)))
                     ElseIf SolveForFifth Then
                         Result = (CStr(FirstTerm / InnerDimension + InputZ / Depth))
 
@@ -230,13 +229,13 @@ Partial Module FormulaSolver
                     End If
                 Case 2
                     If SolveForFirst Then
-                        Result = (Str((FifthTerm * Depth * InnerDimension + InnerDimension * InputZ) / Depth))
+                        Result = (CStr((FifthTerm * Depth * InnerDimension + InnerDimension * InputZ) / Depth))
                     ElseIf SolveForSecond Then
-                        Result = (CStr((1 / FifthTerm * FirstTerm * InputZ + FirstTerm * Depth) / InputZ))
+                        Result = (CStr(FirstTerm * Depth / (FifthTerm * Depth + InputZ)))
                     ElseIf SolveForThird Then
-                        Result = (CStr((FifthTerm * Depth * InnerDimension + FirstTerm * Depth) / InnerDimension))
+                        Result = (CStr((FirstTerm * Depth - FifthTerm * Depth * InnerDimension) / InnerDimension))
                     ElseIf SolveForFourth Then
-                        Result = (CStr((1 / FifthTerm * FirstTerm * InputZ + InputZ * InnerDimension) / FirstTerm))
+                        Result = (CStr(InputZ * InnerDimension / (FirstTerm - FifthTerm * InnerDimension)))
                     ElseIf SolveForFifth Then
                         Result = (CStr(FirstTerm / InnerDimension - InputZ / Depth))
                     End If
@@ -248,7 +247,7 @@ Partial Module FormulaSolver
                     ElseIf SolveForThird Then
                         Result = (CStr(Depth * FirstTerm / (InnerDimension * FifthTerm)))
                     ElseIf SolveForFourth Then
-                        Result = (CStr(InnerDimension * InputZ / (FirstTerm * FifthTerm)))
+                        Result = (CStr(FifthTerm * InnerDimension * InputZ / FirstTerm))
                     ElseIf SolveForFifth Then
                         Result = (CStr(FirstTerm * Depth / (InputZ * InnerDimension)))
                     End If
