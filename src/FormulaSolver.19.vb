@@ -211,7 +211,7 @@ Partial Module FormulaSolver
                             SecondaryLabel = ResourceStrings.caq(634887272)
                             TertiaryLabel = ResourceStrings.caq(634887246)
                         Case ResourceStrings.caq(634887204)
-                            d1 = (-x3 * f1 + (x5 - x1) * f3 * s3) / -(x3 - x2)
+                            d1 = (-x3 * f1 + (x3 - x1) * f3 * s3) / -((x3 - x2) * s4)
                             Result = d1
                             SecondFactorial = -f1 + f3 * s3 + d1 * s4
                             _equationValueFourteen = -d1 * c4 - f3 * c3 + f2
@@ -224,7 +224,7 @@ Partial Module FormulaSolver
                             PrimaryLabel = ResourceStrings.caq(634887552)
                             SecondaryLabel = ResourceStrings.caq(634887246)
                         Case ResourceStrings.caq(634762417)
-                            d1 = (-f4 * x2 * s4 - x1 * f3 * s3) / x3
+                            d1 = -(-f4 * x2 * s4 - x1 * f3 * s3) / x3
                             Result = d1
                             SecondFactorial = -d1 + f3 * s3 + f4 * s4
                             PrimaryLabel = ResourceStrings.caq(634887250)
@@ -286,7 +286,7 @@ Partial Module FormulaSolver
                             PrimaryLabel = ResourceStrings.caq(634887390)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                         Case ResourceStrings.caq(634763067)
-                            d1 = (-x3 * f1 + (x3 - x1) * f3 * s3) / -(x3 - x2)
+                            d1 = (-x3 * f1 + (x3 - x1) * f3 * s3) / -((x3 - x2) * s4)
                             Result = d1
                             SecondFactorial = -f1 + f3 * s3 + d1 * s4
                             PrimaryLabel = ResourceStrings.caq(634887269)
@@ -318,12 +318,12 @@ Partial Module FormulaSolver
                             PrimaryLabel = ResourceStrings.caq(634887356)
                             SecondaryLabel = ResourceStrings.caq(634887367)
                         Case ResourceStrings.caq(634710579)
-                            ' Result briefly holds the load found from f1, and d1 carries it to
-                            ' the next step. The final Result is the moment: f1 = 30 and x1 = 6
+                            ' Result holds the load found from f1, and d1 carries it to the
+                            ' next step. SecondFactorial is the moment: f1 = 30 and x1 = 6
                             ' give d1 = -10, then 30.
                             Result = CStr(-2 * f1 / x1)
                             d1 = Result
-                            Result = CStr(-d1 * x1 ^ 2 / 12)
+                            SecondFactorial = CStr(-d1 * x1 ^ 2 / 12)
                             PrimaryLabel = ResourceStrings.caq(634887337)
                             SecondaryLabel = ResourceStrings.caq(634887367)
                         Case ResourceStrings.caq(634887620)
@@ -553,20 +553,20 @@ Partial Module FormulaSolver
                         Case ResourceStrings.caq(634887941)
                             Result = -f2
                             d1 = Result
-                            SecondFactorial = CStr(-(-x3 * f4 - x1 * d1) / f3)
+                            SecondFactorial = CStr((-x3 * f4 + x1 * d1) / f3)
                             PrimaryLabel = ResourceStrings.caq(634887246)
                             SecondaryLabel = ResourceStrings.caq(634888047)
                         Case ResourceStrings.caq(634888178)
                             Result = -f2
                             d1 = Result
-                            SecondFactorial = CStr((-x1 * d1 - x2 * f3) / f4)
+                            SecondFactorial = CStr((x1 * d1 - x2 * f3) / f4)
                             PrimaryLabel = ResourceStrings.caq(634887246)
                             SecondaryLabel = ResourceStrings.caq(634888036)
                         Case ResourceStrings.caq(634888175)
                             Result = CStr((-x1 * f2 - x3 * f4) / x2)
                             d1 = Result
                             SecondFactorial = -f2
-                            _equationValueFourteen = f4 + f3 - f5
+                            _equationValueFourteen = f4 + d1 - f5
                             PrimaryLabel = ResourceStrings.caq(634887272)
                             SecondaryLabel = ResourceStrings.caq(634887246)
                             TertiaryLabel = ResourceStrings.caq(634887552)
@@ -574,13 +574,13 @@ Partial Module FormulaSolver
                             Result = CStr((-x1 * f2 - x2 * f3) / x3)
                             d1 = Result
                             SecondFactorial = -f2
-                            _equationValueFourteen = f4 + f3 - f5
+                            _equationValueFourteen = d1 + f3 - f5
                             PrimaryLabel = ResourceStrings.caq(634887269)
                             SecondaryLabel = ResourceStrings.caq(634887246)
                             TertiaryLabel = ResourceStrings.caq(634887552)
                         Case ResourceStrings.caq(634888147)
                             Result = -f6
-                            SecondFactorial = CStr((-x1 * f2 - x3 * f4) / x2)
+                            SecondFactorial = CStr((-x1 * Result - x3 * f4) / x2)
                             ' d1 takes the value just stored in SecondFactorial, and the line
                             ' after depends on it.
                             d1 = SecondFactorial
@@ -590,9 +590,9 @@ Partial Module FormulaSolver
                             TertiaryLabel = ResourceStrings.caq(634887250)
                         Case ResourceStrings.caq(634888137)
                             Result = -f6
-                            SecondFactorial = CStr((-x1 * f2 - x2 * f3) / x3)
+                            SecondFactorial = CStr((-x1 * Result - x2 * f3) / x3)
                             d1 = SecondFactorial
-                            _equationValueFourteen = f4 + d1 - f1
+                            _equationValueFourteen = d1 + f3 - f1
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634887269)
                             TertiaryLabel = ResourceStrings.caq(634887250)
@@ -723,7 +723,7 @@ Partial Module FormulaSolver
                         Case ResourceStrings.caq(634762417)
                             Result = CStr((-f2 * s2 - f3 * s1 + f4) / s3)
                             d1 = Result
-                            SecondFactorial = -(-f5 * c3 - f2 * c2 - f3 * c1 - f6)
+                            SecondFactorial = -(-d1 * c3 - f2 * c2 - f3 * c1 - f6)
                             PrimaryLabel = ResourceStrings.caq(634887732)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                         Case ResourceStrings.caq(634672053)
@@ -747,7 +747,7 @@ Partial Module FormulaSolver
                             PrimaryLabel = ResourceStrings.caq(634888086)
                             SecondaryLabel = ResourceStrings.caq(634887746)
                         Case ResourceStrings.caq(634887704)
-                            d1 = (-f5 * s3 - f2 * s2 + f4) / f5
+                            d1 = (-f2 * s2 - f3 * s1 + f4) / f5
                             Result = CStr(Math.Atan(d1 / Math.Sqrt(-d1 * d1 + 1)))
                             d1 = Result
                             SecondFactorial = f1 - f3 * c1 - f2 * c2 - f5 * Math.Cos(d1)
@@ -763,7 +763,7 @@ Partial Module FormulaSolver
                             PrimaryLabel = ResourceStrings.caq(634888102)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                         Case ResourceStrings.caq(634887694)
-                            d1 = (-f5 * s3 - f2 * s2 + f4) / f2
+                            d1 = (-f5 * s3 - f3 * s1 + f4) / f2
                             Result = CStr(Math.Atan(d1 / Math.Sqrt(-d1 * d1 + 1)))
                             d1 = Result
                             SecondFactorial = -(-f5 * c3 - f2 * Math.Cos(d1) - f3 * c1 - f6)
