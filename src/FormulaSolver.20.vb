@@ -248,6 +248,7 @@ Partial Module FormulaSolver
             ClearAllEntries(0)
 
         End With
+        Exit Sub
 
 err_:
         ErrorHandler.HandleError(99)
@@ -475,34 +476,34 @@ err_:
 
                 Case 13
                     If SolveForFirst Then
-                        Result = Math.Sqrt(Math.Tan((1 + ((InnerDimension ^ 2) / (Depth ^ 2))) * (InputZ ^ 2)))
+                        Result = Math.Sqrt((1 + ((InnerDimension ^ 2) / (Depth ^ 2))) * (InputZ ^ 2))
 
                     ElseIf SolveForSecond Then
-                        Result = Math.Sqrt(Math.Tan((1 - ((FirstTerm ^ 2) / (InputZ ^ 2))) * (Depth ^ 2)))
+                        Result = Math.Sqrt((-1 + ((FirstTerm ^ 2) / (InputZ ^ 2))) * (Depth ^ 2))
 
                     ElseIf SolveForThird Then
-                        Result = Math.Sqrt(Math.Tan((1 + ((Depth ^ 2) / (InnerDimension ^ 2))) * (FirstTerm ^ 2)))
+                        Result = Math.Sqrt((FirstTerm ^ 2) / (1 + ((InnerDimension ^ 2) / (Depth ^ 2))))
 
                     ElseIf SolveForFourth Then
-                        Result = Math.Sqrt(Math.Tan((-1 + ((InputZ ^ 2) / (FirstTerm ^ 2))) * (InnerDimension ^ 2)))
+                        Result = Math.Sqrt((InnerDimension ^ 2) / (-1 + ((FirstTerm ^ 2) / (InputZ ^ 2))))
 
                     End If
 
                 Case 14
                     If SolveForFirst Then
-                        Result = Math.Sqrt(Math.Tan((InnerDimension ^ 2) + (InputZ ^ 2)))
+                        Result = Math.Sqrt((InnerDimension ^ 2) + (InputZ ^ 2))
 
                     ElseIf SolveForSecond Then
-                        Result = Math.Sqrt(Math.Tan((FirstTerm ^ 2) - (InputZ ^ 2)))
+                        Result = Math.Sqrt((FirstTerm ^ 2) - (InputZ ^ 2))
 
                     ElseIf SolveForThird Then
-                        Result = Math.Sqrt(Math.Tan((FirstTerm ^ 2) - (InnerDimension ^ 2)))
+                        Result = Math.Sqrt((FirstTerm ^ 2) - (InnerDimension ^ 2))
 
                     End If
 
                 Case 15
                     If SolveForFirst Then
-                        Result = ResourceStrings.caq(634886696) & Math.Atan(InnerDimension / InputZ)
+                        Result = Math.Atan(InnerDimension / InputZ)
                     ElseIf SolveForSecond Then
                         ' FirstTerm is an angle in radians passed to Math.Tan. An angle of 0 makes
                         ' the Third branch divide by zero.
@@ -519,7 +520,7 @@ err_:
                         ' 2. Example: InnerDimension 4 and InputZ 8 give 16 / 8 = 2.
                         Result = (InnerDimension ^ 2) / InputZ
                     ElseIf SolveForSecond Then
-                        Result = Math.Sqrt(Math.Tan((FirstTerm * InputZ)))
+                        Result = Math.Sqrt((FirstTerm * InputZ))
 
 
                     ElseIf SolveForThird Then
@@ -532,7 +533,7 @@ err_:
                     If SolveForFirst = True Then
                         Result = (InnerDimension ^ 2) / InputZ
                     ElseIf SolveForSecond Then
-                        Result = Math.Sqrt(Math.Tan((FirstTerm * InputZ)))
+                        Result = Math.Sqrt((FirstTerm * InputZ))
 
 
                     ElseIf SolveForThird Then
@@ -544,7 +545,7 @@ err_:
                     If SolveForFirst = True Then
                         Result = (InnerDimension ^ 2) / InputZ
                     ElseIf SolveForSecond Then
-                        Result = Math.Sqrt(Math.Tan((FirstTerm * InputZ)))
+                        Result = Math.Sqrt((FirstTerm * InputZ))
 
 
                     ElseIf SolveForThird = True Then
@@ -554,14 +555,14 @@ err_:
 
                 Case 19
                     If SolveForFirst = True Then
-                        Result = Math.Sqrt(Math.Tan((InnerDimension ^ 2) - (InputZ ^ 2)))
+                        Result = Math.Sqrt((InnerDimension ^ 2) - (InputZ ^ 2))
 
 
                     ElseIf SolveForSecond = True Then
-                        Result = Math.Sqrt(Math.Tan((FirstTerm ^ 2) + (InputZ ^ 2)))
+                        Result = Math.Sqrt((FirstTerm ^ 2) + (InputZ ^ 2))
 
                     ElseIf SolveForThird = True Then
-                        Result = Math.Sqrt(Math.Tan(((-FirstTerm) ^ 2) + (InnerDimension ^ 2)))
+                        Result = Math.Sqrt(-(FirstTerm ^ 2) + (InnerDimension ^ 2))
 
                     End If
 
@@ -628,10 +629,10 @@ err_:
                         If Double.IsNaN(root) Or root < 0 Then
                             ecu = ResourceStrings.caq(634886695)
                         Else
-                            ' Both roots are reported, joined by a resource string. With the
-                            ' numbers above they are -4 and 4, and only the positive one is a term
+                            ' The root taken with + root is reported. With the numbers above the
+                            ' roots are -4 and 4, and only the positive one is a term
                             ' count. A Depth of 0 makes the divisor zero.
-                            Result = CStr((-coef - root) / (2 * Depth)) & ResourceStrings.caq(634886874) & CStr((-coef + root) / (2 * Depth))
+                            Result = CStr((-coef + root) / (2 * Depth))
                         End If
 
                     ElseIf SolveForFourth Then
@@ -653,10 +654,10 @@ err_:
                         Result = CStr(FirstTerm / Depth ^ (InputZ - 1))
 
                     ElseIf SolveForThird Then
-                        Result = CStr(Math.Log(FirstTerm / InnerDimension) - Math.Log(Depth) + 1)
+                        Result = CStr(Math.Log(FirstTerm / InnerDimension) / Math.Log(Depth) + 1)
 
                     ElseIf SolveForFourth Then
-                        Result = CStr((FirstTerm / InnerDimension) ^ (InputZ - 1))
+                        Result = CStr((FirstTerm / InnerDimension) ^ (1 / (InputZ - 1)))
 
                     End If
 
@@ -671,7 +672,7 @@ err_:
                         Result = CStr(FirstTerm * (1 - Depth) / (1 - Depth ^ InputZ))
 
                     ElseIf SolveForThird Then
-                        Result = CStr(-(Math.Log(FirstTerm * (1 - Depth) / InnerDimension - 1) - Math.Log(Depth)))
+                        Result = CStr(Math.Log(1 - FirstTerm * (1 - Depth) / InnerDimension) / Math.Log(Depth))
 
                     End If
 
