@@ -275,7 +275,7 @@ L0:
                     Result = 4 * FirstTerm / (3 * Pi)
                 Case 9
                     Result = 0.5 * InnerDimension ^ 2 * FirstTerm
-                    SecondFactorial = FirstTerm * (3 * InnerDimension ^ 2 + (InnerDimension) ^ 2) / (12)
+                    SecondFactorial = FirstTerm * (3 * InnerDimension ^ 2 + (InputZ) ^ 2) / (12)
                 Case 10
                     Result = (InnerDimension) ^ 2 * FirstTerm
                     SecondFactorial = 0.5 * InnerDimension ^ 2 * FirstTerm
@@ -421,8 +421,8 @@ L0:
                     SecondaryLabel = ResourceStrings.caq(634890064)
                     TertiaryLabel = ResourceStrings.caq(634890035)
                     PrimaryOutput = 11.1962 * FirstTerm ^ 2
-                    SecondaryOutput = 1.866 * FirstTerm
-                    TertiaryOutput = 1.9318 * FirstTerm
+                    SecondaryOutput = 1.9318 * FirstTerm
+                    TertiaryOutput = 1.866 * FirstTerm
                 Case 14
                     '15'
                     PrimaryLabel = ResourceStrings.caq(634890212)

@@ -56,7 +56,7 @@ Partial Module FormulaSolver
                 Case 25, 27, 28
                     ' The inputs each case of SolveUnknown, ComputeSectionProperties and ComputeShapeGeometry reads.
                     If parentIndex = 25 Then SetVisibleControls(New Byte() {4, 5, 2, 2, 5, 3, 3, 5, 3, 5, 4, 2, 2, 4, 3, 3, 3, 3, 3, 3}(index))
-                    If parentIndex = 27 Then SetVisibleControls(New Byte() {3, 1, 1, 3, 2, 4, 1, 3, 1, 2, 2, 4, 3, 2, 3, 2, 1, 2, 2, 1, 2}(index))
+                    If parentIndex = 27 Then SetVisibleControls(New Byte() {3, 1, 1, 3, 2, 4, 1, 3, 1, 3, 2, 4, 3, 2, 3, 2, 1, 2, 2, 1, 2}(index))
                     If parentIndex = 28 Then SetVisibleControls(New Byte() {2, 3, 1, 2, 2, 3, 3, 2, 5, 1, 3, 1, 1, 1, 2, 1, 2, 3, 1, 1, 1, 1, 3, 2, 2, 1, 3, 5, 2, 2, 1, 1, 4, 3, 2, 2, 3, 3, 1, 2}(index))
                     With MainForm.DefInstance
                         For Each caption As Control In New Control() {.EquationLabel2, .EquationLabel1, .LabelEleven, .LabelTen, .LabelNine}
