@@ -168,12 +168,13 @@ StoreValue:
                     count += 1
                     ReDim Preserve values(count)
                     ReDim Preserve operators(count)
-                    ' A sign in front of a power base is not applied to the base. An extra slot
-                    ' with operator "*" is stored first, or with "/" or "^" if that was the
-                    ' preceding operator. negate is cleared before the jump back, so the second
-                    ' pass stores the unsigned base with "^" and does not loop again.
-                    If negate And token = "^" Then
-                        values(count) = "9999999"
+                    ' A sign in front of a power base or a function is not applied to the base or
+                    ' placeholder. An extra slot holding -1 with operator "*" is stored first, or
+                    ' with "/" or "^" if that was the preceding operator. negate is cleared before
+                    ' the jump back, so the second pass stores the unsigned base or placeholder
+                    ' with its own operator and does not loop again.
+                    If negate And (token = "^" Or token = "S" Or token = "C" Or token = "T") Then
+                        values(count) = -1
                         operators(count) = "*"
                         negate = False
                         If count > 1 Then
