@@ -322,6 +322,7 @@ Module FormulaSolver
             End While
             DbReader.Close()
         Catch ex As Exception
+            If DbReader IsNot Nothing AndAlso Not DbReader.IsClosed Then DbReader.Close()
             ' The message names get_session_id, not this method, and the user sees it as a
             ' critical box.
             MsgBox("ERROR in get_session_id:  " + ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)

@@ -300,7 +300,16 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Sub Close()
+            closed = True
         End Sub
+
+        Private closed As Boolean
+
+        Public ReadOnly Property IsClosed As Boolean
+            Get
+                Return closed
+            End Get
+        End Property
     End Class
 
     Public NotInheritable Class OleDbDataAdapter
