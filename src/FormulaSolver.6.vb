@@ -270,6 +270,7 @@ Partial Module FormulaSolver
         End Select
         ' This is reached only when every conversion above succeeded.
         Call UpdateSolutionLabels(String.Empty)
+        Exit Sub
 err_:
         ErrorHandler.HandleError(0)
     End Sub
