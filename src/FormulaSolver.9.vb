@@ -283,9 +283,9 @@ Partial Module FormulaSolver
                     ElseIf SolveForSecond Then
                         Result = CStr(value1 / (1 - (-value3 * value4)))
                     ElseIf SolveForThird Then
-                        Result = CStr(value1 / (value2 - 1) / value4)
+                        Result = CStr((value1 / value2 - 1) / value4)
                     ElseIf SolveForFourth Then
-                        Result = CStr(value1 / (value2 - 1) / value3)
+                        Result = CStr((value1 / value2 - 1) / value3)
                     End If
                 Case 163
                     If SolveForFirst Then
@@ -301,15 +301,15 @@ Partial Module FormulaSolver
                     If SolveForFirst Then
                         Result = CStr(value2 * (1 - (value3 / (value4 * (1 - (-value5 * value3))))))
                     ElseIf SolveForSecond Then
-                        Result = CStr(value1 * (value4 * (1 - (-value5 * value3) / (1 - value3))))
+                        Result = CStr(value1 / (1 - (value3 / (value4 * (1 - (-value5 * value3))))))
                     ElseIf SolveForThird Then
                         ' This unknown sets message instead of Result, so Result is not updated on
                         ' this path.
                         message = ResourceStrings.GetString(634804461)
                     ElseIf SolveForFourth Then
-                        Result = CStr(value2 * (1 - (value3 / (value1 * (1 - (-value5 * value3))))))
+                        Result = CStr(value3 / ((1 - value1 / value2) * (1 - (-value5 * value3))))
                     ElseIf SolveForFifth Then
-                        Result = CStr(value2 * (1 - (value3 / ((value1 * value4) - 1) / value3)))
+                        Result = CStr((value3 / (value4 * (1 - value1 / value2)) - 1) / value3)
                     End If
                 Case 165
                     If SolveForFirst Then
@@ -323,7 +323,7 @@ Partial Module FormulaSolver
                         ' Result unchanged.
                         message = ResourceStrings.GetString(634804408)
                     ElseIf SolveForFourth Then
-                        Result = CStr(value2 * (1 - value3 / value1 - 1) / value3)
+                        Result = CStr((value3 / (1 - value1 / value2) - 1) / value3)
                     End If
                 Case 166
                     If SolveForFirst Then
@@ -386,9 +386,9 @@ Partial Module FormulaSolver
                     ElseIf SolveForThird Then
                         Result = CStr(value2 / (value1 * (1 - (-value4 * value5))))
                     ElseIf SolveForFourth Then
-                        Result = CStr(value2 / (value1 * value3 - 1) / value5)
+                        Result = CStr((value2 / (value1 * value3) - 1) / value5)
                     ElseIf SolveForFifth Then
-                        Result = CStr(value2 / (value1 * value3 - 1) / value4)
+                        Result = CStr((value2 / (value1 * value3) - 1) / value4)
                     End If
                 Case 172
                     If SolveForFirst Then
@@ -399,11 +399,11 @@ Partial Module FormulaSolver
                     ElseIf SolveForSecond Then
                         Result = CStr(value1 / (value3 - value4 / value5))
                     ElseIf SolveForThird Then
-                        Result = CStr(value1 / value2 * (value5 - (-value4)))
+                        Result = CStr(value1 / value2 + value4 / value5)
                     ElseIf SolveForFourth Then
-                        Result = CStr(-(value1 / value2 * (value5 - (-value3))))
+                        Result = CStr((value3 - value1 / value2) * value5)
                     ElseIf SolveForFifth Then
-                        Result = CStr(value2 * (value3 - value4 / value1))
+                        Result = CStr(value4 / (value3 - value1 / value2))
                     End If
             End Select
         End With
