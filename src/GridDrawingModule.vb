@@ -318,11 +318,14 @@ Module GridDrawingModule
         Dim nombreDestino, nombreSalida As String
         Dim destinoX As Integer, origenX As Integer, destinoY As Integer, origenY As Integer
         Try
+            Using lienzo As Graphics = WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics()
             With WindowsApplication4.MainForm.DefInstance.grddata
-                ' origenX and origenY are not reset per row. If a row has no source cells, or its
-                ' control is not found, that row's lines start from the previous row's centre.
-                ' Before any centre is found they start from (0, 0).
+                ' origenX and origenY are reset per row. A row with no source cells, or whose
+                ' source control is not found, draws its lines from (0, 0), never from another
+                ' row's centre.
                 For fila = 0 To .Rows.Count - 1
+                    origenX = 0
+                    origenY = 0
                     If Not IsNothing(.Rows(fila).Cells(ResourceStrings.GetString(634675257)).Value) And Not IsNothing(.Rows(fila).Cells(ResourceStrings.GetString(634675229)).Value) Then
                         origen = .Rows(fila).Cells(ResourceStrings.GetString(634675257)).Value.ToString
                         destino = .Rows(fila).Cells(ResourceStrings.GetString(634675229)).Value.ToString
@@ -352,16 +355,16 @@ Module GridDrawingModule
                                 ' Green means a numeric value above zero. Zero, negative, empty
                                 ' and non-numeric values all give black.
                                 If CDbl(.Rows(fila).Cells(ResourceStrings.GetString(634678339)).Value) > 0 Then
-                                    WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawLine(Pens.Green, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
+                                    lienzo.DrawLine(Pens.Green, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
                                 Else
-                                    WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
+                                    lienzo.DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
                                 End If
                             Else
-                                WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
+                                lienzo.DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
                             End If
                         End If
                     End If
-                    If Not IsNothing(.Rows(fila).Cells(ResourceStrings.GetString(634771861)).Value) And Not .Rows(fila).Cells(ResourceStrings.GetString(634771861)).ReadOnly Then
+                    If Not IsNothing(.Rows(fila).Cells(ResourceStrings.GetString(634675403)).Value) And Not .Rows(fila).Cells(ResourceStrings.GetString(634675403)).ReadOnly Then
                         nombreDestino = CStr(.Rows(fila).Cells(ResourceStrings.GetString(634675403)).Value)
                         controles = FindControlsInTab(nombreDestino, ResourceStrings.GetString(634675672))
                         If controles.Length > 0 Then
@@ -371,12 +374,12 @@ Module GridDrawingModule
                             destinoY = CInt(destinoY + controles(0).Height / 2)
                             If IsNumeric(.Rows(fila).Cells(ResourceStrings.GetString(634678307)).Value) Then
                                 If CDbl(.Rows(fila).Cells(ResourceStrings.GetString(634678307)).Value) > 0 Then
-                                    WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawLine(Pens.Green, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
+                                    lienzo.DrawLine(Pens.Green, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
                                 Else
-                                    WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
+                                    lienzo.DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
                                 End If
                             Else
-                                WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
+                                lienzo.DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
                             End If
                         End If
                     End If
@@ -390,12 +393,12 @@ Module GridDrawingModule
                             destinoY = CInt(destinoY + controles(0).Height / 2)
                             If IsNumeric(.Rows(fila).Cells(ResourceStrings.GetString(634678275)).Value) Then
                                 If CDbl(.Rows(fila).Cells(ResourceStrings.GetString(634678275)).Value) > 0 Then
-                                    WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawLine(Pens.Green, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
+                                    lienzo.DrawLine(Pens.Green, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
                                 Else
-                                    WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
+                                    lienzo.DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
                                 End If
                             Else
-                                WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
+                                lienzo.DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
                             End If
                         End If
                     End If
@@ -411,17 +414,18 @@ Module GridDrawingModule
                             destinoY = CInt(destinoY + controles(0).Height / 2)
                             If IsNumeric(.Rows(fila).Cells(ResourceStrings.GetString(634678497)).Value) Then
                                 If CDbl(.Rows(fila).Cells(ResourceStrings.GetString(634678497)).Value) > 0 Then
-                                    WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawLine(Pens.Green, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
+                                    lienzo.DrawLine(Pens.Green, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
                                 Else
-                                    WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
+                                    lienzo.DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
                                 End If
                             Else
-                                WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
+                                lienzo.DrawLine(Pens.Black, CSng(origenX), CSng(origenY), CSng(destinoX), CSng(destinoY))
                             End If
                         End If
                     End If
                 Next
             End With
+            End Using
             ' Stored shapes are drawn after all connection lines, so they lie on top. The call is
             ' inside the Try, so an exception in the row loop skips them too, and the empty Catch
             ' discards every error with no message.
@@ -756,14 +760,15 @@ Module GridDrawingModule
         Dim lapiz, lapizMarco, lapizForma, lapizSeleccion As Pen
         Select Case contenedor.ToLower
             Case ResourceStrings.GetString(634675672)
+                Using lienzo As Graphics = WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics()
                 For Each linea In LineRecords
                     ' RemoveEmptyEntries drops empty fields, so one empty field shifts every later
                     ' field down by one index. Fields read: 0 shape kind, 1 colour name, 3 pen
                     ' width, 4–7 coordinates, 8 dash code, 9 start cap code, 10 end cap code.
                     ' Field 2 is not read.
                     partes = linea.Split(FieldSeparators, StringSplitOptions.RemoveEmptyEntries)
-                    ' Records with 6 or fewer fields are skipped without drawing.
-                    If partes.Length > 6 Then
+                    ' Records with 10 or fewer fields are skipped without drawing.
+                    If partes.Length > 10 Then
                         ' Color.FromName returns a colour with every ARGB component zero for an
                         ' unknown name, which draws nothing visible. CSng parses with the current
                         ' culture, so decimal separators in stored numbers must match it.
@@ -807,14 +812,15 @@ Module GridDrawingModule
                         ' nothing.
                         Select Case partes(0).ToLower
                             Case ResourceStrings.GetString(634696346)
-                                WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawLine(lapiz, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
+                                lienzo.DrawLine(lapiz, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
                             Case ResourceStrings.GetString(634777339)
                                 ' For rectangles and ellipses, fields 6 and 7 are width and
                                 ' height. For lines they are the end point.
-                                WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawRectangle(lapiz, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
+                                lienzo.DrawRectangle(lapiz, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
                             Case ResourceStrings.GetString(634696584)
-                                WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawEllipse(lapiz, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
+                                lienzo.DrawEllipse(lapiz, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
                         End Select
+                        lapiz.Dispose()
                     End If
                 Next
                 ' The stored rectangle is drawn only when exactly one such record exists; with
@@ -825,16 +831,19 @@ Module GridDrawingModule
                         partes = linea.Split(FieldSeparators, StringSplitOptions.RemoveEmptyEntries)
                         If partes.Length > 6 Then
                             lapizMarco = New Pen(Color.FromName(partes(1)), CSng(partes(3)))
-                            WindowsApplication4.MainForm.DefInstance.Splitprosim.Panel2.CreateGraphics().DrawRectangle(lapizMarco, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
+                            lienzo.DrawRectangle(lapizMarco, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
+                            lapizMarco.Dispose()
                         End If
                     Next
                 End If
+                End Using
             ' Draws DrawingModule's shape lists on the surface from GetMenuSeparatorOne, using the
             ' same field layout and rules as the panel case.
             Case ResourceStrings.GetString(634680979)
+                Using lienzo As Graphics = WindowsApplication4.MainForm.DefInstance.GetMenuSeparatorOne().CreateGraphics()
                 For Each linea In DrawingModule._activeShapeData
                     partes = linea.Split(FieldSeparators, StringSplitOptions.RemoveEmptyEntries)
-                    If partes.Length > 6 Then
+                    If partes.Length > 10 Then
                         lapizForma = New Pen(Color.FromName(partes(1)), CSng(partes(3)))
                         Select Case CInt(partes(8))
                             Case 0
@@ -867,12 +876,13 @@ Module GridDrawingModule
                         lapizForma.Width = SettingsModule.GetSettings().linewidthprosim
                         Select Case partes(0).ToLower
                             Case ResourceStrings.GetString(634696346)
-                                WindowsApplication4.MainForm.DefInstance.GetMenuSeparatorOne().CreateGraphics().DrawLine(lapizForma, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
+                                lienzo.DrawLine(lapizForma, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
                             Case ResourceStrings.GetString(634777339)
-                                WindowsApplication4.MainForm.DefInstance.GetMenuSeparatorOne().CreateGraphics().DrawRectangle(lapizForma, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
+                                lienzo.DrawRectangle(lapizForma, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
                             Case ResourceStrings.GetString(634696584)
-                                WindowsApplication4.MainForm.DefInstance.GetMenuSeparatorOne().CreateGraphics().DrawEllipse(lapizForma, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
+                                lienzo.DrawEllipse(lapizForma, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
                         End Select
+                        lapizForma.Dispose()
                     End If
                 Next
                 If DrawingModule._pendingSelections.Count = 1 Then
@@ -880,10 +890,12 @@ Module GridDrawingModule
                         partes = linea.Split(FieldSeparators, StringSplitOptions.RemoveEmptyEntries)
                         If partes.Length > 6 Then
                             lapizSeleccion = New Pen(Color.FromName(partes(1)), CSng(partes(3)))
-                            WindowsApplication4.MainForm.DefInstance.GetMenuSeparatorOne().CreateGraphics().DrawRectangle(lapizSeleccion, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
+                            lienzo.DrawRectangle(lapizSeleccion, CSng(partes(4)), CSng(partes(5)), CSng(partes(6)), CSng(partes(7)))
+                            lapizSeleccion.Dispose()
                         End If
                     Next
                 End If
+                End Using
         End Select
     End Sub
 End Module
