@@ -150,6 +150,7 @@ Module LabelEventHandlers
                 End If
                 If StartWidth - dx < 10 Then
                     lbl.Width = 10
+                    lbl.Left = StartLeft + StartWidth - 10
                     IsEditMode = True
                 Else
                     ' When the left edge would go past the parent, it is pinned at 0 and the width
@@ -165,7 +166,7 @@ Module LabelEventHandlers
             End If
         ElseIf (IsInTopHandle(sender, CurrentMousePoint) And Not IsMouseDown Or IsTopHit) And IsEditMode And Not IsOverBody Then       ' if top, resize from top
             MainForm.DefInstance.Cursor = Cursors.SizeNS
-            If IsSnapEnabled Then
+            If IsMouseDown Then
                 RequestFocusOnce(lbl)
                 Dim dy As Single = screenPoint.Y - AnchorPoint.Y
                 If StartHeight - dy < 10 Then    ' stop resizing if it's getting too small
@@ -293,7 +294,8 @@ Module LabelEventHandlers
                 End If
                 If StartWidth - dx < 10 Then
                     lbl.Width = 10
-                    IsPanelCollapsed = True
+                    lbl.Left = StartLeft + StartWidth - 10
+                    IsEditMode = True
                 Else
                     If StartLeft + dx < 0 Then
                         lbl.Left = 0
@@ -311,6 +313,7 @@ Module LabelEventHandlers
                 Dim dx As Single = screenPoint.X - AnchorPoint.X
                 If StartWidth - dx < 10 Then
                     lbl.Width = 10
+                    lbl.Left = StartLeft + StartWidth - 10
                     IsEditMode = True
                 Else
                     If StartLeft + dx < 0 Then
@@ -552,7 +555,11 @@ Module LabelEventHandlers
             e.Graphics.DrawRectangle(whiteinside, BR)
             e.Graphics.DrawRectangle(whiteinside, BL)
             e.Graphics.DrawRectangle(whiteinside, vmiddleleft)
+            whiteinside.Dispose()
+            whiteoutside.Dispose()
         End If
+        borderinside.Dispose()
+        borderoutside.Dispose()
     End Sub
 
     Public Sub ResetCursor(ByVal sender As Object, ByVal e As System.EventArgs)
