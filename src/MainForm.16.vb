@@ -289,7 +289,7 @@ IgnorMath:
                 Case ResourceStrings.caq(634709237)
                     iValue(i + 1) = iValue(i)
                 Case ResourceStrings.caq(634714501), ResourceStrings.caq(634702701)
-                    iValue(i + 1) = iValue(i) * (10 ^ iValue(i + 1))
+                    iValue(i + 1) = iValue(i)
                 Case ResourceStrings.caq(634772495)
                     iValue(i + 1) = iValue(i) * iValue(i + 1)
                 Case ResourceStrings.caq(634706147)
@@ -366,16 +366,16 @@ IgnorMath:
                                 If Not InverseLabel.Visible Then
                                     stt = Cos(iValue(i + 1))
                                 Else
-                                    ' Adding 1.5708 to the arcsine form gives arccos, so x = 0
-                                    ' gives 1.5708.
-                                    stt = Atan(-iValue(i + 1) / (-iValue(i + 1) * iValue(i + 1) + 1) ^ 0.5) + 1.5708
+                                    ' Adding half of pi to the arcsine form gives arccos, so x = 0
+                                    ' gives half of pi.
+                                    stt = Atan(-iValue(i + 1) / (-iValue(i + 1) * iValue(i + 1) + 1) ^ 0.5) + PI / 2
                                 End If
                             ElseIf DegreeLabel.Visible And CosButton.Text = ResourceStrings.caq(634714333) Then
                                 If Not InverseLabel.Visible Then
                                     lyl = iValue(i + 1) * FormulaSolver.Pi / 180
                                     stt = Cos(lyl)
                                 Else
-                                    lyl = Atan(-iValue(i + 1) / (-iValue(i + 1) * iValue(i + 1) + 1) ^ 0.5) + 1.5708
+                                    lyl = Atan(-iValue(i + 1) / (-iValue(i + 1) * iValue(i + 1) + 1) ^ 0.5) + FormulaSolver.Pi / 2
                                     stt = lyl * 180 / FormulaSolver.Pi
                                 End If
                             End If
