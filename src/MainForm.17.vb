@@ -167,15 +167,15 @@ Partial Public Class MainForm
         ' it at 5, and since the counters only grow here, later new valves do not get 4 again.
         Select Case snamecreate.ToLower
             Case "valve"
-                _intDqa += 1 + icountnumber
+                _intDqa = Math.Max(_intDqa, icountnumber + 1)
             Case "ejector"
-                PipeCount += 1 + icountnumber
+                PipeCount = Math.Max(PipeCount, icountnumber + 1)
             Case "control"
-                NodeCount += 1 + icountnumber
+                NodeCount = Math.Max(NodeCount, icountnumber + 1)
             Case "selectc"
-                ValveCount += 1 + icountnumber
+                ValveCount = Math.Max(ValveCount, icountnumber + 1)
             Case "schedule"
-                PumpCount += 1 + icountnumber
+                PumpCount = Math.Max(PumpCount, icountnumber + 1)
         End Select
 
 
@@ -202,11 +202,8 @@ Partial Public Class MainForm
         '' Neu nhu keyboard nhan phim CTRL thi pic luc nay se trong trang thai Copy 
         '' Neu nhu thà chuọt bên trong pic có hình thi trong pic dó cung có một hình trungf nhu nó
 
-        If e.KeyState <> 8 Then
-            ' The button is already released at drop, so a KeyState of 8 means only Ctrl was held.
-            ' Any other state clears this picture's image.
-            sender.image() = Nothing
-        End If
+        ' The dropped bitmap is shown in this picture whether it was copied or moved.
+        sender.image() = e.Data.GetData(DataFormats.Bitmap)
     End Sub
 
     Private Sub OnPictureMouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
@@ -314,6 +311,7 @@ Partial Public Class MainForm
 
                 If (TileCount - diffwidth) < 10 Then
                     txt.Width = 10
+                    txt.Left = ScanCount + TileCount - 10
                     IsPanelCollapsed = True
                 ElseIf ScanCount + diffwidth < 0 Then
                     txt.Left = 0
@@ -478,6 +476,7 @@ Partial Public Class MainForm
                 If (TileCount - diffwidth) < 10 Then
 
                     txt.Width = 10
+                    txt.Left = ScanCount + TileCount - 10
                     IsPanelCollapsed = True
                 ElseIf ScanCount + diffwidth < 0 Then
                     txt.Left = 0
@@ -500,6 +499,7 @@ Partial Public Class MainForm
                 If TileCount - diffwidth < 10 Then
 
                     txt.Width = 10
+                    txt.Left = ScanCount + TileCount - 10
                     IsPanelCollapsed = True
 
                 ElseIf ScanCount + diffwidth < 0 Then
