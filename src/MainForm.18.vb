@@ -241,7 +241,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub ShowRowTooltip(ByVal e As Object, ByVal z As System.EventArgs)
-        Dim showtool As New ToolTip
+        Static showtool As New ToolTip
         Dim looptp As Integer
         Dim thisacontrol As Control()
         Dim strtext As String = String.Empty
@@ -285,7 +285,7 @@ Partial Public Class MainForm
 
             End With
 
-            ' A new ToolTip is created on every call. If no control carried the name,
+            ' One ToolTip is reused across calls. If no control carried the name,
             ' thisacontrol(0) throws before any text is shown.
             With showtool
                 .ShowAlways = True
@@ -331,12 +331,13 @@ Partial Public Class MainForm
                     GridDrawingModule.ZoomFactor = GridDrawingModule.ZoomFactor - 60
                 ElseIf GridDrawingModule.ZoomFactor = 60 Then
                     GridDrawingModule.ScrollOffset = DateAndTime.Hour(TimeOfDay) + 1
-                    GridDrawingModule.ZoomFactor = DateAndTime.Minute(TimeOfDay)
+                    GridDrawingModule.ZoomFactor = 0
                 End If
             Else
-                ' Longer runs add whole hours. At 10:45 with 120 minutes the end time is 12:45.
-                GridDrawingModule.ScrollOffset = DateAndTime.Hour(TimeOfDay) + Int(GridDrawingModule.SelectedRowIndex)
-                GridDrawingModule.ZoomFactor = DateAndTime.Minute(TimeOfDay) + Int((GridDrawingModule.SelectedRowIndex - Int(GridDrawingModule.SelectedRowIndex)) * 60)
+                ' Longer runs also carry the minutes past 60 into the hour. At 10:45 with 90
+                ' minutes the end time is 12:15.
+                GridDrawingModule.ScrollOffset = DateAndTime.Hour(TimeOfDay) + Int((DateAndTime.Minute(TimeOfDay) + CDbl(toolStripTextBox1ProcessTime.Text.ToString)) / 60)
+                GridDrawingModule.ZoomFactor = (DateAndTime.Minute(TimeOfDay) + CDbl(toolStripTextBox1ProcessTime.Text.ToString)) Mod 60
             End If
             ' The planned end keeps the current second.
             GridDrawingModule.GridDepth = DateAndTime.Second(TimeOfDay)
