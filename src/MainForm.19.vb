@@ -107,14 +107,14 @@ Partial Public Class MainForm
                             ikstart = 0
                         End If
                         If IsNumeric(data.Rows(ibreak).Cells("griddemand").Value) Then
-                            ikstart = CType(data.Rows(ibreak).Cells("griddemand").Value, Double)
+                            idpos = CType(data.Rows(ibreak).Cells("griddemand").Value, Double)
                         Else
-                            ikstart = 0
+                            idpos = 0
                         End If
 
                         ' This result does not feed the demand update below unless gridupto in
                         ' the subprop row is at least as large as it.
-                        iupos = 100.0 * (ikstart / ikstart)
+                        iupos = 100.0 * (idpos / ikstart)
 
                         If IsNumeric(data.Rows(ibreak).Cells("gridupto").Value) Then
                             idpos = CType(data.Rows(ibreak).Cells("gridupto").Value, Double)
@@ -370,7 +370,7 @@ Partial Public Class MainForm
 
     Private Sub BeginDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         _isDragging = True
-        _dragStartLocation = sender.Location(New Point(e.X, e.Y))
+        _dragStartLocation = sender.PointToScreen(New Point(e.X, e.Y))
     End Sub
 
     Public Sub editlabel_MouseMove(ByVal sender As Object, _
@@ -451,6 +451,7 @@ Partial Public Class MainForm
             GridDrawingModule.GridFont = fnt.Font
             GridDrawingModule.HighlightColor = fnt.Color
         End If
+        fnt.Dispose()
 
     End Sub
 
