@@ -81,7 +81,11 @@ Partial Public Class MainForm
             e.Graphics.DrawRectangle(myWhitePen, rectBottomLeft)
             e.Graphics.DrawRectangle(myWhitePen, rectMidBottom)
             e.Graphics.DrawRectangle(myWhitePen, rectBottomRight)
+            myWhitePen.Dispose()
+            myWhitePenthick.Dispose()
         End If
+        myPen.Dispose()
+        myPenthick.Dispose()
     End Sub
 
     ''' <summary>
@@ -256,7 +260,8 @@ Partial Public Class MainForm
         ofd.RestoreDirectory = True
         If ofd.ShowDialog() = DialogResult.OK Then
             Try
-                Dim srslt As StreamReader = New StreamReader(ofd.OpenFile)
+                fs = ofd.OpenFile()
+                Dim srslt As StreamReader = New StreamReader(fs)
                 If Not IsNothing(srslt) Then
                     savedstr = srslt.ReadLine()
                     Do While (Not savedstr Is Nothing)
@@ -479,6 +484,7 @@ Partial Public Class MainForm
 
         ' Make a new printdocument.
         Dim prind As New System.Drawing.Printing.PrintDocument
+        AddHandler prind.PrintPage, AddressOf DrawPrintSample
 
         ' Print it.
         prind.Print()
