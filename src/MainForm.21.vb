@@ -328,7 +328,9 @@ Partial Public Class MainForm
 
             ' The panel is refreshed, wiped to white and its connections drawn again with no
             ' paint arguments.
-            Me.Splitprosim.CreateGraphics().Clear(Color.White)
+            Using g As Graphics = Me.Splitprosim.CreateGraphics()
+                g.Clear(Color.White)
+            End Using
             GridDrawingModule.DrawGridConnections(sender, diproi)
         Catch ex As Exception
             MsgBox("" & ex.Message.ToString)
@@ -449,7 +451,9 @@ Partial Public Class MainForm
             ' nothing is stored, so the next paint removes it.
             If GridDrawingModule.IsDrawingEnabled And GridDrawingModule.LineCounter = 1 Then
                 Splitprosim.Panel2.Refresh()
-                Splitprosim.Panel2.CreateGraphics().DrawLine(Pens.Black, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, CSng(e.X), CSng(e.Y))
+                Using g As Graphics = Splitprosim.Panel2.CreateGraphics()
+                    g.DrawLine(Pens.Black, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, CSng(e.X), CSng(e.Y))
+                End Using
             End If
             If GridDrawingModule.IsDirty And GridDrawingModule.LineCounter = 1 Then
                 Splitprosim.Panel2.Refresh()
@@ -457,17 +461,23 @@ Partial Public Class MainForm
                 al = CSng(Math.Abs(CDbl(GridDrawingModule.OffsetX.ToString) - e.Y))
                 ' Here fort and al hold width and height, the reverse of their roles in the
                 ' click handler; the values passed are the same.
-                Splitprosim.Panel2.CreateGraphics().DrawRectangle(Pens.Black, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, fort, al)
+                Using g As Graphics = Splitprosim.Panel2.CreateGraphics()
+                    g.DrawRectangle(Pens.Black, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, fort, al)
+                End Using
             End If
             If GridDrawingModule.IsLoading And GridDrawingModule.LineCounter = 1 Then
                 Splitprosim.Panel2.Refresh()
                 fort = Math.Abs(GridDrawingModule.PenWidthScale - e.X)
                 al = CSng(Math.Abs(CDbl(GridDrawingModule.OffsetX.ToString) - e.Y))
-                Splitprosim.Panel2.CreateGraphics().DrawEllipse(Pens.Black, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, fort, al)
+                Using g As Graphics = Splitprosim.Panel2.CreateGraphics()
+                    g.DrawEllipse(Pens.Black, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, fort, al)
+                End Using
             End If
             If GridDrawingModule.IsReadOnlyMode And GridDrawingModule.LineCounter = 1 Then
                 Splitprosim.Panel2.Refresh()
-                Splitprosim.Panel2.CreateGraphics().DrawLine(Pens.Black, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, CSng(e.X), CSng(e.Y))
+                Using g As Graphics = Splitprosim.Panel2.CreateGraphics()
+                    g.DrawLine(Pens.Black, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, CSng(e.X), CSng(e.Y))
+                End Using
             End If
             ' The free-hand preview refreshes the whole form, not only Panel2, and draws in
             ' red.
@@ -475,7 +485,9 @@ Partial Public Class MainForm
                 Me.Refresh()
                 fort = Math.Abs(GridDrawingModule.PenWidthScale - e.X)
                 al = CSng(Math.Abs(CDbl(GridDrawingModule.OffsetX.ToString) - e.Y))
-                Splitprosim.Panel2.CreateGraphics().DrawRectangle(Pens.Red, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, fort, al)
+                Using g As Graphics = Splitprosim.Panel2.CreateGraphics()
+                    g.DrawRectangle(Pens.Red, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, fort, al)
+                End Using
             End If
             ' Connections are redrawn on every mouse move, whether a mode is armed or not.
             GridDrawingModule.DrawGridConnections(sender, diproi)
@@ -503,7 +515,9 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub OnPanel2Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         Try
-            Splitprosim.Panel2.CreateGraphics().Clear(Color.White)
+            Using g As Graphics = Splitprosim.Panel2.CreateGraphics()
+                g.Clear(Color.White)
+            End Using
             GridDrawingModule.DrawGridConnections(sender, e)
             GridDrawingModule.IsRedrawNeeded = False
         Catch ex As Exception
