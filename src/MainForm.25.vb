@@ -96,7 +96,9 @@ Partial Public Class MainForm
                         DrawingModule._isDragging = False
                         DrawingModule._isSelecting = False
                         GridDrawingModule.DrawStoredShapes(ResourceStrings.caq(634680979))
-                        GetMenuSeparatorOne().CreateGraphics().Clear(Color.White)
+                        Using separatorGraphics As Graphics = GetMenuSeparatorOne().CreateGraphics()
+                            separatorGraphics.Clear(Color.White)
+                        End Using
                         DrawingModule._pendingSelections.Clear()
 
                     Case ResourceStrings.caq(634675672)
@@ -106,7 +108,9 @@ Partial Public Class MainForm
                         GridDrawingModule.IsDrawingEnabled = False
                         GridDrawingModule.IsLoading = False
                         GridDrawingModule.IsDirty = False
-                        Splitprosim.Panel2.CreateGraphics().Clear(Color.White)
+                        Using panelGraphics As Graphics = Splitprosim.Panel2.CreateGraphics()
+                            panelGraphics.Clear(Color.White)
+                        End Using
                         GridDrawingModule.DrawGridConnections(sender, paintArgs)
                 End Select
 
@@ -313,7 +317,7 @@ Partial Public Class MainForm
                     Next
 
                     unitText = cmb_unitslist1.Text
-                    _sqlText = ResourceStrings.caq(634777646) & unitText & ResourceStrings.caq(634777824)
+                    _sqlText = ResourceStrings.caq(634777646) & EscapeSqlText(unitText) & ResourceStrings.caq(634777824)
 
                     FormulaSolver.OpenConnection()
                     FormulaSolver.Command = FormulaSolver.CreateCommand(_sqlText)
@@ -331,7 +335,7 @@ Partial Public Class MainForm
                     listText = cmb_unitslist1.Text
                     FormulaSolver.ApplyFormState(7)
 
-                    _sqlText = ResourceStrings.caq(634777646) & listText & ResourceStrings.caq(634777806) _
+                    _sqlText = ResourceStrings.caq(634777646) & EscapeSqlText(listText) & ResourceStrings.caq(634777806) _
                     & FormulaSolver.QueryResult & ResourceStrings.caq(634777716)
 
                     FormulaSolver.Command = FormulaSolver.CreateCommand(_sqlText)
@@ -383,7 +387,7 @@ Partial Public Class MainForm
             _textN = cmb_unitslist1.Text.ToUpper
 
             'setup the sql query
-            strsql = ResourceStrings.caq(634778575) & cmd_unitsgroupadd.Text & ResourceStrings.caq(634778509) & 0
+            strsql = ResourceStrings.caq(634778575) & EscapeSqlText(cmd_unitsgroupadd.Text) & ResourceStrings.caq(634778509) & 0
 
             'setup SQL command
             FormulaSolver.Command = FormulaSolver.CreateCommand(strsql)
@@ -423,7 +427,7 @@ Partial Public Class MainForm
                     FormulaSolver.DbReader.Close()
 
                     strsql = ResourceStrings.caq(634778171) & usrrowcount & ResourceStrings.caq(634778356) _
-                    & cmd_unitsgroupadd.Text & ResourceStrings.caq(634778337) & -1 _
+                    & EscapeSqlText(cmd_unitsgroupadd.Text) & ResourceStrings.caq(634778337) & -1 _
                     & ResourceStrings.caq(634709810)
 
                     'setup SQL command
@@ -487,7 +491,7 @@ Partial Public Class MainForm
                     'delete the data from the joined data table IDX =0 in order to preserve the unit names
 
                     strsql = ResourceStrings.caq(634780935) & 0 & ResourceStrings.caq(634781136) _
-                    & cmd_unitsgroupadd.Text & ResourceStrings.caq(634777824)
+                    & EscapeSqlText(cmd_unitsgroupadd.Text) & ResourceStrings.caq(634777824)
 
                     'setup command variable
                     FormulaSolver.Command = FormulaSolver.CreateCommand(strsql)
@@ -607,7 +611,7 @@ Partial Public Class MainForm
             _textN = cmb_unitslist1.Text.ToUpper
 
             'get the group idx
-            strsql = ResourceStrings.caq(634778575) & cmd_unitsgroupadd.Text & ResourceStrings.caq(634777824)
+            strsql = ResourceStrings.caq(634778575) & EscapeSqlText(cmd_unitsgroupadd.Text) & ResourceStrings.caq(634777824)
             FormulaSolver.Command = FormulaSolver.CreateCommand(strsql)
             FormulaSolver.DbReader = FormulaSolver.Command.ExecuteReader
 
@@ -622,7 +626,7 @@ Partial Public Class MainForm
             FormulaSolver.DbReader.Close()
 
             'check if the unit already exists
-            strsql = ResourceStrings.caq(634780836) & cmb_unitslist1.Text & ResourceStrings.caq(634777824)
+            strsql = ResourceStrings.caq(634780836) & EscapeSqlText(cmb_unitslist1.Text) & ResourceStrings.caq(634777824)
             FormulaSolver.Command = FormulaSolver.CreateCommand(strsql)
             FormulaSolver.DbReader = FormulaSolver.Command.ExecuteReader
 
@@ -639,7 +643,7 @@ Partial Public Class MainForm
                 Case False
                     'update the existing unit
                     strsql = ResourceStrings.caq(634781444) & usrrowcount & ResourceStrings.caq(634781648) _
-                    & txt_unitvalue.Text & ResourceStrings.caq(634781624) & cmb_unitslist1.Text.ToUpper _
+                    & EscapeSqlText(txt_unitvalue.Text) & ResourceStrings.caq(634781624) & EscapeSqlText(cmb_unitslist1.Text.ToUpper) _
                     & ResourceStrings.caq(634777824)
 
                     FormulaSolver.Command = FormulaSolver.CreateCommand(strsql)
@@ -648,7 +652,7 @@ Partial Public Class MainForm
                 Case usrautocontrol
                     'add the new unit
                     strsql = ResourceStrings.caq(634781528) & usrrowcount & ResourceStrings.caq(634778356) _
-                    & cmb_unitslist1.Text & ResourceStrings.caq(634778356) & txt_unitvalue.Text _
+                    & EscapeSqlText(cmb_unitslist1.Text) & ResourceStrings.caq(634778356) & EscapeSqlText(txt_unitvalue.Text) _
                     & ResourceStrings.caq(634778337) & -1 & ResourceStrings.caq(634709810)
 
                     FormulaSolver.Command = FormulaSolver.CreateCommand(strsql)
@@ -666,7 +670,7 @@ Partial Public Class MainForm
             MsgBox(ResourceStrings.caq(634777782) & ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)
 
         Finally
-
+            FormulaSolver.Connection2.Close()
         End Try
 
     End Sub
@@ -704,7 +708,7 @@ Partial Public Class MainForm
                     'delete the data from the joined data table IDX =0 in order to preserve the unit names
 
                     strsql = ResourceStrings.caq(634781248) & 0 & ResourceStrings.caq(634781624) _
-                    & cmb_unitslist1.Text & ResourceStrings.caq(634777824)
+                    & EscapeSqlText(cmb_unitslist1.Text) & ResourceStrings.caq(634777824)
 
                     'setup command variable
                     FormulaSolver.Command = FormulaSolver.CreateCommand(strsql)
@@ -745,5 +749,10 @@ Partial Public Class MainForm
         End Try
 
     End Sub
+
+    Private Function EscapeSqlText(ByVal value As String) As String
+        If value Is Nothing Then Return value
+        Return value.Replace("'", "''")
+    End Function
 
 End Class
