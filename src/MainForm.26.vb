@@ -146,11 +146,12 @@ Partial Public Class MainForm
                     Case False
                         addnewunitrowsrequired = True
                     Case True
-                        ' Only the last row read decides between update and insert, because each
-                        ' row overwrites the flag.
+                        ' A row matching the group id decides an update, and reading stops there.
+                        ' Otherwise a new unit row is inserted.
                         While FormulaSolver.DbReader.Read
                             If unitgroupid = CInt(FormulaSolver.DbReader(0)) Then
                                 addnewunitrowsrequired = False
+                                Exit While
                             Else
                                 addnewunitrowsrequired = True
                             End If
@@ -294,6 +295,8 @@ Partial Public Class MainForm
         Catch ex As Exception
             MsgBox(ResourceStrings.caq(634777782) + ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)
         Finally
+            If FormulaSolver.DbReader IsNot Nothing AndAlso Not FormulaSolver.DbReader.IsClosed Then FormulaSolver.DbReader.Close()
+            FormulaSolver.CloseConnection()
         End Try
     End Sub
     Private Sub ReloadUnitLists(ByVal unitid As Integer)
@@ -422,6 +425,8 @@ Partial Public Class MainForm
 
         Catch ex As Exception
             MsgBox(ResourceStrings.caq(634780656) + ex.Message, MsgBoxStyle.Critical, ResourceStrings.caq(634780278))
+        Finally
+            If privatekey IsNot Nothing Then privatekey.Close()
         End Try
 
     End Sub
