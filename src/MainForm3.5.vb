@@ -34,14 +34,20 @@ Partial Friend NotInheritable Class MainForm3
         Select Case f
             Case 47
                 'slash (i.e.  "/" )
+                f = 0
             Case 32 To 44
+                f = 0
             Case 58 To 62
+                f = 0
             Case 64 To 68
+                f = 0
             Case 70 To 100
+                f = 0
             Case 102 To 126
+                f = 0
         End Select
-        ' Only a key with character code 0 is discarded; every other key, whichever branch above
-        ' it matches, still reaches the field.
+        ' A key matched by any branch above is set to character code 0 and discarded; every
+        ' other key still reaches the field.
         If f = 0 Then e.Handled = True
     End Sub
 
