@@ -203,11 +203,17 @@ ManejoErrores:
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Select Case KeyAscii
             Case 47
+                KeyAscii = 0
             Case 32 To 44
+                KeyAscii = 0
             Case 58 To 62
+                KeyAscii = 0
             Case 64 To 68
+                KeyAscii = 0
             Case 70 To 100
+                KeyAscii = 0
             Case 102 To 126
+                KeyAscii = 0
             Case Else
         End Select
         If KeyAscii = 0 Then
@@ -244,11 +250,17 @@ ManejoErrores:
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Select Case KeyAscii
             Case 47
+                KeyAscii = 0
             Case 32 To 44
+                KeyAscii = 0
             Case 58 To 62
+                KeyAscii = 0
             Case 64 To 68
+                KeyAscii = 0
             Case 70 To 100
+                KeyAscii = 0
             Case 102 To 126
+                KeyAscii = 0
             Case Else
         End Select
         If KeyAscii = 0 Then
