@@ -56,7 +56,7 @@ Friend NotInheritable Class MainForm4
 
 		If AmountOf(ValueInput1.Text) > 0 Then
 		temp1 = ValueInput1.Text * 0.031 + temp1
-		temp2 = ValueInput1.Text * - 0.135 + temp2
+		temp2 = ValueInput1.Text * 0.135 + temp2
 		temp3 = ValueInput1.Text * 0.037 + temp3
 		End If
 
