@@ -154,14 +154,16 @@ Partial Public Class frmGraphData
                         ' Only the first Y value is shown. An empty point gets a fixed placeholder
                         ' so later cells keep their column.
                         If (chart.Series(c).Points(xv).IsEmpty = False) Then
-                            xyes = xyes + ResourceStrings.caq(634689141) + chart.Series(c).Points(xv).YValues(0).ToString()
+                            xyes = xyes + ResourceStrings.caq(634689141) + chart.Series(c).Points(xv).YValues(0).ToString(System.Globalization.CultureInfo.InvariantCulture)
                         Else
                             xyes += ResourceStrings.caq(634696924)
                         End If
                     Next
                     xyes = xyes.Trim(" "c)
                     xyes = xyes.Trim(","c)
-                    c1 = xyes.Split(","c)
+                    ' Values are joined with a point as decimal mark so the split keeps one cell each;
+                    ' each cell then takes the user's decimal mark, the one the plot's CDbl reads.
+                    c1 = Array.ConvertAll(xyes.Split(","c), Function(cell) cell.Replace(".", System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator))
                     graphdataview.Rows.Add(c1)
                     xyes = String.Empty
                 Next
