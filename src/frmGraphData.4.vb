@@ -16,10 +16,11 @@ Partial Public Class frmGraphData
                 ' must equal the lowered item text.
                 Select Case cb_activated_is.Text.ToLower
                     Case ResourceStrings.caq(634696645)
-                        zgraphs_visibleonoff(2)
+                        zgraphs_visibleonoff(3)
                         .TitleLabel.Text = ResourceStrings.caq(634696630)
                         .CaptionLabel.Text = ResourceStrings.caq(634696602)
                         .RowLabel.Text = ResourceStrings.caq(634696593)
+                        .ColumnLabel.Text = ResourceStrings.caq(634696219)
 
                     Case ResourceStrings.caq(634696584)
                         zgraphs_visibleonoff(3)
@@ -126,6 +127,10 @@ Partial Public Class frmGraphData
                 ReloadGraphData(c, e)
             End If
 
+            If Convert.ToDouble(ScaleBox.Value) = 0 Then
+                Exit Sub
+            End If
+
             With Me
                 ' Reads the combo's own text, not the sender.
                 Select Case boxGraphOptions.Text.ToLower
@@ -137,8 +142,8 @@ Partial Public Class frmGraphData
                         Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
 
                         ' The bounds are read once. A positive step needs lower <= upper or the
-                        ' body never runs; a negative step counts down; a zero step never passes
-                        ' the limit. The Double counter adds the step each pass, so a fractional
+                        ' body never runs; a negative step counts down; a zero step ended the
+                        ' click above. The Double counter adds the step each pass, so a fractional
                         ' step can drift off exact multiples. This holds for every loop below.
                         For cx = lower_limit To upper_limit Step increment
                             ' y = |a*x^n - c|, a from AxisOffsetBox, n from DecimalPlacesBox, c
