@@ -23,9 +23,9 @@ Public Class frminfoplaylist
 
             End Select
 
-            ' Each entry appends one more column, headed by the text before its first caret, after
+            ' Each entry appends one more row, its cells taken from the text between carets, under
             ' the six columns set in the designer.
-            playlistinfoListView.Columns.Add(values(0))
+            playlistinfoListView.Items.Add(New ListViewItem(values))
 
         Next
 
