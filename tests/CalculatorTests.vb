@@ -161,6 +161,18 @@ Public Class CalculatorTests
         Assert.Equal(8.2, CDbl(main.EighthMenuItem.Text), 6)
         Assert.Equal(6.0, CDbl(main.NineteenthMenuItem.Text), 6)
         Assert.Equal(1.8, CDbl(main.FileExplorerMenuItem.Text), 6)
+        ' Under a decimal comma a fraction below one counts too: 0,5 in box 0 gives 0.041.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            f = CalculatorForm4.Instance()
+            f.Show()
+            f.AmountInput0.Text = "0,5"
+            f.CalculateButton.PerformClick()
+            Assert.Equal(0.041, CDbl(main.EighthMenuItem.Text), 6)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 
     <Fact>
@@ -267,8 +279,15 @@ Public Class CalculatorTests
     <Fact>
     Public Sub CalculatorForm9WritesZeroOnALetter()
         Dim f = CalculatorForm9.GetDefaultInstance()
+        FormulaSolver._pendingChangeFlag = False
         OnLetter(f, f.GetInput1, f.GetCalculateButton)
         Assert.Equal("0", main.FourteenthMenuItem.Text)
+        ' From the third slot (flag set) the 0 goes to the sixteenth field, not the fourteenth.
+        FormulaSolver._pendingChangeFlag = True
+        main.FourteenthMenuItem.Text = "5.94"
+        OnLetter(f, f.GetInput1, f.GetCalculateButton)
+        Assert.Equal("0", main.SixteenthMenuItem.Text)
+        Assert.Equal("5.94", main.FourteenthMenuItem.Text)
         Assert.True(f.Visible)
         f.Close()
     End Sub
