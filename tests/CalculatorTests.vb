@@ -75,6 +75,12 @@ Public Class CalculatorTests
         Assert.Equal(0.31, CDbl(main.LabelSlot18.Text), 6)
         Assert.Equal(0.95, CDbl(main.SeventeenthMenuItem.Text), 6)
         Assert.Equal(0.28, CDbl(main.LabelSlot20.Text), 6)
+        ' The second box adds to the second total too: 10 beside the 10 above gives 0.95 + 1.35.
+        f = MainForm4.GetDefInstance()
+        f.Show()
+        f.ValueInput1.Text = "10"
+        f.CalculateButton.PerformClick()
+        Assert.Equal(2.3, CDbl(main.SeventeenthMenuItem.Text), 6)
     End Sub
 
     <Fact>
