@@ -64,6 +64,8 @@ Public Class FormulaDispatchTests
     Public Sub KeyLayoutItemEightShowsFiveBoxes()
         ' Group 13, item 7: ShowKeyLayout 8, SolveFormula 83: 2 * 3 * (15 - 10).
         Assert.Equal("30", Solve(13, 7, Nothing, "2", "3", "10", "15"))
+        ' Item 23: ShowKeyLayout 24, SolveFormula 99 (12 = 3 * (4 / R) ^ 2) for R: 4 * (3 / 12) ^ (1 / 2).
+        Assert.Equal("2", Solve(13, 23, "12", Nothing, "3", "4", "2"))
     End Sub
 
     <Fact>

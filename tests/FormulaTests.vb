@@ -110,6 +110,12 @@ Public Class FormulaTests
                      TypeIn(Nothing, "2", "3")
                      Calculate()
                      Assert.Equal("6", main.EquationInput10.Text)
+                     ' Item 12: ComputeValue 172 (6 = 2 * (5 - P / 3)) for the fourth point: (5 - 6 / 2) * 3.
+                     Pick(15, 12)
+                     main.chk_POIs_4.Checked = True
+                     TypeIn("6", "2", "5", Nothing, "3")
+                     Calculate()
+                     Assert.Equal("6", main.EquationInput3.Text)
                  End Sub)
     End Sub
 
