@@ -85,11 +85,19 @@ Public Class FormulaDispatchTests
     Public Sub GroupsWithoutALayoutShowTheBoxesTheirSolverReads()
         ' Group 25, item 5: SolveUnknown 5, the mean of two values: (4 + 10) / 2.
         Assert.Equal("7", Solve(25, 5, Nothing, "4", "10"))
-        ' Group 27, item 9: ComputeSectionProperties 9, 0.5 * 3^2 * 2 and 2 * (3 * 3^2 + 3^2) / 12.
-        Assert.Equal(main.treeView1.Nodes(27).Nodes(9).Text & " + 9 | " & main.treeView1.Nodes(27).Nodes(9).Text & " + 6", Solve(27, 9, "2", "3"))
+        ' Items 13, 14, 15 and 19: F = Z sqrt(1 + R^2 / P^2) solved for R, the hypotenuse of 3 and 4,
+        ' the angle Atan(4 / 3) and the side sqrt(5^2 - 3^2).
+        Assert.Equal("4", Solve(25, 13, "5", Nothing, "3", "3"))
+        Assert.Equal("5", Solve(25, 14, Nothing, "3", "4"))
+        Assert.Equal("0.927", Solve(25, 15, Nothing, "4", "3"))
+        Assert.Equal("4", Solve(25, 19, "3", "5", Nothing))
+        ' Group 27, item 9: ComputeSectionProperties 9, 0.5 * 3^2 * 2 and 2 * (3 * 3^2 + 6^2) / 12.
+        Assert.Equal(main.treeView1.Nodes(27).Nodes(9).Text & " + 9 | " & main.treeView1.Nodes(27).Nodes(9).Text & " + 10.5", Solve(27, 9, "2", "3", "6"))
         ' Group 28, item 0: ComputeShapeGeometry 0, the ring pi * (3^2 - 2^2); one answer.
         Assert.StartsWith(ResourceStrings.caq(634889310) & " + 15.708 |", Solve(28, 0, "3", "2"))
         Assert.False(main.lab_ans_prs_101.Visible)
+        ' Item 13, the dodecagon of side 1: the circumradius 1.932 under its label.
+        Assert.EndsWith("| " & ResourceStrings.caq(634890064) & " + 1.932", Solve(28, 13, "1"))
     End Sub
 
     <Fact>

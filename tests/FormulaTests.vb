@@ -205,6 +205,12 @@ Public Class FormulaTests
                      ' F3 = f1 sin a2 + f2 sin a1 = 10 + 10, the whole answer in view.
                      Assert.Equal(ResourceStrings.caq(634888105) & " + 20", main.lbc1.Text)
                      Assert.True(main.lbc1.Visible And main.lbc1.Width >= main.lbc1.PreferredWidth)
+                     ' Problem type 2, the load from f1 = 30 over x1 = 6: -10, then the moment 10 * 36 / 12.
+                     Pick(29, 2)
+                     main.txt_f1.Text = "30" : main.txt_f2.Text = "0" : main.txt_x1.Text = "6"
+                     main.txt_f3.Text = "?"
+                     Assert.Equal(ResourceStrings.caq(634887337) & " + -10", main.lbc1.Text)
+                     Assert.Equal(ResourceStrings.caq(634887367) & " + 30", main.lab_ans_prs_81.Text)
                  End Sub)
     End Sub
 
