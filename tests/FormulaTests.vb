@@ -265,6 +265,10 @@ Public Class FormulaTests
         Next
         Click(main.calc_Operator_4)
         Assert.Equal("20", main.richcalcdisplay.Text)
+        ' A sign before a power base negates the power: -2^2 is -4.
+        main.richcalcdisplay.Text = "-2^2"
+        Click(main.calc_Operator_4)
+        Assert.Equal("-4", main.richcalcdisplay.Text)
     End Sub
 
     <Fact>
