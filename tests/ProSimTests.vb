@@ -107,6 +107,11 @@ Public Class ProSimTests
         ModalDialogs.Closing(Sub() Raise(main.grddata, "OnCellEndEdit", New DataGridViewCellEventArgs(link.ColumnIndex, 0)))
         main.grddata.Rows(0).Cells(main.colFlowIn.Index).Value = flow
         Assert.Equal(Color.FromArgb(r, g, b).ToArgb(), ColourBetweenTheItems().ToArgb())
+        ' The second input link column draws its line the same way, by its own flow.
+        main.grddata.Rows(0).Cells(main.colItemInput.Index).Value = Nothing
+        main.grddata.Rows(0).Cells(main.colItemInput1.Index).Value = "control_0"
+        main.grddata.Rows(0).Cells(main.colFlowIn1.Index).Value = flow
+        Assert.Equal(Color.FromArgb(r, g, b).ToArgb(), ColourBetweenTheItems().ToArgb())
     End Sub
 
     <Fact>
@@ -130,6 +135,12 @@ Public Class ProSimTests
         Raise(lbl, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 60, 40, 0))
         Raise(lbl, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 60, 40, 0))
         Assert.Equal(New Point(140, 230), lbl.Location)
+        ' Dragged from its top handle, it grows upwards and its bottom edge stays.
+        Dim size As Size = lbl.Size
+        Raise(lbl, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, lbl.Width \ 2, 2, 0))
+        Raise(lbl, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, lbl.Width \ 2, -18, 0))
+        Raise(lbl, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, lbl.Width \ 2, -18, 0))
+        Assert.Equal(New Rectangle(140, 210, size.Width, size.Height + 20), lbl.Bounds)
         ' Dragged far past the corner it stops at the panel's edge.
         Raise(lbl, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 20, 10, 0))
         Raise(lbl, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, -500, -500, 0))
@@ -203,6 +214,16 @@ Public Class ProSimTests
                                          End Sub)
         Assert.Empty(shown)
         Assert.Equal(New Point(90, 45), pic.Location)
+        ' A bitmap dropped on it (no key held) becomes its picture.
+        Dim dropped As New Bitmap(4, 4)
+        Raise(pic, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.Bitmap, dropped), 0, 90, 45, DragDropEffects.Move, DragDropEffects.Move))
+        Assert.Same(dropped, CType(pic, PictureBox).Image)
+        ' Further valves take the next numbers.
+        ModalDialogs.Closing(Sub()
+                                 AddComponent("valve")
+                                 AddComponent("valve")
+                             End Sub)
+        Assert.True(main.Splitprosim.Panel2.Controls.ContainsKey("valve_2"))
         main.setlayout(0)
         Assert.True(main.Splitprosim.Panel2.Width >= 300, main.Splitprosim.Panel2.Width.ToString)
     End Sub
