@@ -338,6 +338,15 @@ Public Class ProSimTests
         Application.DoEvents()
         Assert.Equal(lines.Length, IO.File.ReadAllLines(file).Length)
         IO.File.Delete(file)
+        ' A 45-minute run ends 45 minutes from now, carrying into the next hour.
+        Dim endOf = Function(d As Date) Format((d.Hour * 60 + d.Minute + 45) \ 60, "00") & ":" & Format((d.Minute + 45) Mod 60, "00")
+        Dim before As Date = Now
+        main.toolStripTextBox1ProcessTime.Text = "45"
+        ModalDialogs.Closing(Sub()
+                                 main.btnStartGo.PerformClick()
+                                 main.toolStripButton1Stop.PerformClick()
+                             End Sub)
+        Assert.Contains(main.lbendtime.Text.Substring(0, 5), {endOf(before), endOf(Now)})
     End Sub
 
     ''' <summary>Preview on the design page, on this machine with no printer, shows the sheet the stand-in printer would save, and its Close button ends it.</summary>
