@@ -218,7 +218,7 @@ Public Class MediaTests
 
         ModalDialogs.Closing(Sub() MenuItemOf(main.lstvwBurn, "MoveToBurnViewToolStripMenuItem").PerformClick())
         Dim burn As frminfoplaylist = ModalDialogs.Closing(Sub() MenuItemOf(main.lstvwBurn, "FilesizeToolStripMenuItem").PerformClick()).OfType(Of frminfoplaylist)().Single()
-        Assert.Equal("No of Records", burn.playlistinfoListView.Columns.Cast(Of ColumnHeader)().Last().Text)
+        Assert.Equal({"No of Records", "2"}, burn.playlistinfoListView.Items.Cast(Of ListViewItem)().Last().SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(i) i.Text).ToArray())
         Assert.Equal(2, main.AxWindowsMediaPlayer1.playlistCollection.getByName(MediaPlayerUtils.BurnPlaylistName).Item(0).count)
     End Sub
 
