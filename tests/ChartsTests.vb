@@ -266,6 +266,14 @@ Public Class ChartsTests
         Dim s As Series = chart.Series(data.graphdataview.Columns(1).HeaderText)
         Assert.Equal({1.0, 3.0, 5.0, 7.0}, s.Points.Select(Function(p) p.YValues(0)).ToArray())
         Assert.Equal(3.0, s.Points(3).XValue)
+        ' A zero step adds no column and returns.
+        data.ScaleBox.Value = 0
+        Run(Sub() data.ApplyButton.PerformClick())
+        Assert.Equal(2, data.graphdataview.Columns.Count)
+        ' The first function, y = |a*x^n - c|, shows a box for each of its three coefficients.
+        data.boxGraphOptions.Text = ResourceStrings.caq(634696645)
+        Raise(data.boxGraphOptions, "OnSelectedIndexChanged", EventArgs.Empty)
+        Assert.True(data.MarkerSizeBox.Visible)
     End Sub
 
     ' ---- job 8: the series menu ----
