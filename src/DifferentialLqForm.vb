@@ -1,5 +1,5 @@
 ''' <summary>
-''' The tool opener OpenToolButtonDialog (MainForm.13.vb) opens this form; the program holds nothing more of
+''' The tool opener OpenToolButtonDialog (MainForm.ToolDialogs.vb) opens this form; the program holds nothing more of
 ''' it, so it is an empty dialog.
 ''' </summary>
 Friend NotInheritable Class DifferentialLqForm

@@ -1,7 +1,7 @@
 Partial Public Class MainForm
     Inherits Form
 
-    ' Periodic table element labels named by the handlers of MainForm.24.vb / MainForm.25.vb
+    ' Periodic table element labels named by the handlers of MainForm.PeriodicTable.vb / MainForm.UnitGroups.vb
     Public WithEvents H As System.Windows.Forms.Label
     Public WithEvents Nd As System.Windows.Forms.Label
     Public WithEvents ac As System.Windows.Forms.Label
