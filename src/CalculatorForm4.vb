@@ -122,7 +122,7 @@ Hata:
         Instance().Close()
     End Sub
 	
-    Private Sub _o_o_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles AmountInput9.KeyPress
+    Private Sub AmountInput9_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles AmountInput9.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         Select Case KeyAscii
             ' Only printable ASCII codes 32 to 126 reach SendKeystroke; control keys such as
