@@ -312,7 +312,7 @@ Partial Module FormulaSolver
 
     ''' <summary>
     ''' Runs the graph toolbar handler named by v. A v matching no case does nothing. Exceptions
-    ''' from a handler are caught, and their message is passed to MediaPlayerUtils.aaw.
+    ''' from a handler are caught, and their message is passed to MediaPlayerUtils.ReportError.
     ''' </summary>
     Public Sub DispatchGraphToolButton(ByVal v As String, ByVal sender As Object, ByVal e As System.EventArgs)
         Try
@@ -339,7 +339,7 @@ Partial Module FormulaSolver
                     main.ToolStripButton2newgraph_Click(sender, e)
             End Select
         Catch ex As Exception
-            MediaPlayerUtils.aaw(ex.Message.ToString(), ResourceStrings.caq(634903557))
+            MediaPlayerUtils.ReportError(ex.Message.ToString(), ResourceStrings.caq(634903557))
         End Try
     End Sub
 

@@ -38,7 +38,7 @@ Partial Public Class MainForm
                 Next
             Next
         Catch ex As Exception
-            MediaPlayerUtils.aaw(ex.Message.ToString, "paste_data")
+            MediaPlayerUtils.ReportError(ex.Message.ToString, "paste_data")
         End Try
     End Sub
 

@@ -617,7 +617,7 @@ Partial Public Class MainForm
             GridDrawingModule.IsRedrawNeeded = False
 
         Catch ex As Exception
-            MediaPlayerUtils.LogToEventLog(ex.Message.ToString, "MainForm.vb/Splitprosim_Panel2_Paint")
+            MediaPlayerUtils.ShowErrorMessage(ex.Message.ToString, "MainForm.vb/Splitprosim_Panel2_Paint")
         End Try
 
     End Sub

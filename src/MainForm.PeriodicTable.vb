@@ -249,7 +249,7 @@ Partial Public Class MainForm
             ' The flag is cleared only after a successful draw. After an exception it stays set.
             GridDrawingModule.IsRedrawNeeded = False
         Catch fg As Exception
-            MediaPlayerUtils.aaw(fg.Message.ToString, ResourceStrings.caq(634775671))
+            MediaPlayerUtils.ReportError(fg.Message.ToString, ResourceStrings.caq(634775671))
         End Try
 
     End Sub

@@ -609,8 +609,8 @@ Partial Public Class MainForm
             ' Ends the press, so from here hovering only updates the cursor.
             IsSnapEnabled = False
         Catch ex As Exception
-            ' Any failure is passed to aaw with its message instead of leaving the handler.
-            MediaPlayerUtils.aaw(ex.Message.ToString(), ResourceStrings.caq(634773125))
+            ' Any failure is passed to ReportError with its message instead of leaving the handler.
+            MediaPlayerUtils.ReportError(ex.Message.ToString(), ResourceStrings.caq(634773125))
         End Try
     End Sub
 

@@ -118,7 +118,7 @@ Partial Public Class MainForm
 
         Catch ex As Exception
             'error capture
-            MediaPlayerUtils.aaw(ex.Message.ToString(), ResourceStrings.caq(634775710))
+            MediaPlayerUtils.ReportError(ex.Message.ToString(), ResourceStrings.caq(634775710))
         End Try
 
     End Sub

@@ -266,7 +266,7 @@ Module MediaPlayerUtils
     End Sub
 
     ' The other modules report their errors under these names, in the same manner as ShowError.
-    Public Sub aaw(ByVal myerror As String, ByVal othame As String)
+    Public Sub ReportError(ByVal myerror As String, ByVal othame As String)
         ShowError(myerror, othame)
     End Sub
 
@@ -282,7 +282,7 @@ Module MediaPlayerUtils
         ShowError(myerror, othame)
     End Sub
 
-    Public Sub LogToEventLog(ByVal myerror As String, ByVal othame As String)
+    Public Sub ShowErrorMessage(ByVal myerror As String, ByVal othame As String)
         ShowError(myerror, othame)
     End Sub
 

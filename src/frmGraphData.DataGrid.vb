@@ -105,7 +105,7 @@ Partial Public Class frmGraphData
             _graphItems.Clear()
             curchart.ChartAreas.Add(ResourceStrings.caq(634696716))
         Catch ex As Exception
-            MediaPlayerUtils.aaw(ex.Message.ToString, ResourceStrings.caq(634696947))
+            MediaPlayerUtils.ReportError(ex.Message.ToString, ResourceStrings.caq(634696947))
         End Try
     End Sub
 
@@ -229,7 +229,7 @@ Partial Public Class frmGraphData
             ' exception is shown.
             If ex.Message.ToString().Contains(ResourceStrings.caq(634697617)) Then
             Else
-                MediaPlayerUtils.aaw(ex.Message.ToString, ResourceStrings.caq(634697340))
+                MediaPlayerUtils.ReportError(ex.Message.ToString, ResourceStrings.caq(634697340))
             End If
         End Try
     End Sub
