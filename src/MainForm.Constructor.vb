@@ -34,12 +34,12 @@ Partial Public Class MainForm
     ''' own path separator. Being ReadOnly, the path is fixed for the life of the form.
     ''' </summary>
     Private ReadOnly _textI As String = _dataPath & ResourceStrings.GetString(634708806)
-    Private _flagL As Boolean = False
-    Private _flagO As Boolean = False
+    Private _unitSaved As Boolean = False
+    Private _isBindingUnitList As Boolean = False
     Private _byteP As Byte = 0
     Private _sqlText As String = String.Empty
     Private _currentNodeText As String = String.Empty
-    Private _intDqa As Integer = 0
+    Private _nextValveNumber As Integer = 0
     Private _arrayListDqb As ArrayList = New ArrayList()
     Private _textDqc As String = String.Empty
     Private _isDragging As Boolean = False
@@ -54,9 +54,9 @@ Partial Public Class MainForm
         ' value alone. This happens before InitializeComponent, so _activeForm is already set
         ' while the controls are being created.
         If _activeForm Is Nothing Then
-            ' When _isActiveEqh is set, this form is taken without checking the entry point.
+            ' When _isCreatingDefInstance is set, this form is taken without checking the entry point.
             ' Otherwise it is taken only if its type declares the assembly's entry point.
-            If _isActiveEqh Then
+            If _isCreatingDefInstance Then
                 _activeForm = Me
             Else
                 Try

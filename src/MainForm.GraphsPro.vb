@@ -433,7 +433,7 @@ Partial Public Class MainForm
                             GridDrawingModule.ChoiceValues.Remove(strdeleteddisplayitem)
                         End If
                     Next i
-                    _intDqa = 0
+                    _nextValveNumber = 0
                     GridDrawingModule.NodeCount = 0
                     GridDrawingModule.PipeCount = 0
                     GridDrawingModule.ValveCount = 0
@@ -457,7 +457,7 @@ Partial Public Class MainForm
                     GridDrawingModule.ChoiceValues.Clear()
                     GridDrawingModule.LabelRecords.Clear()
                     GridDrawingModule.LineRecords.Clear()
-                    _intDqa = 0
+                    _nextValveNumber = 0
                     GridDrawingModule.NodeCount = 0
                     GridDrawingModule.PipeCount = 0
                     GridDrawingModule.ValveCount = 0

@@ -180,11 +180,11 @@ Partial Public Class MainForm
     Public Shared Property DefInstance() As MainForm
         Get
             ' A disposed instance is replaced, so callers always get a usable form.
-            ' _isActiveEqh is True only while that constructor runs.
+            ' _isCreatingDefInstance is True only while that constructor runs.
             If _activeForm Is Nothing OrElse _activeForm.IsDisposed Then
-                _isActiveEqh = True
+                _isCreatingDefInstance = True
                 _activeForm = New MainForm()
-                _isActiveEqh = False
+                _isCreatingDefInstance = False
             End If
 
             Return _activeForm

@@ -96,7 +96,7 @@ Partial Public Class MainForm
         Else
             Select Case snamecreate.ToLower
                 Case "valve"
-                    icountnumber = _intDqa
+                    icountnumber = _nextValveNumber
                     imagefile = "Valve.jpg"
                 Case "ejector"
                     icountnumber = PipeCount
@@ -163,11 +163,11 @@ Partial Public Class MainForm
         ' The ByRef parameters hand the name and number back to the caller.
         scrltname = picallmotor.Name
         icrltnumber = icountnumber.ToString
-        ' The counter moves past the number just used. Loading "valve_4" with _intDqa at 0 leaves
+        ' The counter moves past the number just used. Loading "valve_4" with _nextValveNumber at 0 leaves
         ' it at 5, and since the counters only grow here, later new valves do not get 4 again.
         Select Case snamecreate.ToLower
             Case "valve"
-                _intDqa = Math.Max(_intDqa, icountnumber + 1)
+                _nextValveNumber = Math.Max(_nextValveNumber, icountnumber + 1)
             Case "ejector"
                 PipeCount = Math.Max(PipeCount, icountnumber + 1)
             Case "control"

@@ -19,7 +19,7 @@ Partial Public Class MainForm
             Dim ln As Double = 0
             Dim rev As Double = 0
             _groupNameUpper = .cmd_unitsgroupadd.Text.ToUpper
-            _textN = .cmb_unitslist1.Text.ToUpper
+            _unitNameUpper = .cmb_unitslist1.Text.ToUpper
 
             ' All three fields are required, and the method exits before any database work if one
             ' is empty.
@@ -29,7 +29,7 @@ Partial Public Class MainForm
 
             addnewunit()
             ' Reload only when addnewunit completed without an exception.
-            If (_flagL = True) Then FormulaSolver.LoadUnitConversions(ResourceStrings.caq(634778328))
+            If (_unitSaved = True) Then FormulaSolver.LoadUnitConversions(ResourceStrings.caq(634778328))
 
         End With
     End Sub
@@ -101,7 +101,7 @@ Partial Public Class MainForm
             ' The flag is cleared before any database work and set again only after every
             ' statement has run. A failure therefore leaves it False, and the caller then skips
             ' reloading the conversions.
-            _flagL = False
+            _unitSaved = False
             With Me
                 Dim sqlstmt As String
                 ' Single quotes are doubled so the names can sit inside SQL string literals. Every
@@ -171,7 +171,7 @@ Partial Public Class MainForm
                         FormulaSolver.Command = FormulaSolver.CreateCommand(sqlstmt)
                         FormulaSolver._recordCount = FormulaSolver.Command.ExecuteNonQuery
                 End Select
-                _flagL = True
+                _unitSaved = True
             End With
         Catch ex As Exception
             MsgBox(ResourceStrings.caq(634777782) + ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)
@@ -263,12 +263,12 @@ Partial Public Class MainForm
                 ds30.Clear()
                 FormulaSolver.ValuesAdapter.Fill(ds30, ResourceStrings.caq(634777681))
                 dv30 = ds30.Tables(ResourceStrings.caq(634777681)).DefaultView
-                ' _flagO is True only while the list is being rebound, and it is set back to False
+                ' _isBindingUnitList is True only while the list is being rebound, and it is set back to False
                 ' right after DisplayMember is assigned.
-                _flagO = True
+                _isBindingUnitList = True
                 .cmb_unitslist1.DataSource = dv30
                 .cmb_unitslist1.DisplayMember = ResourceStrings.caq(634777669)
-                _flagO = False
+                _isBindingUnitList = False
                 Dim objItem As DataRowView
                 Dim intColumn As Integer
                 ' Only the first row is used, and it fills the text from column 5. When the view
@@ -335,10 +335,10 @@ Partial Public Class MainForm
                 ds10.Clear()
                 FormulaSolver.ValuesAdapter.Fill(ds10, ResourceStrings.caq(634777681))
                 dv10 = ds10.Tables(ResourceStrings.caq(634777681)).DefaultView
-                _flagO = True
+                _isBindingUnitList = True
                 .cmb_unitslist1.DataSource = dv10
                 .cmb_unitslist1.DisplayMember = ResourceStrings.caq(634777669)
-                _flagO = False
+                _isBindingUnitList = False
             End With
         Catch ex As Exception
             MsgBox(ResourceStrings.caq(634777782) + ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)

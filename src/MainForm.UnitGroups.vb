@@ -240,7 +240,7 @@ Partial Public Class MainForm
         Dim usrformselect As Byte = 1, strcmdboxse As String = String.Empty
 
         'check if triggered by code or by user events
-        If Not _flagO Then
+        If Not _isBindingUnitList Then
 
             'set the strcmdboxse text
             strcmdboxse = ResourceStrings.caq(634778082)
@@ -304,10 +304,10 @@ Partial Public Class MainForm
                     unitsView = unitsData.Tables(ResourceStrings.caq(634777681)).DefaultView
 
                     'bind the list without triggering the user events
-                    _flagO = True
+                    _isBindingUnitList = True
                     cmb_unitslist1.DataSource = unitsView
                     cmb_unitslist1.DisplayMember = ResourceStrings.caq(634777669)
-                    _flagO = False
+                    _isBindingUnitList = False
 
                     For Each rowView In unitsView
                         For colIndex = 0 To unitsView.Table.Columns.Count - 1
@@ -384,7 +384,7 @@ Partial Public Class MainForm
             Dim strsql As String
 
             _groupNameUpper = cmd_unitsgroupadd.Text.ToUpper
-            _textN = cmb_unitslist1.Text.ToUpper
+            _unitNameUpper = cmb_unitslist1.Text.ToUpper
 
             'setup the sql query
             strsql = ResourceStrings.caq(634778575) & EscapeSqlText(cmd_unitsgroupadd.Text) & ResourceStrings.caq(634778509) & 0
@@ -438,8 +438,8 @@ Partial Public Class MainForm
                     FormulaSolver.Connection2.Close()
 
                     FormulaSolver.LoadUnitConversions(ResourceStrings.caq(634778328))
-                    ApplyStoredSelection(ResourceStrings.caq(634778035), _groupNameUpper, _textN, usrrowcount)
-                    maintain_displayunitnames(ResourceStrings.caq(634777816), _groupNameUpper, _textN, usrrowcount)
+                    ApplyStoredSelection(ResourceStrings.caq(634778035), _groupNameUpper, _unitNameUpper, usrrowcount)
+                    maintain_displayunitnames(ResourceStrings.caq(634777816), _groupNameUpper, _unitNameUpper, usrrowcount)
 
                 Case Else
                     Exit Sub
@@ -544,7 +544,7 @@ Partial Public Class MainForm
         End If
 
         'check if triggered by code or by user events
-        If Not _flagO Then
+        If Not _isBindingUnitList Then
 
             'set the command text
             FormulaSolver._lastErrorText = ResourceStrings.caq(634780798)
@@ -608,7 +608,7 @@ Partial Public Class MainForm
             Dim strsql As String
 
             _groupNameUpper = cmd_unitsgroupadd.Text.ToUpper
-            _textN = cmb_unitslist1.Text.ToUpper
+            _unitNameUpper = cmb_unitslist1.Text.ToUpper
 
             'get the group idx
             strsql = ResourceStrings.caq(634778575) & EscapeSqlText(cmd_unitsgroupadd.Text) & ResourceStrings.caq(634777824)
@@ -662,8 +662,8 @@ Partial Public Class MainForm
             FormulaSolver.Connection2.Close()
 
             FormulaSolver.LoadUnitConversions(ResourceStrings.caq(634778328))
-            ApplyStoredSelection(ResourceStrings.caq(634778035), _groupNameUpper, _textN, usrrowcount)
-            ApplyStoredSelection(ResourceStrings.caq(634777816), _groupNameUpper, _textN, usrrowcount)
+            ApplyStoredSelection(ResourceStrings.caq(634778035), _groupNameUpper, _unitNameUpper, usrrowcount)
+            ApplyStoredSelection(ResourceStrings.caq(634777816), _groupNameUpper, _unitNameUpper, usrrowcount)
 
         Catch ex As Exception
             'error capture

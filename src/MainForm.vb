@@ -128,7 +128,7 @@ Partial Public Class MainForm
     Private _dataFilePath As String
     Private _backupFilePath As String
     Private _groupNameUpper As String
-    Private _textN As String
+    Private _unitNameUpper As String
     ''' <summary>
     ''' Components added to this container are disposed when the container is disposed.
     ''' </summary>
@@ -827,7 +827,7 @@ Partial Public Class MainForm
     ''' Shared, so there is one value for every MainForm instance in the process, not one per
     ''' window.
     ''' </summary>
-    Private Shared _isActiveEqh As Boolean
+    Private Shared _isCreatingDefInstance As Boolean
 
     ''' <summary>
     ''' Assigning a new Image does not dispose the old one; its GDI+ memory is freed only when the
