@@ -96,11 +96,11 @@ Partial Public Class MainForm
             Case "exptoclipboard"
                 RemoveItemsInSelection(sender, e)
             Case "copy"
-                EnableCrossModeRw(sender, e)
+                EnableProcessLineDrawing(sender, e)
             Case "paste"
-                EnableCrossModeSd(sender, e)
+                EnableProcessRectangleDrawing(sender, e)
             Case "selectall"
-                EnableCrossModeSf(sender, e)
+                EnableProcessEllipseDrawing(sender, e)
             Case "delete"
                 EmptyHandlerD(sender, e)
 

@@ -254,7 +254,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub RunWorkflow(ByVal e As Object, ByVal z As EventArgs) Handles AboutToolStripMenuItem.Click, _
+    Private Sub ShowAboutClick(ByVal e As Object, ByVal z As EventArgs) Handles AboutToolStripMenuItem.Click, _
         AboutToolStripMenuItem1.Click
         ' Only opens the about view; no workflow step runs here.
         FormulaSolver.ShowAbout()

@@ -268,9 +268,9 @@ Partial Public Class MainForm
             AddHandler ToolStriplinewidthprosim.TextChanged, AddressOf SetLineWidthFromText
             AddHandler ColorToolStripMenuItem.MouseEnter, AddressOf LoadColourMenu
             AddHandler TextFontColourToolStripMenuItem.Click, AddressOf ChooseFontAndColour
-            AddHandler LineToolStripMenuItem.Click, AddressOf EnableCrossModeRw
-            AddHandler SquareToolStripMenuItem.Click, AddressOf EnableCrossModeSd
-            AddHandler CircleToolStripMenuItem.Click, AddressOf EnableCrossModeSf
+            AddHandler LineToolStripMenuItem.Click, AddressOf EnableProcessLineDrawing
+            AddHandler SquareToolStripMenuItem.Click, AddressOf EnableProcessRectangleDrawing
+            AddHandler CircleToolStripMenuItem.Click, AddressOf EnableProcessEllipseDrawing
             AddHandler AddTextToolStripMenuItem.Click, AddressOf RebuildLabels
             AddHandler SelectToolToolStripMenuItem.Click, AddressOf OnToggleLineMode
             AddHandler DeleteToolStripMenuItemprosim.Click, AddressOf OnDeleteClick

@@ -58,7 +58,7 @@ Partial Public Class MainForm
         InfoLabel10.Visible = True
     End Sub
 
-    Private Sub OnExitClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Decimal_Renamed.Click
+    Private Sub DecimalPointClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Decimal_Renamed.Click
         InsertAtCursor(ResourceStrings.caq(634706902))
     End Sub
 

@@ -294,18 +294,18 @@ Partial Public Class MainForm
         My.Forms.processsettings.ShowDialog()
     End Sub
 
-    Private Sub EnableCrossModeRw(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EnableProcessLineDrawing(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.Cross
         GridDrawingModule.IsDrawingEnabled = True
     End Sub
 
-    Private Sub EnableCrossModeSd(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EnableProcessRectangleDrawing(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.Cross
         GridDrawingModule.IsDirty = True
     End Sub
 
 
-    Private Sub EnableCrossModeSf(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EnableProcessEllipseDrawing(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.Cross
         GridDrawingModule.IsLoading = True
     End Sub

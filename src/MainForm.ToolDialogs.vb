@@ -145,10 +145,10 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub OpenAdDialog(sender As Object, e As EventArgs) Handles ButtonSlot04.Click
+    Private Sub OpenSlot04Dialog(sender As Object, e As EventArgs) Handles ButtonSlot04.Click
         Dim str As String = ButtonSlot04.Text
 
-        ' OpenAzDialog tests the same two keys with the forms the other way round.
+        ' OpenSlot05Dialog tests the same two keys with the forms the other way round.
         If str = ResourceStrings.GetString(634708458) Then
             MainForm2.GetDefaultInstance().ShowDialog()
         ElseIf str = ResourceStrings.GetString(634760596) Then
@@ -156,7 +156,7 @@ Partial Public Class MainForm
         End If
         calc_chem()
     End Sub
-    Private Sub OpenAzDialog(sender As Object, e As EventArgs) Handles ButtonSlot05.Click
+    Private Sub OpenSlot05Dialog(sender As Object, e As EventArgs) Handles ButtonSlot05.Click
         Dim str As String = ButtonSlot05.Text
 
         If str = ResourceStrings.GetString(634760596) Then
@@ -166,7 +166,7 @@ Partial Public Class MainForm
         End If
         calc_chem()
     End Sub
-    Private Sub OpenApDialog(sender As Object, e As EventArgs) Handles FourthSplitContainer.Click
+    Private Sub OpenSlot06Dialog(sender As Object, e As EventArgs) Handles FourthSplitContainer.Click
         Dim str As String = FourthSplitContainer.Text
 
         If str = ResourceStrings.GetString(634760583) Then
@@ -176,7 +176,7 @@ Partial Public Class MainForm
         End If
         calc_chem()
     End Sub
-    Private Sub OpenBdBgDialog(sender As Object, e As EventArgs) Handles EquationComboBox.Click
+    Private Sub OpenEquationComboDialog(sender As Object, e As EventArgs) Handles EquationComboBox.Click
         Dim str As String = EquationComboBox.Text
 
         If str = ResourceStrings.GetString(634760289) Then
@@ -188,7 +188,7 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub OpenAoDialog(sender As Object, e As EventArgs) Handles t23.Click
+    Private Sub OpenCalculatorForm2Dialog(sender As Object, e As EventArgs) Handles t23.Click
         CalculatorForm2.GetInstance().ShowDialog()
         calc_chem()
     End Sub

@@ -153,19 +153,19 @@ Partial Public Class MainForm
         getperiodic_data(1, ResourceStrings.caq(634776407), sender)
     End Sub
 
-    Private Sub OpenViewA(ByVal sender As Object, ByVal e As System.EventArgs) Handles SinButton.Click
+    Private Sub SinButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SinButton.Click
         InsertAtCursor(ResourceStrings.caq(634776397))
     End Sub
 
-    Private Sub OpenViewB(ByVal sender As Object, ByVal e As System.EventArgs) Handles CosButton.Click
+    Private Sub CosButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CosButton.Click
         InsertAtCursor(ResourceStrings.caq(634776378))
     End Sub
 
-    Private Sub OpenViewC(ByVal sender As Object, ByVal e As System.EventArgs) Handles TanButton.Click
+    Private Sub TanButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TanButton.Click
         InsertAtCursor(ResourceStrings.caq(634776375))
     End Sub
 
-    Private Sub ToggleInfoLabel(ByVal sender As Object, ByVal e As System.EventArgs) Handles btninv.Click
+    Private Sub ToggleInverseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btninv.Click
         If InverseLabel.Visible Then
             InverseLabel.Visible = False
         Else
