@@ -8,7 +8,7 @@ Partial Friend NotInheritable Class MainForm3
     ''' −cos2θ]. Box 24's text is converted to a number implicitly, so non-numeric text raises an
     ''' error and jumps to fin.
     ''' </summary>
-    Private Sub OnTrigTextChanged(ByVal c As System.Object, ByVal e As System.EventArgs) Handles _rflexButton.Click
+    Private Sub ApplyReflectionMatrix(ByVal c As System.Object, ByVal e As System.EventArgs) Handles _rflexButton.Click
         On Error GoTo fin
         Dim i As String = GetInputBox61().Text
         If i = "2" Then

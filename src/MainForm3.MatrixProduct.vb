@@ -221,7 +221,7 @@ ManejoErrores:
         End If
     End Sub
 
-    Private Sub OnGenerateClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _subtractMatrixButton.Click
+    Private Sub SubtractMatricesClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _subtractMatrixButton.Click
         On Error GoTo ManejoErrores
         If Val(GetRowInputBox().Text) > Val(GetInputBox61().Text) Then
             MsgBox(ResourceStrings.caq(634722526), MsgBoxStyle.Information)
