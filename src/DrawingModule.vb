@@ -2,13 +2,13 @@ Module DrawingModule
 
 #Region "Drawing declarations"
     Public _pageCounter As Integer
-    Public _isGridVisible As Boolean
-    Public _scaleX As Single
-    Public _scaleY As Single
+    Public _isLineMode As Boolean
+    Public _shapeStartX As Single
+    Public _shapeStartY As Single
     Public _offsetX As Single
     Public _offsetY As Single
-    Public _isSelecting As Boolean
-    Public _isDragging As Boolean
+    Public _isRectangleMode As Boolean
+    Public _isEllipseMode As Boolean
     Public _isResizing As Boolean
     Public _tabCounter As Integer
     Public _itemCounter As Integer = 0
@@ -19,7 +19,7 @@ Module DrawingModule
     Public _pendingSelections As New ArrayList
     Public _isGridEnabled As Boolean = False
     Public _removedKeys As New ArrayList
-    Public _nextTabIndex As Integer = 0
+    Public _clickCount As Integer = 0
 #End Region
 
     Public Sub SkipText(ByRef text As String)

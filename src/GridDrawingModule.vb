@@ -7,13 +7,13 @@ Module GridDrawingModule
     Public ZoomFactor As Double
     Public ScrollOffset As Double
     Public GridDepth As Integer
-    Public IsDrawingEnabled As Boolean
-    Public PenWidthScale As Single
-    Public OffsetX As Single
+    Public IsLineMode As Boolean
+    Public ShapeStartX As Single
+    Public ShapeStartY As Single
     Public OffsetY As Single
     Public ScaleX As Single
-    Public IsDirty As Boolean
-    Public IsLoading As Boolean
+    Public IsRectangleMode As Boolean
+    Public IsEllipseMode As Boolean
     Public IsReadOnlyMode As Boolean
     Public CurrentPageName As String
     Public GridFont As Font

@@ -229,7 +229,7 @@ Partial Public Class MainForm
             ' Enable handlers let a click count.
             If (Me.Cursor Is Cursors.Cross Or Me.Cursor Is Cursors.Help) Then
                 'allows to draw lines etc
-                DrawingModule._nextTabIndex = DrawingModule._nextTabIndex + 1 'find i mouse is down
+                DrawingModule._clickCount = DrawingModule._clickCount + 1 'find i mouse is down
 
                 t2 = SettingsModule.GetSettings().endlinechemdes.ToString
                 t7 = SettingsModule.GetSettings().linewidthchemdes.ToString
@@ -241,55 +241,55 @@ Partial Public Class MainForm
                 ' the t-names suggest. With type 1, start 0, end 2 and width 1.5 it reads
                 ' "1,0,2,1.5".
                 t6 = t3 & "," & t4 & "," & t2 & "," & t7
-                Select Case DrawingModule._nextTabIndex
+                Select Case DrawingModule._clickCount
                     Case 1 'get coordinates
 
-                        DrawingModule._scaleX = e.X
-                        DrawingModule._scaleY = e.Y
+                        DrawingModule._shapeStartX = e.X
+                        DrawingModule._shapeStartY = e.Y
 
 
                     Case 2 'draw line
 
 
-                        If DrawingModule._isGridVisible Then 'draw line
+                        If DrawingModule._isLineMode Then 'draw line
                             ' From (10,20) to (40,60) in Black this gives "lineBlack;10,20,40,60,"
                             ' then the style fields. The colour name sits between the kind and
                             ' ";".
-                            t5 = "line" & t1 & ";" & DrawingModule._scaleX.ToString & "," & DrawingModule._scaleY.ToString & "," & e.X.ToString & "," & e.Y.ToString & "," & t6
+                            t5 = "line" & t1 & ";" & DrawingModule._shapeStartX.ToString & "," & DrawingModule._shapeStartY.ToString & "," & e.X.ToString & "," & e.Y.ToString & "," & t6
                             DrawingModule._activeShapeData.Add(t5) 'add graph to array
 
 
                         End If
-                        If DrawingModule._isSelecting Then
-                            f1 = Math.Abs(DrawingModule._scaleX - e.X)
-                            f2 = Math.Abs(DrawingModule._scaleY - e.Y)
+                        If DrawingModule._isRectangleMode Then
+                            f1 = Math.Abs(DrawingModule._shapeStartX - e.X)
+                            f2 = Math.Abs(DrawingModule._shapeStartY - e.Y)
 
                             ' Rect and ellipse store the anchor plus absolute width and height, so
                             ' (10,20) to (40,60) gives "10,20,30,40". The shape is always anchored
                             ' at the first click, whichever way the mouse went.
-                            t5 = "rect" & t1 & ";" & DrawingModule._scaleX.ToString & "," & DrawingModule._scaleY.ToString & "," & f1.ToString & "," & f2.ToString & "," & t6
+                            t5 = "rect" & t1 & ";" & DrawingModule._shapeStartX.ToString & "," & DrawingModule._shapeStartY.ToString & "," & f1.ToString & "," & f2.ToString & "," & t6
                             DrawingModule._activeShapeData.Add(t5) 'add graph to array
 
                         End If
 
-                        If DrawingModule._isDragging Then
-                            f1 = Math.Abs(DrawingModule._scaleX - e.X)
-                            f2 = Math.Abs(DrawingModule._scaleY - e.Y)
+                        If DrawingModule._isEllipseMode Then
+                            f1 = Math.Abs(DrawingModule._shapeStartX - e.X)
+                            f2 = Math.Abs(DrawingModule._shapeStartY - e.Y)
 
-                            t5 = "elli" & t1 & ";" & DrawingModule._scaleX.ToString & "," & DrawingModule._scaleY.ToString & "," & f1.ToString & "," & f2.ToString & "," & t6
+                            t5 = "elli" & t1 & ";" & DrawingModule._shapeStartX.ToString & "," & DrawingModule._shapeStartY.ToString & "," & f1.ToString & "," & f2.ToString & "," & t6
 
                             DrawingModule._activeShapeData.Add(t5) 'add graph to array
                         End If
 
 
                         ' These entries carry no style suffix. The second one starts at
-                        ' GridDrawingModule.PenWidthScale and OffsetX, not at the first click.
+                        ' GridDrawingModule.ShapeStartX and ShapeStartY, not at this designer's first click.
                         ' _isResizing is not cleared below.
                         If DrawingModule._isResizing Then
-                            t5 = "line" & t1 & ";" & DrawingModule._scaleX.ToString & "," & DrawingModule._scaleY.ToString & "," & e.X.ToString & "," & e.Y.ToString
+                            t5 = "line" & t1 & ";" & DrawingModule._shapeStartX.ToString & "," & DrawingModule._shapeStartY.ToString & "," & e.X.ToString & "," & e.Y.ToString
                             DrawingModule._activeShapeData.Add(t5) 'add graph to array
 
-                            t5 = "line" & t1 & ";" & GridDrawingModule.PenWidthScale.ToString & "," & GridDrawingModule.OffsetX.ToString & "," & e.X.ToString & "," & e.Y.ToString
+                            t5 = "line" & t1 & ";" & GridDrawingModule.ShapeStartX.ToString & "," & GridDrawingModule.ShapeStartY.ToString & "," & e.X.ToString & "," & e.Y.ToString
                             DrawingModule._activeShapeData.Add(t5) 'add graph to array
 
 
@@ -299,12 +299,12 @@ Partial Public Class MainForm
 
                         ' Reset so the next Cross click starts a new shape. The Arrow cursor stops
                         ' further clicks from counting until a mode is enabled again.
-                        DrawingModule._nextTabIndex = 0
+                        DrawingModule._clickCount = 0
                         Me.Cursor = Cursors.Arrow
 
-                        DrawingModule._isGridVisible = False
-                        DrawingModule._isDragging = False
-                        DrawingModule._isSelecting = False
+                        DrawingModule._isLineMode = False
+                        DrawingModule._isEllipseMode = False
+                        DrawingModule._isRectangleMode = False
                         GridDrawingModule.DrawStoredShapes("")
 
                 End Select
@@ -321,18 +321,18 @@ Partial Public Class MainForm
                 Select Case DrawingModule._tabCounter
                     Case 1 'get coordinates
 
-                        DrawingModule._scaleX = e.X
-                        DrawingModule._scaleY = e.Y
+                        DrawingModule._shapeStartX = e.X
+                        DrawingModule._shapeStartY = e.Y
 
                     Case 2
-                        f1 = Math.Abs(DrawingModule._scaleX - e.X)
-                        f2 = Math.Abs(DrawingModule._scaleY - e.Y)
+                        f1 = Math.Abs(DrawingModule._shapeStartX - e.X)
+                        f2 = Math.Abs(DrawingModule._shapeStartY - e.Y)
 
 
                         ' Erase areas have no colour or style: "rect;x,y,w,h", e.g.
                         ' "rect;10,20,30,40". They go to _pendingSelections, not to the shape
                         ' list.
-                        t5 = "rect" & ";" & DrawingModule._scaleX.ToString & "," & DrawingModule._scaleY.ToString & "," & f1.ToString & "," & f2.ToString
+                        t5 = "rect" & ";" & DrawingModule._shapeStartX.ToString & "," & DrawingModule._shapeStartY.ToString & "," & f1.ToString & "," & f2.ToString
                         DrawingModule._pendingSelections.Add(t5)
                         DrawingModule._tabCounter = 0
                         DrawingModule._isGridEnabled = False
@@ -356,35 +356,35 @@ Partial Public Class MainForm
 
             ' Preview only between the two clicks. Refresh wipes the previous preview before the
             ' new one is drawn directly on screen.
-            If DrawingModule._isGridVisible = True And DrawingModule._nextTabIndex = 1 Then
+            If DrawingModule._isLineMode = True And DrawingModule._clickCount = 1 Then
 
                 GetMenuSeparatorOne().Refresh()
-                GetMenuSeparatorOne().CreateGraphics.DrawLine(Pens.Black, DrawingModule._scaleX, DrawingModule._scaleY, e.X, e.Y)
+                GetMenuSeparatorOne().CreateGraphics.DrawLine(Pens.Black, DrawingModule._shapeStartX, DrawingModule._shapeStartY, e.X, e.Y)
 
             End If
-            If DrawingModule._isSelecting = True And DrawingModule._nextTabIndex = 1 Then
+            If DrawingModule._isRectangleMode = True And DrawingModule._clickCount = 1 Then
 
                 GetMenuSeparatorOne().Refresh()
-                f1 = Math.Abs(DrawingModule._scaleX - e.X)
-                f2 = Math.Abs(DrawingModule._scaleY - e.Y)
-                GetMenuSeparatorOne().CreateGraphics.DrawRectangle(Pens.Black, DrawingModule._scaleX, DrawingModule._scaleY, f1, f2)
+                f1 = Math.Abs(DrawingModule._shapeStartX - e.X)
+                f2 = Math.Abs(DrawingModule._shapeStartY - e.Y)
+                GetMenuSeparatorOne().CreateGraphics.DrawRectangle(Pens.Black, DrawingModule._shapeStartX, DrawingModule._shapeStartY, f1, f2)
 
 
             End If
 
-            If DrawingModule._isDragging = True And DrawingModule._nextTabIndex = 1 Then
+            If DrawingModule._isEllipseMode = True And DrawingModule._clickCount = 1 Then
 
                 GetMenuSeparatorOne().Refresh()
-                f1 = Math.Abs(DrawingModule._scaleX - e.X)
-                f2 = Math.Abs(DrawingModule._scaleY - e.Y)
-                GetMenuSeparatorOne().CreateGraphics.DrawEllipse(Pens.Black, DrawingModule._scaleX, DrawingModule._scaleY, f1, f2)
+                f1 = Math.Abs(DrawingModule._shapeStartX - e.X)
+                f2 = Math.Abs(DrawingModule._shapeStartY - e.Y)
+                GetMenuSeparatorOne().CreateGraphics.DrawEllipse(Pens.Black, DrawingModule._shapeStartX, DrawingModule._shapeStartY, f1, f2)
 
             End If
-            If DrawingModule._isResizing = True And DrawingModule._nextTabIndex = 1 Then
+            If DrawingModule._isResizing = True And DrawingModule._clickCount = 1 Then
 
                 GetMenuSeparatorOne().Refresh()
 
-                GetMenuSeparatorOne().CreateGraphics.DrawLine(Pens.Black, DrawingModule._scaleX, DrawingModule._scaleY, e.X, e.Y)
+                GetMenuSeparatorOne().CreateGraphics.DrawLine(Pens.Black, DrawingModule._shapeStartX, DrawingModule._shapeStartY, e.X, e.Y)
 
             End If
 
@@ -392,10 +392,10 @@ Partial Public Class MainForm
                 Me.Refresh()
 
 
-                f1 = Math.Abs(DrawingModule._scaleX - e.X)
-                f2 = Math.Abs(DrawingModule._scaleY - e.Y)
+                f1 = Math.Abs(DrawingModule._shapeStartX - e.X)
+                f2 = Math.Abs(DrawingModule._shapeStartY - e.Y)
                 ' Red outline separates an erase area from a black shape preview.
-                GetMenuSeparatorOne().CreateGraphics.DrawRectangle(Pens.Red, DrawingModule._scaleX, DrawingModule._scaleY, f1, f2)
+                GetMenuSeparatorOne().CreateGraphics.DrawRectangle(Pens.Red, DrawingModule._shapeStartX, DrawingModule._shapeStartY, f1, f2)
 
 
             End If
@@ -474,20 +474,20 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub EnableLineDrawing(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' One flag per mode. Rectangle and ellipse use _isSelecting and _isDragging, which are
+        ' One flag per mode. Rectangle and ellipse use _isRectangleMode and _isEllipseMode, which are
         ' read as shape kinds in the click handler.
         Me.Cursor = Cursors.Cross
-        DrawingModule._isGridVisible = True
+        DrawingModule._isLineMode = True
     End Sub
 
     Private Sub EnableRectangleDrawing(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.Cross
-        DrawingModule._isSelecting = True
+        DrawingModule._isRectangleMode = True
     End Sub
 
     Private Sub EnableEllipseDrawing(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.Cross
-        DrawingModule._isDragging = True
+        DrawingModule._isEllipseMode = True
     End Sub
 
     Private Sub LoadColourItems(sender As System.Object, e As System.EventArgs)

@@ -368,38 +368,38 @@ Partial Public Class MainForm
 
                 Select Case GridDrawingModule.LineCounter
                     Case 1
-                        ' The first click's X and Y are kept in PenWidthScale and OffsetX; the
+                        ' The first click's X and Y are kept in ShapeStartX and ShapeStartY; the
                         ' mouse-move preview and the second click both read the start point
                         ' from these two fields.
-                        GridDrawingModule.PenWidthScale = e.X
-                        GridDrawingModule.OffsetX = e.Y
+                        GridDrawingModule.ShapeStartX = e.X
+                        GridDrawingModule.ShapeStartY = e.Y
                     Case 2
-                        If GridDrawingModule.IsDrawingEnabled Then
-                            grt = "Line," + strokeprosim + "," + GridDrawingModule.PenWidthScale.ToString + "," + GridDrawingModule.OffsetX.ToString + "," + e.X.ToString + "," + e.Y.ToString + "," + linestyle
+                        If GridDrawingModule.IsLineMode Then
+                            grt = "Line," + strokeprosim + "," + GridDrawingModule.ShapeStartX.ToString + "," + GridDrawingModule.ShapeStartY.ToString + "," + e.X.ToString + "," + e.Y.ToString + "," + linestyle
                             GridDrawingModule.LineRecords.Add(grt)
                         End If
-                        If GridDrawingModule.IsDirty Then
-                            al = Math.Abs(GridDrawingModule.PenWidthScale - e.X)
-                            fort = CSng(Math.Abs(CDbl(GridDrawingModule.OffsetX.ToString) - e.Y))
+                        If GridDrawingModule.IsRectangleMode Then
+                            al = Math.Abs(GridDrawingModule.ShapeStartX - e.X)
+                            fort = CSng(Math.Abs(CDbl(GridDrawingModule.ShapeStartY.ToString) - e.Y))
                             ' Box and ellipse records keep the first click as origin with
                             ' absolute width and height, so dragging up or left still gives
                             ' positive sizes. A first click at (10,40) and a second at (70,20)
                             ' give "Rect,colour,10,40,60,20," followed by the line style.
-                            grt = "Rect," + strokeprosim + "," + GridDrawingModule.PenWidthScale.ToString + "," + GridDrawingModule.OffsetX.ToString + "," + al.ToString + "," + fort.ToString + "," + linestyle
+                            grt = "Rect," + strokeprosim + "," + GridDrawingModule.ShapeStartX.ToString + "," + GridDrawingModule.ShapeStartY.ToString + "," + al.ToString + "," + fort.ToString + "," + linestyle
                             GridDrawingModule.LineRecords.Add(grt)
                         End If
-                        If GridDrawingModule.IsLoading Then
-                            al = Math.Abs(GridDrawingModule.PenWidthScale - e.X)
-                            fort = CSng(Math.Abs(CDbl(GridDrawingModule.OffsetX.ToString) - e.Y))
-                            grt = "Ellipse," + strokeprosim + "," + GridDrawingModule.PenWidthScale.ToString + "," + GridDrawingModule.OffsetX.ToString + "," + al.ToString + "," + fort.ToString + "," + linestyle
+                        If GridDrawingModule.IsEllipseMode Then
+                            al = Math.Abs(GridDrawingModule.ShapeStartX - e.X)
+                            fort = CSng(Math.Abs(CDbl(GridDrawingModule.ShapeStartY.ToString) - e.Y))
+                            grt = "Ellipse," + strokeprosim + "," + GridDrawingModule.ShapeStartX.ToString + "," + GridDrawingModule.ShapeStartY.ToString + "," + al.ToString + "," + fort.ToString + "," + linestyle
                             GridDrawingModule.LineRecords.Add(grt)
                         End If
                         If GridDrawingModule.IsReadOnlyMode Then
                             ' In read-only mode two identical Line records are added, and
                             ' neither carries the line style fields.
-                            grt = "Line," + strokeprosim + "," + GridDrawingModule.PenWidthScale.ToString + "," + GridDrawingModule.OffsetX.ToString + "," + e.X.ToString + "," + e.Y.ToString
+                            grt = "Line," + strokeprosim + "," + GridDrawingModule.ShapeStartX.ToString + "," + GridDrawingModule.ShapeStartY.ToString + "," + e.X.ToString + "," + e.Y.ToString
                             GridDrawingModule.LineRecords.Add(grt)
-                            grt = "Line," + strokeprosim + "," + GridDrawingModule.PenWidthScale.ToString + "," + GridDrawingModule.OffsetX.ToString + "," + e.X.ToString + "," + e.Y.ToString
+                            grt = "Line," + strokeprosim + "," + GridDrawingModule.ShapeStartX.ToString + "," + GridDrawingModule.ShapeStartY.ToString + "," + e.X.ToString + "," + e.Y.ToString
                             GridDrawingModule.LineRecords.Add(grt)
                         End If
 
@@ -408,9 +408,9 @@ Partial Public Class MainForm
                         ' mode sets Cross or Help again.
                         GridDrawingModule.LineCounter = 0
                         Me.Cursor = Cursors.Arrow
-                        GridDrawingModule.IsDrawingEnabled = False
-                        GridDrawingModule.IsLoading = False
-                        GridDrawingModule.IsDirty = False
+                        GridDrawingModule.IsLineMode = False
+                        GridDrawingModule.IsEllipseMode = False
+                        GridDrawingModule.IsRectangleMode = False
                         GridDrawingModule.DrawGridConnections(sender, diproi)
                 End Select
             End If
@@ -422,14 +422,14 @@ Partial Public Class MainForm
                 Me.Cursor = Cursors.UpArrow
                 Select Case GridDrawingModule.LastDrawnIndex
                     Case 1
-                        GridDrawingModule.PenWidthScale = e.X
-                        GridDrawingModule.OffsetX = e.Y
+                        GridDrawingModule.ShapeStartX = e.X
+                        GridDrawingModule.ShapeStartY = e.Y
                     Case 2
-                        al = Math.Abs(GridDrawingModule.PenWidthScale - e.X)
-                        fort = CSng(Math.Abs(CDbl(GridDrawingModule.OffsetX.ToString) - e.Y))
+                        al = Math.Abs(GridDrawingModule.ShapeStartX - e.X)
+                        fort = CSng(Math.Abs(CDbl(GridDrawingModule.ShapeStartY.ToString) - e.Y))
                         ' Free records carry no colour or style, only origin, width and
                         ' height, and go to RectangleRecords rather than LineRecords.
-                        grt = "Free," + GridDrawingModule.PenWidthScale.ToString + "," + GridDrawingModule.OffsetX.ToString + "," + al.ToString + "," + fort.ToString
+                        grt = "Free," + GridDrawingModule.ShapeStartX.ToString + "," + GridDrawingModule.ShapeStartY.ToString + "," + al.ToString + "," + fort.ToString
                         GridDrawingModule.RectangleRecords.Add(grt)
                         GridDrawingModule.LastDrawnIndex = 0
                         GridDrawingModule.ShowLabels = False
@@ -449,44 +449,44 @@ Partial Public Class MainForm
             ' Previews are shown only between the first and second click. Each one refreshes
             ' the panel to wipe the last rubber band, then draws straight onto the screen;
             ' nothing is stored, so the next paint removes it.
-            If GridDrawingModule.IsDrawingEnabled And GridDrawingModule.LineCounter = 1 Then
+            If GridDrawingModule.IsLineMode And GridDrawingModule.LineCounter = 1 Then
                 Splitprosim.Panel2.Refresh()
                 Using g As Graphics = Splitprosim.Panel2.CreateGraphics()
-                    g.DrawLine(Pens.Black, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, CSng(e.X), CSng(e.Y))
+                    g.DrawLine(Pens.Black, GridDrawingModule.ShapeStartX, GridDrawingModule.ShapeStartY, CSng(e.X), CSng(e.Y))
                 End Using
             End If
-            If GridDrawingModule.IsDirty And GridDrawingModule.LineCounter = 1 Then
+            If GridDrawingModule.IsRectangleMode And GridDrawingModule.LineCounter = 1 Then
                 Splitprosim.Panel2.Refresh()
-                fort = Math.Abs(GridDrawingModule.PenWidthScale - e.X)
-                al = CSng(Math.Abs(CDbl(GridDrawingModule.OffsetX.ToString) - e.Y))
+                fort = Math.Abs(GridDrawingModule.ShapeStartX - e.X)
+                al = CSng(Math.Abs(CDbl(GridDrawingModule.ShapeStartY.ToString) - e.Y))
                 ' Here fort and al hold width and height, the reverse of their roles in the
                 ' click handler; the values passed are the same.
                 Using g As Graphics = Splitprosim.Panel2.CreateGraphics()
-                    g.DrawRectangle(Pens.Black, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, fort, al)
+                    g.DrawRectangle(Pens.Black, GridDrawingModule.ShapeStartX, GridDrawingModule.ShapeStartY, fort, al)
                 End Using
             End If
-            If GridDrawingModule.IsLoading And GridDrawingModule.LineCounter = 1 Then
+            If GridDrawingModule.IsEllipseMode And GridDrawingModule.LineCounter = 1 Then
                 Splitprosim.Panel2.Refresh()
-                fort = Math.Abs(GridDrawingModule.PenWidthScale - e.X)
-                al = CSng(Math.Abs(CDbl(GridDrawingModule.OffsetX.ToString) - e.Y))
+                fort = Math.Abs(GridDrawingModule.ShapeStartX - e.X)
+                al = CSng(Math.Abs(CDbl(GridDrawingModule.ShapeStartY.ToString) - e.Y))
                 Using g As Graphics = Splitprosim.Panel2.CreateGraphics()
-                    g.DrawEllipse(Pens.Black, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, fort, al)
+                    g.DrawEllipse(Pens.Black, GridDrawingModule.ShapeStartX, GridDrawingModule.ShapeStartY, fort, al)
                 End Using
             End If
             If GridDrawingModule.IsReadOnlyMode And GridDrawingModule.LineCounter = 1 Then
                 Splitprosim.Panel2.Refresh()
                 Using g As Graphics = Splitprosim.Panel2.CreateGraphics()
-                    g.DrawLine(Pens.Black, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, CSng(e.X), CSng(e.Y))
+                    g.DrawLine(Pens.Black, GridDrawingModule.ShapeStartX, GridDrawingModule.ShapeStartY, CSng(e.X), CSng(e.Y))
                 End Using
             End If
             ' The free-hand preview refreshes the whole form, not only Panel2, and draws in
             ' red.
             If GridDrawingModule.ShowLabels And GridDrawingModule.LastDrawnIndex = 1 Then
                 Me.Refresh()
-                fort = Math.Abs(GridDrawingModule.PenWidthScale - e.X)
-                al = CSng(Math.Abs(CDbl(GridDrawingModule.OffsetX.ToString) - e.Y))
+                fort = Math.Abs(GridDrawingModule.ShapeStartX - e.X)
+                al = CSng(Math.Abs(CDbl(GridDrawingModule.ShapeStartY.ToString) - e.Y))
                 Using g As Graphics = Splitprosim.Panel2.CreateGraphics()
-                    g.DrawRectangle(Pens.Red, GridDrawingModule.PenWidthScale, GridDrawingModule.OffsetX, fort, al)
+                    g.DrawRectangle(Pens.Red, GridDrawingModule.ShapeStartX, GridDrawingModule.ShapeStartY, fort, al)
                 End Using
             End If
             ' Connections are redrawn on every mouse move, whether a mode is armed or not.

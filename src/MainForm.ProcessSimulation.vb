@@ -296,18 +296,18 @@ Partial Public Class MainForm
 
     Private Sub EnableProcessLineDrawing(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.Cross
-        GridDrawingModule.IsDrawingEnabled = True
+        GridDrawingModule.IsLineMode = True
     End Sub
 
     Private Sub EnableProcessRectangleDrawing(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.Cross
-        GridDrawingModule.IsDirty = True
+        GridDrawingModule.IsRectangleMode = True
     End Sub
 
 
     Private Sub EnableProcessEllipseDrawing(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.Cross
-        GridDrawingModule.IsLoading = True
+        GridDrawingModule.IsEllipseMode = True
     End Sub
 
     '----Printing----------------------------------------------------------------

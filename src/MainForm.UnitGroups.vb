@@ -90,11 +90,11 @@ Partial Public Class MainForm
 
                 Select Case tabmain.SelectedTab.Name.ToString()
                     Case ResourceStrings.caq(634680979)
-                        DrawingModule._nextTabIndex = 0
+                        DrawingModule._clickCount = 0
                         Me.Cursor = Cursors.Arrow
-                        DrawingModule._isGridVisible = False
-                        DrawingModule._isDragging = False
-                        DrawingModule._isSelecting = False
+                        DrawingModule._isLineMode = False
+                        DrawingModule._isEllipseMode = False
+                        DrawingModule._isRectangleMode = False
                         GridDrawingModule.DrawStoredShapes(ResourceStrings.caq(634680979))
                         Using separatorGraphics As Graphics = GetMenuSeparatorOne().CreateGraphics()
                             separatorGraphics.Clear(Color.White)
@@ -105,9 +105,9 @@ Partial Public Class MainForm
                         GridDrawingModule.RectangleRecords.Clear()
                         GridDrawingModule.LineCounter = 0
                         Me.Cursor = Cursors.Arrow
-                        GridDrawingModule.IsDrawingEnabled = False
-                        GridDrawingModule.IsLoading = False
-                        GridDrawingModule.IsDirty = False
+                        GridDrawingModule.IsLineMode = False
+                        GridDrawingModule.IsEllipseMode = False
+                        GridDrawingModule.IsRectangleMode = False
                         Using panelGraphics As Graphics = Splitprosim.Panel2.CreateGraphics()
                             panelGraphics.Clear(Color.White)
                         End Using
