@@ -43,7 +43,7 @@ Partial Module FormulaSolver
                     Result = FirstTerm * (1 + InnerDimension * (Depth - InputZ))
                     ' Stored separately so the difference can be shown as its own step. It is the
                     ' same Depth - InputZ used inside Result.
-                    SecondFactorial = Depth - InputZ
+                    SecondResult = Depth - InputZ
                     ' On the solutions form, lab_ans_1, Answer2Label and the rest caption the
                     ' steps. AnswerPrs7Label holds the value for step 1, AnswerPrs8Label for step
                     ' 2, and so on. The value label is always the caption number plus six.
@@ -55,7 +55,7 @@ Partial Module FormulaSolver
                         ' The difference goes in the first value slot even though Result was
                         ' computed first. The slot order follows the captions, not the order of
                         ' calculation.
-                        .AnswerPrs7Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs7Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs8Label.Text = Format(Result, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
@@ -74,12 +74,12 @@ Partial Module FormulaSolver
                     ' Same shape as the single-factor case but with a factor of 2 on
                     ' InnerDimension. Example: 10 * (1 + 2 * 0.001 * 100) = 12.
                     Result = FirstTerm * (1 + 2 * InnerDimension * (Depth - InputZ))
-                    SecondFactorial = Depth - InputZ
+                    SecondResult = Depth - InputZ
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634728288)
                         .Answer2Label.Text = ResourceStrings.caq(634728174)
                         ShowAnswerSteps(2)
-                        .AnswerPrs7Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs7Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs8Label.Text = Format(Result, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
@@ -96,12 +96,12 @@ Partial Module FormulaSolver
                 ElseIf TypeOf source Is System.Windows.Forms.Button Then
                     ' Factor of 3 on InnerDimension. Example: 10 * (1 + 3 * 0.001 * 100) = 13.
                     Result = FirstTerm * (1 + 3 * InnerDimension * (Depth - InputZ))
-                    SecondFactorial = Depth - InputZ
+                    SecondResult = Depth - InputZ
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634726800)
                         .Answer2Label.Text = ResourceStrings.caq(634726510)
                         ShowAnswerSteps(2)
-                        .AnswerPrs7Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs7Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs8Label.Text = Format(Result, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
@@ -119,12 +119,12 @@ Partial Module FormulaSolver
                     ' Same arithmetic as the first case. Only the captions on the solutions form
                     ' differ.
                     Result = FirstTerm * (1 + InnerDimension * (Depth - InputZ))
-                    SecondFactorial = Depth - InputZ
+                    SecondResult = Depth - InputZ
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634728288)
                         .Answer2Label.Text = ResourceStrings.caq(634726510)
                         ShowAnswerSteps(2)
-                        .AnswerPrs7Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs7Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs8Label.Text = Format(Result, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
@@ -143,16 +143,16 @@ Partial Module FormulaSolver
                     topicText = ResourceStrings.caq(634726554)
                 ElseIf TypeOf source Is System.Windows.Forms.Button Then
                     ' Computed before Result here because Result uses it.
-                    SecondFactorial = Depth - InputZ
+                    SecondResult = Depth - InputZ
                     ' FifthTerm is the only divisor, so a zero FifthTerm makes this a division by
                     ' zero. Example: InnerDimension 2, FirstTerm 3, difference 5, FifthTerm 10
                     ' gives 2 * 9 * 5 / 10 = 9.
-                    Result = InnerDimension * (FirstTerm ^ 2) * SecondFactorial / FifthTerm
+                    Result = InnerDimension * (FirstTerm ^ 2) * SecondResult / FifthTerm
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634728288)
                         .Answer2Label.Text = ResourceStrings.caq(634727353)
                         ShowAnswerSteps(2)
-                        .AnswerPrs7Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs7Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs8Label.Text = Format(Result, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
@@ -181,17 +181,17 @@ Partial Module FormulaSolver
                     ' Builds on Result, so the two lines must stay in this order. Example: with
                     ' Result -20, InnerDimension 100 and Depth 10, the added term is 100 / 1000 *
                     ' 10 * 13.6 = 13.6, giving -6.4.
-                    SecondFactorial = Result + (InnerDimension / 1000 * Depth * 13.6)
+                    SecondResult = Result + (InnerDimension / 1000 * Depth * 13.6)
 
 
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634729960)
                         .Answer2Label.Text = ResourceStrings.caq(634729942)
                         ShowAnswerSteps(2)
-                        ' Result fills the first slot and SecondFactorial the second, matching the
+                        ' Result fills the first slot and SecondResult the second, matching the
                         ' order they were computed.
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
 
@@ -244,16 +244,16 @@ Partial Module FormulaSolver
 
                     ' The * 1000 and / 1000 cancel. This is FirstTerm * Result * InputZ written in
                     ' the same form as the line for FifthTerm.
-                    SecondFactorial = (FirstTerm * 1000) * Result * InputZ / 1000
+                    SecondResult = (FirstTerm * 1000) * Result * InputZ / 1000
 
                     ' Example: Depth 500, InputZ 2 gives 1.
                     _equationValueFourteen = Depth * InputZ / 1000
 
                     _equationValueFifteen = (FifthTerm * 1000) * Result * InputZ / 1000
 
-                    ' Remainder after subtracting both parts from SecondFactorial. It must be
+                    ' Remainder after subtracting both parts from SecondResult. It must be
                     ' computed after both of them.
-                    _equationValueSixteen = SecondFactorial - _equationValueFourteen - _equationValueFifteen
+                    _equationValueSixteen = SecondResult - _equationValueFourteen - _equationValueFifteen
 
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634728749)
@@ -262,7 +262,7 @@ Partial Module FormulaSolver
                         .Answer4Label.Text = ResourceStrings.caq(634728891)
                         .Answer5Label.Text = ResourceStrings.caq(634728872)
                         ShowAnswerSteps(5)
-                        .AnswerPrs7Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs7Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs8Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFifteen, NumberFormat)
                         .AnswerPrs10Label.Text = Format(_equationValueSixteen, NumberFormat)
@@ -321,12 +321,12 @@ Partial Module FormulaSolver
                     Result = 60 / InputZ / Depth
                     ' Divides by Result, so it depends on the line above. Example: FirstTerm 5,
                     ' InnerDimension 2, Result 0.02 gives 500.
-                    SecondFactorial = FirstTerm * InnerDimension / Result
+                    SecondResult = FirstTerm * InnerDimension / Result
 
                     ' Scales up by the share left after removing FifthTerm percent. Example:
                     ' FifthTerm 80 divides by 0.2, so 500 becomes 2500. FifthTerm 100 makes the
                     ' divisor zero.
-                    _equationValueFourteen = SecondFactorial / ((100 - FifthTerm) / 100)
+                    _equationValueFourteen = SecondResult / ((100 - FifthTerm) / 100)
 
                     ' Example: InputZ 1500 gives a divisor of Pi * 50. Then 2500 * 1000 / (Pi *
                     ' 50) is about 15915.
@@ -339,7 +339,7 @@ Partial Module FormulaSolver
                         .Answer4Label.Text = ResourceStrings.caq(634731637)
                         ShowAnswerSteps(4)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .AnswerPrs10Label.Text = Format(_equationValueFifteen, NumberFormat)
                         .lab_solution.Text = formulaName
@@ -367,7 +367,7 @@ Partial Module FormulaSolver
                     ' Both the first pair and the second pair use the same InputZ - InnerDimension
                     ' difference. The third and fourth use _equationValueEight - InputZ instead.
                     Result = FirstTerm * Depth * (InputZ - InnerDimension)
-                    SecondFactorial = FifthTerm * SideB * (InputZ - InnerDimension)
+                    SecondResult = FifthTerm * SideB * (InputZ - InnerDimension)
                     _equationValueFourteen = FirstTerm * Depth * (_equationValueEight - InputZ)
                     _equationValueFifteen = FifthTerm * SideB * (_equationValueEight - InputZ)
 
@@ -388,7 +388,7 @@ Partial Module FormulaSolver
                         ShowAnswerSteps(7)
 
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .AnswerPrs10Label.Text = Format(_equationValueFifteen, NumberFormat)
 
@@ -416,10 +416,10 @@ Partial Module FormulaSolver
                     Result = FirstTerm * InnerDimension * (Depth - InputZ)
                     ' FifthTerm is a percentage: 80 divides by 0.8. Example: Result 400 gives 500.
                     ' A zero FifthTerm makes the divisor zero.
-                    SecondFactorial = Result / (FifthTerm / 100)
+                    SecondResult = Result / (FifthTerm / 100)
 
-                    ' Example: SecondFactorial 500 and SideB 2 gives 500 / 2000 = 0.25.
-                    _equationValueFourteen = SecondFactorial / (SideB * 1000)
+                    ' Example: SecondResult 500 and SideB 2 gives 500 / 2000 = 0.25.
+                    _equationValueFourteen = SecondResult / (SideB * 1000)
 
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634731440)
@@ -429,7 +429,7 @@ Partial Module FormulaSolver
                         ShowAnswerSteps(3)
 
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
@@ -456,13 +456,13 @@ Partial Module FormulaSolver
 
                     ' The minus sign is applied here. Subtracting it in the sum below therefore
                     ' adds the InputZ term back.
-                    SecondFactorial = -InputZ * FifthTerm * 60 / 1000
+                    SecondResult = -InputZ * FifthTerm * 60 / 1000
 
                     _equationValueFourteen = -Depth * FifthTerm * 60 / 1000
 
-                    ' Example: Result 60, SecondFactorial -12 (InputZ 2), _equationValueFourteen
+                    ' Example: Result 60, SecondResult -12 (InputZ 2), _equationValueFourteen
                     ' -18 (Depth 3) gives 60 + 12 - 18 = 54.
-                    _equationValueFifteen = Result - SecondFactorial + _equationValueFourteen
+                    _equationValueFifteen = Result - SecondResult + _equationValueFourteen
 
                     ' Example: 54 * 1000 / (FirstTerm 20 * SideB 5) = 540. A zero FirstTerm or
                     ' SideB makes the divisor zero.
@@ -478,7 +478,7 @@ Partial Module FormulaSolver
                         ShowAnswerSteps(5)
 
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .AnswerPrs10Label.Text = Format(_equationValueFifteen, NumberFormat)
                         .AnswerPrs11Label.Text = Format(_equationValueSixteen, NumberFormat)
@@ -500,17 +500,17 @@ Partial Module FormulaSolver
                     mainWindow.LabelSeven.Text = ResourceStrings.caq(634734207)
                     topicText = ResourceStrings.caq(634734160)
                 ElseIf TypeOf source Is System.Windows.Forms.Button Then
-                    ' Result, SecondFactorial and _equationValueFourteen must all exist before
+                    ' Result, SecondResult and _equationValueFourteen must all exist before
                     ' _equationValueFifteen, which reads them. _equationValueSixteen and
                     ' _equationValueSeventeen in turn read _equationValueFifteen.
                     Result = InputZ * SideB * (-Depth)
-                    SecondFactorial = InputZ * _equationValueSeven
+                    SecondResult = InputZ * _equationValueSeven
                     _equationValueFourteen = InputZ * FifthTerm
                     ' Solves for the value that makes _equationValueSixteen + Result +
-                    ' SecondFactorial + _equationValueSeventeen equal zero. The divisor FirstTerm
+                    ' SecondResult + _equationValueSeventeen equal zero. The divisor FirstTerm
                     ' * FifthTerm + InputZ * FifthTerm is zero when FifthTerm is zero or FirstTerm
                     ' equals -InputZ.
-                    _equationValueFifteen = (InnerDimension * FifthTerm * FirstTerm - (Result + SecondFactorial)) / (FirstTerm * FifthTerm + _equationValueFourteen)
+                    _equationValueFifteen = (InnerDimension * FifthTerm * FirstTerm - (Result + SecondResult)) / (FirstTerm * FifthTerm + _equationValueFourteen)
                     _equationValueSixteen = FirstTerm * FifthTerm * (_equationValueFifteen - InnerDimension)
                     _equationValueSeventeen = InputZ * FifthTerm * _equationValueFifteen
 
@@ -527,12 +527,12 @@ Partial Module FormulaSolver
                         ' _equationValueSixteen is shown first even though it is computed fourth.
                         .AnswerPrs7Label.Text = Format(_equationValueSixteen, NumberFormat)
                         .AnswerPrs8Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs9Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs9Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs10Label.Text = Format(_equationValueSeventeen, NumberFormat)
                         ' Summed inline and never stored. Because of how _equationValueFifteen is
                         ' solved, this sum equals the negative of the value in AnswerPrs7Label, up
                         ' to rounding.
-                        .AnswerPrs11Label.Text = Format(Result + SecondFactorial + _equationValueSeventeen, NumberFormat)
+                        .AnswerPrs11Label.Text = Format(Result + SecondResult + _equationValueSeventeen, NumberFormat)
                         ' Uses CStr instead of Format, so this value shows full precision rather
                         ' than NumberFormat.
                         .AnswerPrs12Label.Text = CStr(_equationValueFifteen)
@@ -555,10 +555,10 @@ Partial Module FormulaSolver
 
                     ' Example: FirstTerm 2, Depth 3, FifthTerm 4 gives 24.
                     Result = FirstTerm * Depth * FifthTerm
-                    SecondFactorial = InnerDimension * InputZ
-                    ' Example: SecondFactorial 40 (InnerDimension 8, InputZ 5) minus 24 gives 16.
+                    SecondResult = InnerDimension * InputZ
+                    ' Example: SecondResult 40 (InnerDimension 8, InputZ 5) minus 24 gives 16.
                     ' Then dividing by FifthTerm 4 gives 4.
-                    _equationValueFourteen = SecondFactorial - Result
+                    _equationValueFourteen = SecondResult - Result
                     _equationValueFifteen = _equationValueFourteen / FifthTerm
 
                     With frmsolutions.DefInstance
@@ -570,7 +570,7 @@ Partial Module FormulaSolver
                         ShowAnswerSteps(4)
 
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .AnswerPrs10Label.Text = Format(_equationValueFifteen, NumberFormat)
                         .lab_solution.Text = formulaName
@@ -592,12 +592,12 @@ Partial Module FormulaSolver
                     topicText = ResourceStrings.caq(634736102)
                 ElseIf TypeOf source Is System.Windows.Forms.Button Then
 
-                    ' Example: FirstTerm 2, InputZ 5, Depth 3 gives 30. SecondFactorial with
+                    ' Example: FirstTerm 2, InputZ 5, Depth 3 gives 30. SecondResult with
                     ' FifthTerm 4 is 12. Their sum is 42, which divided by InnerDimension 6 gives
                     ' 7.
                     Result = FirstTerm * InputZ * Depth
-                    SecondFactorial = FifthTerm * Depth
-                    _equationValueFourteen = Result + SecondFactorial
+                    SecondResult = FifthTerm * Depth
+                    _equationValueFourteen = Result + SecondResult
                     ' A zero InnerDimension makes this a division by zero.
                     _equationValueFifteen = _equationValueFourteen / InnerDimension
 
@@ -610,7 +610,7 @@ Partial Module FormulaSolver
                         ShowAnswerSteps(4)
 
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .AnswerPrs10Label.Text = Format(_equationValueFifteen, NumberFormat)
                         .lab_solution.Text = formulaName
@@ -635,8 +635,8 @@ Partial Module FormulaSolver
                     ' Used as the divisor below, so InnerDimension equal to FirstTerm makes
                     ' _equationValueFourteen a division by zero. Example: 70 - 30 = 40, and 240 /
                     ' 40 = 6.
-                    SecondFactorial = InnerDimension - FirstTerm
-                    _equationValueFourteen = Result / SecondFactorial
+                    SecondResult = InnerDimension - FirstTerm
+                    _equationValueFourteen = Result / SecondResult
 
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634734870)
@@ -645,8 +645,8 @@ Partial Module FormulaSolver
 
                         ShowAnswerSteps(3)
 
-                        ' SecondFactorial fills the first slot here, ahead of Result.
-                        .AnswerPrs7Label.Text = Format(SecondFactorial, NumberFormat)
+                        ' SecondResult fills the first slot here, ahead of Result.
+                        .AnswerPrs7Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs8Label.Text = Format(Result, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .lab_solution.Text = formulaName
@@ -669,7 +669,7 @@ Partial Module FormulaSolver
                     Result = InnerDimension * (FirstTerm - InputZ)
                     ' Depth is a percentage: Depth 20 divides by 0.8, so 120 becomes 150. Depth
                     ' 100 makes the divisor zero.
-                    SecondFactorial = Result / (1 - (Depth / 100))
+                    SecondResult = Result / (1 - (Depth / 100))
 
 
                     With frmsolutions.DefInstance
@@ -677,7 +677,7 @@ Partial Module FormulaSolver
                         .Answer2Label.Text = ResourceStrings.caq(634735094)
                         ShowAnswerSteps(2)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
                 End If
@@ -700,7 +700,7 @@ Partial Module FormulaSolver
                     ' 20 / ln 2 is about 28.85. The result is never larger than the arithmetic
                     ' mean above. Equal differences make this 0 / 0. A zero difference puts a zero
                     ' inside the logarithm or the divisor.
-                    SecondFactorial = (Math.Abs(InputZ - FirstTerm) - Math.Abs(Depth - InnerDimension)) / Math.Log(Math.Abs(InputZ - FirstTerm) / Math.Abs(Depth - InnerDimension))
+                    SecondResult = (Math.Abs(InputZ - FirstTerm) - Math.Abs(Depth - InnerDimension)) / Math.Log(Math.Abs(InputZ - FirstTerm) / Math.Abs(Depth - InnerDimension))
 
 
                     With frmsolutions.DefInstance
@@ -708,7 +708,7 @@ Partial Module FormulaSolver
                         .Answer2Label.Text = ResourceStrings.caq(634738087)
                         ShowAnswerSteps(2)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
                 End If
@@ -725,7 +725,7 @@ Partial Module FormulaSolver
                     ' Same arithmetic as the previous case. Only the caption and topic text
                     ' differ.
                     Result = (Math.Abs(InputZ - FirstTerm) + Math.Abs(Depth - InnerDimension)) / 2
-                    SecondFactorial = (Math.Abs(InputZ - FirstTerm) - Math.Abs(Depth - InnerDimension)) / Math.Log(Math.Abs(InputZ - FirstTerm) / Math.Abs(Depth - InnerDimension))
+                    SecondResult = (Math.Abs(InputZ - FirstTerm) - Math.Abs(Depth - InnerDimension)) / Math.Log(Math.Abs(InputZ - FirstTerm) / Math.Abs(Depth - InnerDimension))
 
 
                     With frmsolutions.DefInstance
@@ -733,7 +733,7 @@ Partial Module FormulaSolver
                         .Answer2Label.Text = ResourceStrings.caq(634738087)
                         ShowAnswerSteps(2)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
                 End If
@@ -762,11 +762,11 @@ Partial Module FormulaSolver
                     Result = (FifthTerm * _equationValueSeven * (InnerDimension - FirstTerm)) / 60
                     ' Logarithmic mean again, but this time it pairs InputZ with InnerDimension
                     ' and Depth with FirstTerm. The same zero and equal-difference limits apply.
-                    SecondFactorial = (Math.Abs(InputZ - InnerDimension) - Math.Abs(Depth - FirstTerm)) / Math.Log(Math.Abs(InputZ - InnerDimension) / Math.Abs(Depth - FirstTerm))
+                    SecondResult = (Math.Abs(InputZ - InnerDimension) - Math.Abs(Depth - FirstTerm)) / Math.Log(Math.Abs(InputZ - InnerDimension) / Math.Abs(Depth - FirstTerm))
 
                     _equationValueFourteen = Result / (_equationValueEight * (InputZ - Depth))
-                    ' Reads both Result and SecondFactorial, so it must stay after both.
-                    _equationValueFifteen = (Result * 1000) / (SideB * (SecondFactorial * _equationValueNine))
+                    ' Reads both Result and SecondResult, so it must stay after both.
+                    _equationValueFifteen = (Result * 1000) / (SideB * (SecondResult * _equationValueNine))
 
 
 
@@ -777,7 +777,7 @@ Partial Module FormulaSolver
                         .Answer4Label.Text = ResourceStrings.caq(634736927)
                         ShowAnswerSteps(4)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .AnswerPrs10Label.Text = Format(_equationValueFifteen, NumberFormat)
                         .lab_solution.Text = formulaName
@@ -802,11 +802,11 @@ Partial Module FormulaSolver
                     ' 0.00785.
                     Result = Pi * (FirstTerm ^ 2) / 4
 
-                    SecondFactorial = InputZ * Result * Depth
+                    SecondResult = InputZ * Result * Depth
                     _equationValueFourteen = FifthTerm * SideB
-                    _equationValueFifteen = SecondFactorial + _equationValueFourteen
+                    _equationValueFifteen = SecondResult + _equationValueFourteen
                     ' Same circle area for diameter InnerDimension. It is shown in the second
-                    ' value slot, before SecondFactorial.
+                    ' value slot, before SecondResult.
                     _equationValueSixteen = Pi * (InnerDimension ^ 2) / 4
                     ' Must follow _equationValueFifteen and _equationValueSixteen. A zero
                     ' InnerDimension or _equationValueSeven makes the divisor zero.
@@ -823,7 +823,7 @@ Partial Module FormulaSolver
                         ShowAnswerSteps(6)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
                         .AnswerPrs8Label.Text = Format(_equationValueSixteen, NumberFormat)
-                        .AnswerPrs9Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs9Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs10Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .AnswerPrs11Label.Text = Format(_equationValueFifteen, NumberFormat)
                         .AnswerPrs12Label.Text = Format(_equationValueSeventeen, NumberFormat)
@@ -843,11 +843,11 @@ Partial Module FormulaSolver
                     topicText = ResourceStrings.caq(634737381)
                 ElseIf TypeOf source Is System.Windows.Forms.Button Then
                     ' Circle area from diameter FirstTerm. Both values below are InnerDimension
-                    ' times this area, and SecondFactorial is additionally times InputZ.
+                    ' times this area, and SecondResult is additionally times InputZ.
                     Result = (Pi * (FirstTerm ^ 2)) / 4
-                    SecondFactorial = InnerDimension * Result * InputZ
-                    ' Equals SecondFactorial / InputZ. Example: InnerDimension 2, Result 3, InputZ
-                    ' 5 gives SecondFactorial 30 and this value 6.
+                    SecondResult = InnerDimension * Result * InputZ
+                    ' Equals SecondResult / InputZ. Example: InnerDimension 2, Result 3, InputZ
+                    ' 5 gives SecondResult 30 and this value 6.
                     _equationValueFourteen = InnerDimension * Result
 
                     With frmsolutions.DefInstance
@@ -856,7 +856,7 @@ Partial Module FormulaSolver
                         .Answer3Label.Text = ResourceStrings.caq(634740178)
                         ShowAnswerSteps(3)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
@@ -879,12 +879,12 @@ Partial Module FormulaSolver
                 ElseIf TypeOf source Is System.Windows.Forms.Button Then
 
                     Result = Depth / FirstTerm
-                    SecondFactorial = FifthTerm / InnerDimension
+                    SecondResult = FifthTerm / InnerDimension
                     _equationValueFourteen = SideB / InputZ
                     ' Reciprocal of the sum of three ratios. Example: Depth / FirstTerm 0.5,
                     ' FifthTerm / InnerDimension 0.25, SideB / InputZ 0.25 gives 1 / 1 = 1. A zero
                     ' FirstTerm, InnerDimension or InputZ makes its ratio a division by zero.
-                    _equationValueFifteen = 1 / (Result + SecondFactorial + _equationValueFourteen)
+                    _equationValueFifteen = 1 / (Result + SecondResult + _equationValueFourteen)
                     ' _equationValueSeventeen and _equationValueEighteen both scale this value, so
                     ' it must be computed before them.
                     _equationValueSixteen = (_equationValueFifteen * _equationValueNine) * (_equationValueEight - _equationValueSeven)
@@ -907,7 +907,7 @@ Partial Module FormulaSolver
                         ShowAnswerSteps(7)
 
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .AnswerPrs10Label.Text = Format(_equationValueFifteen, NumberFormat)
                         .AnswerPrs11Label.Text = Format(_equationValueSixteen, NumberFormat)
@@ -962,14 +962,14 @@ Partial Module FormulaSolver
                     topicText = ResourceStrings.caq(634739559)
                 ElseIf TypeOf source Is System.Windows.Forms.Button Then
 
-                    ' Running sums: Result = FirstTerm + InnerDimension, then SecondFactorial adds
+                    ' Running sums: Result = FirstTerm + InnerDimension, then SecondResult adds
                     ' InputZ. The logarithms below take ratios of successive sums, so this order
                     ' is required.
                     Result = FirstTerm + InnerDimension
-                    SecondFactorial = Result + InputZ
+                    SecondResult = Result + InputZ
                     ' Two logarithmic terms, divided by SideB and _equationValueSeven
                     ' respectively. A zero in either makes its term a division by zero.
-                    _equationValueFourteen = (Math.Log(Result / FirstTerm) / SideB) + (Math.Log(SecondFactorial / Result) / _equationValueSeven)
+                    _equationValueFourteen = (Math.Log(Result / FirstTerm) / SideB) + (Math.Log(SecondResult / Result) / _equationValueSeven)
                     _equationValueFifteen = (2 * Pi * (FifthTerm - Depth)) / (_equationValueFourteen)
                     ' Uses _equationValueFifteen, so it must follow it. Only these last two values
                     ' are displayed.
@@ -1014,7 +1014,7 @@ Partial Module FormulaSolver
 
                     ' Both this value and _equationValueFourteen scale Result by InputZ -
                     ' _equationValueSeven. They differ only in Depth versus FifthTerm.
-                    SecondFactorial = Depth * Result * (InputZ - _equationValueSeven)
+                    SecondResult = Depth * Result * (InputZ - _equationValueSeven)
                     _equationValueFourteen = FifthTerm * Result * (InputZ - _equationValueSeven)
 
 
@@ -1027,7 +1027,7 @@ Partial Module FormulaSolver
 
                         ShowAnswerSteps(3)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
 
                         .lab_solution.Text = formulaName
@@ -1047,13 +1047,13 @@ Partial Module FormulaSolver
                     ShowTopicText(9, topicText)
                 ElseIf TypeOf source Is System.Windows.Forms.Button Then
                     ' A zero InnerDimension divides by zero here. A zero FirstTerm then makes
-                    ' Result zero, which makes SecondFactorial divide by zero.
+                    ' Result zero, which makes SecondResult divide by zero.
                     Result = FirstTerm / InnerDimension
-                    SecondFactorial = InputZ / Result
+                    SecondResult = InputZ / Result
                     ' Simplifies to 0.5 * InputZ * Result. Example: FirstTerm 10, InnerDimension
-                    ' 2, InputZ 20 gives Result 5, SecondFactorial 4, and this value 0.5 * 4 * 25
+                    ' 2, InputZ 20 gives Result 5, SecondResult 4, and this value 0.5 * 4 * 25
                     ' = 50.
-                    _equationValueFourteen = 0.5 * SecondFactorial * (Result ^ 2)
+                    _equationValueFourteen = 0.5 * SecondResult * (Result ^ 2)
 
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634742347)
@@ -1061,7 +1061,7 @@ Partial Module FormulaSolver
                         .Answer3Label.Text = ResourceStrings.caq(634742272)
                         ShowAnswerSteps(3)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
@@ -1081,13 +1081,13 @@ Partial Module FormulaSolver
                     ' Example: InnerDimension 10, InputZ 2 gives -2.5. A zero InputZ makes the
                     ' divisor zero.
                     Result = -InnerDimension / (2 * InputZ)
-                    SecondFactorial = FirstTerm * Result
+                    SecondResult = FirstTerm * Result
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634740839)
                         .Answer2Label.Text = ResourceStrings.caq(634740794)
                         ShowAnswerSteps(2)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
                 End If
@@ -1107,14 +1107,14 @@ Partial Module FormulaSolver
                     ' Division binds before subtraction: -InputZ - (InnerDimension / Depth).
                     ' Example: InputZ 3, InnerDimension 10, Depth 5 gives -5.
                     Result = -InputZ - (InnerDimension / Depth)
-                    SecondFactorial = Result * FirstTerm
+                    SecondResult = Result * FirstTerm
 
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634741475)
                         .Answer2Label.Text = ResourceStrings.caq(634741447)
                         ShowAnswerSteps(2)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
 
@@ -1132,14 +1132,14 @@ Partial Module FormulaSolver
                     ' Both results scale FirstTerm, one by InnerDimension and one by InputZ. There
                     ' is no division, so no input value is excluded.
                     Result = FirstTerm * InnerDimension
-                    SecondFactorial = InputZ * FirstTerm
+                    SecondResult = InputZ * FirstTerm
 
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634744107)
                         .Answer2Label.Text = ResourceStrings.caq(634744085)
                         ShowAnswerSteps(2)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
                 End If
@@ -1157,14 +1157,14 @@ Partial Module FormulaSolver
                     ' Example: FirstTerm 2, InputZ 10, InnerDimension 3 gives 4. FirstTerm equal
                     ' to -InnerDimension makes the divisor zero.
                     Result = (FirstTerm * InputZ) / (FirstTerm + InnerDimension)
-                    SecondFactorial = FirstTerm * Result
+                    SecondResult = FirstTerm * Result
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634743958)
                         .Answer2Label.Text = ResourceStrings.caq(634744681)
                         ShowAnswerSteps(2)
 
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
 
                         .lab_solution.Text = formulaName
                     End With
@@ -1186,13 +1186,13 @@ Partial Module FormulaSolver
                     ' Math.Cos and Math.Sin take radians, so InputZ and InnerDimension are read as
                     ' radians here and in the later Sin and Cos cases.
                     _equationValueFourteen = FirstTerm * Depth
-                    ' _equationValueFourteen must be computed first because SecondFactorial
+                    ' _equationValueFourteen must be computed first because SecondResult
                     ' divides it. A zero Cos(InnerDimension), or a zero value for the sum of
                     ' sines, makes a divisor zero.
-                    SecondFactorial = _equationValueFourteen / ((Math.Cos(InputZ) / Math.Cos(InnerDimension)) * (Math.Sin(InnerDimension) + Math.Sin(InputZ)))
-                    ' Reuses SecondFactorial, so it is computed last even though it is shown in
+                    SecondResult = _equationValueFourteen / ((Math.Cos(InputZ) / Math.Cos(InnerDimension)) * (Math.Sin(InnerDimension) + Math.Sin(InputZ)))
+                    ' Reuses SecondResult, so it is computed last even though it is shown in
                     ' the first value slot.
-                    Result = (Math.Cos(InputZ) / Math.Cos(InnerDimension)) * SecondFactorial
+                    Result = (Math.Cos(InputZ) / Math.Cos(InnerDimension)) * SecondResult
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634744360)
                         .Answer2Label.Text = ResourceStrings.caq(634744340)
@@ -1200,7 +1200,7 @@ Partial Module FormulaSolver
 
                         ShowAnswerSteps(3)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
@@ -1223,14 +1223,14 @@ Partial Module FormulaSolver
                     ' Math.Sqrt returns NaN for a negative argument, so a negative ratio yields
                     ' NaN rather than a runtime error. Example: Depth 8 and Result 4 gives Sqrt(4)
                     ' = 2.
-                    SecondFactorial = Math.Sqrt((2 * Depth) / Result)
+                    SecondResult = Math.Sqrt((2 * Depth) / Result)
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634743187)
                         .Answer2Label.Text = ResourceStrings.caq(634742902)
                         ShowAnswerSteps(2)
 
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
 
                         .lab_solution.Text = formulaName
                     End With
@@ -1268,15 +1268,15 @@ Partial Module FormulaSolver
                     ShowTopicText(9, topicText)
                 ElseIf TypeOf source Is System.Windows.Forms.Button Then
                     ' Example: InputZ 6, InnerDimension 3, FirstTerm 1 gives 6 * 2 / 4 = 3.
-                    ' SecondFactorial is then 1 * 6 + 1 * 3 = 9.
+                    ' SecondResult is then 1 * 6 + 1 * 3 = 9.
                     Result = (InputZ * ((InnerDimension - FirstTerm) / (FirstTerm + InnerDimension)))
-                    SecondFactorial = (FirstTerm * InputZ) + (FirstTerm * Result)
+                    SecondResult = (FirstTerm * InputZ) + (FirstTerm * Result)
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634743958)
                         .Answer2Label.Text = ResourceStrings.caq(634744681)
                         ShowAnswerSteps(2)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
                 End If
@@ -1296,14 +1296,14 @@ Partial Module FormulaSolver
                     ' Depth appears twice in the product. FirstTerm equal to -InnerDimension makes
                     ' the divisor zero.
                     Result = (((InnerDimension * Depth) * FirstTerm) * Depth * Math.Sin(InputZ)) / (FirstTerm + InnerDimension)
-                    SecondFactorial = ((FirstTerm * Depth) * Math.Sin(InputZ)) + (FirstTerm * Result)
+                    SecondResult = ((FirstTerm * Depth) * Math.Sin(InputZ)) + (FirstTerm * Result)
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634743958)
                         .Answer2Label.Text = ResourceStrings.caq(634744681)
                         ShowAnswerSteps(2)
 
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
                 End If
@@ -1323,13 +1323,13 @@ Partial Module FormulaSolver
                 ElseIf TypeOf source Is System.Windows.Forms.Button Then
                     ' Both Depth and InputZ go to Math.Sin, so both are in radians.
                     Result = (((InnerDimension * Math.Sin(Depth)) - (FirstTerm * Math.Sin(InputZ))) * FifthTerm) / (FirstTerm + InnerDimension)
-                    SecondFactorial = ((FirstTerm * FifthTerm) * Math.Sin(InputZ)) + (FirstTerm * Result)
+                    SecondResult = ((FirstTerm * FifthTerm) * Math.Sin(InputZ)) + (FirstTerm * Result)
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634743958)
                         .Answer2Label.Text = ResourceStrings.caq(634744681)
                         ShowAnswerSteps(2)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
 
                         .lab_solution.Text = formulaName
                     End With
@@ -1350,9 +1350,9 @@ Partial Module FormulaSolver
                 ElseIf TypeOf source Is System.Windows.Forms.Button Then
                     ' ^ binds tighter than -, so this is (InputZ² - InnerDimension²) / (2 *
                     ' Depth). Example: InputZ 10, InnerDimension 4, Depth 2 gives 84 / 4 = 21.
-                    ' SecondFactorial then divides by FifthTerm.
+                    ' SecondResult then divides by FifthTerm.
                     Result = ((InputZ ^ 2) - (InnerDimension ^ 2)) / (2 * Depth)
-                    SecondFactorial = Result / FifthTerm
+                    SecondResult = Result / FifthTerm
 
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634746380)
@@ -1360,7 +1360,7 @@ Partial Module FormulaSolver
                         ShowAnswerSteps(2)
 
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
 
                         .lab_solution.Text = formulaName
                     End With
@@ -1380,13 +1380,13 @@ Partial Module FormulaSolver
                     ' Example: InnerDimension 4, Depth 2, InputZ 1, FirstTerm 2 gives (8 - 4) / 6,
                     ' about 0.667.
                     Result = ((InnerDimension * Depth) - ((InputZ * FirstTerm) * Depth)) / (FirstTerm + InnerDimension)
-                    SecondFactorial = ((InputZ * FirstTerm) * Depth) + (FirstTerm * Result)
+                    SecondResult = ((InputZ * FirstTerm) * Depth) + (FirstTerm * Result)
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634746380)
                         .Answer2Label.Text = ResourceStrings.caq(634744943)
                         ShowAnswerSteps(2)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .lab_solution.Text = formulaName
 
                     End With
@@ -1446,13 +1446,13 @@ Partial Module FormulaSolver
                     ' Weighted mix of InnerDimension and InputZ, using FirstTerm percent and the
                     ' remaining Result percent. Example: FirstTerm 30, InnerDimension 10, InputZ
                     ' 20 gives 3 + 14 = 17. Only this value is displayed.
-                    SecondFactorial = FirstTerm * InnerDimension / 100 + Result * InputZ / 100
+                    SecondResult = FirstTerm * InnerDimension / 100 + Result * InputZ / 100
 
 
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634745345)
                         ShowAnswerSteps(1)
-                        .AnswerPrs7Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs7Label.Text = Format(SecondResult, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With
                 End If
@@ -1471,8 +1471,8 @@ Partial Module FormulaSolver
                     ' FirstTerm. Example: InnerDimension 2, InputZ 3, Depth 4, FirstTerm 6 gives
                     ' 6, 24, 4.
                     Result = (InnerDimension * InputZ)
-                    SecondFactorial = (Result * Depth)
-                    _equationValueFourteen = (SecondFactorial / FirstTerm)
+                    SecondResult = (Result * Depth)
+                    _equationValueFourteen = (SecondResult / FirstTerm)
 
                     With frmsolutions.DefInstance
                         .lab_ans_1.Text = ResourceStrings.caq(634747952)
@@ -1480,7 +1480,7 @@ Partial Module FormulaSolver
                         .Answer3Label.Text = ResourceStrings.caq(634748156)
                         ShowAnswerSteps(3)
                         .AnswerPrs7Label.Text = Format(Result, NumberFormat)
-                        .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+                        .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .lab_solution.Text = formulaName
                     End With

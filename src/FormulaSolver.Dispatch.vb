@@ -142,7 +142,7 @@ Partial Module FormulaSolver
             Case 27
                 ComputeSectionProperties(index)
                 ' Cases 9 to 15, 18 and 20 also give a second answer (see ComputeSectionProperties).
-                ShowAnswers(nodeText, nodeText, CStr(IIf(Array.IndexOf(New Integer() {9, 10, 11, 12, 13, 14, 15, 18, 20}, index) >= 0, nodeText, String.Empty)), String.Empty, Result, SecondFactorial, 0)
+                ShowAnswers(nodeText, nodeText, CStr(IIf(Array.IndexOf(New Integer() {9, 10, 11, 12, 13, 14, 15, 18, 20}, index) >= 0, nodeText, String.Empty)), String.Empty, Result, SecondResult, 0)
                 Exit Sub
             Case 28
                 ComputeShapeGeometry(message, index)

@@ -246,8 +246,8 @@ L0:
     End Sub
 
     ''' <summary>
-    ''' Results go to Result and, for cases 9 to 15, 18 and 20, also to SecondFactorial. Every other
-    ''' case leaves SecondFactorial holding whatever an earlier call put there.
+    ''' Results go to Result and, for cases 9 to 15, 18 and 20, also to SecondResult. Every other
+    ''' case leaves SecondResult holding whatever an earlier call put there.
     ''' </summary>
     Public Sub ComputeSectionProperties(sectionIndex As Integer)
         On Error GoTo L0
@@ -275,27 +275,27 @@ L0:
                     Result = 4 * FirstTerm / (3 * Pi)
                 Case 9
                     Result = 0.5 * InnerDimension ^ 2 * FirstTerm
-                    SecondFactorial = FirstTerm * (3 * InnerDimension ^ 2 + (InputZ) ^ 2) / (12)
+                    SecondResult = FirstTerm * (3 * InnerDimension ^ 2 + (InputZ) ^ 2) / (12)
                 Case 10
                     Result = (InnerDimension) ^ 2 * FirstTerm
-                    SecondFactorial = 0.5 * InnerDimension ^ 2 * FirstTerm
+                    SecondResult = 0.5 * InnerDimension ^ 2 * FirstTerm
                 Case 11
                     Result = 0.5 * FirstTerm * (InnerDimension ^ 2 + InputZ ^ 2)
-                    SecondFactorial = FirstTerm * (3 * InnerDimension ^ 2 + 3 * InputZ ^ 2 + Depth ^ 2) / (12)
+                    SecondResult = FirstTerm * (3 * InnerDimension ^ 2 + 3 * InputZ ^ 2 + Depth ^ 2) / (12)
                 Case 12
                     Result = 0.3 * InnerDimension ^ 2 * FirstTerm
-                    SecondFactorial = 0.0375 * FirstTerm * (4 * InnerDimension ^ 2 + InputZ ^ 2)
+                    SecondResult = 0.0375 * FirstTerm * (4 * InnerDimension ^ 2 + InputZ ^ 2)
                 Case 13
                     Result = 0.4 * InnerDimension ^ 2 * FirstTerm
-                    SecondFactorial = 0.4 * InnerDimension ^ 2 * FirstTerm
+                    SecondResult = 0.4 * InnerDimension ^ 2 * FirstTerm
                 Case 14
                     Result = FirstTerm * (InnerDimension ^ 2 + 0.75 * InputZ ^ 2)
-                    SecondFactorial = FirstTerm * (4 * InnerDimension ^ 2 + 5 * InputZ ^ 2) / 8
+                    SecondResult = FirstTerm * (4 * InnerDimension ^ 2 + 5 * InputZ ^ 2) / 8
                 Case 15
                     ' Example: FirstTerm 2 and InnerDimension 6 give 2*216/12 = 36, and
-                    ' SecondFactorial 8*6/12 = 4.
+                    ' SecondResult 8*6/12 = 4.
                     Result = FirstTerm * (InnerDimension) ^ 3 / (12)
-                    SecondFactorial = FirstTerm ^ 3 * InnerDimension / 12
+                    SecondResult = FirstTerm ^ 3 * InnerDimension / 12
                 Case 16
                     ' Example: FirstTerm 2 gives 16*Pi/64 = 0.7854. Case 17 subtracts the same
                     ' term for InnerDimension, so it is positive only while InnerDimension is
@@ -305,12 +305,12 @@ L0:
                     Result = (FirstTerm ^ 4 - InnerDimension ^ 4) * Pi / 64
                 Case 18
                     Result = Pi * FirstTerm * (InnerDimension) ^ 3 / 4
-                    SecondFactorial = Pi * FirstTerm ^ 3 * InnerDimension / 4
+                    SecondResult = Pi * FirstTerm ^ 3 * InnerDimension / 4
                 Case 19
                     Result = 0.5412 * FirstTerm ^ 4
                 Case 20
                     Result = FirstTerm * (InnerDimension) ^ 3 / 36
-                    SecondFactorial = FirstTerm ^ 3 * (InnerDimension) / 48
+                    SecondResult = FirstTerm ^ 3 * (InnerDimension) / 48
             End Select
         End With
 L0:

@@ -731,14 +731,14 @@ err_:
                         For CurrentRowIndex = 1 To InnerDimension
                             Result = Result * CurrentRowIndex
                         Next
-                        SecondFactorial = 1
+                        SecondResult = 1
                         For CurrentRowIndex = 1 To InputZ
-                            SecondFactorial = SecondFactorial * CurrentRowIndex
+                            SecondResult = SecondResult * CurrentRowIndex
                         Next
                         ' Example: 5C2 = 120 / (6 * 2) = 10. A Double cannot hold 171! or larger,
                         ' so for bigger n the factorials become Infinity and the quotient becomes
                         ' NaN instead of raising an error.
-                        Result = CStr(Result / (factorial * SecondFactorial))
+                        Result = CStr(Result / (factorial * SecondResult))
 
                     ElseIf SolveForSecond Then
                         ecu = ResourceStrings.caq(634886870)

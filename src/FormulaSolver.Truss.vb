@@ -4,7 +4,7 @@ Partial Module FormulaSolver
     ''' <summary>
     ''' Solves the problem type chosen by c (0 to 7) for the unknowns picked by the slot flags.
     ''' Forces, angles in degrees and distances come from MainForm. Up to three answers go to
-    ''' Result, SecondFactorial and _equationValueFourteen, each with its own label.
+    ''' Result, SecondResult and _equationValueFourteen, each with its own label.
     ''' </summary>
     Public Sub SolveSection(ByVal c As Integer)
         Dim eval As String
@@ -63,7 +63,7 @@ Partial Module FormulaSolver
 
             ' The key joins the piece of every set flag, always in slot order 1 to 18. Each Case
             ' string below must list its pieces in that same order. A flag combination with no
-            ' matching Case leaves Result, SecondFactorial, _equationValueFourteen and all labels
+            ' matching Case leaves Result, SecondResult, _equationValueFourteen and all labels
             ' as they were.
             If Slot1Flag = True Then eval = ResourceStrings.caq(634701986)
             If Slot2Flag = True Then eval = eval + ResourceStrings.caq(634708649)
@@ -180,7 +180,7 @@ Partial Module FormulaSolver
                             ' 30°, f5 = 5, a3 = 90°. That gives d1 = (-20 + 15) / 2 = -2.5.
                             d1 = (-x2 * f4 * s4 + f5 * x3) / (x1 * s3)
                             Result = d1
-                            SecondFactorial = -f5 + d1 * s3 + f4 * s4
+                            SecondResult = -f5 + d1 * s3 + f4 * s4
                             _equationValueFourteen = f6 + d1 * c3 + f4 * c4
                             PrimaryLabel = ResourceStrings.caq(634887272)
                             SecondaryLabel = ResourceStrings.caq(634887552)
@@ -189,13 +189,13 @@ Partial Module FormulaSolver
                             ' This line stores the answer that the next line reads back from
                             ' Result, so the two must stay in this order.
                             Result = CStr(((x3 - x1) * f5 - f1 * x1) / ((x2 - x1) * s4))
-                            SecondFactorial = CStr(-((Result * s4 - f5 - f1) / s3))
+                            SecondResult = CStr(-((Result * s4 - f5 - f1) / s3))
                             PrimaryLabel = ResourceStrings.caq(634887269)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                         Case ResourceStrings.caq(634887216)
                             d1 = (x3 * f5 - f3 * x1 * s3) / (x2 * s4)
                             Result = d1
-                            SecondFactorial = -f5 + f3 * s3 + d1 * s4
+                            SecondResult = -f5 + f3 * s3 + d1 * s4
                             _equationValueFourteen = f6 + f3 * c3 + d1 * c4
                             PrimaryLabel = ResourceStrings.caq(634887269)
                             SecondaryLabel = ResourceStrings.caq(634887552)
@@ -205,7 +205,7 @@ Partial Module FormulaSolver
                             ' x1.
                             d1 = (-x1 * f1 - (x2 - x1) * f4 * s4) / -(x3 - x1)
                             Result = d1
-                            SecondFactorial = CStr(-((f4 * s4 - d1 - f1) / s3))
+                            SecondResult = CStr(-((f4 * s4 - d1 - f1) / s3))
                             _equationValueFourteen = -f4 * c4 - f3 * c3 + f2
                             PrimaryLabel = ResourceStrings.caq(634887250)
                             SecondaryLabel = ResourceStrings.caq(634887272)
@@ -213,25 +213,25 @@ Partial Module FormulaSolver
                         Case ResourceStrings.caq(634887204)
                             d1 = (-x3 * f1 + (x3 - x1) * f3 * s3) / -((x3 - x2) * s4)
                             Result = d1
-                            SecondFactorial = -f1 + f3 * s3 + d1 * s4
+                            SecondResult = -f1 + f3 * s3 + d1 * s4
                             _equationValueFourteen = -d1 * c4 - f3 * c3 + f2
                             PrimaryLabel = ResourceStrings.caq(634887269)
                             SecondaryLabel = ResourceStrings.caq(634887250)
                             TertiaryLabel = ResourceStrings.caq(634887246)
                         Case ResourceStrings.caq(634762408)
                             Result = -f5 + f3 * s3 + f4 * s4
-                            SecondFactorial = f2 - f3 * c3 - f4 * c4
+                            SecondResult = f2 - f3 * c3 - f4 * c4
                             PrimaryLabel = ResourceStrings.caq(634887552)
                             SecondaryLabel = ResourceStrings.caq(634887246)
                         Case ResourceStrings.caq(634762417)
                             d1 = -(-f4 * x2 * s4 - x1 * f3 * s3) / x3
                             Result = d1
-                            SecondFactorial = -d1 + f3 * s3 + f4 * s4
+                            SecondResult = -d1 + f3 * s3 + f4 * s4
                             PrimaryLabel = ResourceStrings.caq(634887250)
                             SecondaryLabel = ResourceStrings.caq(634887552)
                         Case ResourceStrings.caq(634683390)
                             Result = -f1 + f3 * s3 + f4 * s4
-                            SecondFactorial = f6 + f3 * c3 + f4 * c4
+                            SecondResult = f6 + f3 * c3 + f4 * c4
                             PrimaryLabel = ResourceStrings.caq(634887250)
                             SecondaryLabel = ResourceStrings.caq(634887292)
                     End Select
@@ -261,20 +261,20 @@ Partial Module FormulaSolver
                         Case ResourceStrings.caq(634887226)
                             d1 = (-x2 * f4 * s4 + f5 * x3) / (x1 * s3)
                             Result = d1
-                            SecondFactorial = -f5 + d1 * s3 + f4 * s4
+                            SecondResult = -f5 + d1 * s3 + f4 * s4
                             _equationValueFourteen = f6 + d1 * c3 + f4 * c4
                             PrimaryLabel = ResourceStrings.caq(634887272)
                             SecondaryLabel = ResourceStrings.caq(634887414)
                             TertiaryLabel = ResourceStrings.caq(634887394)
                         Case ResourceStrings.caq(634762461)
                             Result = CStr(((x3 - x1) * f5 - f1 * x1) / ((x2 - x1) * s4))
-                            SecondFactorial = CStr(-((Result * s4 - f5 - f1) / s3))
+                            SecondResult = CStr(-((Result * s4 - f5 - f1) / s3))
                             PrimaryLabel = ResourceStrings.caq(634887269)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                         Case ResourceStrings.caq(634887216)
                             d1 = (x3 * f5 - f3 * x1 * s3) / (x2 * s4)
                             Result = d1
-                            SecondFactorial = -f5 + f3 * s3 + d1 * s4
+                            SecondResult = -f5 + f3 * s3 + d1 * s4
                             _equationValueFourteen = f6 + f3 * c3 + d1 * c4
                             PrimaryLabel = ResourceStrings.caq(634887269)
                             SecondaryLabel = ResourceStrings.caq(634887186)
@@ -282,48 +282,48 @@ Partial Module FormulaSolver
                         Case ResourceStrings.caq(634762407)
                             d1 = (-x1 * f1 - (x2 - x1) * f4 * s4) / -(x3 - x1)
                             Result = d1
-                            SecondFactorial = CStr(-((f4 * s4 - d1 - f1) / s3))
+                            SecondResult = CStr(-((f4 * s4 - d1 - f1) / s3))
                             PrimaryLabel = ResourceStrings.caq(634887390)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                         Case ResourceStrings.caq(634763067)
                             d1 = (-x3 * f1 + (x3 - x1) * f3 * s3) / -((x3 - x2) * s4)
                             Result = d1
-                            SecondFactorial = -f1 + f3 * s3 + d1 * s4
+                            SecondResult = -f1 + f3 * s3 + d1 * s4
                             PrimaryLabel = ResourceStrings.caq(634887269)
                             SecondaryLabel = ResourceStrings.caq(634887418)
                         Case ResourceStrings.caq(634762417)
                             d1 = -(-f4 * x2 * s4 - x1 * f3 * s3) / x3
                             Result = d1
-                            SecondFactorial = -d1 + f3 * s3 + f4 * s4
+                            SecondResult = -d1 + f3 * s3 + f4 * s4
                             PrimaryLabel = ResourceStrings.caq(634887418)
                             SecondaryLabel = ResourceStrings.caq(634887414)
                         Case ResourceStrings.caq(634683390)
                             Result = -f1 + f3 * s3 + f4 * s4
-                            SecondFactorial = f6 + f3 * c3 + f4 * c4
+                            SecondResult = f6 + f3 * c3 + f4 * c4
                             PrimaryLabel = ResourceStrings.caq(634887418)
                             SecondaryLabel = ResourceStrings.caq(634887394)
                     End Select
                 Case 2
                     Select Case eval
                         ' f3 is a uniform load over span x1. f3 = 10 and x1 = 6 give Result -30
-                        ' and SecondFactorial -30, the wL/2 and wL²/12 fixed-end values.
+                        ' and SecondResult -30, the wL/2 and wL²/12 fixed-end values.
                         Case ResourceStrings.caq(634701986)
                             Result = CStr(-f3 * x1 / 2)
-                            SecondFactorial = CStr(-f3 * x1 ^ 2 / 12)
+                            SecondResult = CStr(-f3 * x1 ^ 2 / 12)
                             PrimaryLabel = ResourceStrings.caq(634887370)
                             SecondaryLabel = ResourceStrings.caq(634887367)
                         Case ResourceStrings.caq(634708649)
                             Result = CStr(-f3 * x1 / 2)
-                            SecondFactorial = CStr(-f3 * x1 ^ 2 / 12)
+                            SecondResult = CStr(-f3 * x1 ^ 2 / 12)
                             PrimaryLabel = ResourceStrings.caq(634887356)
                             SecondaryLabel = ResourceStrings.caq(634887367)
                         Case ResourceStrings.caq(634710579)
                             ' Result holds the load found from f1, and d1 carries it to the
-                            ' next step. SecondFactorial is the moment: f1 = 30 and x1 = 6
+                            ' next step. SecondResult is the moment: f1 = 30 and x1 = 6
                             ' give d1 = -10, then 30.
                             Result = CStr(-2 * f1 / x1)
                             d1 = Result
-                            SecondFactorial = CStr(-d1 * x1 ^ 2 / 12)
+                            SecondResult = CStr(-d1 * x1 ^ 2 / 12)
                             PrimaryLabel = ResourceStrings.caq(634887337)
                             SecondaryLabel = ResourceStrings.caq(634887367)
                         Case ResourceStrings.caq(634887620)
@@ -331,7 +331,7 @@ Partial Module FormulaSolver
                             ' moment is then -10 × 36 / 12 = -30.
                             Result = CStr(-2 * f1 / f3)
                             d1 = Result
-                            SecondFactorial = CStr(-f3 * d1 ^ 2 / 12)
+                            SecondResult = CStr(-f3 * d1 ^ 2 / 12)
                             PrimaryLabel = ResourceStrings.caq(634887334)
                             SecondaryLabel = ResourceStrings.caq(634887367)
                     End Select
@@ -340,17 +340,17 @@ Partial Module FormulaSolver
                         Case ResourceStrings.caq(634701986)
                             ' Point load f3 at distances x1 and x2 from the two ends, so the span
                             ' is x1 + x2. f3 = 12, x1 = 2, x2 = 4 give Result about -8.889.
-                            ' SecondFactorial is about -10.667 and _equationValueFourteen about
+                            ' SecondResult is about -10.667 and _equationValueFourteen about
                             ' 5.333.
                             Result = CStr(-(f3 * x2 ^ 2) * (3 * x1 + x2) / (x1 + x2) ^ 3)
-                            SecondFactorial = CStr(-(f3 * x1 * x2 ^ 2) / (x1 + x2) ^ 2)
+                            SecondResult = CStr(-(f3 * x1 * x2 ^ 2) / (x1 + x2) ^ 2)
                             _equationValueFourteen = CStr((f3 * x1 ^ 2 * x2) / (x1 + x2) ^ 2)
                             PrimaryLabel = ResourceStrings.caq(634887370)
                             SecondaryLabel = ResourceStrings.caq(634887324)
                             TertiaryLabel = ResourceStrings.caq(634887304)
                         Case ResourceStrings.caq(634708649)
                             Result = CStr(-(f3 * x1 ^ 2) * (x1 + 3 * x2) / (x1 + x2) ^ 3)
-                            SecondFactorial = CStr(-(f3 * x1 * x2 ^ 2) / (x1 + x2) ^ 2)
+                            SecondResult = CStr(-(f3 * x1 * x2 ^ 2) / (x1 + x2) ^ 2)
                             _equationValueFourteen = CStr((f3 * x1 ^ 2 * x2) / (x1 + x2) ^ 2)
                             PrimaryLabel = ResourceStrings.caq(634887356)
                             SecondaryLabel = ResourceStrings.caq(634887324)
@@ -363,7 +363,7 @@ Partial Module FormulaSolver
 
                             d1 = Result
 
-                            SecondFactorial = CStr(-(d1 * x1 * x2 ^ 2) / (x1 + x2) ^ 2)
+                            SecondResult = CStr(-(d1 * x1 * x2 ^ 2) / (x1 + x2) ^ 2)
                             _equationValueFourteen = CStr((d1 * x1 ^ 2 * x2) / (x1 + x2) ^ 2)
                             PrimaryLabel = ResourceStrings.caq(634887300)
                             SecondaryLabel = ResourceStrings.caq(634887324)
@@ -373,10 +373,10 @@ Partial Module FormulaSolver
                     Select Case eval
                         Case ResourceStrings.caq(634701986)
                             ' Load rising linearly over span x1. f3 = 20 and x1 = 3 give Result -9
-                            ' (3wL/20). SecondFactorial is -6 (wL²/30) and _equationValueFourteen
+                            ' (3wL/20). SecondResult is -6 (wL²/30) and _equationValueFourteen
                             ' is 9 (wL²/20).
                             Result = CStr(-3 * f3 * x1 / 20)
-                            SecondFactorial = CStr(-f3 * x1 ^ 2 / 30)
+                            SecondResult = CStr(-f3 * x1 ^ 2 / 30)
                             _equationValueFourteen = CStr(f3 * x1 ^ 2 / 20)
                             PrimaryLabel = ResourceStrings.caq(634887370)
                             SecondaryLabel = ResourceStrings.caq(634887324)
@@ -385,7 +385,7 @@ Partial Module FormulaSolver
                             ' The other end carries 7wL/20, so with the same numbers Result is -21
                             ' and the two reactions add to -wL/2 = -30.
                             Result = CStr(-7 * f3 * x1 / 20)
-                            SecondFactorial = CStr(-f3 * x1 ^ 2 / 30)
+                            SecondResult = CStr(-f3 * x1 ^ 2 / 30)
                             _equationValueFourteen = CStr(f3 * x1 ^ 2 / 20)
                             PrimaryLabel = ResourceStrings.caq(634887356)
                             SecondaryLabel = ResourceStrings.caq(634887324)
@@ -396,7 +396,7 @@ Partial Module FormulaSolver
 
                             d1 = Result
 
-                            SecondFactorial = CStr(-d1 * x1 ^ 2 / 30)
+                            SecondResult = CStr(-d1 * x1 ^ 2 / 30)
                             _equationValueFourteen = CStr(d1 * x1 ^ 2 / 20)
                             PrimaryLabel = ResourceStrings.caq(634887337)
                             SecondaryLabel = ResourceStrings.caq(634887324)
@@ -406,7 +406,7 @@ Partial Module FormulaSolver
                             Result = CStr(-20 * f1 / (f3 * 3))
 
                             d1 = Result
-                            SecondFactorial = CStr(-f3 * d1 ^ 2 / 30)
+                            SecondResult = CStr(-f3 * d1 ^ 2 / 30)
                             _equationValueFourteen = CStr(f3 * d1 ^ 2 / 20)
                             PrimaryLabel = ResourceStrings.caq(634887334)
                             SecondaryLabel = ResourceStrings.caq(634887324)
@@ -448,52 +448,52 @@ Partial Module FormulaSolver
                         Case ResourceStrings.caq(634683381)
                             Result = CStr((-x3 * f4 - x2 * f3) / x1)
                             d1 = Result
-                            SecondFactorial = -d1
+                            SecondResult = -d1
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634887246)
                         Case ResourceStrings.caq(634762470)
                             Result = -f6
-                            SecondFactorial = -f5 + f3 + f4
+                            SecondResult = -f5 + f3 + f4
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634887552)
                         Case ResourceStrings.caq(634683390)
                             Result = -f6
-                            SecondFactorial = -f1 + f3 + f4
+                            SecondResult = -f1 + f3 + f4
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634887250)
                         Case ResourceStrings.caq(634683144)
                             Result = -f6
-                            SecondFactorial = -f1 - f5 + f4
+                            SecondResult = -f1 - f5 + f4
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                         Case ResourceStrings.caq(634683143)
                             Result = -f6
-                            SecondFactorial = -f1 - f5 + f3
+                            SecondResult = -f1 - f5 + f3
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634887269)
                         Case ResourceStrings.caq(634888017)
                             Result = -f6
                             d1 = Result
                             ' d1 is -f6, so f6 = 0 makes this division non-finite.
-                            SecondFactorial = CStr((-x3 * f4 - x2 * f3) / d1)
+                            SecondResult = CStr((-x3 * f4 - x2 * f3) / d1)
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634888050)
                         Case ResourceStrings.caq(634888014)
                             Result = -f6
                             d1 = Result
-                            SecondFactorial = CStr((-x3 * f4 - x1 * d1) / f3)
+                            SecondResult = CStr((-x3 * f4 - x1 * d1) / f3)
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634888047)
                         Case ResourceStrings.caq(634887995)
                             Result = -f6
                             d1 = Result
-                            SecondFactorial = CStr((-x1 * d1 - x2 * f3) / f4)
+                            SecondResult = CStr((-x1 * d1 - x2 * f3) / f4)
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634888036)
                         Case ResourceStrings.caq(634887984)
                             Result = CStr((-x3 * f4 - x2 * f3) / x1)
                             d1 = Result
-                            SecondFactorial = -d1
+                            SecondResult = -d1
                             _equationValueFourteen = -f5 + f3 + f4
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634887246)
@@ -501,7 +501,7 @@ Partial Module FormulaSolver
                         Case ResourceStrings.caq(634887982)
                             Result = CStr((-x3 * f4 - x2 * f3) / x1)
                             d1 = Result
-                            SecondFactorial = -d1
+                            SecondResult = -d1
                             _equationValueFourteen = -f1 + f3 + f4
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634887246)
@@ -509,63 +509,63 @@ Partial Module FormulaSolver
                         Case ResourceStrings.caq(634887972)
                             Result = -f1 - f5 + f4
                             d1 = Result
-                            SecondFactorial = CStr((-x3 * f4 - x2 * d1) / x1)
-                            ' This reads SecondFactorial back, so it must follow the assignment
+                            SecondResult = CStr((-x3 * f4 - x2 * d1) / x1)
+                            ' This reads SecondResult back, so it must follow the assignment
                             ' above.
-                            _equationValueFourteen = CStr(-SecondFactorial)
+                            _equationValueFourteen = CStr(-SecondResult)
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                             TertiaryLabel = ResourceStrings.caq(634887246)
                         Case ResourceStrings.caq(634887954)
                             Result = -f1 - f5 + f3
                             d1 = Result
-                            SecondFactorial = CStr((-x3 * d1 - x2 * f3) / x1)
-                            _equationValueFourteen = CStr(-SecondFactorial)
+                            SecondResult = CStr((-x3 * d1 - x2 * f3) / x1)
+                            _equationValueFourteen = CStr(-SecondResult)
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634887269)
                             TertiaryLabel = ResourceStrings.caq(634887246)
                         Case ResourceStrings.caq(634762408)
                             Result = -f2
-                            SecondFactorial = -f5 + f3 + f4
+                            SecondResult = -f5 + f3 + f4
                             PrimaryLabel = ResourceStrings.caq(634887246)
                             SecondaryLabel = ResourceStrings.caq(634887552)
                         Case ResourceStrings.caq(634762452)
                             Result = -f2
-                            SecondFactorial = -f1 + f3 + f4
+                            SecondResult = -f1 + f3 + f4
                             PrimaryLabel = ResourceStrings.caq(634887246)
                             SecondaryLabel = ResourceStrings.caq(634887250)
                         Case ResourceStrings.caq(634762398)
                             Result = -f2
-                            SecondFactorial = -f1 - f5 + f4
+                            SecondResult = -f1 - f5 + f4
                             PrimaryLabel = ResourceStrings.caq(634887246)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                         Case ResourceStrings.caq(634763058)
                             Result = -f2
-                            SecondFactorial = -f1 - f5 + f3
+                            SecondResult = -f1 - f5 + f3
                             PrimaryLabel = ResourceStrings.caq(634887246)
                             SecondaryLabel = ResourceStrings.caq(634887269)
                         Case ResourceStrings.caq(634887944)
                             Result = -f2
                             d1 = Result
-                            SecondFactorial = CStr(-(-x3 * f4 - x2 * f3) / d1)
+                            SecondResult = CStr(-(-x3 * f4 - x2 * f3) / d1)
                             PrimaryLabel = ResourceStrings.caq(634887246)
                             SecondaryLabel = ResourceStrings.caq(634888050)
                         Case ResourceStrings.caq(634887941)
                             Result = -f2
                             d1 = Result
-                            SecondFactorial = CStr((-x3 * f4 + x1 * d1) / f3)
+                            SecondResult = CStr((-x3 * f4 + x1 * d1) / f3)
                             PrimaryLabel = ResourceStrings.caq(634887246)
                             SecondaryLabel = ResourceStrings.caq(634888047)
                         Case ResourceStrings.caq(634888178)
                             Result = -f2
                             d1 = Result
-                            SecondFactorial = CStr((x1 * d1 - x2 * f3) / f4)
+                            SecondResult = CStr((x1 * d1 - x2 * f3) / f4)
                             PrimaryLabel = ResourceStrings.caq(634887246)
                             SecondaryLabel = ResourceStrings.caq(634888036)
                         Case ResourceStrings.caq(634888175)
                             Result = CStr((-x1 * f2 - x3 * f4) / x2)
                             d1 = Result
-                            SecondFactorial = -f2
+                            SecondResult = -f2
                             _equationValueFourteen = f4 + d1 - f5
                             PrimaryLabel = ResourceStrings.caq(634887272)
                             SecondaryLabel = ResourceStrings.caq(634887246)
@@ -573,25 +573,25 @@ Partial Module FormulaSolver
                         Case ResourceStrings.caq(634888165)
                             Result = CStr((-x1 * f2 - x2 * f3) / x3)
                             d1 = Result
-                            SecondFactorial = -f2
+                            SecondResult = -f2
                             _equationValueFourteen = d1 + f3 - f5
                             PrimaryLabel = ResourceStrings.caq(634887269)
                             SecondaryLabel = ResourceStrings.caq(634887246)
                             TertiaryLabel = ResourceStrings.caq(634887552)
                         Case ResourceStrings.caq(634888147)
                             Result = -f6
-                            SecondFactorial = CStr((-x1 * Result - x3 * f4) / x2)
-                            ' d1 takes the value just stored in SecondFactorial, and the line
+                            SecondResult = CStr((-x1 * Result - x3 * f4) / x2)
+                            ' d1 takes the value just stored in SecondResult, and the line
                             ' after depends on it.
-                            d1 = SecondFactorial
+                            d1 = SecondResult
                             _equationValueFourteen = f4 + d1 - f1
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                             TertiaryLabel = ResourceStrings.caq(634887250)
                         Case ResourceStrings.caq(634888137)
                             Result = -f6
-                            SecondFactorial = CStr((-x1 * Result - x2 * f3) / x3)
-                            d1 = SecondFactorial
+                            SecondResult = CStr((-x1 * Result - x2 * f3) / x3)
+                            d1 = SecondResult
                             _equationValueFourteen = d1 + f3 - f1
                             PrimaryLabel = ResourceStrings.caq(634887292)
                             SecondaryLabel = ResourceStrings.caq(634887269)
@@ -685,45 +685,45 @@ Partial Module FormulaSolver
                         ' branches above.
                         Case ResourceStrings.caq(634763058)
                             Result = CStr(-(-f3 * s1 - f2 * s2 - f5 * s3))
-                            SecondFactorial = f1 - f3 * c1 - f2 * c2 - f5 * c3
+                            SecondResult = f1 - f3 * c1 - f2 * c2 - f5 * c3
                             PrimaryLabel = ResourceStrings.caq(634887765)
                             SecondaryLabel = ResourceStrings.caq(634887746)
                         Case ResourceStrings.caq(634762398)
-                            ' Result is read back into d1 before SecondFactorial uses it, so this
+                            ' Result is read back into d1 before SecondResult uses it, so this
                             ' order must hold.
                             Result = CStr((-f5 * s3 - f2 * s2 + f4) / s1)
                             d1 = Result
-                            SecondFactorial = f1 - d1 * c1 - f2 * c2 - f5 * c3
+                            SecondResult = f1 - d1 * c1 - f2 * c2 - f5 * c3
                             PrimaryLabel = ResourceStrings.caq(634887743)
                             SecondaryLabel = ResourceStrings.caq(634887746)
                         Case ResourceStrings.caq(634762435)
                             Result = CStr((-f5 * s3 - f2 * s2 + f4) / s1)
                             d1 = Result
-                            SecondFactorial = -(-f5 * c3 - f2 * c2 - d1 * c1 - f6)
+                            SecondResult = -(-f5 * c3 - f2 * c2 - d1 * c1 - f6)
                             PrimaryLabel = ResourceStrings.caq(634887743)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                         Case ResourceStrings.caq(634762426)
                             Result = CStr(-(-f3 * s1 - f2 * s2 - f5 * s3))
                             d1 = Result
-                            SecondFactorial = -(-f5 * c3 - f2 * c2 - f3 * c1 - f6)
+                            SecondResult = -(-f5 * c3 - f2 * c2 - f3 * c1 - f6)
                             PrimaryLabel = ResourceStrings.caq(634887765)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                         Case ResourceStrings.caq(634762470)
                             Result = CStr((-f5 * s3 - f3 * s1 + f4) / s2)
                             d1 = Result
-                            SecondFactorial = -(-f5 * c3 - d1 * c2 - f3 * c1 - f6)
+                            SecondResult = -(-f5 * c3 - d1 * c2 - f3 * c1 - f6)
                             PrimaryLabel = ResourceStrings.caq(634887269)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                         Case ResourceStrings.caq(634762452)
                             Result = CStr((-f2 * s2 - f3 * s1 + f4) / s3)
                             d1 = Result
-                            SecondFactorial = f1 - f3 * c1 - f2 * c2 - d1 * c3
+                            SecondResult = f1 - f3 * c1 - f2 * c2 - d1 * c3
                             PrimaryLabel = ResourceStrings.caq(634887732)
                             SecondaryLabel = ResourceStrings.caq(634887746)
                         Case ResourceStrings.caq(634762417)
                             Result = CStr((-f2 * s2 - f3 * s1 + f4) / s3)
                             d1 = Result
-                            SecondFactorial = -(-d1 * c3 - f2 * c2 - f3 * c1 - f6)
+                            SecondResult = -(-d1 * c3 - f2 * c2 - f3 * c1 - f6)
                             PrimaryLabel = ResourceStrings.caq(634887732)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                         Case ResourceStrings.caq(634672053)
@@ -731,26 +731,26 @@ Partial Module FormulaSolver
                             ' Unlike the c = 6 branches and the earlier c = 7 angle branches, this
                             ' angle stays in radians, because d1 is passed straight to Math.Cos
                             ' two lines down. Converting it to degrees here would also change
-                            ' SecondFactorial.
+                            ' SecondResult.
                             Result = CStr(Math.Atan(d1 / Math.Sqrt(-d1 * d1 + 1)))
                             d1 = Result
                             ' d1 here is the radian angle from the line above, not the ratio,
                             ' because it was reassigned from Result.
-                            SecondFactorial = f1 - f3 * Math.Cos(d1) - f2 * c2 - f5 * c3
+                            SecondResult = f1 - f3 * Math.Cos(d1) - f2 * c2 - f5 * c3
                             PrimaryLabel = ResourceStrings.caq(634888102)
                             SecondaryLabel = ResourceStrings.caq(634887746)
                         Case ResourceStrings.caq(634887713)
                             d1 = (-f5 * s3 - f3 * s1 + f4) / f2
                             Result = CStr(Math.Atan(d1 / Math.Sqrt(-d1 * d1 + 1)))
                             d1 = Result
-                            SecondFactorial = f1 - f3 * c1 - f2 * Math.Cos(d1) - f5 * c3
+                            SecondResult = f1 - f3 * c1 - f2 * Math.Cos(d1) - f5 * c3
                             PrimaryLabel = ResourceStrings.caq(634888086)
                             SecondaryLabel = ResourceStrings.caq(634887746)
                         Case ResourceStrings.caq(634887704)
                             d1 = (-f2 * s2 - f3 * s1 + f4) / f5
                             Result = CStr(Math.Atan(d1 / Math.Sqrt(-d1 * d1 + 1)))
                             d1 = Result
-                            SecondFactorial = f1 - f3 * c1 - f2 * c2 - f5 * Math.Cos(d1)
+                            SecondResult = f1 - f3 * c1 - f2 * c2 - f5 * Math.Cos(d1)
                             PrimaryLabel = ResourceStrings.caq(634887781)
                             SecondaryLabel = ResourceStrings.caq(634887746)
                         Case ResourceStrings.caq(634887703)
@@ -759,21 +759,21 @@ Partial Module FormulaSolver
                             d1 = Result
                             ' The same pattern applies, but the angle found goes into the cosine
                             ' balance that includes f6.
-                            SecondFactorial = -(-f5 * c3 - f2 * c2 - f3 * Math.Cos(d1) - f6)
+                            SecondResult = -(-f5 * c3 - f2 * c2 - f3 * Math.Cos(d1) - f6)
                             PrimaryLabel = ResourceStrings.caq(634888102)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                         Case ResourceStrings.caq(634887694)
                             d1 = (-f5 * s3 - f3 * s1 + f4) / f2
                             Result = CStr(Math.Atan(d1 / Math.Sqrt(-d1 * d1 + 1)))
                             d1 = Result
-                            SecondFactorial = -(-f5 * c3 - f2 * Math.Cos(d1) - f3 * c1 - f6)
+                            SecondResult = -(-f5 * c3 - f2 * Math.Cos(d1) - f3 * c1 - f6)
                             PrimaryLabel = ResourceStrings.caq(634888086)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                         Case ResourceStrings.caq(634887685)
                             d1 = (-f2 * s2 - f3 * s1 + f4) / f5
                             Result = CStr(Math.Atan(d1 / Math.Sqrt(-d1 * d1 + 1)))
                             d1 = Result
-                            SecondFactorial = -(-f5 * Math.Cos(d1) - f2 * c2 - f3 * c1 - f6)
+                            SecondResult = -(-f5 * Math.Cos(d1) - f2 * c2 - f3 * c1 - f6)
                             PrimaryLabel = ResourceStrings.caq(634887781)
                             SecondaryLabel = ResourceStrings.caq(634887272)
                     End Select
@@ -800,7 +800,7 @@ here:
             .lab_ans_1.Text = PrimaryLabel
             .AnswerPrs7Label.Text = Format(Result, NumberFormat)
             .Answer2Label.Text = SecondaryLabel
-            .AnswerPrs8Label.Text = Format(SecondFactorial, NumberFormat)
+            .AnswerPrs8Label.Text = Format(SecondResult, NumberFormat)
             .Answer3Label.Text = TertiaryLabel
             .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
         End With

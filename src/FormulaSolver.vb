@@ -16,7 +16,7 @@ Partial Module FormulaSolver
     Private _equationValueTen As Double
     Private _equationValueEleven As Double
     Private Result As Double
-    Private SecondFactorial As Double
+    Private SecondResult As Double
     Private _equationValueFourteen As Double
     Private _equationValueFifteen As Double
     Private _equationValueSixteen As Double
