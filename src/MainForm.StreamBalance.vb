@@ -241,7 +241,7 @@ prob:
                 SimulationSettings.SettingLf = (_stream_info_4.Text * _stream_info_5.Text - _stream_info_3.Text * SimulationSettings.SettingLg) / _stream_info_0.Text
                 SimulationSettings.exit_y_sub11()
             Case Is = "my"
-                ' These keys stop before SettingLm is set, so no result is marked.
+                ' These keys stop before StreamBalanceSolved is set, so no result is marked.
                 MsgBox("Not applicable")
                 Exit Sub
             Case Is = "mxy"
@@ -262,9 +262,9 @@ prob:
                 Exit Sub
             Case Else
         End Select
-        ' This is reached by every case that does not Exit Sub, including Case Else. SettingLm is
+        ' This is reached by every case that does not Exit Sub, including Case Else. StreamBalanceSolved is
         ' then True even when no value was computed.
-        SimulationSettings.SettingLm = True
+        SimulationSettings.StreamBalanceSolved = True
 ' This label also runs after a normal pass, so HandleError(99) is called after every calculation
 ' that gets here.
 problem:

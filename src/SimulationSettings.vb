@@ -14,7 +14,7 @@ Module SimulationSettings
     Public SettingLj As Double
     Public SettingLk As Double
     Public SettingLl As Double
-    Public SettingLm As Boolean
+    Public StreamBalanceSolved As Boolean
     Public SettingLn As Boolean
     Public SettingLo As Boolean
     Public SettingLp As Double

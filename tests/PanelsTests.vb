@@ -78,7 +78,7 @@ Public Class PanelsTests
         fields(position).Text = "?"
         Click(main.dresults)
         Assert.Equal(expected, CDbl(fields(position).Text), 6)
-        Assert.True(SimulationSettings.SettingLm)
+        Assert.True(SimulationSettings.StreamBalanceSolved)
     End Sub
 
     Private Sub AddComponent(ByVal name As String, ByVal molar As String, ByVal mass As String)
