@@ -10,7 +10,7 @@ Partial Module FormulaSolver
             ' a fixed order: EquationLabel2 with EquationInput10, EquationLabel1 with
             ' EquationInput1, LabelEleven with EquationInput2, LabelTen with EquationInput3,
             ' LabelNine with EquationInput4, then LabelEight, LabelSeven, LabelSix, LabelFive and
-            ' ClickMenuItemL with EquationInput5 to EquationInput9. For example, a count of 4 shows
+            ' LabelFour with EquationInput5 to EquationInput9. For example, a count of 4 shows
             ' the first four captions with EquationInput10, EquationInput1, EquationInput2 and
             ' EquationInput3.
             Select Case count
@@ -123,7 +123,7 @@ Partial Module FormulaSolver
                     .LabelSeven.Visible = True
                     .LabelSix.Visible = True
                     .LabelFive.Visible = True
-                    .ClickMenuItemL.Visible = True
+                    .LabelFour.Visible = True
                     .EquationInput10.Visible = True
                     .EquationInput1.Visible = True
                     .EquationInput2.Visible = True

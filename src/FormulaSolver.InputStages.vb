@@ -146,9 +146,9 @@ Case 4
             .EquationInput7.Visible = True
             .LabelFive.Visible = True
             .EquationInput8.Visible = True
-            ' ClickMenuItemL is paired with EquationInput9, bringing case 10 to twenty visible
+            ' LabelFour is paired with EquationInput9, bringing case 10 to twenty visible
             ' controls.
-            .ClickMenuItemL.Visible = True
+            .LabelFour.Visible = True
             .EquationInput9.Visible = True
 
 

@@ -34,7 +34,7 @@ Partial Module FormulaSolver
             .ButtonSlot02.Visible = False
             .t19.Visible = False
             .t20.Visible = False
-            .FourthSplitContainer.Visible = False
+            .ButtonSlot06.Visible = False
             .EquationComboBox.Visible = False
             .t23.Visible = False
             .GetFormatComboBox.Visible = False
@@ -111,7 +111,7 @@ Partial Module FormulaSolver
             .ButtonSlot02.Visible = True
             .t19.Visible = True
             .t20.Visible = True
-            .FourthSplitContainer.Visible = True
+            .ButtonSlot06.Visible = True
             .EquationComboBox.Visible = True
             .t23.Visible = True
             .GetFormatComboBox.Visible = True

@@ -242,8 +242,8 @@ Partial Module FormulaSolver
                 If Val(MainForm.DefInstance.t20.Text) > 0 Then
                     firstTerm = firstTerm + CDbl(MainForm.DefInstance.t20.Text) * 46.6
                 End If
-                If Val(MainForm.DefInstance.FourthSplitContainer.Text) > 0 Then
-                    firstTerm = firstTerm + CDbl(MainForm.DefInstance.FourthSplitContainer.Text) * 16.7
+                If Val(MainForm.DefInstance.ButtonSlot06.Text) > 0 Then
+                    firstTerm = firstTerm + CDbl(MainForm.DefInstance.ButtonSlot06.Text) * 16.7
                 End If
                 If Val(MainForm.DefInstance.EquationComboBox.Text) > 0 Then
                     firstTerm = firstTerm + CDbl(MainForm.DefInstance.EquationComboBox.Text) * 11.6

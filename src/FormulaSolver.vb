@@ -406,8 +406,8 @@ Partial Module FormulaSolver
             .LabelSix().Enabled = True
             .LabelFive().Visible = True
             .LabelFive().Enabled = True
-            .ClickMenuItemL().Visible = True
-            .ClickMenuItemL().Enabled = True
+            .LabelFour().Visible = True
+            .LabelFour().Enabled = True
 
             .EquationInput10().Visible = True
             .EquationInput10().Enabled = True
@@ -491,8 +491,8 @@ Partial Module FormulaSolver
             .LabelSix().Enabled = False
             .LabelFive().Visible = False
             .LabelFive().Enabled = False
-            .ClickMenuItemL().Visible = False
-            .ClickMenuItemL().Enabled = False
+            .LabelFour().Visible = False
+            .LabelFour().Enabled = False
 
             .EquationInput10().Visible = False
             .EquationInput10().Enabled = False

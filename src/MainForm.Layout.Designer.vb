@@ -9,7 +9,7 @@ Partial Public Class MainForm
     Friend WithEvents LabelSeven As System.Windows.Forms.Label
     Friend WithEvents LabelSix As System.Windows.Forms.Label
     Friend WithEvents LabelFive As System.Windows.Forms.Label
-    Friend WithEvents ClickMenuItemL As System.Windows.Forms.Label
+    Friend WithEvents LabelFour As System.Windows.Forms.Label
     Friend WithEvents TextBoxSlot01 As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxSlot04 As System.Windows.Forms.TextBox
     Friend WithEvents txt_ans_61 As System.Windows.Forms.TextBox
@@ -27,7 +27,7 @@ Partial Public Class MainForm
     Friend WithEvents ButtonSlot03 As System.Windows.Forms.Button
     Friend WithEvents ButtonSlot04 As System.Windows.Forms.Button
     Friend WithEvents ButtonSlot05 As System.Windows.Forms.Button
-    Friend WithEvents FourthSplitContainer As System.Windows.Forms.Button
+    Friend WithEvents ButtonSlot06 As System.Windows.Forms.Button
     Friend WithEvents ButtonOne As System.Windows.Forms.Button
     Friend WithEvents SetButtonSlot01 As System.Windows.Forms.Button
     Friend WithEvents SetButtonSlot02 As System.Windows.Forms.Button
@@ -1941,7 +1941,7 @@ Partial Public Class MainForm
         Me.LabelSeven = New System.Windows.Forms.Label()
         Me.LabelSix = New System.Windows.Forms.Label()
         Me.LabelFive = New System.Windows.Forms.Label()
-        Me.ClickMenuItemL = New System.Windows.Forms.Label()
+        Me.LabelFour = New System.Windows.Forms.Label()
         Me.TextBoxSlot01 = New System.Windows.Forms.TextBox()
         Me.TextBoxSlot04 = New System.Windows.Forms.TextBox()
         Me.txt_ans_61 = New System.Windows.Forms.TextBox()
@@ -1956,7 +1956,7 @@ Partial Public Class MainForm
         Me.ButtonSlot03 = New System.Windows.Forms.Button()
         Me.ButtonSlot04 = New System.Windows.Forms.Button()
         Me.ButtonSlot05 = New System.Windows.Forms.Button()
-        Me.FourthSplitContainer = New System.Windows.Forms.Button()
+        Me.ButtonSlot06 = New System.Windows.Forms.Button()
         Me.ButtonOne = New System.Windows.Forms.Button()
         Me.SetButtonSlot01 = New System.Windows.Forms.Button()
         Me.SetButtonSlot02 = New System.Windows.Forms.Button()
@@ -3796,7 +3796,7 @@ Partial Public Class MainForm
         Me.LabelSeven.Name = "LabelSeven"
         Me.LabelSix.Name = "LabelSix"
         Me.LabelFive.Name = "LabelFive"
-        Me.ClickMenuItemL.Name = "ClickMenuItemL"
+        Me.LabelFour.Name = "LabelFour"
         Me.TextBoxSlot01.Name = "TextBoxSlot01"
         Me.TextBoxSlot04.Name = "TextBoxSlot04"
         Me.txt_ans_61.Name = "txt_ans_61"
@@ -3811,7 +3811,7 @@ Partial Public Class MainForm
         Me.ButtonSlot03.Name = "ButtonSlot03"
         Me.ButtonSlot04.Name = "ButtonSlot04"
         Me.ButtonSlot05.Name = "ButtonSlot05"
-        Me.FourthSplitContainer.Name = "FourthSplitContainer"
+        Me.ButtonSlot06.Name = "ButtonSlot06"
         Me.ButtonOne.Name = "ButtonOne"
         Me.SetButtonSlot01.Name = "SetButtonSlot01"
         Me.SetButtonSlot02.Name = "SetButtonSlot02"
@@ -5021,7 +5021,7 @@ Partial Public Class MainForm
         Me.LabelSeven.SetBounds(6, 162, 250, 20)
         Me.LabelSix.SetBounds(6, 188, 250, 20)
         Me.LabelFive.SetBounds(6, 214, 250, 20)
-        Me.ClickMenuItemL.SetBounds(6, 240, 250, 20)
+        Me.LabelFour.SetBounds(6, 240, 250, 20)
         Me.TextBoxSlot01.SetBounds(526, 276, 120, 22)
         Me.TextBoxSlot04.SetBounds(656, 276, 120, 22)
         Me.txt_ans_61.SetBounds(6, 302, 120, 22)
@@ -5049,7 +5049,7 @@ Partial Public Class MainForm
         Me.ButtonSlot03.SetBounds(6, 214, 120, 24)
         Me.ButtonSlot04.SetBounds(136, 214, 120, 24)
         Me.ButtonSlot05.SetBounds(266, 214, 120, 24)
-        Me.FourthSplitContainer.SetBounds(396, 214, 120, 24)
+        Me.ButtonSlot06.SetBounds(396, 214, 120, 24)
         Me.ButtonOne.SetBounds(526, 214, 120, 24)
         Me.SetButtonSlot01.SetBounds(656, 214, 120, 24)
         Me.SetButtonSlot02.SetBounds(6, 240, 120, 24)
@@ -5280,7 +5280,7 @@ Partial Public Class MainForm
         Me.TabPageContent.Controls.AddRange(New System.Windows.Forms.Control() {Me.SinButton, Me.Label108, Me.Line2, Me.Line1, Me.ToolStripcalculator, Me.MainToolStrip, Me.SplitContainer11})
         Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.EquationLabel1, Me.EquationLabel2, Me.LogoPictureBox, Me.EquationInput1, Me.EquationInput2, Me.EquationInput3, Me.EquationInput4, Me.EquationInput5, Me.EquationInput6, Me.EquationInput7, Me.EquationInput8, Me.EquationInput9})
         Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.CalculateButton, Me.EquationInput10, Me.ResultRichTextBox, Me.ResultComboBox, Me.ComboBoxSelection, Me.LabelEleven, Me.LabelTen, Me.LabelNine, Me.LabelEight, Me.LabelSeven, Me.LabelSix})
-        Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.LabelFive, Me.ClickMenuItemL, Me.TextBoxSlot01, Me.TextBoxSlot04, Me.txt_ans_61, Me.ToggleOutputButton, Me.chk_POIs_1, Me.chk_POIs_2, Me.chk_POIs_3, Me.chk_POIs_4, Me.chk_POIs_5, Me.chk_POIs_6})
+        Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.LabelFive, Me.LabelFour, Me.TextBoxSlot01, Me.TextBoxSlot04, Me.txt_ans_61, Me.ToggleOutputButton, Me.chk_POIs_1, Me.chk_POIs_2, Me.chk_POIs_3, Me.chk_POIs_4, Me.chk_POIs_5, Me.chk_POIs_6})
         Me.panel_equations.Controls.AddRange(New System.Windows.Forms.Control() {Me.chk_POIs_7, Me.chk_POIs_8, Me.chk_POIs_9, Me.chk_POIs_10})
         ' Steps 5 to 7 (UpdateSolutionLabels writes them to SolutionRow5CopyLabel, SolutionRow6Label and
         ' lab_ans_71) go under steps 1 to 4, in front of the rows it only ever hides.
@@ -5360,7 +5360,7 @@ Partial Public Class MainForm
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.InfoLabel08, Me.InfoLabel09, Me.InfoLabel10, Me.InfoLabel11, Me.InfoLabel12, Me.InfoLabel13, Me.InfoLabel14, Me.InfoLabel15, Me.InfoLabel16, Me.InfoLabel17, Me.InfoLabel18, Me.InfoLabel19})
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.InfoLabel20, Me.InfoLabel21, Me.InfoLabel22, Me.InfoLabel23, Me.InfoLabel24, Me.InfoLabel25, Me.InfoLabel26, Me.InfoLabel27, Me.InfoLabel28, Me.InfoLabel29})
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.lab_ans_21, Me.lab_ans_41, Me.lab_ans_31, Me.lab_ans_61, Me.lab_ans_51, Me.ButtonSlot02})
-        Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.ButtonSlot03, Me.ButtonSlot04, Me.ButtonSlot05, Me.FourthSplitContainer, Me.ButtonOne, Me.SetButtonSlot01, Me.SetButtonSlot02, Me.SetButtonSlot03, Me.SetButtonSlot04, Me.SetButtonSlot05, Me.SetBrowseButton, Me.SixteenthMenuItem})
+        Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.ButtonSlot03, Me.ButtonSlot04, Me.ButtonSlot05, Me.ButtonSlot06, Me.ButtonOne, Me.SetButtonSlot01, Me.SetButtonSlot02, Me.SetButtonSlot03, Me.SetButtonSlot04, Me.SetButtonSlot05, Me.SetBrowseButton, Me.SixteenthMenuItem})
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.FourteenthMenuItem, Me.LabelSlot17, Me.EighthMenuItem, Me.LabelSlot18, Me.FifthMenuItem, Me.TenthMenuItem, Me.LabelSlot14, Me.LabelSlot13, Me.LabelSlot19, Me.NineteenthMenuItem, Me.SeventeenthMenuItem, Me.NinthMenuItem})
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.LabelSlot10, Me.LabelSlot09, Me.LabelSlot08, Me.FifteenthMenuItem, Me.LabelSlot20, Me.LabelSlot04, Me.LabelSlot21, Me.GetOpenButton, Me.FifthLabel, Me.GetExtractMenuItem, Me.LabelSlot22, Me.txtReIn})
         Me.SetOptionsPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.LabelSlot11, Me.LabelSlot12, Me.LabelSlot15, Me.LabelSlot16, Me.SeventhMenuItem, Me.EleventhMenuItem, Me.GetConvertMenuItem, Me.EquationComboBox, Me.LabelSlot01, Me.LabelSlot07, Me.SetLabelSlot09})

@@ -166,8 +166,8 @@ Partial Public Class MainForm
         End If
         calc_chem()
     End Sub
-    Private Sub OpenSlot06Dialog(sender As Object, e As EventArgs) Handles FourthSplitContainer.Click
-        Dim str As String = FourthSplitContainer.Text
+    Private Sub OpenSlot06Dialog(sender As Object, e As EventArgs) Handles ButtonSlot06.Click
+        Dim str As String = ButtonSlot06.Text
 
         If str = ResourceStrings.GetString(634760583) Then
             MainForm4.GetDefInstance().ShowDialog()

@@ -67,7 +67,7 @@ Public Class CalculatorTests
 
     <Fact>
     Public Sub MainForm4OpensFromModeOneAndWritesItsThreeTotals()
-        Dim f = FromSlot(Of MainForm4)(1, main.FourthSplitContainer, Sub(d)
+        Dim f = FromSlot(Of MainForm4)(1, main.ButtonSlot06, Sub(d)
                                                                          d._nit_0.Text = "10"
                                                                          d.CalculateButton.PerformClick()
                                                                      End Sub)
@@ -339,7 +339,7 @@ Public Class CalculatorTests
 
     <Fact>
     Public Sub WeightOpensFromModeFourAndWritesTheFifthField()
-        Dim f = FromSlot(Of WeightCalculatorForm)(4, main.FourthSplitContainer, Sub(d)
+        Dim f = FromSlot(Of WeightCalculatorForm)(4, main.ButtonSlot06, Sub(d)
                                                                                     d._comp_con_35.Text = "2" : d._comp_con_28.Text = "1"
                                                                                     d.Command1.PerformClick()
                                                                                 End Sub)
