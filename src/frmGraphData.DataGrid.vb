@@ -20,25 +20,25 @@ Partial Public Class frmGraphData
     Friend WithEvents OptionsTab As TabPage
     Friend WithEvents TitleLabel As Label
     Friend WithEvents SubtitleLabel As Label
-    Friend WithEvents LineWidthBox As NumericUpDown
-    Friend WithEvents PointStepBox As NumericUpDown
-    Friend WithEvents MarkerSizeBox As NumericUpDown
-    Friend WithEvents ExtraValueBox As NumericUpDown
-    Friend WithEvents DecimalPlacesBox As NumericUpDown
-    Friend WithEvents TitleSpacingBox As NumericUpDown
-    Friend WithEvents AxisOffsetBox As NumericUpDown
+    Friend WithEvents CoefficientBox4 As NumericUpDown
+    Friend WithEvents CoefficientBox6 As NumericUpDown
+    Friend WithEvents CoefficientBox3 As NumericUpDown
+    Friend WithEvents LowerLimitBox As NumericUpDown
+    Friend WithEvents CoefficientBox2 As NumericUpDown
+    Friend WithEvents CoefficientBox5 As NumericUpDown
+    Friend WithEvents CoefficientBox1 As NumericUpDown
     Friend WithEvents AxisNameLabel As Label
     Friend WithEvents AxisUnitLabel As Label
     Friend WithEvents SeriesNameLabel As Label
-    Friend WithEvents GraphLabel6 As Label
-    Friend WithEvents StepSizeBox As NumericUpDown
-    Friend WithEvents NoteLabel As Label
-    Friend WithEvents ScaleBox As NumericUpDown
+    Friend WithEvents CoefficientLabel6 As Label
+    Friend WithEvents UpperLimitBox As NumericUpDown
+    Friend WithEvents CoefficientLabel5 As Label
+    Friend WithEvents IncrementBox As NumericUpDown
     Public WithEvents boxGraphOptions As ComboBox
-    Friend WithEvents HeaderLabel As Label
-    Friend WithEvents ColumnLabel As Label
-    Friend WithEvents RowLabel As Label
-    Friend WithEvents CaptionLabel As Label
+    Friend WithEvents CoefficientLabel4 As Label
+    Friend WithEvents CoefficientLabel3 As Label
+    Friend WithEvents CoefficientLabel2 As Label
+    Friend WithEvents CoefficientLabel1 As Label
     Friend WithEvents ApplyButton As Button
     Friend WithEvents AutoScaleCheckBox As CheckBox
     Friend WithEvents ExportMenuItem As ToolStripMenuItem

@@ -8,8 +8,8 @@ Partial Public Class frmGraphData
     ''' hides the rest; n of -1 hides them all.
     ''' </summary>
     Private Sub zgraphs_visibleonoff(ByVal n As Integer)
-        Dim labels() As Control = {CaptionLabel, RowLabel, ColumnLabel, HeaderLabel, NoteLabel, GraphLabel6}
-        Dim boxes() As Control = {AxisOffsetBox, DecimalPlacesBox, MarkerSizeBox, LineWidthBox, TitleSpacingBox, PointStepBox}
+        Dim labels() As Control = {CoefficientLabel1, CoefficientLabel2, CoefficientLabel3, CoefficientLabel4, CoefficientLabel5, CoefficientLabel6}
+        Dim boxes() As Control = {CoefficientBox1, CoefficientBox2, CoefficientBox3, CoefficientBox4, CoefficientBox5, CoefficientBox6}
         Dim i As Integer = 0
         For i = 0 To labels.Length - 1
             labels(i).Visible = (i < n)

@@ -18,35 +18,35 @@ Partial Public Class frmGraphData
                     Case ResourceStrings.caq(634696645)
                         zgraphs_visibleonoff(3)
                         .TitleLabel.Text = ResourceStrings.caq(634696630)
-                        .CaptionLabel.Text = ResourceStrings.caq(634696602)
-                        .RowLabel.Text = ResourceStrings.caq(634696593)
-                        .ColumnLabel.Text = ResourceStrings.caq(634696219)
+                        .CoefficientLabel1.Text = ResourceStrings.caq(634696602)
+                        .CoefficientLabel2.Text = ResourceStrings.caq(634696593)
+                        .CoefficientLabel3.Text = ResourceStrings.caq(634696219)
 
                     Case ResourceStrings.caq(634696584)
                         zgraphs_visibleonoff(3)
                         .TitleLabel.Text = ResourceStrings.caq(634696315)
-                        .CaptionLabel.Text = ResourceStrings.caq(634696289)
-                        .RowLabel.Text = ResourceStrings.caq(634696280)
-                        .ColumnLabel.Text = ResourceStrings.caq(634696279)
+                        .CoefficientLabel1.Text = ResourceStrings.caq(634696289)
+                        .CoefficientLabel2.Text = ResourceStrings.caq(634696280)
+                        .CoefficientLabel3.Text = ResourceStrings.caq(634696279)
 
                     Case ResourceStrings.caq(634696270)
                         zgraphs_visibleonoff(4)
                         .TitleLabel.Text = ResourceStrings.caq(634696250)
-                        .CaptionLabel.Text = ResourceStrings.caq(634696602)
-                        .RowLabel.Text = ResourceStrings.caq(634696593)
-                        .ColumnLabel.Text = ResourceStrings.caq(634696219)
-                        .HeaderLabel.Text = ResourceStrings.caq(634696210)
+                        .CoefficientLabel1.Text = ResourceStrings.caq(634696602)
+                        .CoefficientLabel2.Text = ResourceStrings.caq(634696593)
+                        .CoefficientLabel3.Text = ResourceStrings.caq(634696219)
+                        .CoefficientLabel4.Text = ResourceStrings.caq(634696210)
                     Case ResourceStrings.caq(634696201) 'y = cos x
                         zgraphs_visibleonoff(4)
                         .TitleLabel.Text = ResourceStrings.caq(634696196)
-                        .CaptionLabel.Text = ResourceStrings.caq(634696602)
-                        .RowLabel.Text = ResourceStrings.caq(634696593)
-                        .ColumnLabel.Text = ResourceStrings.caq(634696219)
-                        .HeaderLabel.Text = ResourceStrings.caq(634696210)
+                        .CoefficientLabel1.Text = ResourceStrings.caq(634696602)
+                        .CoefficientLabel2.Text = ResourceStrings.caq(634696593)
+                        .CoefficientLabel3.Text = ResourceStrings.caq(634696219)
+                        .CoefficientLabel4.Text = ResourceStrings.caq(634696210)
                     Case ResourceStrings.caq(634696409) 'y = e^x
                         zgraphs_visibleonoff(1)
                         .TitleLabel.Text = ResourceStrings.caq(634696399)
-                        .CaptionLabel.Text = ResourceStrings.caq(634696602)
+                        .CoefficientLabel1.Text = ResourceStrings.caq(634696602)
                     Case ResourceStrings.caq(634697653) 'y = sinh x
                         ' This case and the other two passing -1 set only the title label here.
                         zgraphs_visibleonoff(-1)
@@ -54,50 +54,50 @@ Partial Public Class frmGraphData
                     Case ResourceStrings.caq(634696346) 'y = mx + c 
                         zgraphs_visibleonoff(2)
                         .TitleLabel.Text = ResourceStrings.caq(634696343)
-                        .CaptionLabel.Text = ResourceStrings.caq(634696326)
-                        .RowLabel.Text = ResourceStrings.caq(634696219)
+                        .CoefficientLabel1.Text = ResourceStrings.caq(634696326)
+                        .CoefficientLabel2.Text = ResourceStrings.caq(634696219)
                     Case ResourceStrings.caq(634699133)
                         zgraphs_visibleonoff(1)
                         .TitleLabel.Text = ResourceStrings.caq(634699107)
-                        .CaptionLabel.Text = ResourceStrings.caq(634696602)
+                        .CoefficientLabel1.Text = ResourceStrings.caq(634696602)
                     Case ResourceStrings.caq(634699089)
                         zgraphs_visibleonoff(1)
                         .TitleLabel.Text = ResourceStrings.caq(634699079)
-                        .CaptionLabel.Text = ResourceStrings.caq(634696602)
+                        .CoefficientLabel1.Text = ResourceStrings.caq(634696602)
                     Case ResourceStrings.caq(634697546) 'y = ax^2 + bx + c
                         zgraphs_visibleonoff(3)
                         .TitleLabel.Text = ResourceStrings.caq(634699056)
-                        .CaptionLabel.Text = ResourceStrings.caq(634696602)
-                        .RowLabel.Text = ResourceStrings.caq(634696593)
-                        .ColumnLabel.Text = ResourceStrings.caq(634696219)
+                        .CoefficientLabel1.Text = ResourceStrings.caq(634696602)
+                        .CoefficientLabel2.Text = ResourceStrings.caq(634696593)
+                        .CoefficientLabel3.Text = ResourceStrings.caq(634696219)
                     Case ResourceStrings.caq(634699032)
                         zgraphs_visibleonoff(5)
                         .TitleLabel.Text = ResourceStrings.caq(634699028)
-                        .CaptionLabel.Text = ResourceStrings.caq(634696602)
-                        .RowLabel.Text = ResourceStrings.caq(634696593)
-                        .ColumnLabel.Text = ResourceStrings.caq(634696219)
-                        .HeaderLabel.Text = ResourceStrings.caq(634699250)
-                        .HeaderLabel.Text = ResourceStrings.caq(634696210)
+                        .CoefficientLabel1.Text = ResourceStrings.caq(634696602)
+                        .CoefficientLabel2.Text = ResourceStrings.caq(634696593)
+                        .CoefficientLabel3.Text = ResourceStrings.caq(634696219)
+                        .CoefficientLabel4.Text = ResourceStrings.caq(634699250)
+                        .CoefficientLabel4.Text = ResourceStrings.caq(634696210)
 
                     Case ResourceStrings.caq(634699241) 'y = sin(x)
                         zgraphs_visibleonoff(4)
                         .TitleLabel.Text = ResourceStrings.caq(634699238)
-                        .CaptionLabel.Text = ResourceStrings.caq(634696602)
-                        .RowLabel.Text = ResourceStrings.caq(634696593)
-                        .ColumnLabel.Text = ResourceStrings.caq(634696219)
-                        .HeaderLabel.Text = ResourceStrings.caq(634696210)
+                        .CoefficientLabel1.Text = ResourceStrings.caq(634696602)
+                        .CoefficientLabel2.Text = ResourceStrings.caq(634696593)
+                        .CoefficientLabel3.Text = ResourceStrings.caq(634696219)
+                        .CoefficientLabel4.Text = ResourceStrings.caq(634696210)
                     Case ResourceStrings.caq(634699195) 'Entered y = (a+b^2)^0.5
                         zgraphs_visibleonoff(1)
                         .TitleLabel.Text = ResourceStrings.caq(634699174)
-                        .CaptionLabel.Text = ResourceStrings.caq(634696602)
+                        .CoefficientLabel1.Text = ResourceStrings.caq(634696602)
                     Case ResourceStrings.caq(634699144) 'Entered y = (a-b^2)^0.5
                         zgraphs_visibleonoff(1)
                         .TitleLabel.Text = ResourceStrings.caq(634698859)
-                        .CaptionLabel.Text = ResourceStrings.caq(634696602)
+                        .CoefficientLabel1.Text = ResourceStrings.caq(634696602)
                     Case ResourceStrings.caq(634698845) 'Entered y = (a*b)^0.5
                         zgraphs_visibleonoff(1)
                         .TitleLabel.Text = ResourceStrings.caq(634698819)
-                        .CaptionLabel.Text = ResourceStrings.caq(634696602)
+                        .CoefficientLabel1.Text = ResourceStrings.caq(634696602)
                     Case ResourceStrings.caq(634697639) 'Entered y = (e^(ax)+e^(-ax))/2 
                         zgraphs_visibleonoff(-1)
                         .TitleLabel.Text = ResourceStrings.caq(634698800)
@@ -127,7 +127,7 @@ Partial Public Class frmGraphData
                 ReloadGraphData(c, e)
             End If
 
-            If Convert.ToDouble(ScaleBox.Value) = 0 Then
+            If Convert.ToDouble(IncrementBox.Value) = 0 Then
                 Exit Sub
             End If
 
@@ -135,21 +135,21 @@ Partial Public Class frmGraphData
                 ' Reads the combo's own text, not the sender.
                 Select Case boxGraphOptions.Text.ToLower
                     Case ResourceStrings.caq(634696645)
-                        ' In every case the lower limit comes from ExtraValueBox, the upper limit
-                        ' from StepSizeBox and the increment from ScaleBox.
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        ' In every case the lower limit comes from LowerLimitBox, the upper limit
+                        ' from UpperLimitBox and the increment from IncrementBox.
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
 
                         ' The bounds are read once. A positive step needs lower <= upper or the
                         ' body never runs; a negative step counts down; a zero step ended the
                         ' click above. The Double counter adds the step each pass, so a fractional
                         ' step can drift off exact multiples. This holds for every loop below.
                         For cx = lower_limit To upper_limit Step increment
-                            ' y = |a*x^n - c|, a from AxisOffsetBox, n from DecimalPlacesBox, c
-                            ' from MarkerSizeBox. Example: a=2, n=3, c=20, x=2 gives |16-20| = 4.
+                            ' y = |a*x^n - c|, a from CoefficientBox1, n from CoefficientBox2, c
+                            ' from CoefficientBox3. Example: a=2, n=3, c=20, x=2 gives |16-20| = 4.
                             ' A negative x with a non-integer n gives NaN.
-                            cy = Math.Abs(Convert.ToDouble(.AxisOffsetBox.Value) * Math.Pow(cx, Convert.ToDouble(.DecimalPlacesBox.Value)) - Convert.ToDouble(.MarkerSizeBox.Value)).ToString
+                            cy = Math.Abs(Convert.ToDouble(.CoefficientBox1.Value) * Math.Pow(cx, Convert.ToDouble(.CoefficientBox2.Value)) - Convert.ToDouble(.CoefficientBox3.Value)).ToString
                             ' Each value is prefixed with the separator, so both strings start
                             ' with it and gain one entry per pass, keeping x and y paired by
                             ' position. ToString uses the current culture's decimal mark.
@@ -158,15 +158,15 @@ Partial Public Class frmGraphData
                         Next
 
                     Case ResourceStrings.caq(634696584)
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
 
                         For cx = lower_limit To upper_limit Step increment
-                            ' Upper half: y = k + sqrt(r^2 - (x-h)^2), r from MarkerSizeBox, h
-                            ' from AxisOffsetBox, k from DecimalPlacesBox. Example: r=5, h=0, k=0,
+                            ' Upper half: y = k + sqrt(r^2 - (x-h)^2), r from CoefficientBox3, h
+                            ' from CoefficientBox1, k from CoefficientBox2. Example: r=5, h=0, k=0,
                             ' x=3 gives 4. Where |x-h| > r the root is NaN.
-                            cy = (Math.Sqrt((Math.Pow(Convert.ToDouble(.MarkerSizeBox.Value), 2) - Math.Pow(cx - Convert.ToDouble(.AxisOffsetBox.Value), 2))) + Convert.ToDouble(.DecimalPlacesBox.Value)).ToString
+                            cy = (Math.Sqrt((Math.Pow(Convert.ToDouble(.CoefficientBox3.Value), 2) - Math.Pow(cx - Convert.ToDouble(.CoefficientBox1.Value), 2))) + Convert.ToDouble(.CoefficientBox2.Value)).ToString
                             xV += ResourceStrings.caq(634699000) & cx.ToString
                             yV += ResourceStrings.caq(634699000) & cy
                         Next
@@ -175,59 +175,59 @@ Partial Public Class frmGraphData
                         ' appears twice and the points run left to right along the top, then again
                         ' along the bottom.
                         cy = String.Empty 'Value of Y
-                        lower_limit = Convert.ToDouble(.ExtraValueBox.Value)
-                        upper_limit = Convert.ToDouble(.StepSizeBox.Value)
-                        increment = Convert.ToDouble(.ScaleBox.Value)
+                        lower_limit = Convert.ToDouble(.LowerLimitBox.Value)
+                        upper_limit = Convert.ToDouble(.UpperLimitBox.Value)
+                        increment = Convert.ToDouble(.IncrementBox.Value)
 
                         For cyx = lower_limit To upper_limit Step increment
                             ' Lower half: y = k - sqrt(r^2 - (x-h)^2); the same example gives -4.
-                            cy = (Convert.ToDouble(.DecimalPlacesBox.Value) - Math.Sqrt((Math.Pow(Convert.ToDouble(.MarkerSizeBox.Value), 2) - Math.Pow(cyx - Convert.ToDouble(.AxisOffsetBox.Value), 2)))).ToString
+                            cy = (Convert.ToDouble(.CoefficientBox2.Value) - Math.Sqrt((Math.Pow(Convert.ToDouble(.CoefficientBox3.Value), 2) - Math.Pow(cyx - Convert.ToDouble(.CoefficientBox1.Value), 2)))).ToString
                             xV += ResourceStrings.caq(634699000) & cyx.ToString
                             yV += ResourceStrings.caq(634699000) & cy
                         Next
                     Case ResourceStrings.caq(634696270)
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
 
                         For cx = lower_limit To upper_limit Step increment
-                            ' p from AxisOffsetBox, q from DecimalPlacesBox, r from MarkerSizeBox,
-                            ' s from LineWidthBox. Example: p=1, q=0, r=-1, s=2, x=2 gives 8 - 2 +
+                            ' p from CoefficientBox1, q from CoefficientBox2, r from CoefficientBox3,
+                            ' s from CoefficientBox4. Example: p=1, q=0, r=-1, s=2, x=2 gives 8 - 2 +
                             ' 2 = 8.
-                            cy = ((Convert.ToDouble(.AxisOffsetBox.Value) * Math.Pow(cx, 3)) + (Convert.ToDouble(.DecimalPlacesBox.Value) * Math.Pow(cx, 2)) + (Convert.ToDouble(.MarkerSizeBox.Value) * cx) + Convert.ToDouble(.LineWidthBox.Value)).ToString  ' ( px^3+qx^2+rx+s)
+                            cy = ((Convert.ToDouble(.CoefficientBox1.Value) * Math.Pow(cx, 3)) + (Convert.ToDouble(.CoefficientBox2.Value) * Math.Pow(cx, 2)) + (Convert.ToDouble(.CoefficientBox3.Value) * cx) + Convert.ToDouble(.CoefficientBox4.Value)).ToString  ' ( px^3+qx^2+rx+s)
                             xV += ResourceStrings.caq(634699000) & cx.ToString
                             yV += ResourceStrings.caq(634699000) & cy
                         Next
                     Case ResourceStrings.caq(634696201) 'y = cos x
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
 
                         For cx = lower_limit To upper_limit Step increment
-                            ' y = a*cos(2*pi/P*(x - s)) + d, a from AxisOffsetBox, period P from
-                            ' MarkerSizeBox, shift s from LineWidthBox, offset d from
-                            ' DecimalPlacesBox. Example: a=2, P=4, s=0, d=1, x=2 gives 2*cos(pi) +
+                            ' y = a*cos(2*pi/P*(x - s)) + d, a from CoefficientBox1, period P from
+                            ' CoefficientBox3, shift s from CoefficientBox4, offset d from
+                            ' CoefficientBox2. Example: a=2, P=4, s=0, d=1, x=2 gives 2*cos(pi) +
                             ' 1 = -1. P = 0 makes every point NaN.
-                            cy = (Convert.ToDouble(.AxisOffsetBox.Value) * Math.Cos(((2 * Math.PI) / Convert.ToDouble(.MarkerSizeBox.Value)) * (cx - Convert.ToDouble(.LineWidthBox.Value))) + 1 * Convert.ToDouble(.DecimalPlacesBox.Value)).ToString
+                            cy = (Convert.ToDouble(.CoefficientBox1.Value) * Math.Cos(((2 * Math.PI) / Convert.ToDouble(.CoefficientBox3.Value)) * (cx - Convert.ToDouble(.CoefficientBox4.Value))) + 1 * Convert.ToDouble(.CoefficientBox2.Value)).ToString
                             xV += ResourceStrings.caq(634699000) & cx.ToString
                             yV += ResourceStrings.caq(634699000) & cy
                         Next
                     Case ResourceStrings.caq(634696409) 'y = e^x
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
                         For cx = lower_limit To upper_limit Step increment
-                            ' a from AxisOffsetBox; the Double becomes text on assignment to cy.
+                            ' a from CoefficientBox1; the Double becomes text on assignment to cy.
                             ' Example: a=1, x=1 gives about 2.718. Math.Exp returns Infinity once
                             ' a*x passes about 709.
-                            cy = Math.Exp(Convert.ToDouble(.AxisOffsetBox.Value) * cx)
+                            cy = Math.Exp(Convert.ToDouble(.CoefficientBox1.Value) * cx)
                             xV += ResourceStrings.caq(634699000) & cx.ToString
                             yV += ResourceStrings.caq(634699000) & cy
                         Next
                     Case ResourceStrings.caq(634697653) 'y = sinh x
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
                         For cx = lower_limit To upper_limit Step increment
                             ' Reads no coefficient box. Example: x=1 gives about (2.718 - 0.368)/2
                             ' = 1.175.
@@ -236,117 +236,117 @@ Partial Public Class frmGraphData
                             yV += ResourceStrings.caq(634699000) & cy
                         Next
                     Case ResourceStrings.caq(634696346) 'y = mx + c
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
                         For cx = lower_limit To upper_limit Step increment
-                            ' m from AxisOffsetBox, c from DecimalPlacesBox. Example: m=2, c=1,
+                            ' m from CoefficientBox1, c from CoefficientBox2. Example: m=2, c=1,
                             ' x=3 gives 7.
-                            cy = ((Convert.ToDouble(.AxisOffsetBox.Value) * cx) + Convert.ToDouble(.DecimalPlacesBox.Value)).ToString
+                            cy = ((Convert.ToDouble(.CoefficientBox1.Value) * cx) + Convert.ToDouble(.CoefficientBox2.Value)).ToString
                             xV += ResourceStrings.caq(634699000) & cx.ToString
                             yV += ResourceStrings.caq(634699000) & cy
                         Next
                     Case ResourceStrings.caq(634699133)
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
                         For cx = lower_limit To upper_limit Step increment
-                            ' y = a*log10(x), a from AxisOffsetBox. Example: a=3, x=100 gives 6. x
+                            ' y = a*log10(x), a from CoefficientBox1. Example: a=3, x=100 gives 6. x
                             ' = 0 gives an infinite value or NaN, x < 0 gives NaN.
-                            cy = ((Convert.ToDouble(.AxisOffsetBox.Value) * Math.Log10(cx))).ToString
+                            cy = ((Convert.ToDouble(.CoefficientBox1.Value) * Math.Log10(cx))).ToString
                             xV += ResourceStrings.caq(634699000) & cx.ToString
                             yV += ResourceStrings.caq(634699000) & cy
                         Next
                     Case ResourceStrings.caq(634699089)
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
 
                         For cx = lower_limit To upper_limit Step increment
-                            ' y = a*ln(x), a from AxisOffsetBox. Example: a=2, x=e gives 2. Same
+                            ' y = a*ln(x), a from CoefficientBox1. Example: a=2, x=e gives 2. Same
                             ' limits at x <= 0 as the base-10 case.
-                            cy = ((Convert.ToDouble(.AxisOffsetBox.Value) * Math.Log(cx))).ToString
+                            cy = ((Convert.ToDouble(.CoefficientBox1.Value) * Math.Log(cx))).ToString
                             xV += ResourceStrings.caq(634699000) & cx.ToString
                             yV += ResourceStrings.caq(634699000) & cy
                         Next
                     Case ResourceStrings.caq(634697546) 'y = ax^2 + bx + c
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
 
                         For cx = lower_limit To upper_limit Step increment
-                            ' a from AxisOffsetBox, b from DecimalPlacesBox, c from MarkerSizeBox.
+                            ' a from CoefficientBox1, b from CoefficientBox2, c from CoefficientBox3.
                             ' Example: a=1, b=-3, c=2, x=1 gives 0.
-                            cy = ((Convert.ToDouble(.AxisOffsetBox.Value) * Math.Pow(cx, 2)) + (Convert.ToDouble(.DecimalPlacesBox.Value) * cx) + Convert.ToDouble(.MarkerSizeBox.Value)).ToString
+                            cy = ((Convert.ToDouble(.CoefficientBox1.Value) * Math.Pow(cx, 2)) + (Convert.ToDouble(.CoefficientBox2.Value) * cx) + Convert.ToDouble(.CoefficientBox3.Value)).ToString
                             xV += ResourceStrings.caq(634699000) & cx.ToString
                             yV += ResourceStrings.caq(634699000) & cy
                         Next
                     Case ResourceStrings.caq(634699032)
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
 
                         For cx = lower_limit To upper_limit Step increment
-                            ' y = a*(b*x + c)^n + d, a from AxisOffsetBox, b from
-                            ' DecimalPlacesBox, c from MarkerSizeBox, n from LineWidthBox, d from
-                            ' TitleSpacingBox. Example: a=1, b=2, c=1, n=2, d=0, x=1 gives 9. A
+                            ' y = a*(b*x + c)^n + d, a from CoefficientBox1, b from
+                            ' CoefficientBox2, c from CoefficientBox3, n from CoefficientBox4, d from
+                            ' CoefficientBox5. Example: a=1, b=2, c=1, n=2, d=0, x=1 gives 9. A
                             ' negative base with a non-integer n gives NaN.
-                            cy = (Convert.ToDouble(.AxisOffsetBox.Value) * Math.Pow(Convert.ToDouble(.DecimalPlacesBox.Value) * cx + Convert.ToDouble(.MarkerSizeBox.Value), Convert.ToDouble(.LineWidthBox.Value)) + Convert.ToDouble(.TitleSpacingBox.Value)).ToString
+                            cy = (Convert.ToDouble(.CoefficientBox1.Value) * Math.Pow(Convert.ToDouble(.CoefficientBox2.Value) * cx + Convert.ToDouble(.CoefficientBox3.Value), Convert.ToDouble(.CoefficientBox4.Value)) + Convert.ToDouble(.CoefficientBox5.Value)).ToString
                             xV += ResourceStrings.caq(634699000) & cx.ToString
                             yV += ResourceStrings.caq(634699000) & cy
 
                         Next
                     Case ResourceStrings.caq(634699241) 'y = sin(x)
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
 
                         For cx = lower_limit To upper_limit Step increment
                             ' Same boxes as the cosine case. Example: a=2, P=4, s=0, d=1, x=1
                             ' gives 2*sin(pi/2) + 1 = 3.
-                            cy = (Convert.ToDouble(.AxisOffsetBox.Value) * Math.Sin(((2 * Math.PI) / Convert.ToDouble(.MarkerSizeBox.Value)) * (cx - Convert.ToDouble(.LineWidthBox.Value))) + 1 * Convert.ToDouble(.DecimalPlacesBox.Value)).ToString
+                            cy = (Convert.ToDouble(.CoefficientBox1.Value) * Math.Sin(((2 * Math.PI) / Convert.ToDouble(.CoefficientBox3.Value)) * (cx - Convert.ToDouble(.CoefficientBox4.Value))) + 1 * Convert.ToDouble(.CoefficientBox2.Value)).ToString
                             xV += ResourceStrings.caq(634699000) & cx.ToString
                             yV += ResourceStrings.caq(634699000) & cy
                         Next
                     Case ResourceStrings.caq(634699195) 'Entered y = (a+b^2)^0.5
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
 
                         For cx = lower_limit To upper_limit Step increment
-                            ' y = sqrt(a + x^2), a from AxisOffsetBox. Example: a=9, x=4 gives 5.
+                            ' y = sqrt(a + x^2), a from CoefficientBox1. Example: a=9, x=4 gives 5.
                             ' Real only where a + x^2 >= 0.
-                            cy = (Math.Pow((Convert.ToDouble(.AxisOffsetBox.Value) + Math.Pow(cx, 2)), 0.5)).ToString
+                            cy = (Math.Pow((Convert.ToDouble(.CoefficientBox1.Value) + Math.Pow(cx, 2)), 0.5)).ToString
                             xV += ResourceStrings.caq(634699000) & cx.ToString
                             yV += ResourceStrings.caq(634699000) & cy
                         Next
                     Case ResourceStrings.caq(634699144) 'Entered y = (a-b^2)^0.5
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
 
                         For cx = lower_limit To upper_limit Step increment
                             ' Real only for |x| <= sqrt(a); other points are NaN. Example: a=25,
                             ' x=3 gives 4.
-                            cy = (Math.Pow((Convert.ToDouble(.AxisOffsetBox.Value) - Math.Pow(cx, 2)), 0.5)).ToString
+                            cy = (Math.Pow((Convert.ToDouble(.CoefficientBox1.Value) - Math.Pow(cx, 2)), 0.5)).ToString
                             xV += ResourceStrings.caq(634699000) & cx.ToString
                             yV += ResourceStrings.caq(634699000) & cy
                         Next
                     Case ResourceStrings.caq(634698845) 'Entered y = (a*b)^0.5
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
 
                         For cx = lower_limit To upper_limit Step increment
                             ' Real only where a*x >= 0. Example: a=2, x=8 gives 4.
-                            cy = (Math.Pow((Convert.ToDouble(.AxisOffsetBox.Value) * cx), 0.5)).ToString
+                            cy = (Math.Pow((Convert.ToDouble(.CoefficientBox1.Value) * cx), 0.5)).ToString
                             xV += ResourceStrings.caq(634699000) & cx.ToString
                             yV += ResourceStrings.caq(634699000) & cy
                         Next
                     Case ResourceStrings.caq(634697639) 'Entered y = (e^(ax)+e^(-ax))/2 
-                        Dim lower_limit As Double = Convert.ToDouble(.ExtraValueBox.Value)
-                        Dim upper_limit As Double = Convert.ToDouble(.StepSizeBox.Value)
-                        Dim increment As Double = Convert.ToDouble(.ScaleBox.Value)
+                        Dim lower_limit As Double = Convert.ToDouble(.LowerLimitBox.Value)
+                        Dim upper_limit As Double = Convert.ToDouble(.UpperLimitBox.Value)
+                        Dim increment As Double = Convert.ToDouble(.IncrementBox.Value)
 
                         For cx = lower_limit To upper_limit Step increment
                             ' Reads no coefficient box. Example: x=0 gives 1.

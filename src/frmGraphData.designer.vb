@@ -68,27 +68,27 @@ Partial Class frmGraphData
         Me.OptionsTab = New System.Windows.Forms.TabPage()
         Me.AutoScaleCheckBox = New System.Windows.Forms.CheckBox()
         Me.ApplyButton = New System.Windows.Forms.Button()
-        Me.HeaderLabel = New System.Windows.Forms.Label()
-        Me.ColumnLabel = New System.Windows.Forms.Label()
-        Me.RowLabel = New System.Windows.Forms.Label()
-        Me.CaptionLabel = New System.Windows.Forms.Label()
+        Me.CoefficientLabel4 = New System.Windows.Forms.Label()
+        Me.CoefficientLabel3 = New System.Windows.Forms.Label()
+        Me.CoefficientLabel2 = New System.Windows.Forms.Label()
+        Me.CoefficientLabel1 = New System.Windows.Forms.Label()
         Me.boxGraphOptions = New System.Windows.Forms.ComboBox()
         Me.TitleLabel = New System.Windows.Forms.Label()
         Me.SubtitleLabel = New System.Windows.Forms.Label()
-        Me.LineWidthBox = New System.Windows.Forms.NumericUpDown()
-        Me.PointStepBox = New System.Windows.Forms.NumericUpDown()
-        Me.MarkerSizeBox = New System.Windows.Forms.NumericUpDown()
-        Me.ExtraValueBox = New System.Windows.Forms.NumericUpDown()
-        Me.DecimalPlacesBox = New System.Windows.Forms.NumericUpDown()
-        Me.TitleSpacingBox = New System.Windows.Forms.NumericUpDown()
-        Me.AxisOffsetBox = New System.Windows.Forms.NumericUpDown()
+        Me.CoefficientBox4 = New System.Windows.Forms.NumericUpDown()
+        Me.CoefficientBox6 = New System.Windows.Forms.NumericUpDown()
+        Me.CoefficientBox3 = New System.Windows.Forms.NumericUpDown()
+        Me.LowerLimitBox = New System.Windows.Forms.NumericUpDown()
+        Me.CoefficientBox2 = New System.Windows.Forms.NumericUpDown()
+        Me.CoefficientBox5 = New System.Windows.Forms.NumericUpDown()
+        Me.CoefficientBox1 = New System.Windows.Forms.NumericUpDown()
         Me.AxisNameLabel = New System.Windows.Forms.Label()
         Me.AxisUnitLabel = New System.Windows.Forms.Label()
         Me.SeriesNameLabel = New System.Windows.Forms.Label()
-        Me.GraphLabel6 = New System.Windows.Forms.Label()
-        Me.StepSizeBox = New System.Windows.Forms.NumericUpDown()
-        Me.NoteLabel = New System.Windows.Forms.Label()
-        Me.ScaleBox = New System.Windows.Forms.NumericUpDown()
+        Me.CoefficientLabel6 = New System.Windows.Forms.Label()
+        Me.UpperLimitBox = New System.Windows.Forms.NumericUpDown()
+        Me.CoefficientLabel5 = New System.Windows.Forms.Label()
+        Me.IncrementBox = New System.Windows.Forms.NumericUpDown()
         Me.ContextMenuStrip1graphs = New System.Windows.Forms.ContextMenuStrip(Me._components)
         Me.ToolStripMenuItem1plotgraph = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
@@ -113,15 +113,15 @@ Partial Class frmGraphData
         CType(Me.NumericUpDown2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.NumericUpDown3, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.OptionsTab.SuspendLayout()
-        CType(Me.LineWidthBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PointStepBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.MarkerSizeBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ExtraValueBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DecimalPlacesBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.TitleSpacingBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.AxisOffsetBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.StepSizeBox, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ScaleBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CoefficientBox4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CoefficientBox6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CoefficientBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LowerLimitBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CoefficientBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CoefficientBox5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CoefficientBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UpperLimitBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.IncrementBox, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ContextMenuStrip1graphs.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -737,27 +737,27 @@ Partial Class frmGraphData
         '
         Me.OptionsTab.Controls.Add(Me.AutoScaleCheckBox)
         Me.OptionsTab.Controls.Add(Me.ApplyButton)
-        Me.OptionsTab.Controls.Add(Me.HeaderLabel)
-        Me.OptionsTab.Controls.Add(Me.ColumnLabel)
-        Me.OptionsTab.Controls.Add(Me.RowLabel)
-        Me.OptionsTab.Controls.Add(Me.CaptionLabel)
+        Me.OptionsTab.Controls.Add(Me.CoefficientLabel4)
+        Me.OptionsTab.Controls.Add(Me.CoefficientLabel3)
+        Me.OptionsTab.Controls.Add(Me.CoefficientLabel2)
+        Me.OptionsTab.Controls.Add(Me.CoefficientLabel1)
         Me.OptionsTab.Controls.Add(Me.boxGraphOptions)
         Me.OptionsTab.Controls.Add(Me.TitleLabel)
         Me.OptionsTab.Controls.Add(Me.SubtitleLabel)
-        Me.OptionsTab.Controls.Add(Me.LineWidthBox)
-        Me.OptionsTab.Controls.Add(Me.PointStepBox)
-        Me.OptionsTab.Controls.Add(Me.MarkerSizeBox)
-        Me.OptionsTab.Controls.Add(Me.ExtraValueBox)
-        Me.OptionsTab.Controls.Add(Me.DecimalPlacesBox)
-        Me.OptionsTab.Controls.Add(Me.TitleSpacingBox)
-        Me.OptionsTab.Controls.Add(Me.AxisOffsetBox)
+        Me.OptionsTab.Controls.Add(Me.CoefficientBox4)
+        Me.OptionsTab.Controls.Add(Me.CoefficientBox6)
+        Me.OptionsTab.Controls.Add(Me.CoefficientBox3)
+        Me.OptionsTab.Controls.Add(Me.LowerLimitBox)
+        Me.OptionsTab.Controls.Add(Me.CoefficientBox2)
+        Me.OptionsTab.Controls.Add(Me.CoefficientBox5)
+        Me.OptionsTab.Controls.Add(Me.CoefficientBox1)
         Me.OptionsTab.Controls.Add(Me.AxisNameLabel)
         Me.OptionsTab.Controls.Add(Me.AxisUnitLabel)
         Me.OptionsTab.Controls.Add(Me.SeriesNameLabel)
-        Me.OptionsTab.Controls.Add(Me.GraphLabel6)
-        Me.OptionsTab.Controls.Add(Me.StepSizeBox)
-        Me.OptionsTab.Controls.Add(Me.NoteLabel)
-        Me.OptionsTab.Controls.Add(Me.ScaleBox)
+        Me.OptionsTab.Controls.Add(Me.CoefficientLabel6)
+        Me.OptionsTab.Controls.Add(Me.UpperLimitBox)
+        Me.OptionsTab.Controls.Add(Me.CoefficientLabel5)
+        Me.OptionsTab.Controls.Add(Me.IncrementBox)
         Me.OptionsTab.Location = New System.Drawing.Point(4, 25)
         Me.OptionsTab.Name = ResourceStrings.caq(634695313)
         Me.OptionsTab.Size = New System.Drawing.Size(919, 419)
@@ -784,41 +784,41 @@ Partial Class frmGraphData
         Me.ApplyButton.Text = ResourceStrings.caq(634693912)
         Me.ApplyButton.UseVisualStyleBackColor = True
         '
-        'HeaderLabel
+        'CoefficientLabel4
         '
-        Me.HeaderLabel.AutoSize = True
-        Me.HeaderLabel.Location = New System.Drawing.Point(51, 226)
-        Me.HeaderLabel.Name = ResourceStrings.caq(634693891)
-        Me.HeaderLabel.Size = New System.Drawing.Size(30, 17)
-        Me.HeaderLabel.TabIndex = 61
-        Me.HeaderLabel.Text = ResourceStrings.caq(634694142)
+        Me.CoefficientLabel4.AutoSize = True
+        Me.CoefficientLabel4.Location = New System.Drawing.Point(51, 226)
+        Me.CoefficientLabel4.Name = ResourceStrings.caq(634693891)
+        Me.CoefficientLabel4.Size = New System.Drawing.Size(30, 17)
+        Me.CoefficientLabel4.TabIndex = 61
+        Me.CoefficientLabel4.Text = ResourceStrings.caq(634694142)
         '
-        'ColumnLabel
+        'CoefficientLabel3
         '
-        Me.ColumnLabel.AutoSize = True
-        Me.ColumnLabel.Location = New System.Drawing.Point(51, 201)
-        Me.ColumnLabel.Name = ResourceStrings.caq(634694132)
-        Me.ColumnLabel.Size = New System.Drawing.Size(29, 17)
-        Me.ColumnLabel.TabIndex = 60
-        Me.ColumnLabel.Text = ResourceStrings.caq(634694119)
+        Me.CoefficientLabel3.AutoSize = True
+        Me.CoefficientLabel3.Location = New System.Drawing.Point(51, 201)
+        Me.CoefficientLabel3.Name = ResourceStrings.caq(634694132)
+        Me.CoefficientLabel3.Size = New System.Drawing.Size(29, 17)
+        Me.CoefficientLabel3.TabIndex = 60
+        Me.CoefficientLabel3.Text = ResourceStrings.caq(634694119)
         '
-        'RowLabel
+        'CoefficientLabel2
         '
-        Me.RowLabel.AutoSize = True
-        Me.RowLabel.Location = New System.Drawing.Point(51, 173)
-        Me.RowLabel.Name = ResourceStrings.caq(634694109)
-        Me.RowLabel.Size = New System.Drawing.Size(29, 17)
-        Me.RowLabel.TabIndex = 59
-        Me.RowLabel.Text = ResourceStrings.caq(634694088)
+        Me.CoefficientLabel2.AutoSize = True
+        Me.CoefficientLabel2.Location = New System.Drawing.Point(51, 173)
+        Me.CoefficientLabel2.Name = ResourceStrings.caq(634694109)
+        Me.CoefficientLabel2.Size = New System.Drawing.Size(29, 17)
+        Me.CoefficientLabel2.TabIndex = 59
+        Me.CoefficientLabel2.Text = ResourceStrings.caq(634694088)
         '
-        'CaptionLabel
+        'CoefficientLabel1
         '
-        Me.CaptionLabel.AutoSize = True
-        Me.CaptionLabel.Location = New System.Drawing.Point(51, 152)
-        Me.CaptionLabel.Name = ResourceStrings.caq(634694086)
-        Me.CaptionLabel.Size = New System.Drawing.Size(29, 17)
-        Me.CaptionLabel.TabIndex = 58
-        Me.CaptionLabel.Text = ResourceStrings.caq(634694065)
+        Me.CoefficientLabel1.AutoSize = True
+        Me.CoefficientLabel1.Location = New System.Drawing.Point(51, 152)
+        Me.CoefficientLabel1.Name = ResourceStrings.caq(634694086)
+        Me.CoefficientLabel1.Size = New System.Drawing.Size(29, 17)
+        Me.CoefficientLabel1.TabIndex = 58
+        Me.CoefficientLabel1.Text = ResourceStrings.caq(634694065)
         '
         'boxGraphOptions
         '
@@ -843,68 +843,68 @@ Partial Class frmGraphData
         Me.SubtitleLabel.TabIndex = 55
         Me.SubtitleLabel.Text = ResourceStrings.caq(634693750)
         '
-        'LineWidthBox
+        'CoefficientBox4
         '
-        Me.LineWidthBox.Location = New System.Drawing.Point(118, 221)
-        Me.LineWidthBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
-        Me.LineWidthBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
-        Me.LineWidthBox.Name = ResourceStrings.caq(634693649)
-        Me.LineWidthBox.Size = New System.Drawing.Size(58, 22)
-        Me.LineWidthBox.TabIndex = 52
+        Me.CoefficientBox4.Location = New System.Drawing.Point(118, 221)
+        Me.CoefficientBox4.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.CoefficientBox4.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.CoefficientBox4.Name = ResourceStrings.caq(634693649)
+        Me.CoefficientBox4.Size = New System.Drawing.Size(58, 22)
+        Me.CoefficientBox4.TabIndex = 52
         '
-        'PointStepBox
+        'CoefficientBox6
         '
-        Me.PointStepBox.Location = New System.Drawing.Point(117, 271)
-        Me.PointStepBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
-        Me.PointStepBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
-        Me.PointStepBox.Name = ResourceStrings.caq(634693645)
-        Me.PointStepBox.Size = New System.Drawing.Size(59, 22)
-        Me.PointStepBox.TabIndex = 54
+        Me.CoefficientBox6.Location = New System.Drawing.Point(117, 271)
+        Me.CoefficientBox6.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.CoefficientBox6.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.CoefficientBox6.Name = ResourceStrings.caq(634693645)
+        Me.CoefficientBox6.Size = New System.Drawing.Size(59, 22)
+        Me.CoefficientBox6.TabIndex = 54
         '
-        'MarkerSizeBox
+        'CoefficientBox3
         '
-        Me.MarkerSizeBox.Location = New System.Drawing.Point(119, 196)
-        Me.MarkerSizeBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
-        Me.MarkerSizeBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
-        Me.MarkerSizeBox.Name = ResourceStrings.caq(634693881)
-        Me.MarkerSizeBox.Size = New System.Drawing.Size(58, 22)
-        Me.MarkerSizeBox.TabIndex = 51
+        Me.CoefficientBox3.Location = New System.Drawing.Point(119, 196)
+        Me.CoefficientBox3.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.CoefficientBox3.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.CoefficientBox3.Name = ResourceStrings.caq(634693881)
+        Me.CoefficientBox3.Size = New System.Drawing.Size(58, 22)
+        Me.CoefficientBox3.TabIndex = 51
         '
-        'ExtraValueBox
+        'LowerLimitBox
         '
-        Me.ExtraValueBox.Location = New System.Drawing.Point(407, 152)
-        Me.ExtraValueBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
-        Me.ExtraValueBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
-        Me.ExtraValueBox.Name = ResourceStrings.caq(634693877)
-        Me.ExtraValueBox.Size = New System.Drawing.Size(79, 22)
-        Me.ExtraValueBox.TabIndex = 47
+        Me.LowerLimitBox.Location = New System.Drawing.Point(407, 152)
+        Me.LowerLimitBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.LowerLimitBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.LowerLimitBox.Name = ResourceStrings.caq(634693877)
+        Me.LowerLimitBox.Size = New System.Drawing.Size(79, 22)
+        Me.LowerLimitBox.TabIndex = 47
         '
-        'DecimalPlacesBox
+        'CoefficientBox2
         '
-        Me.DecimalPlacesBox.Location = New System.Drawing.Point(119, 171)
-        Me.DecimalPlacesBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
-        Me.DecimalPlacesBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
-        Me.DecimalPlacesBox.Name = ResourceStrings.caq(634693862)
-        Me.DecimalPlacesBox.Size = New System.Drawing.Size(58, 22)
-        Me.DecimalPlacesBox.TabIndex = 50
+        Me.CoefficientBox2.Location = New System.Drawing.Point(119, 171)
+        Me.CoefficientBox2.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.CoefficientBox2.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.CoefficientBox2.Name = ResourceStrings.caq(634693862)
+        Me.CoefficientBox2.Size = New System.Drawing.Size(58, 22)
+        Me.CoefficientBox2.TabIndex = 50
         '
-        'TitleSpacingBox
+        'CoefficientBox5
         '
-        Me.TitleSpacingBox.Location = New System.Drawing.Point(117, 247)
-        Me.TitleSpacingBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
-        Me.TitleSpacingBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
-        Me.TitleSpacingBox.Name = ResourceStrings.caq(634693842)
-        Me.TitleSpacingBox.Size = New System.Drawing.Size(59, 22)
-        Me.TitleSpacingBox.TabIndex = 53
+        Me.CoefficientBox5.Location = New System.Drawing.Point(117, 247)
+        Me.CoefficientBox5.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.CoefficientBox5.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.CoefficientBox5.Name = ResourceStrings.caq(634693842)
+        Me.CoefficientBox5.Size = New System.Drawing.Size(59, 22)
+        Me.CoefficientBox5.TabIndex = 53
         '
-        'AxisOffsetBox
+        'CoefficientBox1
         '
-        Me.AxisOffsetBox.Location = New System.Drawing.Point(119, 147)
-        Me.AxisOffsetBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
-        Me.AxisOffsetBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
-        Me.AxisOffsetBox.Name = ResourceStrings.caq(634693838)
-        Me.AxisOffsetBox.Size = New System.Drawing.Size(58, 22)
-        Me.AxisOffsetBox.TabIndex = 49
+        Me.CoefficientBox1.Location = New System.Drawing.Point(119, 147)
+        Me.CoefficientBox1.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.CoefficientBox1.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.CoefficientBox1.Name = ResourceStrings.caq(634693838)
+        Me.CoefficientBox1.Size = New System.Drawing.Size(58, 22)
+        Me.CoefficientBox1.TabIndex = 49
         '
         'AxisNameLabel
         '
@@ -933,45 +933,45 @@ Partial Class frmGraphData
         Me.SeriesNameLabel.TabIndex = 45
         Me.SeriesNameLabel.Text = ResourceStrings.caq(634694518)
         '
-        'GraphLabel6
+        'CoefficientLabel6
         '
-        Me.GraphLabel6.AutoSize = True
-        Me.GraphLabel6.Location = New System.Drawing.Point(52, 273)
-        Me.GraphLabel6.Name = ResourceStrings.caq(634694497)
-        Me.GraphLabel6.Size = New System.Drawing.Size(28, 17)
-        Me.GraphLabel6.TabIndex = 43
-        Me.GraphLabel6.Text = ResourceStrings.caq(634694492)
+        Me.CoefficientLabel6.AutoSize = True
+        Me.CoefficientLabel6.Location = New System.Drawing.Point(52, 273)
+        Me.CoefficientLabel6.Name = ResourceStrings.caq(634694497)
+        Me.CoefficientLabel6.Size = New System.Drawing.Size(28, 17)
+        Me.CoefficientLabel6.TabIndex = 43
+        Me.CoefficientLabel6.Text = ResourceStrings.caq(634694492)
         '
-        'StepSizeBox
+        'UpperLimitBox
         '
-        Me.StepSizeBox.Location = New System.Drawing.Point(407, 180)
-        Me.StepSizeBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
-        Me.StepSizeBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
-        Me.StepSizeBox.Name = ResourceStrings.caq(634694474)
-        Me.StepSizeBox.Size = New System.Drawing.Size(79, 22)
-        Me.StepSizeBox.TabIndex = 46
-        Me.StepSizeBox.Value = New Decimal(New Integer() {10, 0, 0, 0})
+        Me.UpperLimitBox.Location = New System.Drawing.Point(407, 180)
+        Me.UpperLimitBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.UpperLimitBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.UpperLimitBox.Name = ResourceStrings.caq(634694474)
+        Me.UpperLimitBox.Size = New System.Drawing.Size(79, 22)
+        Me.UpperLimitBox.TabIndex = 46
+        Me.UpperLimitBox.Value = New Decimal(New Integer() {10, 0, 0, 0})
         '
-        'NoteLabel
+        'CoefficientLabel5
         '
-        Me.NoteLabel.AutoSize = True
-        Me.NoteLabel.Location = New System.Drawing.Point(51, 248)
-        Me.NoteLabel.Name = ResourceStrings.caq(634694459)
-        Me.NoteLabel.Size = New System.Drawing.Size(29, 17)
-        Me.NoteLabel.TabIndex = 42
-        Me.NoteLabel.Text = ResourceStrings.caq(634694454)
+        Me.CoefficientLabel5.AutoSize = True
+        Me.CoefficientLabel5.Location = New System.Drawing.Point(51, 248)
+        Me.CoefficientLabel5.Name = ResourceStrings.caq(634694459)
+        Me.CoefficientLabel5.Size = New System.Drawing.Size(29, 17)
+        Me.CoefficientLabel5.TabIndex = 42
+        Me.CoefficientLabel5.Text = ResourceStrings.caq(634694454)
         '
-        'ScaleBox
+        'IncrementBox
         '
-        Me.ScaleBox.DecimalPlaces = 1
-        Me.ScaleBox.Increment = New Decimal(New Integer() {1, 0, 0, 65536})
-        Me.ScaleBox.Location = New System.Drawing.Point(407, 206)
-        Me.ScaleBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
-        Me.ScaleBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
-        Me.ScaleBox.Name = ResourceStrings.caq(634694444)
-        Me.ScaleBox.Size = New System.Drawing.Size(79, 22)
-        Me.ScaleBox.TabIndex = 48
-        Me.ScaleBox.Value = New Decimal(New Integer() {1, 0, 0, 65536})
+        Me.IncrementBox.DecimalPlaces = 1
+        Me.IncrementBox.Increment = New Decimal(New Integer() {1, 0, 0, 65536})
+        Me.IncrementBox.Location = New System.Drawing.Point(407, 206)
+        Me.IncrementBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.IncrementBox.Minimum = New Decimal(New Integer() {1000000, 0, 0, -2147483648})
+        Me.IncrementBox.Name = ResourceStrings.caq(634694444)
+        Me.IncrementBox.Size = New System.Drawing.Size(79, 22)
+        Me.IncrementBox.TabIndex = 48
+        Me.IncrementBox.Value = New Decimal(New Integer() {1, 0, 0, 65536})
         '
         'ContextMenuStrip1graphs
         '
@@ -1083,15 +1083,15 @@ Partial Class frmGraphData
         CType(Me.NumericUpDown3, System.ComponentModel.ISupportInitialize).EndInit()
         Me.OptionsTab.ResumeLayout(False)
         Me.OptionsTab.PerformLayout()
-        CType(Me.LineWidthBox, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PointStepBox, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.MarkerSizeBox, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ExtraValueBox, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DecimalPlacesBox, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.TitleSpacingBox, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.AxisOffsetBox, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.StepSizeBox, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ScaleBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CoefficientBox4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CoefficientBox6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CoefficientBox3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LowerLimitBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CoefficientBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CoefficientBox5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CoefficientBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UpperLimitBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.IncrementBox, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ContextMenuStrip1graphs.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -257,23 +257,23 @@ Public Class ChartsTests
         data.GraphEditTabControl.SelectedTab = data.OptionsTab
         ' The stand-in's text for the function "y = mx + c" is its key.
         data.boxGraphOptions.Text = ResourceStrings.caq(634696346)
-        data.AxisOffsetBox.Value = 2
-        data.DecimalPlacesBox.Value = 1
-        data.ExtraValueBox.Value = 0
-        data.StepSizeBox.Value = 3
-        data.ScaleBox.Value = 1
+        data.CoefficientBox1.Value = 2
+        data.CoefficientBox2.Value = 1
+        data.LowerLimitBox.Value = 0
+        data.UpperLimitBox.Value = 3
+        data.IncrementBox.Value = 1
         Run(Sub() data.ApplyButton.PerformClick())
         Dim s As Series = chart.Series(data.graphdataview.Columns(1).HeaderText)
         Assert.Equal({1.0, 3.0, 5.0, 7.0}, s.Points.Select(Function(p) p.YValues(0)).ToArray())
         Assert.Equal(3.0, s.Points(3).XValue)
         ' A zero step adds no column and returns.
-        data.ScaleBox.Value = 0
+        data.IncrementBox.Value = 0
         Run(Sub() data.ApplyButton.PerformClick())
         Assert.Equal(2, data.graphdataview.Columns.Count)
         ' The first function, y = |a*x^n - c|, shows a box for each of its three coefficients.
         data.boxGraphOptions.Text = ResourceStrings.caq(634696645)
         Raise(data.boxGraphOptions, "OnSelectedIndexChanged", EventArgs.Empty)
-        Assert.True(data.MarkerSizeBox.Visible)
+        Assert.True(data.CoefficientBox3.Visible)
     End Sub
 
     ' ---- job 8: the series menu ----
