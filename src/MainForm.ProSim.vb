@@ -149,7 +149,7 @@ Partial Public Class MainForm
         Dim values() As String = avalues(ilink).Split(",")
         Dim ibreak As Integer
         prosim_linkvalue = 0
-        If values(1).ToLower = "ddlinkfrom" Or values(1).ToLower = "none" Or Not values(1).Contains("_") Then Exit Function
+        If values(1).ToLower = typValue Or values(1).ToLower = "none" Or Not values(1).Contains("_") Then Exit Function
         For ibreak = 0 To grddata.Rows.Count - 1
             If Not IsNothing(grddata.Rows(ibreak).Cells(strGraphAxes).Value) And Not IsNothing(grddata.Rows(ibreak).Cells(strGraphColumnName).Value) Then
                 If (grddata.Rows(ibreak).Cells(strGraphAxes).Value.ToString & "_" & grddata.Rows(ibreak).Cells(strGraphColumnName).Value.ToString).ToLower = values(1).ToLower Then

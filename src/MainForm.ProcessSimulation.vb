@@ -48,7 +48,7 @@ Partial Public Class MainForm
         ' text up to the first comma of that value. The values "none" and "ddlinkfrom" mean
         ' there is no link.
         values = avalues(2).Split(",")
-        If values(1).ToString.ToLower <> "ddlinkfrom" And Not data.Rows(irow).Cells("gridlinkupto").ReadOnly Then
+        If values(1).ToString.ToLower <> typValue And Not data.Rows(irow).Cells("gridlinkupto").ReadOnly Then
             If values(1).ToString.ToLower <> "none" Then
                 ' The link value must have the form name_tab, with the name matched against
                 ' ncliname and the tab against vclicoltabname. Without an underscore sr(1) is
@@ -70,7 +70,7 @@ Partial Public Class MainForm
             End If
         End If
         values = avalues(3).Split(",")
-        If values(1).ToString.ToLower <> "ddlinkfrom" And Not data.Rows(irow).Cells("gridoperated").ReadOnly Then
+        If values(1).ToString.ToLower <> typValue And Not data.Rows(irow).Cells("gridoperated").ReadOnly Then
             If values(1).ToString.ToLower <> "none" Then
                 sr = values(1).ToString.Split(New [Char]() {"_"c})
                 For ibreak = 0 To data.Rows.Count - 1
@@ -95,7 +95,7 @@ Partial Public Class MainForm
         data.Rows(irow).Cells("gridcurrentvol").Value = _deadbandpercent
         ' AndAlso means gridlinkvolume is read only when griddumadata is checked, and it must
         ' then hold a value.
-        If data.Rows(irow).Cells("griddumadata").Value = True AndAlso (data.Rows(irow).Cells("gridlinkvolume").Value.ToString.ToLower <> "ddlinkfrom" And Not data.Rows(irow).Cells("gridlinkvolume").ReadOnly) Then
+        If data.Rows(irow).Cells("griddumadata").Value = True AndAlso (data.Rows(irow).Cells("gridlinkvolume").Value.ToString.ToLower <> typValue And Not data.Rows(irow).Cells("gridlinkvolume").ReadOnly) Then
             For ibreak = 0 To data.Rows.Count - 1
                 If IsNothing(data.Rows(ibreak).Cells("ncliname").Value) = False And IsNothing(data.Rows(ibreak).Cells("vclicoltabname").Value) = False Then
                     ' Only rows named "subprop" whose tab name matches this valve's
@@ -247,7 +247,7 @@ Partial Public Class MainForm
                     For icount = 0 To .Rows.Count - 1
                         ' The ddlinkfrom test ignores case, but the Select Case below does
                         ' not, so a name such as "Valve" matches no device.
-                        If IsNothing(.Rows(icount).Cells(colname).Value) = False AndAlso .Rows(icount).Cells(colname).Value.ToString.ToLower <> "ddlinkfrom" Then
+                        If IsNothing(.Rows(icount).Cells(colname).Value) = False AndAlso .Rows(icount).Cells(colname).Value.ToString.ToLower <> typValue Then
                             Select Case (.Rows(icount).Cells(colname).Value.ToString)
                                 Case "flowmeter"
                                     ' ResultRows is shared and replaced for every row. It
