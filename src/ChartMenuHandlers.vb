@@ -45,187 +45,187 @@ Module ChartMenuHandlers
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Area
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Barras"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Bar
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Boxplot"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.BoxPlot
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Bolha"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Bubble
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Candlestick"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Candlestick
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Coluna"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Column
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Doughnut"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Doughnut
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "ErrorBar"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.ErrorBar
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "FastLine"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.FastLine
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "FastPoint"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.FastPoint
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Funnel"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Funnel
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Kagi"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Kagi
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Linha"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Line
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Pie"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Pie
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Ponto"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Point
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Polar"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Polar
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Pyramid"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Pyramid
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Radar"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Radar
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "RangeColumn"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.RangeColumn
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "RangeBar"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.RangeBar
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Renko"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Renko
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Spline"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Spline
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "SplineArea"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.SplineArea
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "StackedBar"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.StackedBar
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "StackedArea"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.StackedArea
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "StackedArea100"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.StackedArea100
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "StackedColumn"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.StackedColumn
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "StepLine"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.StepLine
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "Stock"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
                 Case Is = "ThreeLineBreak"
                     Try
                         MainForm.DefInstance.GraphChart.Series(SelectedSeriesName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.ThreeLineBreak
                     Catch ex As Exception
-                        MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+                        MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
                     End Try
 
             End Select
         Catch ex As Exception
             ' Catches what the per-case blocks do not cover, chiefly a failing Text read.
-            MediaPlayerUtils.ReportError(ex.Message.ToString, "#sw_activex#")
+            MediaPlayerUtils.ReportError(ex.Message, "#sw_activex#")
         End Try
     End Sub
 

@@ -79,7 +79,7 @@ Partial Module FormulaSolver
             End Select
             MainForm.DefInstance.panel_equations.Visible = True
         Catch ex As Exception
-            MediaPlayerUtils.ShowError(ex.Message.ToString(), nodeText)
+            MediaPlayerUtils.ShowError(ex.Message, nodeText)
         End Try
     End Sub
 

@@ -325,7 +325,7 @@ Module FormulaSolver
             If DbReader IsNot Nothing AndAlso Not DbReader.IsClosed Then DbReader.Close()
             ' The message names get_session_id, not this method, and the user sees it as a
             ' critical box.
-            MsgBox("ERROR in get_session_id:  " + ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)
+            MsgBox("ERROR in get_session_id:  " + ex.Message, MsgBoxStyle.Critical, Application.ProductName)
         End Try
     End Sub
 End Module

@@ -339,7 +339,7 @@ Partial Module FormulaSolver
                     main.ToolStripButton2newgraph_Click(sender, e)
             End Select
         Catch ex As Exception
-            MediaPlayerUtils.ReportError(ex.Message.ToString(), ResourceStrings.caq(634903557))
+            MediaPlayerUtils.ReportError(ex.Message, ResourceStrings.caq(634903557))
         End Try
     End Sub
 

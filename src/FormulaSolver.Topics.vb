@@ -119,7 +119,7 @@ Partial Module FormulaSolver
         Catch ex As Exception
             ' Any failure while laying out the form is shown to the user rather than rethrown, so
             ' the screen can be left partly arranged.
-            MediaPlayerUtils.ShowError(ex.Message.ToString(), ResourceStrings.GetString(634888623))
+            MediaPlayerUtils.ShowError(ex.Message, ResourceStrings.GetString(634888623))
         End Try
     End Sub
 

@@ -136,7 +136,7 @@ Partial Module FormulaSolver
         Catch ex As Exception
             ' Because the exception is handled here, callers always get control back. For example,
             ' RunCommand can then reset IsProcessing after the call.
-            MsgBox(ResourceStrings.GetString(634815924) & ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.GetString(634815924) & ex.Message, MsgBoxStyle.Critical, Application.ProductName)
         Finally
             ' Runs on both success and failure.
             CloseConnection()

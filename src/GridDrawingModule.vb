@@ -601,7 +601,7 @@ Module GridDrawingModule
             End With
             resultado = True
         Catch ex As Exception
-            MsgBox(ResourceStrings.GetString(634910016) & ex.Message.ToString, MsgBoxStyle.OkOnly)
+            MsgBox(ResourceStrings.GetString(634910016) & ex.Message, MsgBoxStyle.OkOnly)
             resultado = False
         End Try
         Return resultado

@@ -38,7 +38,7 @@ Partial Public Class MainForm
 
         Catch ex As Exception
 
-            MediaPlayerUtils.ShowError(ex.Message.ToString, ResourceStrings.GetString(634770539))
+            MediaPlayerUtils.ShowError(ex.Message, ResourceStrings.GetString(634770539))
             Return
         End Try
 
@@ -55,7 +55,7 @@ Partial Public Class MainForm
 
 
         Catch ex As Exception
-            MediaPlayerUtils.ShowError(ex.Message.ToString, ResourceStrings.GetString(634770499))
+            MediaPlayerUtils.ShowError(ex.Message, ResourceStrings.GetString(634770499))
             Return
         End Try
     End Sub
@@ -108,7 +108,7 @@ Partial Public Class MainForm
             End With
 
         Catch ex As Exception
-            MediaPlayerUtils.ShowError(ex.Message.ToString, ResourceStrings.GetString(634770477))
+            MediaPlayerUtils.ShowError(ex.Message, ResourceStrings.GetString(634770477))
             Return
         End Try
     End Sub
@@ -144,7 +144,7 @@ Partial Public Class MainForm
             End With
 
         Catch ex As Exception
-            MediaPlayerUtils.ShowError(ex.Message.ToString, ResourceStrings.GetString(634770455))
+            MediaPlayerUtils.ShowError(ex.Message, ResourceStrings.GetString(634770455))
             Return
         End Try
     End Sub
@@ -224,7 +224,7 @@ Partial Public Class MainForm
 
         Catch ex As Exception
 
-            MediaPlayerUtils.ShowError(ex.Message.ToString, ResourceStrings.GetString(634770687))
+            MediaPlayerUtils.ShowError(ex.Message, ResourceStrings.GetString(634770687))
             Return
         End Try
     End Sub
@@ -635,7 +635,7 @@ Partial Public Class MainForm
 
     Private Sub PasteDisplayClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripBtnpastecalc.Click
         If Clipboard.GetDataObject().GetDataPresent(DataFormats.Text) = False Then
-            MsgBox(ResourceStrings.GetString(634770386), MsgBoxStyle.Exclamation, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.GetString(634770386), MsgBoxStyle.Exclamation, Application.ProductName)
         Else
 
             ' Pasted text is always appended at the end, unlike the buttons, which insert at the

@@ -38,7 +38,7 @@ Partial Public Class MainForm
                 Next
             Next
         Catch ex As Exception
-            MediaPlayerUtils.ReportError(ex.Message.ToString, "paste_data")
+            MediaPlayerUtils.ReportError(ex.Message, "paste_data")
         End Try
     End Sub
 
@@ -58,7 +58,7 @@ Partial Public Class MainForm
                 LoadGraphFile(tuopen.FileName)
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error")
+            MessageBox.Show(ex.Message, "Error")
         End Try
     End Sub
 
@@ -149,7 +149,7 @@ Partial Public Class MainForm
             paste_data(0, String.Empty)
             frmGraphData.DrawPlotGraph()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error")
+            MessageBox.Show(ex.Message, "Error")
         End Try
     End Sub
 
@@ -186,7 +186,7 @@ Partial Public Class MainForm
         Try
             job()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error")
+            MessageBox.Show(ex.Message, "Error")
         End Try
     End Sub
 

@@ -36,7 +36,7 @@ Partial Public Class MainForm
             End Select
 
         Catch ex As Exception
-            MediaPlayerUtils.ShowMessage(ex.Message.ToString, "gphmenucnt_Click")
+            MediaPlayerUtils.ShowMessage(ex.Message, "gphmenucnt_Click")
         End Try
 
 
@@ -75,12 +75,12 @@ Partial Public Class MainForm
 
                         End If
                     Catch ex As Exception
-                        MediaPlayerUtils.ShowMessage(ex.Message.ToString, "deletemenu_Click")
+                        MediaPlayerUtils.ShowMessage(ex.Message, "deletemenu_Click")
                     End Try
 
             End Select
         Catch ex As Exception
-            MediaPlayerUtils.ShowMessage(ex.Message.ToString, "gphmenupros_Click")
+            MediaPlayerUtils.ShowMessage(ex.Message, "gphmenupros_Click")
         End Try
 
 
@@ -205,7 +205,7 @@ Partial Public Class MainForm
 
             GridDrawingModule.DrawStoredShapes("")
         Catch ex As Exception
-            MsgBox("Problem in move on  pictures problem" & ex.Message.ToString)
+            MsgBox("Problem in move on  pictures problem" & ex.Message)
         End Try
 
     End Sub
@@ -344,7 +344,7 @@ Partial Public Class MainForm
             End If
 
         Catch ex As Exception
-            MsgBox("problem in mouse down pic  problem" & ex.Message.ToString)
+            MsgBox("problem in mouse down pic  problem" & ex.Message)
         End Try
     End Sub
 
@@ -405,7 +405,7 @@ Partial Public Class MainForm
             GridDrawingModule.DrawStoredShapes("")
 
         Catch ex As Exception
-            MsgBox("Problem in mouse move  graphical problem" & ex.Message.ToString)
+            MsgBox("Problem in mouse move  graphical problem" & ex.Message)
         End Try
     End Sub
 
@@ -414,7 +414,7 @@ Partial Public Class MainForm
         Try
             GridDrawingModule.DrawStoredShapes("")
         Catch ex As Exception
-            MsgBox("problem in mouse up   problem" & ex.Message.ToString)
+            MsgBox("problem in mouse up   problem" & ex.Message)
         End Try
 
     End Sub
@@ -427,7 +427,7 @@ Partial Public Class MainForm
             GetMenuSeparatorOne().CreateGraphics.Clear(Color.White)
             GridDrawingModule.DrawStoredShapes("")
         Catch ex As Exception
-            MsgBox("problem in paint  problem" & ex.Message.ToString)
+            MsgBox("problem in paint  problem" & ex.Message)
         End Try
 
     End Sub
@@ -544,7 +544,7 @@ Partial Public Class MainForm
             End If
 
         Catch ex As Exception
-            MediaPlayerUtils.ShowMessage("colour problem" & ex.Message.ToString, "color problem")
+            MediaPlayerUtils.ShowMessage("colour problem" & ex.Message, "color problem")
 
         Finally
             If Not stri Is Nothing Then
@@ -565,7 +565,7 @@ Partial Public Class MainForm
             SettingsModule.GetSettings().Save()
 
         Catch ex As Exception
-            MediaPlayerUtils.ShowMessage(ex.Message.ToString, "mycolourchemdes_Click")
+            MediaPlayerUtils.ShowMessage(ex.Message, "mycolourchemdes_Click")
         End Try
     End Sub
 

@@ -109,7 +109,7 @@ Partial Public Class MainForm
 
             End If
         Catch ex As Exception
-            MsgBox("Error in button toolstripsave with file save in designer " & ex.Message.ToString)
+            MsgBox("Error in button toolstripsave with file save in designer " & ex.Message)
         End Try
 
     End Sub
@@ -374,7 +374,7 @@ Partial Public Class MainForm
             End If
 
         Catch ex As Exception
-            MsgBox("Error in creating label" & ex.Message.ToString)
+            MsgBox("Error in creating label" & ex.Message)
         End Try
     End Sub
 
@@ -470,7 +470,7 @@ Partial Public Class MainForm
 
 
         Catch ex As Exception
-            MsgBox("Error in the delete " & ex.Message.ToString)
+            MsgBox("Error in the delete " & ex.Message)
         End Try
 
     End Sub
@@ -517,7 +517,7 @@ Partial Public Class MainForm
             End With
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -617,7 +617,7 @@ Partial Public Class MainForm
             GridDrawingModule.IsRedrawNeeded = False
 
         Catch ex As Exception
-            MediaPlayerUtils.ShowErrorMessage(ex.Message.ToString, "MainForm.vb/Splitprosim_Panel2_Paint")
+            MediaPlayerUtils.ShowErrorMessage(ex.Message, "MainForm.vb/Splitprosim_Panel2_Paint")
         End Try
 
     End Sub

@@ -21,7 +21,7 @@ Partial Public Class MainForm
             GetSettings().Save()
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error")
+            MessageBox.Show(ex.Message, "Error")
         End Try
     End Sub
 
@@ -43,7 +43,7 @@ Partial Public Class MainForm
                 GetSettings().fontprosim = fontDialog1.Font
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error")
+            MessageBox.Show(ex.Message, "Error")
         End Try
     End Sub
 
@@ -54,7 +54,7 @@ Partial Public Class MainForm
             ' handler.
             createlabel(False, Nothing)
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error")
+            MessageBox.Show(ex.Message, "Error")
         End Try
     End Sub
 
@@ -118,7 +118,7 @@ Partial Public Class MainForm
                 GetSettings().linewidthprosim = ToolStriplinewidthprosim.Text
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error")  ' shows eny exception message to the user
+            MessageBox.Show(ex.Message, "Error")  ' shows eny exception message to the user
         End Try
     End Sub
 
@@ -280,7 +280,7 @@ Partial Public Class MainForm
                 wr.Close()
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error")
+            MessageBox.Show(ex.Message, "Error")
         Finally
             ' Closing here releases the file when collecting or writing throws; closing a writer
             ' that is already closed has no effect.
@@ -344,7 +344,7 @@ Partial Public Class MainForm
             End If
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error")
+            MessageBox.Show(ex.Message, "Error")
         End Try
 
     End Sub

@@ -162,7 +162,7 @@ Partial Public Class MainForm
                 Try
                     mainWindow.ShowDialog()
                 Catch ex As Exception
-                    MediaPlayerUtils.write_error(ex.Message.ToString(), ResourceStrings.GetString(634711262))
+                    MediaPlayerUtils.write_error(ex.Message, ResourceStrings.GetString(634711262))
                 End Try
                 Exit Sub
 
@@ -171,7 +171,7 @@ Partial Public Class MainForm
 
             ' Any other failure is logged and Main returns, so the application exits without
             ' showing a window.
-            MediaPlayerUtils.write_error(ex.Message.ToString(), ResourceStrings.GetString(634711262))
+            MediaPlayerUtils.write_error(ex.Message, ResourceStrings.GetString(634711262))
 
         End Try
 

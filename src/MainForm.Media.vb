@@ -32,7 +32,7 @@ Partial Public Class MainForm
         Try
             tstxt.Text = MediaPlayerUtils.StatusText
         Catch ex As Exception
-            MediaPlayerUtils.ShowError(ex.Message.ToString, "web values")
+            MediaPlayerUtils.ShowError(ex.Message, "web values")
         End Try
     End Sub
 
@@ -231,7 +231,7 @@ Partial Public Class MainForm
         Try
             MediaPlayerUtils.getmusiccdromformatselected(MediaPlayerUtils.load_cdrom_inform(rtncdromdriveinteger(toolStripCmdCdrom.Text), True))
         Catch ex As Exception
-            MediaPlayerUtils.ShowError(ex.Message.ToString, "cdrom files grabber")
+            MediaPlayerUtils.ShowError(ex.Message, "cdrom files grabber")
         End Try
     End Sub
 
@@ -254,7 +254,7 @@ Partial Public Class MainForm
         Try
             MediaPlayerUtils.TotalBytes = CLng(MediaPlayerUtils.getdriveinformation(toolStripCmdBurnCd.Text)(3))
         Catch ex As Exception
-            MediaPlayerUtils.ShowError(ex.Message.ToString, "belong to the information drives")
+            MediaPlayerUtils.ShowError(ex.Message, "belong to the information drives")
         End Try
     End Sub
 
@@ -339,7 +339,7 @@ Partial Public Class MainForm
             End If
             System.IO.File.WriteAllText(System.IO.Path.Combine(favfolder, name & ".url"), "[InternetShortcut]" & vbCrLf & "URL=" & DefInstance.tstxt.Text & vbCrLf)
         Catch ex As Exception
-            MediaPlayerUtils.ShowError(ex.Message.ToString, "favourites")
+            MediaPlayerUtils.ShowError(ex.Message, "favourites")
         End Try
     End Sub
 

@@ -127,7 +127,7 @@ Partial Public Class MainForm
         Catch fgh
             ' Any parse or removal failure lands here. Items already removed before the failure
             ' stay removed.
-            MsgBox(ResourceStrings.caq(634775987) & fgh.Message.ToString)
+            MsgBox(ResourceStrings.caq(634775987) & fgh.Message)
         End Try
     End Sub
     Private Sub ToggleRunFlag(ByVal e As Object, ByVal z As EventArgs)
@@ -167,7 +167,7 @@ Partial Public Class MainForm
                 End If
             End If
         Catch erx As Exception
-            MsgBox(ResourceStrings.caq(634775955) & erx.Message.ToString)
+            MsgBox(ResourceStrings.caq(634775955) & erx.Message)
         End Try
     End Sub
 
@@ -249,7 +249,7 @@ Partial Public Class MainForm
             ' The flag is cleared only after a successful draw. After an exception it stays set.
             GridDrawingModule.IsRedrawNeeded = False
         Catch fg As Exception
-            MediaPlayerUtils.ReportError(fg.Message.ToString, ResourceStrings.caq(634775671))
+            MediaPlayerUtils.ReportError(fg.Message, ResourceStrings.caq(634775671))
         End Try
 
     End Sub

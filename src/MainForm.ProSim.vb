@@ -137,7 +137,7 @@ Partial Public Class MainForm
                 FormulaSolver.DbReader.Close()
             End If
         Catch ex As Exception
-            MediaPlayerUtils.ReportError(ex.Message.ToString, "getperiodic_data")
+            MediaPlayerUtils.ReportError(ex.Message, "getperiodic_data")
         End Try
     End Sub
 
@@ -306,7 +306,7 @@ Partial Public Class MainForm
             AddHandler ArrowAnchorEndchem.Click, AddressOf SetEndLineOne2
             AddHandler RoundAnchorEndchem.Click, AddressOf SetEndLineTwo2
         Catch ex As Exception
-            MediaPlayerUtils.ReportError(ex.Message.ToString, "createprosimmenus")
+            MediaPlayerUtils.ReportError(ex.Message, "createprosimmenus")
         End Try
     End Sub
 

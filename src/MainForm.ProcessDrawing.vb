@@ -39,7 +39,7 @@ Partial Public Class MainForm
                 End If
             End If
         Catch ex As Exception
-            MediaPlayerUtils.ReportError(ex.Message.ToString, "Error Loading File.")
+            MediaPlayerUtils.ReportError(ex.Message, "Error Loading File.")
         Finally
             If Not atfs Is Nothing Then
                 atfs.Close()
@@ -67,7 +67,7 @@ Partial Public Class MainForm
                 End If
             Next
         Catch ex As Exception
-            MediaPlayerUtils.ReportError(ex.Message.ToString, "Error Opening Graph.")
+            MediaPlayerUtils.ReportError(ex.Message, "Error Opening Graph.")
         End Try
 
     End Sub
@@ -122,7 +122,7 @@ Partial Public Class MainForm
                 End If
             Next
         Catch ex As Exception
-            MediaPlayerUtils.ReportError(ex.Message.ToString, "Error Opening Graph")
+            MediaPlayerUtils.ReportError(ex.Message, "Error Opening Graph")
         End Try
     End Sub
     Private Sub LoadSymbolsMenu(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -154,7 +154,7 @@ Partial Public Class MainForm
                 End If
             End If
         Catch ex As Exception
-            MediaPlayerUtils.ReportError(ex.Message.ToString, "Error Loading File")
+            MediaPlayerUtils.ReportError(ex.Message, "Error Loading File")
         Finally
             If Not atfs Is Nothing Then
                 atfs.Close()
@@ -177,7 +177,7 @@ Partial Public Class MainForm
                 End If
             Next
         Catch ex As Exception
-            MediaPlayerUtils.ReportError(ex.Message.ToString, "Error Opening Graph")
+            MediaPlayerUtils.ReportError(ex.Message, "Error Opening Graph")
         End Try
     End Sub
     Private Sub LoadUsersMenu(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -240,7 +240,7 @@ Partial Public Class MainForm
                 End If
             Next
         Catch ex As Exception
-            MediaPlayerUtils.ReportError(ex.Message.ToString, "Error Opening Graph")
+            MediaPlayerUtils.ReportError(ex.Message, "Error Opening Graph")
         End Try
     End Sub
     Public Sub myaddusers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -275,7 +275,7 @@ Partial Public Class MainForm
                     myWriter.Close()
                     LoadUsersMenu(sender, e)
                 Catch ex As Exception
-                    MediaPlayerUtils.ReportError(ex.Message.ToString, "Error adding Graph")
+                    MediaPlayerUtils.ReportError(ex.Message, "Error adding Graph")
                 Finally
                     ' Closes the writer if WriteLine throws after it was opened.
                     If Not IsNothing(myWriter) Then
@@ -285,7 +285,7 @@ Partial Public Class MainForm
             End If
             ohdel = Nothing
         Catch ex As Exception
-            MediaPlayerUtils.ReportError(ex.Message.ToString, "Error..")
+            MediaPlayerUtils.ReportError(ex.Message, "Error..")
         End Try
     End Sub
 #End Region
@@ -333,7 +333,7 @@ Partial Public Class MainForm
             End Using
             GridDrawingModule.DrawGridConnections(sender, diproi)
         Catch ex As Exception
-            MsgBox("" & ex.Message.ToString)
+            MsgBox("" & ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -438,7 +438,7 @@ Partial Public Class MainForm
                 End Select
             End If
         Catch ex As Exception
-            MsgBox("" & ex.Message.ToString)
+            MsgBox("" & ex.Message)
         End Try
     End Sub
     Private Sub OnMouseMovePreview(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -493,7 +493,7 @@ Partial Public Class MainForm
             GridDrawingModule.DrawGridConnections(sender, diproi)
 
         Catch ex As Exception
-            MsgBox("" & ex.Message.ToString)
+            MsgBox("" & ex.Message)
         End Try
 
     End Sub
@@ -502,7 +502,7 @@ Partial Public Class MainForm
         Try
             GridDrawingModule.DrawGridConnections(sender, diproi)
         Catch ex As Exception
-            MediaPlayerUtils.ReportError(ex.Message.ToString, "Error..")
+            MediaPlayerUtils.ReportError(ex.Message, "Error..")
         End Try
     End Sub
     Private Sub OnPanelPaintIdle(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Splitprosim.Paint
@@ -521,7 +521,7 @@ Partial Public Class MainForm
             GridDrawingModule.DrawGridConnections(sender, e)
             GridDrawingModule.IsRedrawNeeded = False
         Catch ex As Exception
-            MsgBox("" & ex.Message.ToString)
+            MsgBox("" & ex.Message)
         End Try
     End Sub
     Public Sub ToolStripButton1NewDesign_Click(sender As Object, e As EventArgs) Handles toolStripButton1NewDesign.Click

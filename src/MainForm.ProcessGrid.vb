@@ -232,7 +232,7 @@ Partial Public Class MainForm
 
             End With
         Catch ex As Exception
-            MediaPlayerUtils.ShowMessage(ex.Message.ToString, "Grid Edit Error")
+            MediaPlayerUtils.ShowMessage(ex.Message, "Grid Edit Error")
         End Try
     End Sub
 
@@ -297,7 +297,7 @@ Partial Public Class MainForm
             End With
 
         Catch ex As Exception
-            MediaPlayerUtils.ShowMessage(ex.Message.ToString, "Tooltip Error")
+            MediaPlayerUtils.ShowMessage(ex.Message, "Tooltip Error")
         End Try
     End Sub
 
@@ -363,7 +363,7 @@ Partial Public Class MainForm
             Tprosim.Start()
 
         Catch ex As Exception
-            MediaPlayerUtils.ShowMessage(ex.Message.ToString, "Simulation Start Error")
+            MediaPlayerUtils.ShowMessage(ex.Message, "Simulation Start Error")
         End Try
 
     End Sub

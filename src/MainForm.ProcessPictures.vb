@@ -610,7 +610,7 @@ Partial Public Class MainForm
             IsSnapEnabled = False
         Catch ex As Exception
             ' Any failure is passed to ReportError with its message instead of leaving the handler.
-            MediaPlayerUtils.ReportError(ex.Message.ToString(), ResourceStrings.caq(634773125))
+            MediaPlayerUtils.ReportError(ex.Message, ResourceStrings.caq(634773125))
         End Try
     End Sub
 

@@ -434,7 +434,7 @@ Partial Public Class MainForm
     Private Sub HandleDataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles grddata.DataError
         Try
         Catch ex As Exception
-            MsgBox("The cell on column:" & sender.name.ToString & "contains an error:" & ex.Message.ToString)
+            MsgBox("The cell on column:" & sender.name.ToString & "contains an error:" & ex.Message)
         End Try
     End Sub 'HandleDataError
 

@@ -361,7 +361,7 @@ Partial Public Class MainForm
 
 
         Catch ex As Exception
-            MediaPlayerUtils.error_messg(ex.Message.ToString, "MainForm_Load")
+            MediaPlayerUtils.error_messg(ex.Message, "MainForm_Load")
         End Try
 
     End Sub

@@ -23,9 +23,9 @@ Partial Public Class MainForm
 
             ' All three fields are required, and the method exits before any database work if one
             ' is empty.
-            If (IsNothing(.cmd_unitsgroupadd.Text.ToUpper) = True Or .cmd_unitsgroupadd.Text.ToUpper = "") Then MsgBox(ResourceStrings.caq(634781202), MsgBoxStyle.Exclamation, Application.ProductName.ToString) : Exit Sub
-            If (IsNothing(.cmb_unitslist1.Text.ToUpper) = True Or .cmb_unitslist1.Text.ToUpper = "") Then MsgBox(ResourceStrings.caq(634781202), MsgBoxStyle.Exclamation, Application.ProductName.ToString) : Exit Sub
-            If (IsNothing(.txt_unitvalue.Text.ToUpper) = True Or .txt_unitvalue.Text.ToUpper = "") Then MsgBox(ResourceStrings.caq(634781202), MsgBoxStyle.Exclamation, Application.ProductName.ToString) : Exit Sub
+            If (IsNothing(.cmd_unitsgroupadd.Text.ToUpper) = True Or .cmd_unitsgroupadd.Text.ToUpper = "") Then MsgBox(ResourceStrings.caq(634781202), MsgBoxStyle.Exclamation, Application.ProductName) : Exit Sub
+            If (IsNothing(.cmb_unitslist1.Text.ToUpper) = True Or .cmb_unitslist1.Text.ToUpper = "") Then MsgBox(ResourceStrings.caq(634781202), MsgBoxStyle.Exclamation, Application.ProductName) : Exit Sub
+            If (IsNothing(.txt_unitvalue.Text.ToUpper) = True Or .txt_unitvalue.Text.ToUpper = "") Then MsgBox(ResourceStrings.caq(634781202), MsgBoxStyle.Exclamation, Application.ProductName) : Exit Sub
 
             addnewunit()
             ' Reload only when addnewunit completed without an exception.
@@ -45,7 +45,7 @@ Partial Public Class MainForm
             currline = lab_disuntconv.Text
             ' Both the input value and the factor label must be non-empty before any conversion is
             ' tried.
-            If (IsNothing(currlinevalue.ToUpper) = True Or currlinevalue.ToUpper = "" Or currline = "" Or IsNothing(currline.ToUpper) = True) Then MsgBox(ResourceStrings.caq(634781202), MsgBoxStyle.Exclamation, Application.ProductName.ToString) : Exit Sub
+            If (IsNothing(currlinevalue.ToUpper) = True Or currlinevalue.ToUpper = "" Or currline = "" Or IsNothing(currline.ToUpper) = True) Then MsgBox(ResourceStrings.caq(634781202), MsgBoxStyle.Exclamation, Application.ProductName) : Exit Sub
 
             Select Case (currline)
                 Case ResourceStrings.caq(634781359)
@@ -174,7 +174,7 @@ Partial Public Class MainForm
                 _unitSaved = True
             End With
         Catch ex As Exception
-            MsgBox(ResourceStrings.caq(634777782) + ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634777782) + ex.Message, MsgBoxStyle.Critical, Application.ProductName)
 
         Finally
             ' The connection is closed on both success and failure.
@@ -224,7 +224,7 @@ Partial Public Class MainForm
                 ' and send the key sequence.
                 Case 48 To 57
                     If (FormulaSolver.PendingCommand.ToUpper = ResourceStrings.caq(634778071)) Then
-                        MsgBox(ResourceStrings.caq(634780077), MsgBoxStyle.Information, Application.ProductName.ToString)
+                        MsgBox(ResourceStrings.caq(634780077), MsgBoxStyle.Information, Application.ProductName)
                         SendKeys.Send(ResourceStrings.caq(634780095))
                     End If
                 ' The remaining control and punctuation characters always send the key sequence,
@@ -232,9 +232,9 @@ Partial Public Class MainForm
                 ' Cmd_unitsgroupadd_KeyPress applies the same rules, so keep the two in step.
                 Case 0 To 7, 9 To 31, 33 To 39, 42 To 46, 58 To 64, 91, 93, 95, 96, 123 To 126
                     If (FormulaSolver.PendingCommand.ToUpper = ResourceStrings.caq(634778071)) Then
-                        MsgBox(ResourceStrings.caq(634780077), MsgBoxStyle.Information, Application.ProductName.ToString)
+                        MsgBox(ResourceStrings.caq(634780077), MsgBoxStyle.Information, Application.ProductName)
                     ElseIf (FormulaSolver.PendingCommand.ToUpper = ResourceStrings.caq(634778049)) Then
-                        MsgBox(ResourceStrings.caq(634779697), MsgBoxStyle.Information, Application.ProductName.ToString)
+                        MsgBox(ResourceStrings.caq(634779697), MsgBoxStyle.Information, Application.ProductName)
                     End If
                     SendKeys.Send(ResourceStrings.caq(634780095))
             End Select
@@ -293,7 +293,7 @@ Partial Public Class MainForm
                 FormulaSolver.Connection2.Close()
             End With
         Catch ex As Exception
-            MsgBox(ResourceStrings.caq(634777782) + ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634777782) + ex.Message, MsgBoxStyle.Critical, Application.ProductName)
         Finally
             If FormulaSolver.DbReader IsNot Nothing AndAlso Not FormulaSolver.DbReader.IsClosed Then FormulaSolver.DbReader.Close()
             FormulaSolver.CloseConnection()
@@ -341,7 +341,7 @@ Partial Public Class MainForm
                 _isBindingUnitList = False
             End With
         Catch ex As Exception
-            MsgBox(ResourceStrings.caq(634777782) + ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634777782) + ex.Message, MsgBoxStyle.Critical, Application.ProductName)
         Finally
             FormulaSolver.CloseConnection()
         End Try
@@ -373,7 +373,7 @@ Partial Public Class MainForm
             End Select
 
         Catch ex As Exception
-            MsgBox(ResourceStrings.caq(634777782) + ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634777782) + ex.Message, MsgBoxStyle.Critical, Application.ProductName)
         Finally
             FormulaSolver.CloseConnection()
         End Try
@@ -387,14 +387,14 @@ Partial Public Class MainForm
                 Case 65 To 90, 97 To 122, 8, 32, 40, 41, 47, 92, 94
                 Case 48 To 57
                     If (FormulaSolver.PendingCommand.ToUpper = ResourceStrings.caq(634778071)) Then
-                        MsgBox(ResourceStrings.caq(634780077), MsgBoxStyle.Information, Application.ProductName.ToString)
+                        MsgBox(ResourceStrings.caq(634780077), MsgBoxStyle.Information, Application.ProductName)
                         SendKeys.Send(ResourceStrings.caq(634780095))
                     End If
                 Case 0 To 7, 9 To 31, 33 To 39, 42 To 46, 58 To 64, 91, 93, 95, 96, 123 To 126
                     If (FormulaSolver.PendingCommand.ToUpper = ResourceStrings.caq(634778071)) Then
-                        MsgBox(ResourceStrings.caq(634780077), MsgBoxStyle.Information, Application.ProductName.ToString)
+                        MsgBox(ResourceStrings.caq(634780077), MsgBoxStyle.Information, Application.ProductName)
                     ElseIf (FormulaSolver.PendingCommand.ToUpper = ResourceStrings.caq(634778049)) Then
-                        MsgBox(ResourceStrings.caq(634779697), MsgBoxStyle.Information, Application.ProductName.ToString)
+                        MsgBox(ResourceStrings.caq(634779697), MsgBoxStyle.Information, Application.ProductName)
                     End If
                     SendKeys.Send(ResourceStrings.caq(634780095))
             End Select

@@ -118,7 +118,7 @@ Partial Public Class MainForm
 
         Catch ex As Exception
             'error capture
-            MediaPlayerUtils.ReportError(ex.Message.ToString(), ResourceStrings.caq(634775710))
+            MediaPlayerUtils.ReportError(ex.Message, ResourceStrings.caq(634775710))
         End Try
 
     End Sub
@@ -353,7 +353,7 @@ Partial Public Class MainForm
         Catch ex As Exception
 
             'error capture
-            MsgBox(ResourceStrings.caq(634777782) & ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634777782) & ex.Message, MsgBoxStyle.Critical, Application.ProductName)
 
         Finally
             _sqlText = String.Empty
@@ -369,7 +369,7 @@ Partial Public Class MainForm
 
         If IsNothing(cmd_unitsgroupadd.Text.ToUpper) Or cmd_unitsgroupadd.Text.ToUpper = String.Empty Then
             'get the user to make a selection
-            MsgBox(ResourceStrings.caq(634778414), MsgBoxStyle.Exclamation, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634778414), MsgBoxStyle.Exclamation, Application.ProductName)
             Exit Sub
         End If
 
@@ -447,7 +447,7 @@ Partial Public Class MainForm
 
         Catch ex As Exception
             'error capture
-            MsgBox(ResourceStrings.caq(634777782) & ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634777782) & ex.Message, MsgBoxStyle.Critical, Application.ProductName)
 
         Finally
             'close connection
@@ -473,7 +473,7 @@ Partial Public Class MainForm
 
             If IsNothing(cmd_unitsgroupadd.Text.ToUpper) Or cmd_unitsgroupadd.Text.ToUpper = String.Empty Then
                 'get the user to make a selection
-                MsgBox(ResourceStrings.caq(634778256), MsgBoxStyle.Exclamation, Application.ProductName.ToString)
+                MsgBox(ResourceStrings.caq(634778256), MsgBoxStyle.Exclamation, Application.ProductName)
                 Exit Sub
             End If
 
@@ -520,7 +520,7 @@ Partial Public Class MainForm
         Catch ex As Exception
 
             'error capture
-            MsgBox(ResourceStrings.caq(634777782) & ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634777782) & ex.Message, MsgBoxStyle.Critical, Application.ProductName)
 
         Finally
             'close connection
@@ -538,7 +538,7 @@ Partial Public Class MainForm
 
         If IsNothing(cmd_unitsgroupadd.Text.ToUpper) Or cmd_unitsgroupadd.Text.ToUpper = String.Empty Then
             'get the user to make a selection
-            MsgBox(ResourceStrings.caq(634781104), MsgBoxStyle.Exclamation, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634781104), MsgBoxStyle.Exclamation, Application.ProductName)
             _byteP = 1
             Exit Sub
         End If
@@ -583,17 +583,17 @@ Partial Public Class MainForm
 
         If IsNothing(cmd_unitsgroupadd.Text.ToUpper) Or cmd_unitsgroupadd.Text.ToUpper = String.Empty Then
             'get the user to make a selection
-            MsgBox(ResourceStrings.caq(634778414), MsgBoxStyle.Exclamation, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634778414), MsgBoxStyle.Exclamation, Application.ProductName)
             Exit Sub
         End If
 
         If IsNothing(cmb_unitslist1.Text.ToUpper) Or cmb_unitslist1.Text.ToUpper = String.Empty Then
-            MsgBox(ResourceStrings.caq(634780780), MsgBoxStyle.Exclamation, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634780780), MsgBoxStyle.Exclamation, Application.ProductName)
             Exit Sub
         End If
 
         If IsNothing(txt_unitvalue.Text.ToUpper) Or txt_unitvalue.Text.ToUpper = String.Empty Then
-            MsgBox(ResourceStrings.caq(634780692), MsgBoxStyle.Exclamation, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634780692), MsgBoxStyle.Exclamation, Application.ProductName)
             Exit Sub
         End If
 
@@ -667,7 +667,7 @@ Partial Public Class MainForm
 
         Catch ex As Exception
             'error capture
-            MsgBox(ResourceStrings.caq(634777782) & ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634777782) & ex.Message, MsgBoxStyle.Critical, Application.ProductName)
 
         Finally
             FormulaSolver.Connection2.Close()
@@ -680,7 +680,7 @@ Partial Public Class MainForm
 
         If IsNothing(cmb_unitslist1.Text.ToUpper) Or cmb_unitslist1.Text.ToUpper = String.Empty Then
             'get the user to make a selection
-            MsgBox(ResourceStrings.caq(634781597), MsgBoxStyle.Exclamation, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634781597), MsgBoxStyle.Exclamation, Application.ProductName)
             Exit Sub
         End If
 
@@ -737,7 +737,7 @@ Partial Public Class MainForm
         Catch ex As Exception
 
             'error capture
-            MsgBox(ResourceStrings.caq(634777782) & ex.Message, MsgBoxStyle.Critical, Application.ProductName.ToString)
+            MsgBox(ResourceStrings.caq(634777782) & ex.Message, MsgBoxStyle.Critical, Application.ProductName)
 
         Finally
 

@@ -15,7 +15,7 @@ Partial Module MediaPlayerUtils
             appendplaylistmedia(playlistname, lstmedia)
             cleanallplalists()
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "playlist creation")
+            ShowError(ex.Message, "playlist creation")
         End Try
     End Sub
 
@@ -35,7 +35,7 @@ Partial Module MediaPlayerUtils
             End With
             Return lstinfo
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "playlist information")
+            ShowError(ex.Message, "playlist information")
             Return lstinfo
         End Try
     End Function

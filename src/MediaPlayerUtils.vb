@@ -252,7 +252,7 @@ Module MediaPlayerUtils
             FormulaSolver.ResetSolutionTexts()
             My.Forms.frmdisprogress.mediaProgressBar1.Value = 100
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634707880))
+            ShowError(ex.Message, ResourceStrings.caq(634707880))
         End Try
     End Sub
 
@@ -310,7 +310,7 @@ Module MediaPlayerUtils
             Next
             memory = DriveList
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "cdrom drives grabber")
+            ShowError(ex.Message, "cdrom drives grabber")
             memory = String.Empty
         End Try
         Return memory
@@ -344,7 +344,7 @@ Module MediaPlayerUtils
             End If
             Return lstinformation
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "cdrom files grabber")
+            ShowError(ex.Message, "cdrom files grabber")
             Return lstinformation
         End Try
     End Function
@@ -440,7 +440,7 @@ Module MediaPlayerUtils
             buffer = Nothing
             Return lstcommands
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634706215))
+            ShowError(ex.Message, ResourceStrings.caq(634706215))
             Return lstcommands
         End Try
     End Function
@@ -465,7 +465,7 @@ Module MediaPlayerUtils
             Next
             Return listCD
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "drives connected")
+            ShowError(ex.Message, "drives connected")
             Return listCD
         End Try
     End Function
@@ -548,7 +548,7 @@ Module MediaPlayerUtils
             filereaderebd.Close()
 
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "computer drives")
+            ShowError(ex.Message, "computer drives")
         End Try
     End Sub
 
@@ -589,7 +589,7 @@ Module MediaPlayerUtils
             End If
             Return lstinfo
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "computer drives")
+            ShowError(ex.Message, "computer drives")
             Return lstinfo
         End Try
     End Function
@@ -687,7 +687,7 @@ Module MediaPlayerUtils
                 Next
             End If
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "music landscape")
+            ShowError(ex.Message, "music landscape")
         End Try
     End Sub
 
@@ -728,7 +728,7 @@ Module MediaPlayerUtils
                 End If
             End With
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "methods and operations")
+            ShowError(ex.Message, "methods and operations")
         End Try
     End Sub
 
@@ -750,7 +750,7 @@ Module MediaPlayerUtils
             End With
             Return lstnames
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634706756))
+            ShowError(ex.Message, ResourceStrings.caq(634706756))
             Return lstnames
         End Try
     End Function
@@ -778,7 +778,7 @@ Module MediaPlayerUtils
                 End If
             End With
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634706733))
+            ShowError(ex.Message, ResourceStrings.caq(634706733))
         End Try
     End Sub
 
@@ -809,7 +809,7 @@ Module MediaPlayerUtils
                 Next
             End With
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634706716))
+            ShowError(ex.Message, ResourceStrings.caq(634706716))
         End Try
     End Sub
 
@@ -845,7 +845,7 @@ Module MediaPlayerUtils
                 cleanallplalists()
             End With
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "methods and operations")
+            ShowError(ex.Message, "methods and operations")
         End Try
     End Sub
 
@@ -864,7 +864,7 @@ Module MediaPlayerUtils
                 cmbplaylist.Items.Add(playlstnames)
             Next
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "playlists cleaning")
+            ShowError(ex.Message, "playlists cleaning")
         End Try
     End Sub
 
@@ -918,7 +918,7 @@ Module MediaPlayerUtils
                 End If
             End With
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634706920))
+            ShowError(ex.Message, ResourceStrings.caq(634706920))
         End Try
     End Sub
 
@@ -974,7 +974,7 @@ Module MediaPlayerUtils
             result.Add(alternate)
             Return result
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634706886))
+            ShowError(ex.Message, ResourceStrings.caq(634706886))
             Return result
         End Try
     End Function
@@ -1011,7 +1011,7 @@ Module MediaPlayerUtils
                 End If
             End With
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634706871))
+            ShowError(ex.Message, ResourceStrings.caq(634706871))
         End Try
     End Sub
 
@@ -1037,7 +1037,7 @@ Module MediaPlayerUtils
             lstmediafromcdcmp.Add(namecdformat)
             Return lstmediafromcdcmp
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "playlist cdroom-media")
+            ShowError(ex.Message, "playlist cdroom-media")
             Return lstmediafromcdcmp
         End Try
     End Function
@@ -1130,7 +1130,7 @@ Module MediaPlayerUtils
                     End If
             End Select
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "information and media call")
+            ShowError(ex.Message, "information and media call")
         End Try
     End Sub
 
@@ -1170,7 +1170,7 @@ Module MediaPlayerUtils
                 control.currentPosition = lblact / 100 * durat
             End If
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "media management call")
+            ShowError(ex.Message, "media management call")
         End Try
     End Sub
 
@@ -1198,7 +1198,7 @@ Module MediaPlayerUtils
             End If
             Return str
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "playlist name-media image")
+            ShowError(ex.Message, "playlist name-media image")
             Return str
         End Try
     End Function
@@ -1222,7 +1222,7 @@ Module MediaPlayerUtils
                 End If
             Next
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "displayed information media")
+            ShowError(ex.Message, "displayed information media")
         End Try
     End Sub
 
@@ -1234,7 +1234,7 @@ Module MediaPlayerUtils
                 MainForm.DefInstance.MusicListView.Items(i).Font = New Font("Times New Roman", 10, FontStyle.Regular)
             Next
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "landscaping media management")
+            ShowError(ex.Message, "landscaping media management")
         End Try
     End Sub
 
@@ -1251,7 +1251,7 @@ Module MediaPlayerUtils
             ' example, 5 gives 25 and 20 gives 100.
             MainForm.DefInstance.AxWindowsMediaPlayer1.settings.volume = CInt(posvlm / 20 * 100)
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634706634))
+            ShowError(ex.Message, ResourceStrings.caq(634706634))
         End Try
     End Sub
 
@@ -1298,7 +1298,7 @@ Module MediaPlayerUtils
             lstformat.Add(formatname)
             Return lstformat
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634709367))
+            ShowError(ex.Message, ResourceStrings.caq(634709367))
             Return lstformat
         End Try
     End Function
@@ -1355,7 +1355,7 @@ Module MediaPlayerUtils
             Playlistinfo.Add(swz2)
             Return Playlistinfo
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "decreasing the uploading pictures. ")
+            ShowError(ex.Message, "decreasing the uploading pictures. ")
             Return Playlistinfo
         End Try
     End Function
@@ -1396,7 +1396,7 @@ Module MediaPlayerUtils
             infomedia.Add(durationvalue)
             Return infomedia
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "file drive load")
+            ShowError(ex.Message, "file drive load")
             Return infomedia
         End Try
     End Function
@@ -1426,7 +1426,7 @@ Module MediaPlayerUtils
             Next
             Return listCD
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "belong to the information drives")
+            ShowError(ex.Message, "belong to the information drives")
             Return listCD
         End Try
     End Function
@@ -1527,7 +1527,7 @@ Module MediaPlayerUtils
                 lbllistview.Text = "size(" + extension
             End If
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "locales Character media")
+            ShowError(ex.Message, "locales Character media")
         Finally
             If Not IsNothing(objFolder) Then
                 objFolder = Nothing
@@ -1551,7 +1551,7 @@ Module MediaPlayerUtils
             End If
             Return objext
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "retrieve error back information")
+            ShowError(ex.Message, "retrieve error back information")
             Return objext
         End Try
     End Function
@@ -1608,7 +1608,7 @@ Module MediaPlayerUtils
 
             sw.Close()
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "retrieval information media")
+            ShowError(ex.Message, "retrieval information media")
         End Try
     End Sub
 
@@ -1670,7 +1670,7 @@ Module MediaPlayerUtils
                 Next
             End If
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "media drives load")
+            ShowError(ex.Message, "media drives load")
         Finally
             If Not IsNothing(objFolder) Then
                 objFolder = Nothing
@@ -1721,7 +1721,7 @@ Module MediaPlayerUtils
                 Next
             End If
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "media camera match extension")
+            ShowError(ex.Message, "media camera match extension")
         End Try
     End Sub
 
@@ -1770,7 +1770,7 @@ Module MediaPlayerUtils
                 Next
             End With
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "landscaping")
+            ShowError(ex.Message, "landscaping")
         End Try
     End Sub
 #End Region
@@ -1819,7 +1819,7 @@ Module MediaPlayerUtils
                 End If
             End With
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "resources audio cd online media")
+            ShowError(ex.Message, "resources audio cd online media")
         End Try
     End Sub
 
@@ -1923,7 +1923,7 @@ Module MediaPlayerUtils
             End If
             Return lstinformation
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634709947))
+            ShowError(ex.Message, ResourceStrings.caq(634709947))
             Return lstinformation
         End Try
     End Function
@@ -1956,7 +1956,7 @@ Module MediaPlayerUtils
                 End If
             End With
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "media remove all")
+            ShowError(ex.Message, "media remove all")
         End Try
     End Sub
 
@@ -1982,7 +1982,7 @@ Module MediaPlayerUtils
             lstvalues.Add(valueoption / (1024 * 1024 * 1024))
             Return lstvalues
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "number of media information formats")
+            ShowError(ex.Message, "number of media information formats")
             Return lstvalues
         End Try
     End Function
@@ -2016,7 +2016,7 @@ Module MediaPlayerUtils
                 Next
             End If
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634709579))
+            ShowError(ex.Message, ResourceStrings.caq(634709579))
         End Try
     End Sub
 
@@ -2032,7 +2032,7 @@ Module MediaPlayerUtils
             MainForm.DefInstance.treeView1.Font = SettingsModule.GetSettings().lbrip011
             MainForm.DefInstance.lstvwBurn.Font = SettingsModule.GetSettings().lbrip011
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634709559))
+            ShowError(ex.Message, ResourceStrings.caq(634709559))
         End Try
     End Sub
 
@@ -2064,7 +2064,7 @@ Module MediaPlayerUtils
             MainForm.DefInstance.PanelOne.BackColor = SettingsModule.GetSettings().panel_units
             MainForm.DefInstance.SetOptionsPanel.BackColor = SettingsModule.GetSettings().panel_units
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634709530))
+            ShowError(ex.Message, ResourceStrings.caq(634709530))
         End Try
     End Sub
 
@@ -2118,7 +2118,7 @@ Module MediaPlayerUtils
             Loop
             filereaderebd.Close()
         Catch ex As Exception
-            ShowError(ex.Message.ToString, ResourceStrings.caq(634709516))
+            ShowError(ex.Message, ResourceStrings.caq(634709516))
         End Try
     End Sub
 
@@ -2140,7 +2140,7 @@ Module MediaPlayerUtils
                 End If
             Next
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "machine properties")
+            ShowError(ex.Message, "machine properties")
         End Try
     End Sub
 
@@ -2157,7 +2157,7 @@ Module MediaPlayerUtils
                 End If
             Next
         Catch ex As Exception
-            ShowError(ex.Message.ToString, "paths")
+            ShowError(ex.Message, "paths")
         End Try
     End Sub
 #End Region

@@ -66,7 +66,7 @@ Friend NotInheritable Class UnitSettingsDialog
             ' creates a new one first and closes that instead.
             GetInstance().Close()
         Catch ex As Exception
-            MsgBox("Error Encountered: " & ex.Message.ToString)
+            MsgBox("Error Encountered: " & ex.Message)
         End Try
     End Sub
 
@@ -88,7 +88,7 @@ Friend NotInheritable Class UnitSettingsDialog
                 lcregk.Close()
             End If
         Catch ex As Exception
-            MsgBox("Error Encountered: " & ex.Message.ToString)
+            MsgBox("Error Encountered: " & ex.Message)
         End Try
     End Sub
 

@@ -105,7 +105,7 @@ Partial Public Class frmGraphData
             _graphItems.Clear()
             curchart.ChartAreas.Add(ResourceStrings.caq(634696716))
         Catch ex As Exception
-            MediaPlayerUtils.ReportError(ex.Message.ToString, ResourceStrings.caq(634696947))
+            MediaPlayerUtils.ReportError(ex.Message, ResourceStrings.caq(634696947))
         End Try
     End Sub
 
@@ -227,9 +227,9 @@ Partial Public Class frmGraphData
         Catch ex As Exception
             ' An exception whose message holds this text is dropped silently. Every other
             ' exception is shown.
-            If ex.Message.ToString().Contains(ResourceStrings.caq(634697617)) Then
+            If ex.Message.Contains(ResourceStrings.caq(634697617)) Then
             Else
-                MediaPlayerUtils.ReportError(ex.Message.ToString, ResourceStrings.caq(634697340))
+                MediaPlayerUtils.ReportError(ex.Message, ResourceStrings.caq(634697340))
             End If
         End Try
     End Sub

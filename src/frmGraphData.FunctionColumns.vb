@@ -32,7 +32,7 @@ Partial Public Class frmGraphData
                 End If
             Next
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, "checkextradata")
+            MediaPlayerUtils.debughandlerr(ex.Message, "checkextradata")
         End Try
         Return False
     End Function

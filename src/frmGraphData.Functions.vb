@@ -368,7 +368,7 @@ Partial Public Class frmGraphData
             End If
         Catch ex As Exception
             ' Shows the exception message with a fixed resource string.
-            MediaPlayerUtils.ReportError(ex.Message.ToString(), ResourceStrings.caq(634698992))
+            MediaPlayerUtils.ReportError(ex.Message, ResourceStrings.caq(634698992))
         End Try
     End Sub
 

@@ -41,7 +41,7 @@ Partial Public Class frmGraphData
                 ch.Series.Item(SeriesComboBox.Text).MarkerStep = CInt(NumericUpDown1.Value)
             End If
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634697420))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634697420))
         End Try
     End Sub
 
@@ -53,7 +53,7 @@ Partial Public Class frmGraphData
                 ch.Series.Item(SeriesComboBox.Text).MarkerBorderWidth = CInt(NumericUpDown2.Value)
             End If
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634697379))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634697379))
         End Try
     End Sub
 
@@ -65,7 +65,7 @@ Partial Public Class frmGraphData
                 ch.Series.Item(SeriesComboBox.Text).BorderWidth = CInt(NumericUpDown3.Value)
             End If
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634696059))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634696059))
         End Try
     End Sub
 
@@ -77,7 +77,7 @@ Partial Public Class frmGraphData
                 ch.Series.Item(SeriesComboBox.Text).AxisLabel = TextBox1.Text
             End If
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634696025))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634696025))
         End Try
     End Sub
 
@@ -89,7 +89,7 @@ Partial Public Class frmGraphData
                 setgraphtitles()
             End If
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634695999))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634695999))
         End Try
     End Sub
 
@@ -126,7 +126,7 @@ Partial Public Class frmGraphData
             ch.Titles.Item(ResourceStrings.GetString(634696874)).ForeColor = LinkLabel9.LinkColor
             ch.Titles.Item(ResourceStrings.GetString(634696874)).Font = LinkLabel5.Font
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634695964))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634695964))
         End Try
     End Sub
 
@@ -136,7 +136,7 @@ Partial Public Class frmGraphData
                 setgraphtitles()
             End If
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634695943))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634695943))
         End Try
     End Sub
 
@@ -146,7 +146,7 @@ Partial Public Class frmGraphData
                 setgraphtitles()
             End If
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634696152))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634696152))
         End Try
     End Sub
 
@@ -156,7 +156,7 @@ Partial Public Class frmGraphData
                 setgraphtitles()
             End If
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634696112))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634696112))
         End Try
     End Sub
 
@@ -169,7 +169,7 @@ Partial Public Class frmGraphData
                 setgraphtitles()
             End If
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634696079))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634696079))
         End Try
     End Sub
 
@@ -182,7 +182,7 @@ Partial Public Class frmGraphData
                 setgraphtitles()
             End If
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634695777))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634695777))
         End Try
     End Sub
     Private Sub ChooseRightTitleLinkColor(ByVal c As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnky2color.LinkClicked
@@ -377,7 +377,7 @@ Partial Public Class frmGraphData
             Next
         Catch ex As Exception
             ' One failing cell stops the loop; series filled before it keep their points.
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634695739))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634695739))
         End Try
     End Sub
 
@@ -392,7 +392,7 @@ Partial Public Class frmGraphData
                 graphdataview.Rows.Add()
             End If
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634695704))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634695704))
         End Try
     End Sub
 
@@ -403,7 +403,7 @@ Partial Public Class frmGraphData
             Dim iCol = graphdataview.Columns.Count + 1
             graphdataview.Columns.Add("Column_" & iCol.ToString, "Column_" & iCol.ToString)
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634695916))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634695916))
         End Try
     End Sub
 
@@ -435,7 +435,7 @@ Partial Public Class frmGraphData
             ' Exceptions whose message text names these types are dropped without reporting.
             If ex.Message.Contains("System.ArgumentOutOfRange") Or ex.Message.Contains("System.InvalidOperationException") Then
             Else
-                MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634696570))
+                MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634696570))
             End If
         End Try
     End Sub
@@ -459,7 +459,7 @@ Partial Public Class frmGraphData
             ' Exceptions whose message text names these types are dropped without reporting.
             If ex.Message.Contains("System.ArgumentOutOfRange") Or ex.Message.Contains("System.NullReferenceException") Then
             Else
-                MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634696480))
+                MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634696480))
             End If
         End Try
     End Sub
@@ -484,7 +484,7 @@ Partial Public Class frmGraphData
                 End If
             End If
         Catch ex As Exception
-            MediaPlayerUtils.debughandlerr(ex.Message.ToString, ResourceStrings.GetString(634696677))
+            MediaPlayerUtils.debughandlerr(ex.Message, ResourceStrings.GetString(634696677))
         End Try
     End Sub
 

@@ -49,7 +49,7 @@ Public Class frmplaylistname
         Catch ex As Exception
 
             ' A failure skips Close, so the dialog stays open.
-            MediaPlayerUtils.ShowError(ex.Message.ToString, "erroe at creating pl or ml")
+            MediaPlayerUtils.ShowError(ex.Message, "erroe at creating pl or ml")
 
         End Try
 
