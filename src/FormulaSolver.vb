@@ -16,7 +16,7 @@ Partial Module FormulaSolver
     Private _equationValueTen As Double
     Private _equationValueEleven As Double
     Private Result As Double
-    Private SecondFactorial As Double
+    Private SecondResult As Double
     Private _equationValueFourteen As Double
     Private _equationValueFifteen As Double
     Private _equationValueSixteen As Double
@@ -406,8 +406,8 @@ Partial Module FormulaSolver
             .LabelSix().Enabled = True
             .LabelFive().Visible = True
             .LabelFive().Enabled = True
-            .ClickMenuItemL().Visible = True
-            .ClickMenuItemL().Enabled = True
+            .LabelFour().Visible = True
+            .LabelFour().Enabled = True
 
             .EquationInput10().Visible = True
             .EquationInput10().Enabled = True
@@ -491,8 +491,8 @@ Partial Module FormulaSolver
             .LabelSix().Enabled = False
             .LabelFive().Visible = False
             .LabelFive().Enabled = False
-            .ClickMenuItemL().Visible = False
-            .ClickMenuItemL().Enabled = False
+            .LabelFour().Visible = False
+            .LabelFour().Enabled = False
 
             .EquationInput10().Visible = False
             .EquationInput10().Enabled = False

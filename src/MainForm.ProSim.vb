@@ -1,7 +1,7 @@
 Partial Public Class MainForm
     Inherits Form
 
-    ' Periodic table element labels named by the handlers of MainForm.24.vb / MainForm.25.vb
+    ' Periodic table element labels named by the handlers of MainForm.PeriodicTable.vb / MainForm.UnitGroups.vb
     Public WithEvents H As System.Windows.Forms.Label
     Public WithEvents Nd As System.Windows.Forms.Label
     Public WithEvents ac As System.Windows.Forms.Label
@@ -137,7 +137,7 @@ Partial Public Class MainForm
                 FormulaSolver.DbReader.Close()
             End If
         Catch ex As Exception
-            MediaPlayerUtils.aaw(ex.Message.ToString, "getperiodic_data")
+            MediaPlayerUtils.ReportError(ex.Message, "getperiodic_data")
         End Try
     End Sub
 
@@ -149,7 +149,7 @@ Partial Public Class MainForm
         Dim values() As String = avalues(ilink).Split(",")
         Dim ibreak As Integer
         prosim_linkvalue = 0
-        If values(1).ToLower = "ddlinkfrom" Or values(1).ToLower = "none" Or Not values(1).Contains("_") Then Exit Function
+        If values(1).ToLower = typValue Or values(1).ToLower = "none" Or Not values(1).Contains("_") Then Exit Function
         For ibreak = 0 To grddata.Rows.Count - 1
             If Not IsNothing(grddata.Rows(ibreak).Cells(strGraphAxes).Value) And Not IsNothing(grddata.Rows(ibreak).Cells(strGraphColumnName).Value) Then
                 If (grddata.Rows(ibreak).Cells(strGraphAxes).Value.ToString & "_" & grddata.Rows(ibreak).Cells(strGraphColumnName).Value.ToString).ToLower = values(1).ToLower Then
@@ -268,9 +268,9 @@ Partial Public Class MainForm
             AddHandler ToolStriplinewidthprosim.TextChanged, AddressOf SetLineWidthFromText
             AddHandler ColorToolStripMenuItem.MouseEnter, AddressOf LoadColourMenu
             AddHandler TextFontColourToolStripMenuItem.Click, AddressOf ChooseFontAndColour
-            AddHandler LineToolStripMenuItem.Click, AddressOf EnableCrossModeRw
-            AddHandler SquareToolStripMenuItem.Click, AddressOf EnableCrossModeSd
-            AddHandler CircleToolStripMenuItem.Click, AddressOf EnableCrossModeSf
+            AddHandler LineToolStripMenuItem.Click, AddressOf EnableProcessLineDrawing
+            AddHandler SquareToolStripMenuItem.Click, AddressOf EnableProcessRectangleDrawing
+            AddHandler CircleToolStripMenuItem.Click, AddressOf EnableProcessEllipseDrawing
             AddHandler AddTextToolStripMenuItem.Click, AddressOf RebuildLabels
             AddHandler SelectToolToolStripMenuItem.Click, AddressOf OnToggleLineMode
             AddHandler DeleteToolStripMenuItemprosim.Click, AddressOf OnDeleteClick
@@ -306,7 +306,7 @@ Partial Public Class MainForm
             AddHandler ArrowAnchorEndchem.Click, AddressOf SetEndLineOne2
             AddHandler RoundAnchorEndchem.Click, AddressOf SetEndLineTwo2
         Catch ex As Exception
-            MediaPlayerUtils.aaw(ex.Message.ToString, "createprosimmenus")
+            MediaPlayerUtils.ReportError(ex.Message, "createprosimmenus")
         End Try
     End Sub
 
