@@ -522,9 +522,6 @@ Partial Module FormulaSolver
         ' plays no part in it. Image.FromFile throws if the file is missing and keeps the file
         ' locked until the Image is disposed.
         MainForm.DefInstance.ComboBoxSelection().Image = Image.FromFile(Application.StartupPath & ResourceStrings.GetString(634815717) & _captionText)
-        Dim firstImage As Image = MainForm.DefInstance.ComboBoxSelection().Image
-        MainForm.DefInstance.ComboBoxSelection().Image = Image.FromFile(Application.StartupPath & ResourceStrings.GetString(634815717) & _captionText)
-        firstImage.Dispose()
 
     End Sub
 
