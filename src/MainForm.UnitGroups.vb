@@ -317,7 +317,7 @@ Partial Public Class MainForm
                     Next
 
                     unitText = cmb_unitslist1.Text
-                    _sqlText = ResourceStrings.caq(634777646) & EscapeSqlText(unitText) & ResourceStrings.caq(634777824)
+                    _sqlText = ResourceStrings.caq(634777646) & Replace(unitText, "'", "''") & ResourceStrings.caq(634777824)
 
                     FormulaSolver.OpenConnection()
                     FormulaSolver.Command = FormulaSolver.CreateCommand(_sqlText)
@@ -335,7 +335,7 @@ Partial Public Class MainForm
                     listText = cmb_unitslist1.Text
                     FormulaSolver.ApplyFormState(7)
 
-                    _sqlText = ResourceStrings.caq(634777646) & EscapeSqlText(listText) & ResourceStrings.caq(634777806) _
+                    _sqlText = ResourceStrings.caq(634777646) & Replace(listText, "'", "''") & ResourceStrings.caq(634777806) _
                     & FormulaSolver.QueryResult & ResourceStrings.caq(634777716)
 
                     FormulaSolver.Command = FormulaSolver.CreateCommand(_sqlText)
@@ -387,7 +387,7 @@ Partial Public Class MainForm
             _unitNameUpper = cmb_unitslist1.Text.ToUpper
 
             'setup the sql query
-            strsql = ResourceStrings.caq(634778575) & EscapeSqlText(cmd_unitsgroupadd.Text) & ResourceStrings.caq(634778509) & 0
+            strsql = ResourceStrings.caq(634778575) & Replace(cmd_unitsgroupadd.Text, "'", "''") & ResourceStrings.caq(634778509) & 0
 
             'setup SQL command
             FormulaSolver.Command = FormulaSolver.CreateCommand(strsql)
@@ -427,7 +427,7 @@ Partial Public Class MainForm
                     FormulaSolver.DbReader.Close()
 
                     strsql = ResourceStrings.caq(634778171) & usrrowcount & ResourceStrings.caq(634778356) _
-                    & EscapeSqlText(cmd_unitsgroupadd.Text) & ResourceStrings.caq(634778337) & -1 _
+                    & Replace(cmd_unitsgroupadd.Text, "'", "''") & ResourceStrings.caq(634778337) & -1 _
                     & ResourceStrings.caq(634709810)
 
                     'setup SQL command
@@ -491,7 +491,7 @@ Partial Public Class MainForm
                     'delete the data from the joined data table IDX =0 in order to preserve the unit names
 
                     strsql = ResourceStrings.caq(634780935) & 0 & ResourceStrings.caq(634781136) _
-                    & EscapeSqlText(cmd_unitsgroupadd.Text) & ResourceStrings.caq(634777824)
+                    & Replace(cmd_unitsgroupadd.Text, "'", "''") & ResourceStrings.caq(634777824)
 
                     'setup command variable
                     FormulaSolver.Command = FormulaSolver.CreateCommand(strsql)
@@ -611,7 +611,7 @@ Partial Public Class MainForm
             _unitNameUpper = cmb_unitslist1.Text.ToUpper
 
             'get the group idx
-            strsql = ResourceStrings.caq(634778575) & EscapeSqlText(cmd_unitsgroupadd.Text) & ResourceStrings.caq(634777824)
+            strsql = ResourceStrings.caq(634778575) & Replace(cmd_unitsgroupadd.Text, "'", "''") & ResourceStrings.caq(634777824)
             FormulaSolver.Command = FormulaSolver.CreateCommand(strsql)
             FormulaSolver.DbReader = FormulaSolver.Command.ExecuteReader
 
@@ -626,7 +626,7 @@ Partial Public Class MainForm
             FormulaSolver.DbReader.Close()
 
             'check if the unit already exists
-            strsql = ResourceStrings.caq(634780836) & EscapeSqlText(cmb_unitslist1.Text) & ResourceStrings.caq(634777824)
+            strsql = ResourceStrings.caq(634780836) & Replace(cmb_unitslist1.Text, "'", "''") & ResourceStrings.caq(634777824)
             FormulaSolver.Command = FormulaSolver.CreateCommand(strsql)
             FormulaSolver.DbReader = FormulaSolver.Command.ExecuteReader
 
@@ -643,7 +643,7 @@ Partial Public Class MainForm
                 Case False
                     'update the existing unit
                     strsql = ResourceStrings.caq(634781444) & usrrowcount & ResourceStrings.caq(634781648) _
-                    & EscapeSqlText(txt_unitvalue.Text) & ResourceStrings.caq(634781624) & EscapeSqlText(cmb_unitslist1.Text.ToUpper) _
+                    & Replace(txt_unitvalue.Text, "'", "''") & ResourceStrings.caq(634781624) & Replace(cmb_unitslist1.Text.ToUpper, "'", "''") _
                     & ResourceStrings.caq(634777824)
 
                     FormulaSolver.Command = FormulaSolver.CreateCommand(strsql)
@@ -652,7 +652,7 @@ Partial Public Class MainForm
                 Case usrautocontrol
                     'add the new unit
                     strsql = ResourceStrings.caq(634781528) & usrrowcount & ResourceStrings.caq(634778356) _
-                    & EscapeSqlText(cmb_unitslist1.Text) & ResourceStrings.caq(634778356) & EscapeSqlText(txt_unitvalue.Text) _
+                    & Replace(cmb_unitslist1.Text, "'", "''") & ResourceStrings.caq(634778356) & Replace(txt_unitvalue.Text, "'", "''") _
                     & ResourceStrings.caq(634778337) & -1 & ResourceStrings.caq(634709810)
 
                     FormulaSolver.Command = FormulaSolver.CreateCommand(strsql)
@@ -708,7 +708,7 @@ Partial Public Class MainForm
                     'delete the data from the joined data table IDX =0 in order to preserve the unit names
 
                     strsql = ResourceStrings.caq(634781248) & 0 & ResourceStrings.caq(634781624) _
-                    & EscapeSqlText(cmb_unitslist1.Text) & ResourceStrings.caq(634777824)
+                    & Replace(cmb_unitslist1.Text, "'", "''") & ResourceStrings.caq(634777824)
 
                     'setup command variable
                     FormulaSolver.Command = FormulaSolver.CreateCommand(strsql)
@@ -749,10 +749,5 @@ Partial Public Class MainForm
         End Try
 
     End Sub
-
-    Private Function EscapeSqlText(ByVal value As String) As String
-        If value Is Nothing Then Return value
-        Return value.Replace("'", "''")
-    End Function
 
 End Class
