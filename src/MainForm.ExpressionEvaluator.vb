@@ -368,7 +368,7 @@ IgnorMath:
                                 Else
                                     ' Adding half of pi to the arcsine form gives arccos, so x = 0
                                     ' gives half of pi.
-                                    stt = Atan(-iValue(i + 1) / (-iValue(i + 1) * iValue(i + 1) + 1) ^ 0.5) + PI / 2
+                                    stt = Atan(-iValue(i + 1) / (-iValue(i + 1) * iValue(i + 1) + 1) ^ 0.5) + FormulaSolver.Pi / 2
                                 End If
                             ElseIf DegreeLabel.Visible And CosButton.Text = ResourceStrings.caq(634714333) Then
                                 If Not InverseLabel.Visible Then
