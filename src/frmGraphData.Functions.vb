@@ -127,7 +127,7 @@ Partial Public Class frmGraphData
                 ReloadGraphData(c, e)
             End If
 
-            If Convert.ToDouble(IncrementBox.Value) = 0 Then
+            If IncrementBox.Value = 0 Then
                 Exit Sub
             End If
 
