@@ -379,6 +379,7 @@ Module DataLoader
         MainForm.DefInstance.Combox_dataload.Text = MainForm.DefInstance.Combox_dataload.Items(0)
 
         LookupRecord(fileName, MainForm.DefInstance.Combox_dataload.Text)
+        Exit Sub
 
 IesireEroare:
         ErrorHandler.HandleError(99)
