@@ -28,15 +28,15 @@ Module DrawingModule
     Public Sub PromptClearAll()
         Dim msgboxanswer As Integer = 0
         ' OkCancel (1) Or AbortRetryIgnore (2) gives 3, the YesNoCancel button set, so the answer
-        ' is Yes, No or Cancel. Cancel does nothing, Yes runs ConfirmedAction and No wipes the
-        ' drawing.
+        ' is Yes, No or Cancel. Yes runs ConfirmedAction and wipes the drawing; No and Cancel do
+        ' nothing.
         msgboxanswer = MsgBox("Your working Graph will be wiped. Sure Want to Proceed?", MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question, "Warning")
         Select Case msgboxanswer
             Case MsgBoxResult.Cancel
             Case MsgBoxResult.Yes
                 ConfirmedAction()
-            Case MsgBoxResult.No
                 ClearDrawing()
+            Case MsgBoxResult.No
         End Select
     End Sub
 
