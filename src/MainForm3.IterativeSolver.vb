@@ -329,6 +329,7 @@ Partial Friend NotInheritable Class MainForm3
                     Next
                 End If
         End Select
+        Exit Sub
 ' Runtime errors raised after On Error arrive here, and HandleError receives the fixed code 99.
 ErrorExit:
         ErrorHandler.HandleError(99)
