@@ -565,7 +565,7 @@ Module MediaPlayerUtils
             ' An address of four characters or fewer returns an empty list, and callers that read
             ' items 0 and 1 will then raise.
             If oper.Length > 4 Then
-                If oper.Substring(0, 3) = "CDA" Then
+                If oper.Substring(0, 2) = "cd" Then
                     If oper.Substring(0, 5) = "cdda:" Then
                         PROTOCOLNAME = oper.Substring(oper.IndexOf(":#") + 3, oper.LastIndexOf("#") - (oper.IndexOf(":#") + 3))
                         CDNAME = oper.Substring(oper.LastIndexOf("#") + 1, oper.Length - oper.LastIndexOf("#") - 1)
@@ -1179,7 +1179,7 @@ Module MediaPlayerUtils
         Dim str As String = String.Empty
         cdformat = New ArrayList
         Try
-            If oper.Substring(0, 3) = "CDA" Then
+            If oper.Substring(0, 2) = "cd" Then
                 Dim sn As String
                 If oper.Substring(0, 5) = "cdda:" Then
                     sn = oper.Substring(oper.IndexOf(":#") + 3, oper.LastIndexOf("#") - (oper.IndexOf(":#") + 3))
@@ -1192,7 +1192,7 @@ Module MediaPlayerUtils
                     str = CStr(cdformat(1))
                 End If
             Else
-                ' A plain path gives its file name. An address shorter than 3 characters raises
+                ' A plain path gives its file name. An address shorter than 2 characters raises
                 ' and returns an empty string.
                 str = oper.Substring(oper.LastIndexOf("\") + 1)
             End If

@@ -209,6 +209,16 @@ Public Class MediaTests
     End Sub
 
     <Fact>
+    Public Sub CdTrackAddressesAreNotSplitAsFilePaths()
+        ' No drive here to look the track up, but neither address may come back as a file name.
+        For Each address As String In {"cdda:#/0#3", "cdrom:#/D/3"}
+            Dim found As ArrayList = Nothing
+            ModalDialogs.Closing(Sub() found = MediaPlayerUtils.Getcdromtrackplaylist(address))
+            Assert.DoesNotContain(address, found.Cast(Of String)())
+        Next
+    End Sub
+
+    <Fact>
     Public Sub FileDetailsOpenFromTheMusicListsAndTheBurnListsMenus()
         ListTwoFiles()
         Dim info As frminfo = ModalDialogs.Closing(Sub() MenuItemOf(main.MusicListView, "statsStripMenuItem11").PerformClick()).OfType(Of frminfo)().Single()
