@@ -57,8 +57,8 @@ Friend NotInheritable Class UnitSettingsDialog
             Else
                 FormulaSolver.NumberFormat = "0." & sendok
             End If
-            lcregk.SetValue("Unitset", FormulaSolver.NumberFormat)
             If IsNothing(lcregk) = False Then
+                lcregk.SetValue("Unitset", FormulaSolver.NumberFormat)
                 lcregk.Close()
             End If
             FormulaSolver._captionText2 = CStr(cmbunitset.SelectedIndex)
@@ -76,7 +76,7 @@ Friend NotInheritable Class UnitSettingsDialog
         Try
             cmbunitset.SelectedIndex = CInt(FormulaSolver._captionText2)
             lcregk = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(FormulaSolver._stringValueSeven, True)
-            lcUnitset = CStr(lcregk.GetValue("Unitset", "2"))
+            If IsNothing(lcregk) = False Then lcUnitset = CStr(lcregk.GetValue("Unitset", "2"))
             ' Only the notation flag is read back: a stored format containing "e", such as one
             ' ending in "[e-5]", ticks the box, and the default "2" leaves it clear.
             If lcUnitset.Contains("e") Then

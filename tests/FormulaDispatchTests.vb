@@ -122,4 +122,30 @@ Public Class FormulaDispatchTests
         End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SettingsSaveAndCloseWhenTheirKeyIsMissing()
+        Dim messages As New List(Of String)
+        Dim pressed As Boolean = False
+        WithOwnSettingsKey("wa4-dispatch-tests", Sub()
+            ' The key named by the unit editing page's backup folder, never made here.
+            FormulaSolver._stringValueSeven = "wa4-dispatch-tests-missing"
+            ModalDialogs.Handling(Sub() main.ToolStripMenuItem9.PerformClick(),
+                                  Sub(f)
+                                      Dim dialog As UnitSettingsDialog = TryCast(f, UnitSettingsDialog)
+                                      If dialog Is Nothing Then
+                                          messages.Add(ModalDialogs.Message(f)) : f.Close()
+                                      ElseIf pressed Then
+                                          dialog.Close()
+                                      Else
+                                          pressed = True
+                                          dialog.numdecplaces.Value = 3 : dialog.chkscinotation.Checked = False
+                                          ' Pressed after this tick, so the timer closes any message it shows.
+                                          dialog.BeginInvoke(New Action(Sub() dialog.btnok.PerformClick()))
+                                      End If
+                                  End Sub)
+            Assert.Empty(messages)
+            Assert.Equal("0.000", FormulaSolver.NumberFormat)
+        End Sub)
+    End Sub
+
 End Class
