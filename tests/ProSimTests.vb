@@ -386,6 +386,20 @@ Public Class ProSimTests
     End Sub
 
     <Fact>
+    Public Sub CopyAndDeleteOfTheChemistryCanvasMenuReachTheirActions()
+        ShowPage(main.tabchemdesigner)
+        Dim menu As ContextMenuStrip = main.tabchemdesigner.ContextMenuStrip
+        DrawingModule._isLineMode = False
+        ModalDialogs.Closing(Sub() menu.Items("copy").PerformClick())
+        Assert.True(DrawingModule._isLineMode)
+        DrawingModule._isLineMode = False
+        main.Cursor = Cursors.Default
+        Dim labels As Integer = main.tabchemdesigner.Controls.OfType(Of Label)().Count()
+        ModalDialogs.Closing(Sub() menu.Items("delete").PerformClick())
+        Assert.Equal(labels + 1, main.tabchemdesigner.Controls.OfType(Of Label)().Count())
+    End Sub
+
+    <Fact>
     Public Sub TextTypedIntoAChemistryLabelStays()
         ShowPage(main.tabchemdesigner)
         ModalDialogs.Closing(Sub() main.AddTextToolStripMenuItem1.PerformClick())
