@@ -37,6 +37,7 @@ Partial Module FormulaSolver
             End If
 
         Else
+            MainForm.DefInstance.lab_ans_11.Visible = False
             MainForm.DefInstance.lbc1.Visible = False
             MainForm.DefInstance.lab_ans_prs_71.Visible = False
 

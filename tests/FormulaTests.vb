@@ -156,6 +156,24 @@ Public Class FormulaTests
     End Sub
 
     <Fact>
+    Public Sub AnEmptyFirstAnswerHidesTheFirstRowShownBefore()
+        InFormat(Sub()
+                     OpenEquations()
+                     Pick(32, 11)
+                     TypeIn("10", "0.001", "20", "120")
+                     Calculate()
+                     ' lab_ans_11 sits on the units page's result panel.
+                     ShowAround(main.SetOptionsPanel)
+                     Assert.True(main.lab_ans_11.Visible)
+                     ' A later solve whose first answer is empty hides the whole first row.
+                     frmsolutions.DefInstance.lab_ans_1.Text = String.Empty
+                     FormulaSolver.UpdateSolutionLabels(String.Empty)
+                     Assert.False(main.lab_ans_11.Visible)
+                     Assert.False(main.lbc1.Visible)
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ALetterInABoxShowsTheErrorInTheAnswers()
         OpenEquations()
         Pick(32, 11)
