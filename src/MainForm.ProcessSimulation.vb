@@ -164,7 +164,7 @@ Partial Public Class MainForm
 
 
     ''' <summary>
-    ''' When bsave is True, arrval is written into the row by fixed index (0 to 29 must exist)
+    ''' When bsave is True, arrval is written into the row by fixed index (0 to 30 must exist)
     ''' and an empty list is returned. Otherwise arrval is ignored and one "column,value" string
     ''' per column comes back, with an empty value for Nothing.
     ''' </summary>
@@ -203,9 +203,9 @@ Partial Public Class MainForm
                 .Rows(irow).Cells("gridnextvol").Value = arrval(25)
                 .Rows(irow).Cells("gridcurrentvol").Value = arrval(26)
                 .Rows(irow).Cells("gridloweriy").Value = arrval(27)
-                .Rows(irow).Cells("gridavglevel").Value = arrval(27)
-                .Rows(irow).Cells("griddemand").Value = arrval(28)
-                .Rows(irow).Cells("gridavgdemand").Value = arrval(29)
+                .Rows(irow).Cells("gridavglevel").Value = arrval(28)
+                .Rows(irow).Cells("griddemand").Value = arrval(29)
+                .Rows(irow).Cells("gridavgdemand").Value = arrval(30)
 
             Else
 
