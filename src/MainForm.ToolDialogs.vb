@@ -225,10 +225,10 @@ Partial Public Class MainForm
         Dim layort As String = "kalla"
         Try
 
-            ' The key is opened writable under HKEY_LOCAL_MACHINE and created if missing; both
-            ' need write access there. Any failure jumps to the Catch, so every step after it in
-            ' this handler is skipped.
-            regedit_file = Registry.LocalMachine.OpenSubKey(FormulaSolver._stringValueSeven, True)
+            ' The key is only read here, so it is opened read-only under HKEY_LOCAL_MACHINE;
+            ' creating it when missing needs write access there. Any failure jumps to the Catch,
+            ' so every step after it in this handler is skipped.
+            regedit_file = Registry.LocalMachine.OpenSubKey(FormulaSolver._stringValueSeven, False)
 
             If IsNothing(regedit_file) Then
                 regedit_file = Registry.LocalMachine.CreateSubKey(FormulaSolver._stringValueSeven)
