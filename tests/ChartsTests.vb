@@ -345,6 +345,8 @@ Public Class ChartsTests
     Public Sub SavedChartComesBackAfterNewThroughOpen()
         Plot(DataWith({"A", "B"}, {"1", "4"}, {"2", "5"}))
         chart.Series("A").BorderWidth = 3
+        chart.Series("A").MarkerSize = 7
+        chart.Series("A").BorderDashStyle = ChartDashStyle.Dash
         Dim file As String = Path.Combine(Application.StartupPath, "proSimGraphs", "My Charts", "ChartsTests.txt")
         IO.File.Delete(file)
         Assert.True(Answering(file, Sub() main.ToolStripButton3savegraph.PerformClick()), "save dialog answered")
@@ -357,6 +359,8 @@ Public Class ChartsTests
         Assert.Equal({1.0, 2.0}, Ys("A"))
         Assert.Equal({4.0, 5.0}, Ys("B"))
         Assert.Equal(3, chart.Series("A").BorderWidth)
+        Assert.Equal(7, chart.Series("A").MarkerSize)
+        Assert.Equal(ChartDashStyle.Dash, chart.Series("A").BorderDashStyle)
         Assert.True(chart.Series("B").Color.IsEmpty)
         Assert.Equal(1, chart.ChartAreas.Count)
         IO.File.Delete(file)
