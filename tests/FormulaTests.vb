@@ -67,6 +67,17 @@ Public Class FormulaTests
     End Sub
 
     <Fact>
+    Public Sub ChangingPageResetsEveryFormulaBox()
+        OpenEquations()
+        Pick(32, 11)
+        TypeIn("10", "0.001", "20", "120")
+        ' The equations page's tree starts with ResetMainForm, which puts 1 to 10 in the boxes.
+        main.tabmain.SelectedTab = main.Tabunits
+        main.tabmain.SelectedTab = main.Tabequations
+        Assert.Equal({"1", "2", "3", "4"}, Boxes().Take(4).Select(Function(b) b.Text).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub FirstFormulaShowsItsBoxesAndSolvesWithSteps()
         InFormat(Sub()
                      OpenEquations()
