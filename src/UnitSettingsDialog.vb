@@ -75,7 +75,7 @@ Friend NotInheritable Class UnitSettingsDialog
         Dim lcUnitset As String = String.Empty
         Try
             cmbunitset.SelectedIndex = CInt(FormulaSolver._captionText2)
-            lcregk = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(FormulaSolver._stringValueSeven, True)
+            lcregk = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(FormulaSolver._stringValueSeven, False)
             If IsNothing(lcregk) = False Then lcUnitset = CStr(lcregk.GetValue("Unitset", "2"))
             ' Only the notation flag is read back: a stored format containing "e", such as one
             ' ending in "[e-5]", ticks the box, and the default "2" leaves it clear.
