@@ -162,7 +162,7 @@ Partial Module FormulaSolver
                 ElseIf SolveForSecond = True Then
                     Result = CStr(((f + (p * (n ^ 2)) / 2) / (n * Sin(o))))
                 ElseIf SolveForThird = True Then
-                    y = Sqrt((l * o) ^ 2 - 4 * (-p * -f / 2))
+                    y = Sqrt((l * Sin(o)) ^ 2 - 4 * (-p * -f / 2))
                     z = (-l * Sin(o) + y) / (2 * (-p / 2))
                     ac = (-l * Sin(o) - y) / (2 * (-p / 2))
                     ' Two roots go into Result as one string joined by a separator resource.

@@ -82,6 +82,13 @@ Public Class FormulaDispatchTests
     End Sub
 
     <Fact>
+    Public Sub PresetItemsSolveBackTheValuesOfTheirFirstRelation()
+        ' Item 46: SolveForUnknown 112 (f = l n Sin(o) - p n^2 / 2) for n: 6 = 5 n Sin(pi / 2) - 2 n^2 / 2
+        ' has the roots 2 and 3, both given.
+        Assert.Equal("2" & ResourceStrings.caq(634809011) & "3", Solve(14, 46, "6", "5", Nothing, "1.5707963267948966", "2"))
+    End Sub
+
+    <Fact>
     Public Sub GroupsWithoutALayoutShowTheBoxesTheirSolverReads()
         ' Group 25, item 5: SolveUnknown 5, the mean of two values: (4 + 10) / 2.
         Assert.Equal("7", Solve(25, 5, Nothing, "4", "10"))
