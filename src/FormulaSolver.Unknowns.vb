@@ -458,8 +458,8 @@ Partial Module FormulaSolver
                     ' Only the positive root is returned. A negative radicand gives NaN.
                     Result = CStr(Sqrt(f ^ 2 * n / l + p ^ 2))
                 ElseIf SolveForFifth = True Then
-                    ' Only the negative square root is returned.
-                    Result = CStr(-1 * Sqrt(f ^ 2 * n / l - o ^ 2))
+                    ' Only the positive root is returned. A negative radicand gives NaN.
+                    Result = CStr(Sqrt(-1 * (f ^ 2 * n / l - o ^ 2)))
                 End If
             Case 149
                 If SolveForFirst = True Then

@@ -86,6 +86,8 @@ Public Class FormulaDispatchTests
         ' Item 46: SolveForUnknown 112 (f = l n Sin(o) - p n^2 / 2) for n: 6 = 5 n Sin(pi / 2) - 2 n^2 / 2
         ' has the roots 2 and 3, both given.
         Assert.Equal("2" & ResourceStrings.caq(634809011) & "3", Solve(14, 46, "6", "5", Nothing, "1.5707963267948966", "2"))
+        ' Item 34: SolveForUnknown 148 (f = (l / n (o^2 - p^2))^0.5) for p: 4 = (1 / 1 (5^2 - p^2))^0.5 at p = 3.
+        Assert.Equal("3", Solve(14, 34, "4", "1", "1", "5", Nothing))
     End Sub
 
     <Fact>
