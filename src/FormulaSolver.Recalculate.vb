@@ -756,7 +756,7 @@ Partial Module FormulaSolver
                     Result = CStr(Pow(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.5) / Pow(v.EquationInput4.Text, 0.75) / v.EquationInput10.Text, 4.0 / 3.0))
 
                 ElseIf SolveForFifth Then
-                    Result = CStr(Pow(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.5) / Pow(v.EquationInput3.Text, 0.75) * v.EquationInput10.Text, 4.0) / 3.0)
+                    Result = CStr(Pow(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.5) / Pow(v.EquationInput3.Text, 0.75) / v.EquationInput10.Text, 4.0 / 3.0))
 
                 End If
 
