@@ -147,6 +147,11 @@ err_:
             Dim g As Double, f As Double
             Dim F_col As Double, E_col As Double
             Dim n_comp As Integer, Row As Integer
+            Dim total As Double
+            ' Each share is of the final total of the ratios, so that total is summed first.
+            For Row = 1 To MainForm.DefInstance.compn.Text
+                total += .Item(2, Row).Value / .Item(1, Row).Value
+            Next Row
             ' Totals go to row compn + 3, while the Recalculate routines use row compn + 2.
             For Row = 1 To MainForm.DefInstance.compn.Text
                 CurrentAmount = .Item(2, Row).Value
@@ -163,13 +168,12 @@ err_:
                 n_comp = CInt(MainForm.DefInstance.compn.Text) + 3
                 SumBase += CurrentBase
                 .Item(1, n_comp).Value = CStr(SumBase)
-                ' Divides by the running SumRatio, not the final total, so each row is measured
-                ' against the rows up to and including it. Example: amounts 2 and 3 over bases 1
-                ' and 3 give ratios 2 and 1; row 1 gets 2/2*100 = 100 and row 2 gets 3/3*100 =
-                ' 100.
-                f = CurrentAmount / SumRatio * 100
+                ' Each row's ratio over the total of all the ratios. Example: amounts 2 and 3 over
+                ' bases 1 and 3 give ratios 2 and 1; row 1 gets 2/3*100 = 66.7 and row 2 gets
+                ' 1/3*100 = 33.3.
+                f = CurrentAmount / CurrentBase / total * 100
                 .Item(4, Row).Value = f
-                g = CurrentAmount / SumRatio
+                g = CurrentAmount / CurrentBase / total
                 .Item(5, Row).Value = g
                 n_comp = CInt(MainForm.DefInstance.compn.Text) + 3
                 F_col += f

@@ -109,6 +109,20 @@ Public Class PanelsTests
     End Sub
 
     <Fact>
+    Public Sub MixtureOfMassesOverMolarMassesGivesMolePercent()
+        Click(main.mol_clear)
+        main.compn.Text = "2"
+        main.massmol.Checked = True
+        ' Molar masses 2 and 3 in the first column, masses 30 and 30 in the second: moles 15 and 10.
+        main.comp_name.Text = "A" : main._data_1_1.Text = "2" : main._data_1_2.Text = "30" : Click(main.mol_okay)
+        main.comp_name.Text = "B" : main._data_1_1.Text = "3" : main._data_1_2.Text = "30" : Click(main.mol_okay)
+        Click(main.Command4)
+        Assert.Equal(60.0, CDbl(main.cis.Item(4, 1).Value), 6)
+        Assert.Equal(40.0, CDbl(main.cis.Item(4, 2).Value), 6)
+        Assert.Equal(100.0, CDbl(main.cis.Item(4, 5).Value), 6)
+    End Sub
+
+    <Fact>
     Public Sub MixtureComponentWithoutANameIsNotAdded()
         Click(main.mol_clear)
         main.compn.Text = "2"
