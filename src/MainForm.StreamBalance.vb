@@ -235,29 +235,29 @@ prob:
                 SimulationSettings.SettingLd = 100 / _stream_info_4.Text
                 SimulationSettings.SettingLk = (SimulationSettings.SettingLb + SimulationSettings.SettingLc) * SimulationSettings.SettingLd
                 SimulationSettings.exit_m_sub8()
-            Case Is = "mx"
+            Case Is = "m_dotP"
                 SimulationSettings.SettingLg = System.Math.Abs(_stream_info_4.Text - _stream_info_0.Text)
                 ' SettingLg must be computed first, because the numerator uses it.
                 SimulationSettings.SettingLf = (_stream_info_4.Text * _stream_info_5.Text - _stream_info_3.Text * SimulationSettings.SettingLg) / _stream_info_0.Text
                 SimulationSettings.exit_y_sub11()
-            Case Is = "my"
+            Case Is = "m_dotx"
                 ' These keys stop before StreamBalanceSolved is set, so no result is marked.
                 MsgBox("Not applicable")
                 Exit Sub
-            Case Is = "mxy"
+            Case Is = "m_doty"
                 SimulationSettings.SettingLj = CDbl(_stream_info_0.Text) + CDbl(_stream_info_2.Text)
                 ' CDbl on both fields gives their numeric sum. That sum then weights field 5 in
                 ' the balance.
                 SimulationSettings.SettingLf = System.Math.Abs((SimulationSettings.SettingLj * _stream_info_5.Text - _stream_info_3.Text * _stream_info_2.Text) / _stream_info_0.Text)
                 SimulationSettings.exit_h_sub12()
-            Case Is = "m"
+            Case Is = "m_doth"
                 MsgBox("Not applicable")
                 Exit Sub
-            Case Is = "mxh"
+            Case Is = "xy"
                 SimulationSettings.SettingLj = CDbl(_stream_info_0.Text) + CDbl(_stream_info_2.Text)
                 SimulationSettings.SettingLh = System.Math.Abs((SimulationSettings.SettingLj * _stream_info_5.Text - _stream_info_0.Text * _stream_info_1.Text) / _stream_info_2.Text)
                 SimulationSettings.exit_y_sub13()
-            Case Is = " m"
+            Case Is = "xh"
                 MsgBox("Not applicable")
                 Exit Sub
             Case Else

@@ -115,15 +115,15 @@ Module SimulationSettings
     End Sub
 
     Public Sub exit_y_sub11()
-        ShowSolvedStreams(SettingLg, SettingLf)
+        ShowSolvedStreams(SettingLf, SettingLg)
     End Sub
 
     Public Sub exit_h_sub12()
-        ShowSolvedStreams(SettingLj, SettingLf)
+        ShowSolvedStreams(SettingLf, SettingLj)
     End Sub
 
     Public Sub exit_y_sub13()
-        ShowSolvedStreams(SettingLj, SettingLh)
+        ShowSolvedStreams(SettingLh, SettingLj)
     End Sub
 
 End Module

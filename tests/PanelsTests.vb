@@ -81,6 +81,26 @@ Public Class PanelsTests
         Assert.True(SimulationSettings.StreamBalanceSolved)
     End Sub
 
+    <Theory>
+    <InlineData(1, 2, "50", "120", "")>
+    <InlineData(1, 4, "50", "200", "")>
+    <InlineData(3, 4, "40", "200", "")>
+    <InlineData(1, 3, "?", "?", "Not applicable")>
+    Public Sub StreamBalanceFillsTwoQuestionMarks(ByVal first As Integer, ByVal second As Integer, ByVal expectedFirst As String, ByVal expectedSecond As String, ByVal message As String)
+        ' 80 at 50 and 120 at 40 give 200 at 44; two unknown shares (fields 1 and 3) cannot be solved.
+        Dim fields() As TextBox = {main._stream_info_0, main._stream_info_1, main._stream_info_2, main._stream_info_3, main._stream_info_4, main._stream_info_5}
+        Dim values() As String = {"80", "50", "120", "40", "200", "44"}
+        For i As Integer = 0 To 5
+            fields(i).Text = values(i)
+        Next
+        fields(first).Text = "?"
+        fields(second).Text = "?"
+        Dim shown As String = String.Join("|", ModalDialogs.Closing(Sub() Click(main.dresults)).Select(AddressOf ModalDialogs.Message))
+        Assert.Equal(message, shown)
+        Assert.Equal(expectedFirst, fields(first).Text)
+        Assert.Equal(expectedSecond, fields(second).Text)
+    End Sub
+
     Private Sub AddComponent(ByVal name As String, ByVal molar As String, ByVal mass As String)
         main.comp_name.Text = name
         main._data_1_2.Text = molar
