@@ -62,6 +62,15 @@ Public Class PanelsTests
         Assert.Equal(Format(-8.36, FormulaSolver.NumberFormat), main.StreamGrid.Item(1, 9).Value)
     End Sub
 
+    ''' <summary>Types the six values into the stream balance fields and returns the fields.</summary>
+    Private Function StreamFields(ByVal ParamArray values() As String) As TextBox()
+        Dim fields() As TextBox = {main._stream_info_0, main._stream_info_1, main._stream_info_2, main._stream_info_3, main._stream_info_4, main._stream_info_5}
+        For i As Integer = 0 To 5
+            fields(i).Text = values(i)
+        Next
+        Return fields
+    End Function
+
     <Theory>
     <InlineData(0, 120.0)>
     <InlineData(1, 75.0)>
@@ -70,11 +79,7 @@ Public Class PanelsTests
     <InlineData(4, 180.0)>
     <InlineData(5, 40.0)>
     Public Sub StreamBalanceFillsTheQuestionMark(ByVal position As Integer, ByVal expected As Double)
-        Dim fields() As TextBox = {main._stream_info_0, main._stream_info_1, main._stream_info_2, main._stream_info_3, main._stream_info_4, main._stream_info_5}
-        Dim values() As String = {"80", "50", "100", "40", "200", "50"}
-        For i As Integer = 0 To 5
-            fields(i).Text = values(i)
-        Next
+        Dim fields() As TextBox = StreamFields("80", "50", "100", "40", "200", "50")
         fields(position).Text = "?"
         Click(main.dresults)
         Assert.Equal(expected, CDbl(fields(position).Text), 6)
@@ -88,11 +93,7 @@ Public Class PanelsTests
     <InlineData(1, 3, "?", "?", "Not applicable")>
     Public Sub StreamBalanceFillsTwoQuestionMarks(ByVal first As Integer, ByVal second As Integer, ByVal expectedFirst As String, ByVal expectedSecond As String, ByVal message As String)
         ' 80 at 50 and 120 at 40 give 200 at 44; two unknown shares (fields 1 and 3) cannot be solved.
-        Dim fields() As TextBox = {main._stream_info_0, main._stream_info_1, main._stream_info_2, main._stream_info_3, main._stream_info_4, main._stream_info_5}
-        Dim values() As String = {"80", "50", "120", "40", "200", "44"}
-        For i As Integer = 0 To 5
-            fields(i).Text = values(i)
-        Next
+        Dim fields() As TextBox = StreamFields("80", "50", "120", "40", "200", "44")
         fields(first).Text = "?"
         fields(second).Text = "?"
         Dim shown As String = String.Join("|", ModalDialogs.Closing(Sub() Click(main.dresults)).Select(AddressOf ModalDialogs.Message))
