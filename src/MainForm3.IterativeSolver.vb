@@ -36,23 +36,22 @@ Partial Friend NotInheritable Class MainForm3
         ' branch, and nothing is solved.
         Select Case GetInputBox61().Text
             Case 2
-                ' This is the determinant of the two-by-two system, a0*a11 - a10*a1. CShort rounds
-                ' it to a whole number in the Short range, so the zero test and both quotients
-                ' below use the rounded value. A product outside that range raises an overflow
-                ' error. Example: 2*x1 + x2 = 5 and x1 + 3*x2 = 10 give 2*3 - 1*1 = 5.
-                _resultRows = CShort(CDbl(GetFirstTextBoxes()(0).Text) * CDbl(GetFirstTextBoxes()(11).Text) - CDbl(GetFirstTextBoxes()(10).Text) * CDbl(GetFirstTextBoxes()(1).Text))
+                ' This is the determinant of the two-by-two system, a0*a11 - a10*a1, kept
+                ' unrounded for the zero test and both quotients below. Example: 2*x1 + x2 = 5
+                ' and x1 + 3*x2 = 10 give 2*3 - 1*1 = 5.
+                _resultRows = CDbl(GetFirstTextBoxes()(0).Text) * CDbl(GetFirstTextBoxes()(11).Text) - CDbl(GetFirstTextBoxes()(10).Text) * CDbl(GetFirstTextBoxes()(1).Text)
                 ' A zero determinant means there is no unique solution. The message is shown, and
                 ' the sub returns before any label changes, without passing through ErrorExit.
                 If _resultRows = 0 Then
                     MsgBox(ResourceStrings.GetString(634722641), MsgBoxStyle.Exclamation, ResourceStrings.GetString(634722656))
                     Exit Sub
                 End If
-                ' This is the numerator for x1, b0*a11 - b1*a10, also rounded by CShort. In the
-                ' example it is 5*3 - 10*1 = 5, so x1 = 5/5 = 1.
-                _colsD = CShort(CDbl(GetSecondTextBoxes()(0).Text) * CDbl(GetFirstTextBoxes()(11).Text) - CDbl(GetSecondTextBoxes()(1).Text) * CDbl(GetFirstTextBoxes()(10).Text))
+                ' This is the numerator for x1, b0*a11 - b1*a10. In the example
+                ' it is 5*3 - 10*1 = 5, so x1 = 5/5 = 1.
+                _colsD = CDbl(GetSecondTextBoxes()(0).Text) * CDbl(GetFirstTextBoxes()(11).Text) - CDbl(GetSecondTextBoxes()(1).Text) * CDbl(GetFirstTextBoxes()(10).Text)
                 ' This is the numerator for x2, a0*b1 - a1*b0. In the example it is 2*10 - 1*5 =
                 ' 15, so x2 = 15/5 = 3.
-                _resultCols = CShort(CDbl(GetSecondTextBoxes()(1).Text) * CDbl(GetFirstTextBoxes()(0).Text) - CDbl(GetSecondTextBoxes()(0).Text) * CDbl(GetFirstTextBoxes()(1).Text))
+                _resultCols = CDbl(GetSecondTextBoxes()(1).Text) * CDbl(GetFirstTextBoxes()(0).Text) - CDbl(GetSecondTextBoxes()(0).Text) * CDbl(GetFirstTextBoxes()(1).Text)
                 ' Only slot 0 of the first two groups is written, because the exact solution has
                 ' no sweep history. The format string comes from ResourceStrings.
                 GetLabelGroup01()(0).Text = Format(_colsD / _resultRows, ResourceStrings.GetString(634722618))

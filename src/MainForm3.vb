@@ -417,15 +417,16 @@ Partial Friend NotInheritable Class MainForm3
 	Private Shared _initialized As Boolean
 #End Region 
     ''' <summary>
-    ''' Every field on this line is a Short, range -32768 to 32767, and each starts at 0. Under
-    ''' default integer overflow checking, a sum or product stored here that leaves that range
-    ''' throws OverflowException instead of wrapping. For example, 200 * 200 = 40000 fails.
+    ''' Every field on this line but _colsD (a Double) is a Short, range -32768 to 32767, and each
+    ''' starts at 0. Under default integer overflow checking, a sum or product stored here that
+    ''' leaves that range throws OverflowException instead of wrapping. For example, 200 * 200 =
+    ''' 40000 fails.
     ''' </summary>
-    Private _colStep As Short, _blockOffset As Short, _blockOffset2 As Short, _colsB As Short, _filledCount As Short, _colsC As Short, _rowIndex As Short, _colsD As Short
+    Private _colStep As Short, _blockOffset As Short, _blockOffset2 As Short, _colsB As Short, _filledCount As Short, _colsC As Short, _rowIndex As Short, _colsD As Double
 	''' <summary>
-	''' Both fields are Short. In VB.NET one As clause gives its type to every name listed before
+	''' Both fields are Double. In VB.NET one As clause gives its type to every name listed before
 	''' it, so _resultRows is not a Variant here as it would have been in VB6. Both hold 0 until
 	''' assigned.
 	''' </summary>
-	Private _resultRows, _resultCols As Short
+	Private _resultRows, _resultCols As Double
 End Class

@@ -108,14 +108,14 @@ Public Class MatrixTests
 
     <Fact>
     Public Sub SolvesATwoByTwoSystemExactly()
-        ' 2 x1 + x2 = 5, x1 + 3 x2 = 10.
-        Enter({{2, 1}, {1, 3}})
-        tool.GetSecondTextBoxes()(0).Text = "5"
-        tool.GetSecondTextBoxes()(1).Text = "10"
+        ' 0.5 x1 + 0.5 x2 = 1.5, 0.5 x1 - 0.5 x2 = -0.5: the determinant -0.5 is not rounded away.
+        Enter({{0.5, 0.5}, {0.5, -0.5}})
+        tool.GetSecondTextBoxes()(0).Text = "1.5"
+        tool.GetSecondTextBoxes()(1).Text = "-0.5"
         Assert.Equal(0, Press(tool._executeButton))
-        Dim det As Short = CShort(Field("_resultRows"))
-        Assert.Equal(1.0, CShort(Field("_colsD")) / det)
-        Assert.Equal(3.0, CShort(Field("_resultCols")) / det)
+        Dim det As Double = CDbl(Field("_resultRows"))
+        Assert.Equal(1.0, CDbl(Field("_colsD")) / det)
+        Assert.Equal(2.0, CDbl(Field("_resultCols")) / det)
         Assert.Equal(Format(1.0, ResourceStrings.GetString(634722618)), tool.GetLabelGroup01()(0).Text)
     End Sub
 
