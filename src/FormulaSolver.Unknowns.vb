@@ -345,9 +345,9 @@ Partial Module FormulaSolver
                 ElseIf SolveForSecond = True Then
                     Result = CStr(1 + (1 / (f * (1 / n + (1 / o)))))
                 ElseIf SolveForThird = True Then
-                    Result = CStr(1 / ((1 / (f * (l - 1))) - o))
+                    Result = CStr(1 / ((1 / (f * (l - 1))) - (1 / o)))
                 ElseIf SolveForFourth = True Then
-                    Result = CStr(1 / ((1 / (f * (l - 1))) - n))
+                    Result = CStr(1 / ((1 / (f * (l - 1))) - (1 / n)))
                 End If
             Case 134
                 ComputeSecondResult(f, l, n, 1, 1, 1)

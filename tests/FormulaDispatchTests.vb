@@ -88,6 +88,9 @@ Public Class FormulaDispatchTests
         Assert.Equal("2" & ResourceStrings.caq(634809011) & "3", Solve(14, 46, "6", "5", Nothing, "1.5707963267948966", "2"))
         ' Item 34: SolveForUnknown 148 (f = (l / n (o^2 - p^2))^0.5) for p: 4 = (1 / 1 (5^2 - p^2))^0.5 at p = 3.
         Assert.Equal("3", Solve(14, 34, "4", "1", "1", "5", Nothing))
+        ' Item 19: SolveForUnknown 133 (1 / f = (l - 1) (1 / n + 1 / o)) for n and o: 1 / 2.4 = 0.5 (1 / 2 + 1 / 3).
+        Assert.Equal("2", Solve(14, 19, "2.4", "1.5", Nothing, "3"))
+        Assert.Equal("3", Solve(14, 19, "2.4", "1.5", "2", Nothing))
     End Sub
 
     <Fact>
