@@ -49,9 +49,9 @@ Partial Module FormulaSolver
                 If SolveForFirst = True Then
                     Result = CStr(l * n)
                 ElseIf SolveForSecond = True Then
-                    Result = CStr(f * n)
+                    Result = CStr(f / n)
                 ElseIf SolveForThird = True Then
-                    Result = CStr(l / f)
+                    Result = CStr(f / l)
                 End If
             Case 287
                 If SolveForFirst = True Then

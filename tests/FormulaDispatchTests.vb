@@ -91,6 +91,9 @@ Public Class FormulaDispatchTests
         ' Item 19: SolveForUnknown 133 (1 / f = (l - 1) (1 / n + 1 / o)) for n and o: 1 / 2.4 = 0.5 (1 / 2 + 1 / 3).
         Assert.Equal("2", Solve(14, 19, "2.4", "1.5", Nothing, "3"))
         Assert.Equal("3", Solve(14, 19, "2.4", "1.5", "2", Nothing))
+        ' Item 56: SolveForUnknown 276 (f = l n) for l and n: 6 = 2 * 3.
+        Assert.Equal("2", Solve(14, 56, "6", Nothing, "3"))
+        Assert.Equal("3", Solve(14, 56, "6", "2", Nothing))
     End Sub
 
     <Fact>
