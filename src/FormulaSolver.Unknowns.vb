@@ -103,7 +103,7 @@ Partial Module FormulaSolver
                     ' 0.5236 (π/6). y = ±1 divides by zero and gives ±π/2, and |y| > 1 gives NaN.
                     Result = CStr(Atan(y / Sqrt(-y * y + 1)))
                 ElseIf SolveForFourth = True Then
-                    Result = CStr(2 * Sin(n * l) / f)
+                    Result = CStr(2 * l * Sin(n) / f)
                 End If
             Case 108
                 If SolveForFirst = True Then
@@ -114,7 +114,7 @@ Partial Module FormulaSolver
                     y = f * o / l
                     Result = CStr(Atan(y / Sqrt(-y * y + 1)))
                 ElseIf SolveForFourth = True Then
-                    Result = CStr(Sin(n * l) / f)
+                    Result = CStr(l * Sin(n) / f)
                 End If
             Case 109
                 If SolveForFirst = True Then

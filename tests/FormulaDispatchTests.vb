@@ -94,6 +94,9 @@ Public Class FormulaDispatchTests
         ' Item 56: SolveForUnknown 276 (f = l n) for l and n: 6 = 2 * 3.
         Assert.Equal("2", Solve(14, 56, "6", Nothing, "3"))
         Assert.Equal("3", Solve(14, 56, "6", "2", Nothing))
+        ' Items 51 and 50: SolveForUnknown 107 (f = 2 l Sin(n) / o) and 108 (f = l Sin(n) / o) for o at n = pi / 6.
+        Assert.Equal("2", Solve(14, 51, "3", "6", "0.5235987755982988", Nothing))
+        Assert.Equal("1.5", Solve(14, 50, "2", "6", "0.5235987755982988", Nothing))
     End Sub
 
     <Fact>
