@@ -791,7 +791,7 @@ Partial Module FormulaSolver
                     Result = CStr(Pow(v.EquationInput10.Text * Pow(v.EquationInput3.Text, 0.75) / v.EquationInput1.Text, 2))
 
                 ElseIf SolveForFourth Then
-                    Result = CStr(Pow(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.5) / v.EquationInput10.Text, 1) / 0.75)
+                    Result = CStr(Pow(v.EquationInput1.Text * Pow(v.EquationInput2.Text, 0.5) / v.EquationInput10.Text, 4.0 / 3.0))
 
                 End If
 
