@@ -737,7 +737,7 @@ Partial Module FormulaSolver
                     Result = CStr(-v.EquationInput10.Text - -v.EquationInput1.Text - -v.EquationInput2.Text - -v.EquationInput4.Text)
 
                 ElseIf SolveForFifth Then
-                    Result = CStr(-v.EquationInput10.Text - -v.EquationInput1.Text - -v.EquationInput2.Text - -v.EquationInput4.Text)
+                    Result = CStr(v.EquationInput10.Text - v.EquationInput1.Text - v.EquationInput2.Text - -v.EquationInput3.Text)
 
                 End If
 
