@@ -230,9 +230,23 @@ L0:
                             Exit Sub
                         End If
                     ElseIf SolveForThird = True Then
-                        Result = FirstTerm / (1 + Depth * InputZ)
+                        If (FirstTerm > 0 And Depth > 0 And SideB > 0) Then
+                            ratio = Math.Sin(FirstTerm) * SideB / Depth
+                            Result = Math.Atan(ratio / Math.Sqrt(-ratio * ratio + 1))
+                        ElseIf (InnerDimension > 0 And FifthTerm > 0 And SideB > 0) Then
+                            ratio = Math.Sin(InnerDimension) * SideB / FifthTerm
+                            Result = Math.Atan(ratio / Math.Sqrt(-ratio * ratio + 1))
+                        Else
+                            message = ResourceStrings.caq(634889599)
+                        End If
                     ElseIf SolveForFourth = True Then
-                        Result = (FirstTerm / InnerDimension - 1) / InputZ
+                        If (FirstTerm > 0 And InnerDimension > 0 And FifthTerm > 0) Then
+                            Result = FifthTerm * Math.Sin(FirstTerm) / Math.Sin(InnerDimension)
+                        ElseIf (FirstTerm > 0 And InputZ > 0 And SideB > 0) Then
+                            Result = SideB * Math.Sin(FirstTerm) / Math.Sin(InputZ)
+                        Else
+                            message = ResourceStrings.caq(634889599)
+                        End If
                     End If
                 Case 2
                     Result = 0.5 * FirstTerm * InnerDimension
