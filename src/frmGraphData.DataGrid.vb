@@ -313,40 +313,52 @@ Partial Public Class frmGraphData
         mychart = MainForm.DefInstance.GraphChart
         ' Any result other than Cancel applies the color. The dialog belongs to MainForm and is
         ' shared, so it opens with the last color chosen.
-        If MainForm.DefInstance.SetColorDialog.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
-            LinkLabel1.BackColor = MainForm.DefInstance.SetColorDialog.Color
-            ' The preview label and the series are both updated, so the tab and the chart stay in
-            ' step.
-            mychart.Series(SeriesComboBox.Text).Color = MainForm.DefInstance.SetColorDialog.Color
-        End If
+        Try
+            If Not (SeriesComboBox.Text = String.Empty) Then
+                If MainForm.DefInstance.SetColorDialog.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
+                    LinkLabel1.BackColor = MainForm.DefInstance.SetColorDialog.Color
+                    ' The preview label and the series are both updated, so the tab and the chart stay in
+                    ' step.
+                    mychart.Series(SeriesComboBox.Text).Color = MainForm.DefInstance.SetColorDialog.Color
+                End If
+            End If
+        Catch ex As Exception
+            MediaPlayerUtils.debughandlerr(ex.Message, "OnSeriesColorLinkClicked")
+        End Try
     End Sub
 
     Private Sub ApplyMarkerStyle(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBox2.SelectedIndexChanged
         Dim studentmechart As New Chart
         studentmechart = MainForm.DefInstance.GraphChart
         ' Text matching none of the cases leaves the marker style unchanged.
-        Select Case ComboBox2.Text.ToString()
-            Case ResourceStrings.caq(634697283)
-                studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Circle
-            Case ResourceStrings.caq(634697278)
-                studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Cross
-            Case ResourceStrings.caq(634697258)
-                studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Diamond
-            Case ResourceStrings.caq(634697252)
-                studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.None
-            Case ResourceStrings.caq(634697233)
-                studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Square
-            Case ResourceStrings.caq(634697228)
-                studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Star10
-            Case ResourceStrings.caq(634697471)
-                studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Star4
-            Case ResourceStrings.caq(634697451)
-                studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Star5
-            Case ResourceStrings.caq(634697447)
-                studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Star6
-            Case ResourceStrings.caq(634697427)
-                studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Triangle
-        End Select
+        Try
+            If Not (SeriesComboBox.Text = String.Empty) Then
+                Select Case ComboBox2.Text.ToString()
+                    Case ResourceStrings.caq(634697283)
+                        studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Circle
+                    Case ResourceStrings.caq(634697278)
+                        studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Cross
+                    Case ResourceStrings.caq(634697258)
+                        studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Diamond
+                    Case ResourceStrings.caq(634697252)
+                        studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.None
+                    Case ResourceStrings.caq(634697233)
+                        studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Square
+                    Case ResourceStrings.caq(634697228)
+                        studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Star10
+                    Case ResourceStrings.caq(634697471)
+                        studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Star4
+                    Case ResourceStrings.caq(634697451)
+                        studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Star5
+                    Case ResourceStrings.caq(634697447)
+                        studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Star6
+                    Case ResourceStrings.caq(634697427)
+                        studentmechart.Series(SeriesComboBox.Text).MarkerStyle = MarkerStyle.Triangle
+                End Select
+            End If
+        Catch ex As Exception
+            MediaPlayerUtils.debughandlerr(ex.Message, "ApplyMarkerStyle")
+        End Try
     End Sub
 
     Private Sub OnSeriesFontLinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
@@ -354,10 +366,16 @@ Partial Public Class frmGraphData
         mychart = MainForm.DefInstance.GraphChart
         ' Same pattern as the color link. Any result other than Cancel applies the font to both
         ' the label and the series.
-        If MainForm.DefInstance.FontPicker.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
-            LinkLabel3.Font = MainForm.DefInstance.FontPicker.Font
-            mychart.Series(SeriesComboBox.Text).Font = MainForm.DefInstance.FontPicker.Font
-        End If
+        Try
+            If Not (SeriesComboBox.Text = String.Empty) Then
+                If MainForm.DefInstance.FontPicker.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
+                    LinkLabel3.Font = MainForm.DefInstance.FontPicker.Font
+                    mychart.Series(SeriesComboBox.Text).Font = MainForm.DefInstance.FontPicker.Font
+                End If
+            End If
+        Catch ex As Exception
+            MediaPlayerUtils.debughandlerr(ex.Message, "OnSeriesFontLinkClicked")
+        End Try
     End Sub
 
 #End Region

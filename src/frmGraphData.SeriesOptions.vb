@@ -10,25 +10,43 @@ Partial Public Class frmGraphData
         ch = MainForm.DefInstance.GraphChart
         ' Cancel leaves both the label colour and the series unchanged. The series changed is the
         ' one named in SeriesComboBox.
-        If MainForm.DefInstance.SetColorDialog.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
-            LinkLabel2.BackColor = MainForm.DefInstance.SetColorDialog.Color
-            ch.Series.Item(SeriesComboBox.Text).MarkerBorderColor = MainForm.DefInstance.SetColorDialog.Color
-        End If
+        Try
+            If Not (SeriesComboBox.Text = String.Empty) Then
+                If MainForm.DefInstance.SetColorDialog.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
+                    LinkLabel2.BackColor = MainForm.DefInstance.SetColorDialog.Color
+                    ch.Series.Item(SeriesComboBox.Text).MarkerBorderColor = MainForm.DefInstance.SetColorDialog.Color
+                End If
+            End If
+        Catch ex As Exception
+            MediaPlayerUtils.debughandlerr(ex.Message, "ChooseMarkerBorderColor")
+        End Try
     End Sub
 
     Private Sub ChooseMarkerColor(ByVal c As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
         Dim ch As New Chart
         ch = MainForm.DefInstance.GraphChart
-        If MainForm.DefInstance.SetColorDialog.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
-            LinkLabel4.BackColor = MainForm.DefInstance.SetColorDialog.Color
-            ch.Series.Item(SeriesComboBox.Text).MarkerColor = MainForm.DefInstance.SetColorDialog.Color
-        End If
+        Try
+            If Not (SeriesComboBox.Text = String.Empty) Then
+                If MainForm.DefInstance.SetColorDialog.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
+                    LinkLabel4.BackColor = MainForm.DefInstance.SetColorDialog.Color
+                    ch.Series.Item(SeriesComboBox.Text).MarkerColor = MainForm.DefInstance.SetColorDialog.Color
+                End If
+            End If
+        Catch ex As Exception
+            MediaPlayerUtils.debughandlerr(ex.Message, "ChooseMarkerColor")
+        End Try
     End Sub
 
     Private Sub SetMarkerSize(ByVal c As Object, ByVal e As EventArgs) Handles SeriesMarkerSizeBox.ValueChanged
         Dim ch As New Chart
         ch = MainForm.DefInstance.GraphChart
-        ch.Series.Item(SeriesComboBox.Text).MarkerSize = CInt(SeriesMarkerSizeBox.Value)
+        Try
+            If Not (SeriesComboBox.Text = String.Empty) Then
+                ch.Series.Item(SeriesComboBox.Text).MarkerSize = CInt(SeriesMarkerSizeBox.Value)
+            End If
+        Catch ex As Exception
+            MediaPlayerUtils.debughandlerr(ex.Message, "SetMarkerSize")
+        End Try
     End Sub
 
     Private Sub SetMarkerStep(ByVal c As Object, ByVal e As EventArgs) Handles NumericUpDown1.ValueChanged

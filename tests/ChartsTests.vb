@@ -225,6 +225,33 @@ Public Class ChartsTests
         Assert.Equal(3, chart.Series("A").BorderWidth)
     End Sub
 
+    ''' <summary>
+    ''' With no series chosen, the marker size and the colour and font links change nothing (no
+    ''' dialog opens); a name no series has ends in a message.
+    ''' </summary>
+    <Fact>
+    Public Sub SeriesTabWithNoSeriesChosenChangesNothing()
+        Dim data As frmGraphData = DataWith({"A"}, {"1"}, {"2"})
+        Plot(data)
+        data.GraphEditTabControl.SelectedTab = data.TabPagegraphsettings
+        data.SeriesComboBox.Text = ""
+        ' A colour or font dialog that comes up is answered with its OK button.
+        Dim shown As New List(Of Form)
+        ModalDialogs.Handling(Sub()
+                                  data.SeriesMarkerSizeBox.Value = 9
+                                  For Each link As LinkLabel In {data.LinkLabel1, data.LinkLabel2, data.LinkLabel3, data.LinkLabel4}
+                                      Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
+                                  Next
+                              End Sub, Sub(f)
+                                           shown.Add(f)
+                                           AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                       End Sub)
+        Assert.Empty(shown)
+        Assert.Equal(5, chart.Series("A").MarkerSize)
+        data.SeriesComboBox.Text = "Z"
+        Assert.Single(Run(Sub() data.SeriesMarkerSizeBox.Value = 4))
+    End Sub
+
     <Fact>
     Public Sub SeriesTabFlagsGiveOwnAreaAnd3DOnThePlot()
         Dim data As frmGraphData = DataWith({"A", "B"}, {"1", "4"})
