@@ -256,14 +256,16 @@ Module DrawingModule
                 GridDrawingModule.LabelRecords.Remove(key)
             Next
             ' The position in _activeShapeData is used as the position in LineRecords, so the two
-            ' lists must stay in the same order.
-            For index = 0 To _activeShapeData.Count - 1
+            ' lists must stay in the same order: a selected shape leaves both, and the walk runs
+            ' from the end so a removal moves no position still to come.
+            For index = _activeShapeData.Count - 1 To 0 Step -1
                 shapeFields = _activeShapeData(index).Split(GridDrawingModule.FieldSeparators, StringSplitOptions.RemoveEmptyEntries)
                 ' A shape counts as selected when fields 4 and 5 are not left of or above the box,
                 ' and fields 6 and 7 are not right of or below it.
                 If CDbl(shapeFields(4)) >= selX And CDbl(shapeFields(6)) <= selX + selWidth And CDbl(shapeFields(5)) >= selY And CDbl(shapeFields(7)) <= selY + selHeight Then
                     GridDrawingModule.LineRecords(index) = "" & shapeFields(2) & "" & shapeFields(3) & "" & shapeFields(4) & "" & shapeFields(5) & "" & shapeFields(6) & "" & shapeFields(7)
                     GridDrawingModule.LineRecords.Remove(GridDrawingModule.LineRecords(index))
+                    _activeShapeData.RemoveAt(index)
                 End If
             Next
             _pendingSelections.Clear()
