@@ -254,6 +254,7 @@ Module DrawingModule
             Next
             For Each key In removedLabels
                 GridDrawingModule.LabelRecords.Remove(key)
+                _pageControlNames.Remove(key)
             Next
             ' The position in _activeShapeData is used as the position in LineRecords, so the two
             ' lists must stay in the same order: a selected shape leaves both, and the walk runs

@@ -441,6 +441,30 @@ Public Class ProSimTests
         GridDrawingModule.LineRecords.Clear()
     End Sub
 
+    ''' <summary>
+    ''' A label inside a deleted selection leaves the canvas and the label list, so the next delete
+    ''' finds every label the list names.
+    ''' </summary>
+    <Fact>
+    Public Sub LabelDeletedWithASelectionLeavesTheLabelList()
+        ShowPage(main.tabchemdesigner)
+        DrawingModule._pendingSelections.Clear()
+        ModalDialogs.Closing(Sub()
+                                 main.toolStripButton2ChemNew.PerformClick()
+                                 main.AddTextToolStripMenuItem1.PerformClick()
+                                 main.AddTextToolStripMenuItem1.PerformClick()
+                             End Sub)
+        Dim kept As Label = main.tabchemdesigner.Controls.OfType(Of Label)().Last()
+        kept.Location = New Point(400, 50)
+        DrawingModule._pendingSelections.Add(Record(50, 150, 100, 100))
+        DrawingModule.DeleteSelectedItems()
+        Assert.Equal({kept.Name}, DrawingModule._pageControlNames.Cast(Of String)().ToArray())
+        DrawingModule._pendingSelections.Add(Record(350, 0, 100, 100))
+        DrawingModule.DeleteSelectedItems()
+        Assert.Empty(DrawingModule._pageControlNames)
+        Assert.False(main.tabchemdesigner.Controls.Contains(kept))
+    End Sub
+
     <Fact>
     Public Sub ClickedElementFillsItsPanel()
         ShowPage(main.tabperiodic)
