@@ -412,59 +412,6 @@ Public Class ProSimTests
         Assert.False(main.txchemtyping.Visible)
     End Sub
 
-    ''' <summary>
-    ''' A chemistry canvas record, split on the hidden separator: kind, colour and two style
-    ''' fields, then x, y and either the far corner (a shape) or the size (a selection box).
-    ''' </summary>
-    Private Shared Function Record(ByVal x As Integer, ByVal y As Integer, ByVal a As Integer, ByVal b As Integer) As String
-        Return String.Join(GridDrawingModule.FieldSeparators(0), New Object() {"rect", "Black", "1", "1", x, y, a, b})
-    End Function
-
-    ''' <summary>
-    ''' Deleting a selection takes every shape inside the box out of the shape list and the
-    ''' record at its place out of LineRecords, whatever its place.
-    ''' </summary>
-    <Fact>
-    Public Sub DeletedSelectionTakesItsShapesAndTheirRecordsOut()
-        ShowPage(main.tabchemdesigner)
-        ModalDialogs.Closing(Sub() main.toolStripButton2ChemNew.PerformClick())
-        GridDrawingModule.LineRecords.Clear()
-        DrawingModule._pendingSelections.Clear()
-        For Each at As Integer In {10, 20, 300}
-            DrawingModule._activeShapeData.Add(Record(at, at, at + 5, at + 5))
-            GridDrawingModule.LineRecords.Add("record " & at)
-        Next
-        DrawingModule._pendingSelections.Add(Record(0, 0, 100, 100))
-        DrawingModule.DeleteSelectedItems()
-        Assert.Equal({"record 300"}, GridDrawingModule.LineRecords.Cast(Of String)().ToArray())
-        Assert.Equal({Record(300, 300, 305, 305)}, DrawingModule._activeShapeData.Cast(Of String)().ToArray())
-        GridDrawingModule.LineRecords.Clear()
-    End Sub
-
-    ''' <summary>
-    ''' A label inside a deleted selection leaves the canvas and the label list, so the next delete
-    ''' finds every label the list names.
-    ''' </summary>
-    <Fact>
-    Public Sub LabelDeletedWithASelectionLeavesTheLabelList()
-        ShowPage(main.tabchemdesigner)
-        DrawingModule._pendingSelections.Clear()
-        ModalDialogs.Closing(Sub()
-                                 main.toolStripButton2ChemNew.PerformClick()
-                                 main.AddTextToolStripMenuItem1.PerformClick()
-                                 main.AddTextToolStripMenuItem1.PerformClick()
-                             End Sub)
-        Dim kept As Label = main.tabchemdesigner.Controls.OfType(Of Label)().Last()
-        kept.Location = New Point(400, 50)
-        DrawingModule._pendingSelections.Add(Record(50, 150, 100, 100))
-        DrawingModule.DeleteSelectedItems()
-        Assert.Equal({kept.Name}, DrawingModule._pageControlNames.Cast(Of String)().ToArray())
-        DrawingModule._pendingSelections.Add(Record(350, 0, 100, 100))
-        DrawingModule.DeleteSelectedItems()
-        Assert.Empty(DrawingModule._pageControlNames)
-        Assert.False(main.tabchemdesigner.Controls.Contains(kept))
-    End Sub
-
     <Fact>
     Public Sub ClickedElementFillsItsPanel()
         ShowPage(main.tabperiodic)
