@@ -171,8 +171,8 @@ StoreValue:
                     ' A sign in front of a power base or a function is not applied to the base or
                     ' placeholder. An extra slot holding -1 with operator "*" is stored first, or
                     ' with "/" or "^" if that was the preceding operator. negate is cleared before
-                    ' the jump back, so the second pass stores the unsigned base or placeholder
-                    ' with its own operator and does not loop again.
+                    ' the jump back, so the next pass stores the unsigned base or placeholder
+                    ' (after a number written before it, below) and does not come back here.
                     If negate And (token = "^" Or token = "S" Or token = "C" Or token = "T") Then
                         values(count) = -1
                         operators(count) = "*"
@@ -186,6 +186,15 @@ StoreValue:
                                     operators(count) = "^"
                             End Select
                         End If
+                        GoTo StoreValue
+                    End If
+                    ' A number written right before a function multiplies it, as a number before
+                    ' "(" does: the number is stored with "*", and the jump back stores the
+                    ' function's placeholder with its own operator, so 2S30 is 2*S30.
+                    If numberText <> String.Empty And (token = "S" Or token = "C" Or token = "T") Then
+                        values(count) = Val(numberText)
+                        operators(count) = "*"
+                        numberText = String.Empty
                         GoTo StoreValue
                     End If
                     ' The pending sign applies to the operand being stored, bracket value or

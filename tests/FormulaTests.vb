@@ -298,6 +298,16 @@ Public Class FormulaTests
         main.richcalcdisplay.Text = "-2^2"
         Click(main.calc_Operator_4)
         Assert.Equal("-4", main.richcalcdisplay.Text)
+        ' A number before a function multiplies it: after the hyp key (its set named as the
+        ' evaluator names it, the key's own text being hidden), 2cos(0) is 2 * cosh 0.
+        Click(main.Button22)
+        FormulaSolver.CurrentFunction = "hyp"
+        main.InverseLabel.Visible = False
+        main.richcalcdisplay.Text = "2cos(0)"
+        Click(main.calc_Operator_4)
+        Assert.Equal("2", main.richcalcdisplay.Text)
+        main.InverseLabel.Visible = True
+        Click(main.Button26)
     End Sub
 
     <Fact>
