@@ -392,7 +392,7 @@ Partial Module FormulaSolver
                         .AnswerPrs9Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .AnswerPrs10Label.Text = Format(_equationValueFifteen, NumberFormat)
 
-                        .AnswerPrs11Label.Text = Format(Result, NumberFormat)
+                        .AnswerPrs11Label.Text = Format(_equationValueSixteen, NumberFormat)
                         .AnswerPrs12Label.Text = Format(_equationValueFourteen, NumberFormat)
                         .AnswerPrs13Label.Text = Format(_equationValueFifteen, NumberFormat)
 

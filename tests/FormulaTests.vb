@@ -210,12 +210,12 @@ Public Class FormulaTests
                      Pick(32, 0)
                      TypeIn("1", "2", "3", "4", "5", "6", "7", "8", "9")
                      Calculate()
-                     ' Steps 5 to 7: 1 * 4 * (3 - 2), 1 * 4 * (8 - 3) and 5 * 6 * (8 - 3).
+                     ' Steps 5 to 7: 7 * 5 * 9 / 100, 1 * 4 * (8 - 3) and 5 * 6 * (8 - 3).
                      For Each row As Label In {main.SolutionRow5CopyLabel, main.SolutionRow6Label, main.lab_ans_71}
                          Assert.Same(main.panel_equations, row.Parent)
                          Assert.True(row.Visible)
                      Next
-                     Assert.Equal(ResourceStrings.caq(634730800) & " + 4", main.SolutionRow5CopyLabel.Text)
+                     Assert.Equal(ResourceStrings.caq(634730800) & " + 3.15", main.SolutionRow5CopyLabel.Text)
                      Assert.Equal(ResourceStrings.caq(634731000) & " + 20", main.SolutionRow6Label.Text)
                      Assert.Equal(ResourceStrings.caq(634730960) & " + 150", main.lab_ans_71.Text)
                  End Sub)
