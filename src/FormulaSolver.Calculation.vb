@@ -922,14 +922,14 @@ Partial Module FormulaSolver
                 If TypeOf source Is System.Windows.Forms.TreeView Then
                     _captionText = ResourceStrings.caq(634740432)
 
-                    ShowStage(6)
+                    ShowStage(5)
                     mainWindow.EquationLabel2.Text = ResourceStrings.caq(634740423)
                     mainWindow.EquationLabel1.Text = ResourceStrings.caq(634740391)
                     mainWindow.LabelEleven.Text = ResourceStrings.caq(634740358)
 
-                    mainWindow.LabelNine.Text = ResourceStrings.caq(634739018)
+                    mainWindow.LabelTen.Text = ResourceStrings.caq(634739018)
 
-                    mainWindow.LabelEight.Text = ResourceStrings.caq(634738974)
+                    mainWindow.LabelNine.Text = ResourceStrings.caq(634738974)
                     topicText = ResourceStrings.caq(634739184)
 
                 ElseIf TypeOf source Is System.Windows.Forms.Button Then

@@ -119,6 +119,14 @@ Public Class FormulaDispatchTests
     End Sub
 
     <Fact>
+    Public Sub CalculationItemCaptionsEachBoxItReads()
+        ' Group 34, item 1 (ShowCalculation by name): five boxes, the fourth with its own caption;
+        ' 2 pi * 2 * (10 - 5) / ln((1 + 1) / 1).
+        Assert.StartsWith(ResourceStrings.caq(634738765) & " + 90.647 |", Solve(34, 1, "1", "1", "5", "10", "2"))
+        Assert.Equal(ResourceStrings.caq(634739018), main.LabelTen.Text)
+    End Sub
+
+    <Fact>
     Public Sub SettingsOpenAgainAfterScientificNotation()
         Dim messages As New List(Of String)
         WithOwnSettingsKey("wa4-dispatch-tests", Sub()
