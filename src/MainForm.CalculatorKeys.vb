@@ -301,9 +301,12 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub DivideDisplayByThousand(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' CDbl is culture-aware and throws on an empty or non-numeric display, and nothing here
-        ' catches it. For example, "2500" becomes "2.5".
-        richcalcdisplay.Text = CStr(CDbl(richcalcdisplay.Text) / 1000)
+        ' CDbl is culture-aware and throws on an empty or non-numeric display; the empty Catch
+        ' leaves that display as it is, as prom_solve does. For example, "2500" becomes "2.5".
+        Try
+            richcalcdisplay.Text = CStr(CDbl(richcalcdisplay.Text) / 1000)
+        Catch ex As Exception
+        End Try
     End Sub
     Public Sub prom_solve()
         Dim value As Double, expression, ch As String, result, trimmed As String, length As Byte, index As Byte
