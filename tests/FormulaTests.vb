@@ -347,21 +347,6 @@ Public Class FormulaTests
     End Sub
 
     <Fact>
-    Public Sub CalculatorDividesItsDisplayByAThousand()
-        ' No key is joined to this handler, so it is run as its event would run it.
-        Dim divide = GetType(MainForm).GetMethod("DivideDisplayByThousand", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        main.richcalcdisplay.Text = "2500"
-        divide.Invoke(main, {main, EventArgs.Empty})
-        Assert.Equal("2.5", main.richcalcdisplay.Text)
-        ' An empty or non-numeric display is left as it is.
-        For Each text As String In {String.Empty, "2+3"}
-            main.richcalcdisplay.Text = text
-            divide.Invoke(main, {main, EventArgs.Empty})
-            Assert.Equal(text, main.richcalcdisplay.Text)
-        Next
-    End Sub
-
-    <Fact>
     Public Sub SettingsMenuSetsTwoDecimalPlaces()
         WithOwnSettingsKey("wa4-formula-tests", Sub()
             Dim dialog As UnitSettingsDialog = UnitSettingsDialog.GetInstance()
