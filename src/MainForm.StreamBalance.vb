@@ -149,7 +149,7 @@ prob:
             Case Is = "h"
                 SimulationSettings.SettingLk = (_stream_info_0.Text * _stream_info_1.Text / 100 + _stream_info_2.Text * _stream_info_3.Text / 100) * (100 / _stream_info_4.Text)
                 SimulationSettings.exit_stream_P()
-            Case Is = "Tx"
+            Case Is = "Tm_dot"
                 SimulationSettings.SettingLe = System.Math.Abs(_stream_info_4.Text * _stream_info_5.Text / 100 - _stream_info_2.Text * _stream_info_3.Text / 100)
                 ' Example: SettingLe = 60 and per_sub_2_str1 = 10 give SettingLl = 66.
                 SimulationSettings.SettingLl = SimulationSettings.SettingLe * (1 + per_sub_2_str1.Text / 100)
@@ -163,7 +163,7 @@ prob:
                 ' SettingLl.
                 SimulationSettings.SettingLf = tops * 100 / SimulationSettings.SettingLl
                 SimulationSettings.exit_x_y_sub1()
-            Case Is = "Tm_dot"
+            Case Is = "Px"
                 SimulationSettings.SettingLg = System.Math.Abs(_stream_info_4.Text - _stream_info_0.Text)
                 SimulationSettings.SettingLh = (_stream_info_4.Text * _stream_info_5.Text / 100 - _stream_info_0.Text * _stream_info_1.Text / 100) * (100 / SimulationSettings.SettingLg)
                 SimulationSettings.exit_x_y_sub2()
@@ -171,10 +171,10 @@ prob:
                 SimulationSettings.SettingLj = CDbl(_stream_info_0.Text) + CDbl(_stream_info_2.Text)
                 SimulationSettings.SettingLk = (_stream_info_0.Text * _stream_info_1.Text / 100 + _stream_info_2.Text * _stream_info_3.Text / 100) * (100 / SimulationSettings.SettingLj)
                 SimulationSettings.exit_y_h_stream()
-            Case Is = "xm_dot"
+            Case Is = "TP"
                 SimulationSettings.SettingLb = _stream_info_4.Text * _stream_info_5.Text / 100
                 SimulationSettings.SettingLc = _stream_info_4.Text * (_stream_info_1.Text / 100)
-                SimulationSettings.SettingLd = _stream_info_3.Text / 100 - _stream_info_1.Text / 100
+                SimulationSettings.SettingLd = System.Math.Abs(_stream_info_3.Text / 100 - _stream_info_1.Text / 100)
                 ' When the two products are equal, SettingLb is taken directly. The zero
                 ' difference is then never divided by SettingLd.
                 If (SimulationSettings.SettingLb = SimulationSettings.SettingLc) Then
@@ -185,7 +185,7 @@ prob:
                 ' SettingLg from the branch above must be set before this line uses it.
                 SimulationSettings.SettingLl = System.Math.Abs(_stream_info_4.Text - SimulationSettings.SettingLg)
                 SimulationSettings.exit_h_sub3()
-            Case Is = "Pm_dot"
+            Case Is = "Tx"
                 SimulationSettings.SettingLl = System.Math.Abs(_stream_info_4.Text - _stream_info_2.Text)
                 SimulationSettings.SettingLb = _stream_info_4.Text * _stream_info_5.Text / 100
                 SimulationSettings.SettingLc = SimulationSettings.SettingLl * (_stream_info_1.Text / 100)
@@ -198,7 +198,7 @@ prob:
                 SimulationSettings.SettingLb = _stream_info_2.Text * _stream_info_3.Text
                 SimulationSettings.SettingLc = _stream_info_2.Text * _stream_info_1.Text
                 SimulationSettings.SettingLd = System.Math.Abs(_stream_info_5.Text - _stream_info_1.Text)
-                ' This works like the xm_dot case. When the products are equal, SettingLj gets
+                ' This works like the TP case. When the products are equal, SettingLj gets
                 ' SettingLb without the division.
                 If (SimulationSettings.SettingLb = SimulationSettings.SettingLc) Then
                     SimulationSettings.SettingLj = SimulationSettings.SettingLb

@@ -91,7 +91,7 @@ Module SimulationSettings
     End Sub
 
     Public Sub exit_h_sub3()
-        ShowSolvedStreams(SettingLg, SettingLl)
+        ShowSolvedStreams(SettingLl, SettingLg)
     End Sub
 
     Public Sub exit_s_sub4()
