@@ -261,9 +261,10 @@ prob:
                 MsgBox("Not applicable")
                 Exit Sub
             Case Else
+                Exit Sub
         End Select
-        ' This is reached by every case that does not Exit Sub, including Case Else. StreamBalanceSolved is
-        ' then True even when no value was computed.
+        ' This is reached by every case that does not Exit Sub, so StreamBalanceSolved is set only when a
+        ' case has computed its values.
         SimulationSettings.StreamBalanceSolved = True
 ' This label also runs after a normal pass, so HandleError(99) is called after every calculation
 ' that gets here.

@@ -108,6 +108,14 @@ Public Class PanelsTests
         Assert.Equal(expectedSecond, fields(second).Text)
     End Sub
 
+    <Fact>
+    Public Sub StreamBalanceWithoutAQuestionMarkMarksNothingSolved()
+        SimulationSettings.StreamBalanceSolved = False
+        StreamFields("80", "50", "120", "40", "200", "44")
+        Click(main.dresults)
+        Assert.False(SimulationSettings.StreamBalanceSolved)
+    End Sub
+
     Private Sub AddComponent(ByVal name As String, ByVal molar As String, ByVal mass As String)
         main.comp_name.Text = name
         main._data_1_2.Text = molar
