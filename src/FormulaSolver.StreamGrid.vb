@@ -55,7 +55,7 @@ Partial Module FormulaSolver
             ' File number 1 is fixed and must not already be open when exporting.
             x = 1
             .SaveResultDialog.Filter = ResourceStrings.GetString(634889876)
-            .SaveResultDialog.ShowDialog()
+            If .SaveResultDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
             ' Any ExportMode other than 1, 2 or 3 writes no file.
             Select Case ExportMode
                 Case 1
