@@ -136,6 +136,8 @@ err_:
             Case 32755 'Cancel Button in CMD dialog
             Case Else
         End Select
+        ' An error after FileOpen leaves file 1 open; on the normal path it is already closed.
+        FileClose(1)
     End Sub
 
     Sub ComputeRunningTotals()
