@@ -929,7 +929,7 @@ IesireEroare:
                                 .TextBoxSlot06.Text = 298
                             End If
 
-                            If LoopFogo = "_" Then
+                            If LoopFogo = "_" Or LoopI = "_" Then
                             Else
                                 LOADNAMEa = LoopFogo * (1 / CDbl(.TextBoxSlot06.Text) - 1 / CDbl(LoopI))
                                 .Label28.Text = CDbl(CStr(Math.Pow(10, LOADNAMEa)))

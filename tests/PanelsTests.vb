@@ -213,7 +213,7 @@ Public Class PanelsTests
         ' Name, LabelSlot18's field, date, then Flow to DebitMax; Fogo and I are the 11th and 12th values.
         Dim rest As String = ",1,2,3,4,5,6,7,8,{0},{1},9,10,1,0.1,0.001,0,1,100,_,20,80,5"
         File.WriteAllLines(Path.Combine(folder, "Legea_Regionala.log"), {
-            "R1,first,2026-01-01" & String.Format(rest, 500, 310),
+            "R1,first,2026-01-01" & String.Format(rest, 500, "_"),
             "R2,second,2026-01-02" & String.Format(rest, 1000, 300)})
         Return "Legea_Regionala.log"
     End Function
@@ -230,6 +230,12 @@ Public Class PanelsTests
         Assert.Equal("second", main.LabelSlot18.Text)
         Assert.Equal("298", main.TextBoxSlot06.Text)
         Assert.Equal(Math.Pow(10, 1000 * (1 / 298 - 1 / 300)), CDbl(main.Label28.Text), 9)
+    End Sub
+
+    <Fact>
+    Public Sub PlantLogRecordWithoutIShowsLabel28AsZero()
+        DataLoader.LookupRecord(WriteLog(), "R1")
+        Assert.Equal("0", main.Label28.Text)
     End Sub
 
     <Fact>
