@@ -215,25 +215,18 @@ Public Class ChartsTests
 
     ' ---- job 5: the series tab ----
 
+    ''' <summary>
+    ''' A change reaches the chosen series. With no series chosen, the marker size and the colour
+    ''' and font links change nothing (no dialog opens); a name no series has ends in a message.
+    ''' </summary>
     <Fact>
-    Public Sub SeriesTabBorderWidthReachesTheSeries()
+    Public Sub SeriesTabChangesReachOnlyTheChosenSeries()
         Dim data As frmGraphData = DataWith({"A"}, {"1"}, {"2"})
         Plot(data)
         data.GraphEditTabControl.SelectedTab = data.TabPagegraphsettings
         data.SeriesComboBox.Text = "A"
         Run(Sub() data.NumericUpDown3.Value = 3)
         Assert.Equal(3, chart.Series("A").BorderWidth)
-    End Sub
-
-    ''' <summary>
-    ''' With no series chosen, the marker size and the colour and font links change nothing (no
-    ''' dialog opens); a name no series has ends in a message.
-    ''' </summary>
-    <Fact>
-    Public Sub SeriesTabWithNoSeriesChosenChangesNothing()
-        Dim data As frmGraphData = DataWith({"A"}, {"1"}, {"2"})
-        Plot(data)
-        data.GraphEditTabControl.SelectedTab = data.TabPagegraphsettings
         data.SeriesComboBox.Text = ""
         ' A colour or font dialog that comes up is answered with its OK button.
         Dim shown As New List(Of Form)

@@ -226,16 +226,12 @@ Public Class PanelsTests
         DataLoader.LoadDataFile(log)
         Assert.Same(main.SetPanelSlot01, HitIn(main.PanelOne, main.Combox_dataload))
         Assert.Equal(New String() {"R1", "R2"}, main.Combox_dataload.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray())
+        ' The first record, shown on loading, has no I value, so Label28 stays 0.
+        Assert.Equal("0", main.Label28.Text)
         DataLoader.LookupRecord(log, "R2")
         Assert.Equal("second", main.LabelSlot18.Text)
         Assert.Equal("298", main.TextBoxSlot06.Text)
         Assert.Equal(Math.Pow(10, 1000 * (1 / 298 - 1 / 300)), CDbl(main.Label28.Text), 9)
-    End Sub
-
-    <Fact>
-    Public Sub PlantLogRecordWithoutIShowsLabel28AsZero()
-        DataLoader.LookupRecord(WriteLog(), "R1")
-        Assert.Equal("0", main.Label28.Text)
     End Sub
 
     <Fact>
