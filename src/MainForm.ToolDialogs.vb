@@ -44,8 +44,8 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub HandleTreeNodeAction(sender As Object, e As EventArgs) Handles CalculateButton.Click
-        ' There is no Try here: with no node selected this throws to the caller.
-        Dim a_st As TreeNode = treeView1.SelectedNode.Parent
+        ' With no node selected a_st stays Nothing, as for a root node.
+        Dim a_st As TreeNode = treeView1.SelectedNode?.Parent
         FormulaSolver.ResetSolutionTexts()
         Select Case FormulaSolver.StartPage.ToUpper
             Case "NOTHING"

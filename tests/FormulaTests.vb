@@ -62,6 +62,9 @@ Public Class FormulaTests
         Assert.Equal(ResourceStrings.GetString(634753100), FormulaSolver.StartPage)
         Assert.Equal(37, main.treeView1.Nodes.Count)
         Assert.Equal(ResourceStrings.caq(634724622), main.treeView1.Nodes(32).Nodes(11).Text)
+        ' With no formula picked, calculate asks for one.
+        main.treeView1.SelectedNode = Nothing
+        Assert.Single(ModalDialogs.Closing(Sub() Click(main.CalculateButton)))
         main.tabmain.SelectedTab = main.Tabunits
         Assert.Equal(ResourceStrings.GetString(634753076), FormulaSolver.StartPage)
     End Sub
