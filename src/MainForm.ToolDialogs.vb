@@ -391,12 +391,10 @@ Partial Public Class MainForm
     Private Sub ValidateStreamCounts(sender As System.Object, e As System.EventArgs) Handles en_okay.Click
 
 
-        ' Val returns 0 for blank or non-numeric text, so both counts must be positive numbers to
-        ' go on.
-        If Val(pstreams.Text) > 0 And Val(fstreams.Text) > 0 Then
+        ' Val returns 0 for blank or non-numeric text, so both counts and pchange, which sizes
+        ' _resultMatrix below, must be positive numbers to go on.
+        If Val(pstreams.Text) > 0 And Val(fstreams.Text) > 0 And Val(pchange.Text) > 0 Then
             next_comp.Enabled = True
-            ' pchange is not part of the check, yet it also sizes _resultMatrix below, so it must
-            ' already hold a whole number.
             FormulaSolver._shortValueFourteen = pchange.Text
             ' The first bound is 1, so each array has rows 0 and 1; fstreams "3" gives columns 0
             ' to 3.

@@ -44,6 +44,10 @@ Public Class PanelsTests
         ModalDialogs.Closing(Sub() main.treeView1.SelectedNode = main.treeView1.Nodes(19).Nodes(0))
         main.fstreams.Text = "1"
         main.pstreams.Text = "1"
+        ' A blank product-change count is asked for, as a blank stream count is.
+        main.pchange.Text = String.Empty
+        Assert.Single(ModalDialogs.Closing(Sub() Click(main.en_okay)))
+        Assert.False(main.next_comp.Enabled)
         main.pchange.Text = "1"
         Click(main.en_okay)
         Assert.True(main.next_comp.Enabled)
