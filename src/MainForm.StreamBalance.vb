@@ -167,7 +167,7 @@ prob:
                 SimulationSettings.SettingLg = System.Math.Abs(_stream_info_4.Text - _stream_info_0.Text)
                 SimulationSettings.SettingLh = (_stream_info_4.Text * _stream_info_5.Text / 100 - _stream_info_0.Text * _stream_info_1.Text / 100) * (100 / SimulationSettings.SettingLg)
                 SimulationSettings.exit_x_y_sub2()
-            Case Is = " y"
+            Case Is = "yh"
                 SimulationSettings.SettingLj = CDbl(_stream_info_0.Text) + CDbl(_stream_info_2.Text)
                 SimulationSettings.SettingLk = (_stream_info_0.Text * _stream_info_1.Text / 100 + _stream_info_2.Text * _stream_info_3.Text / 100) * (100 / SimulationSettings.SettingLj)
                 SimulationSettings.exit_y_h_stream()
@@ -207,7 +207,7 @@ prob:
                 End If
                 SimulationSettings.SettingLl = System.Math.Abs(SimulationSettings.SettingLj - _stream_info_2.Text)
                 SimulationSettings.exit_Mdot_sub5()
-            Case Is = "yh"
+            Case Is = "Th"
                 SimulationSettings.SettingLl = System.Math.Abs(_stream_info_4.Text - _stream_info_2.Text)
                 SimulationSettings.SettingLb = _stream_info_2.Text * _stream_info_3.Text / 100
                 SimulationSettings.SettingLc = SimulationSettings.SettingLl * (_stream_info_1.Text / 100)

@@ -94,10 +94,12 @@ Public Class PanelsTests
     <InlineData(0, 1, "80", "50", "")>
     <InlineData(0, 2, "80", "120", "")>
     <InlineData(0, 3, "80", "40", "")>
+    <InlineData(0, 5, "80", "44", "")>
     <InlineData(1, 2, "50", "120", "")>
     <InlineData(1, 4, "50", "200", "")>
     <InlineData(2, 3, "120", "40", "")>
     <InlineData(3, 4, "40", "200", "")>
+    <InlineData(4, 5, "200", "44", "")>
     <InlineData(1, 3, "?", "?", "Not applicable")>
     Public Sub StreamBalanceFillsTwoQuestionMarks(ByVal first As Integer, ByVal second As Integer, ByVal expectedFirst As String, ByVal expectedSecond As String, ByVal message As String)
         ' 80 at 50 and 120 at 40 give 200 at 44; two unknown shares (fields 1 and 3) cannot be solved.
