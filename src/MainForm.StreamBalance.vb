@@ -194,7 +194,7 @@ prob:
                 ' percentage of field 2.
                 SimulationSettings.SettingLh = System.Math.Abs(SimulationSettings.SettingLb - SimulationSettings.SettingLc) * SimulationSettings.SettingLd
                 SimulationSettings.exit_s_sub4()
-            Case Is = "Pyh"
+            Case Is = "Ty"
                 SimulationSettings.SettingLb = _stream_info_2.Text * _stream_info_3.Text
                 SimulationSettings.SettingLc = _stream_info_2.Text * _stream_info_1.Text
                 SimulationSettings.SettingLd = System.Math.Abs(_stream_info_5.Text - _stream_info_1.Text)

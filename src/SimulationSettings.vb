@@ -99,7 +99,7 @@ Module SimulationSettings
     End Sub
 
     Public Sub exit_Mdot_sub5()
-        ShowSolvedStreams(SettingLj, SettingLl)
+        ShowSolvedStreams(SettingLl, SettingLj)
     End Sub
 
     Public Sub exit_P_sub6()

@@ -94,6 +94,7 @@ Public Class PanelsTests
     <InlineData(0, 1, "80", "50", "")>
     <InlineData(0, 2, "80", "120", "")>
     <InlineData(0, 3, "80", "40", "")>
+    <InlineData(0, 4, "80", "200", "")>
     <InlineData(0, 5, "80", "44", "")>
     <InlineData(1, 2, "50", "120", "")>
     <InlineData(1, 4, "50", "200", "")>
