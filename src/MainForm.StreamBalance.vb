@@ -216,7 +216,7 @@ prob:
                 ' field 4 as a percentage.
                 SimulationSettings.SettingLk = (SimulationSettings.SettingLb + SimulationSettings.SettingLc) * SimulationSettings.SettingLd
                 SimulationSettings.exit_P_sub6()
-            Case Is = "Tyh"
+            Case Is = "Py"
                 SimulationSettings.SettingLb = _stream_info_0.Text * _stream_info_5.Text
                 SimulationSettings.SettingLc = _stream_info_0.Text * _stream_info_1.Text
                 SimulationSettings.SettingLd = System.Math.Abs(_stream_info_3.Text - _stream_info_5.Text)
