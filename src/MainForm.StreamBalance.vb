@@ -228,7 +228,7 @@ prob:
                 ' CDbl forces numeric addition with the Double SettingLg.
                 SimulationSettings.SettingLj = CDbl(_stream_info_0.Text) + SimulationSettings.SettingLg
                 SimulationSettings.exit_m_sub7()
-            Case Is = "Txh"
+            Case Is = "Ph"
                 SimulationSettings.SettingLg = System.Math.Abs(_stream_info_4.Text - _stream_info_0.Text)
                 SimulationSettings.SettingLb = SimulationSettings.SettingLg * _stream_info_3.Text / 100
                 SimulationSettings.SettingLc = _stream_info_0.Text * (_stream_info_1.Text / 100)

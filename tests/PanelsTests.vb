@@ -100,6 +100,7 @@ Public Class PanelsTests
     <InlineData(1, 4, "50", "200", "")>
     <InlineData(2, 3, "120", "40", "")>
     <InlineData(2, 4, "120", "200", "")>
+    <InlineData(2, 5, "120", "44", "")>
     <InlineData(3, 4, "40", "200", "")>
     <InlineData(4, 5, "200", "44", "")>
     <InlineData(1, 3, "?", "?", "Not applicable")>
