@@ -561,7 +561,7 @@ Partial Module FormulaSolver
                     Result = CStr(v.EquationInput10.Text / (v.EquationInput2.Text * Sqrt(2.0 * (v.EquationInput3.Text / v.EquationInput4.Text))))
 
                 ElseIf SolveForThird Then
-                    Result = CStr(v.EquationInput10.Text / v.EquationInput1.Text * Sqrt(2.0 * (v.EquationInput3.Text / v.EquationInput4.Text)))
+                    Result = CStr(v.EquationInput10.Text / (v.EquationInput1.Text * Sqrt(2.0 * (v.EquationInput3.Text / v.EquationInput4.Text))))
 
                 ElseIf SolveForFourth Then
                     Result = CStr(Pow(v.EquationInput10.Text / (v.EquationInput1.Text * v.EquationInput2.Text), 2) * v.EquationInput4.Text / 2.0)
