@@ -695,7 +695,7 @@ Partial Module FormulaSolver
                     Result = CStr(v.EquationInput1.Text * v.EquationInput2.Text / 3.599 * 1000000.0)
 
                 ElseIf SolveForSecond Then
-                    Result = CStr(v.EquationInput10.Text * 3.599 * 1000000.0 / v.EquationInput2.Text)
+                    Result = CStr(v.EquationInput10.Text * 3.599 / 1000000.0 / v.EquationInput2.Text)
 
                 ElseIf SolveForThird Then
                     Result = CStr(v.EquationInput10.Text * 3.599 * 1000000.0 / v.EquationInput1.Text)
