@@ -698,7 +698,7 @@ Partial Module FormulaSolver
                     Result = CStr(v.EquationInput10.Text * 3.599 / 1000000.0 / v.EquationInput2.Text)
 
                 ElseIf SolveForThird Then
-                    Result = CStr(v.EquationInput10.Text * 3.599 * 1000000.0 / v.EquationInput1.Text)
+                    Result = CStr(v.EquationInput10.Text * 3.599 / 1000000.0 / v.EquationInput1.Text)
 
                 End If
 
