@@ -341,7 +341,7 @@ Partial Module FormulaSolver
                     Result = CStr(FirstTerm / (Pow(InnerDimension, 2) * Depth))
 
                 ElseIf SolveForFourth Then
-                    Result = CStr(FirstTerm / (InputZ / Pow(InnerDimension, 2)))
+                    Result = CStr(FirstTerm / (InputZ * Pow(InnerDimension, 2)))
 
                 End If
 

@@ -45,6 +45,8 @@ Public Class FormulaDispatchTests
     Public Sub StepLabelsItemsEighteenToTwentyTwoSolveRecalculateValueDownward()
         ' Group 12, item 17: SetStepLabels 18, four boxes, RecalculateValue 36 (product of three).
         Assert.Equal("24", Solve(12, 17, Nothing, "2", "3", "4"))
+        ' Item 19: RecalculateValue 34 (S = R^2 P Q) for P: 60 = 2^2 * P * 3.
+        Assert.Equal("5", Solve(12, 19, "60", "2", "3", Nothing))
     End Sub
 
     <Fact>
