@@ -357,7 +357,7 @@ Partial Module FormulaSolver
                 If SolveForFirst = True Then
                     Result = CStr(l / n + 1)
                 ElseIf SolveForSecond = True Then
-                    Result = CStr(f * (n - 1))
+                    Result = CStr((f - 1) * n)
                 ElseIf SolveForThird = True Then
                     Result = CStr(l / (f - 1))
                 End If

@@ -99,6 +99,8 @@ Public Class FormulaDispatchTests
         ' Items 51 and 50: SolveForUnknown 107 (f = 2 l Sin(n) / o) and 108 (f = l Sin(n) / o) for o at n = pi / 6.
         Assert.Equal("2", Solve(14, 51, "3", "6", "0.5235987755982988", Nothing))
         Assert.Equal("1.5", Solve(14, 50, "2", "6", "0.5235987755982988", Nothing))
+        ' Item 22: SolveForUnknown 136 (f = l / n + 1) for l: 3 = 4 / 2 + 1.
+        Assert.Equal("4", Solve(14, 22, "3", Nothing, "2"))
     End Sub
 
     <Fact>
