@@ -398,9 +398,9 @@ Partial Module FormulaSolver
                 ElseIf SolveForSecond = True Then
                     Result = CStr(f * (Sin(o) / Sin(n)))
                 ElseIf SolveForThird = True Then
-                    Result = CStr((f / l) * Sin(o))
+                    Result = CStr(Asin((f / l) * Sin(o)))
                 ElseIf SolveForFourth = True Then
-                    Result = CStr(l * Sin(n) / f)
+                    Result = CStr(Asin(l * Sin(n) / f))
                 End If
             Case 143
                 If SolveForFirst = True Then

@@ -101,6 +101,9 @@ Public Class FormulaDispatchTests
         Assert.Equal("1.5", Solve(14, 50, "2", "6", "0.5235987755982988", Nothing))
         ' Item 22: SolveForUnknown 136 (f = l / n + 1) for l: 3 = 4 / 2 + 1.
         Assert.Equal("4", Solve(14, 22, "3", Nothing, "2"))
+        ' Item 28: SolveForUnknown 142 (f = l Sin(n) / Sin(o)) for the angles n and o: 1 = 2 Sin(pi / 6) / Sin(pi / 2).
+        Assert.Equal("0.524", Solve(14, 28, "1", "2", Nothing, "1.5707963267948966"))
+        Assert.Equal("1.571", Solve(14, 28, "1", "2", "0.5235987755982988", Nothing))
     End Sub
 
     <Fact>
