@@ -413,7 +413,7 @@ Partial Module FormulaSolver
                 End If
             Case 144
                 If SolveForFirst = True Then
-                    Result = CStr(l * (n ^ 2) / o)
+                    Result = CStr(Atan(l * (n ^ 2) / o))
                 ElseIf SolveForSecond = True Then
                     Result = CStr(Tan(f) * o / (n ^ 2))
                 ElseIf SolveForThird = True Then

@@ -104,6 +104,8 @@ Public Class FormulaDispatchTests
         ' Item 28: SolveForUnknown 142 (f = l Sin(n) / Sin(o)) for the angles n and o: 1 = 2 Sin(pi / 6) / Sin(pi / 2).
         Assert.Equal("0.524", Solve(14, 28, "1", "2", Nothing, "1.5707963267948966"))
         Assert.Equal("1.571", Solve(14, 28, "1", "2", "0.5235987755982988", Nothing))
+        ' Item 30: SolveForUnknown 144 (Tan(f) = l n^2 / o) for the angle f: Atan(1) = pi / 4.
+        Assert.Equal("0.785", Solve(14, 30, Nothing, "1", "1", "1"))
     End Sub
 
     <Fact>
