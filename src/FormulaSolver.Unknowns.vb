@@ -423,7 +423,7 @@ Partial Module FormulaSolver
                 End If
             Case 145
                 If SolveForFirst = True Then
-                    Result = CStr(l / n)
+                    Result = CStr(Atan(l / n))
                 ElseIf SolveForSecond = True Then
                     Result = CStr(Tan(f) * n)
                 ElseIf SolveForThird = True Then

@@ -106,6 +106,8 @@ Public Class FormulaDispatchTests
         Assert.Equal("1.571", Solve(14, 28, "1", "2", "0.5235987755982988", Nothing))
         ' Item 30: SolveForUnknown 144 (Tan(f) = l n^2 / o) for the angle f: Atan(1) = pi / 4.
         Assert.Equal("0.785", Solve(14, 30, Nothing, "1", "1", "1"))
+        ' Item 31: SolveForUnknown 145 (Tan(f) = l / n) for the angle f: Atan(1) = pi / 4.
+        Assert.Equal("0.785", Solve(14, 31, Nothing, "1", "1"))
     End Sub
 
     <Fact>
